@@ -1,0 +1,53 @@
+Partial Class frmHeavy
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PB1 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtPS As System.Windows.Forms.TextBox
+    Friend WithEvents txtPE As System.Windows.Forms.TextBox
+    Friend WithEvents txtTB As System.Windows.Forms.TextBox
+    Friend WithEvents txtPB As System.Windows.Forms.TextBox
+    Friend WithEvents ckHandleLeft As System.Windows.Forms.CheckBox
+    Friend WithEvents Reset As System.Windows.Forms.Button
+    Friend WithEvents Print1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents lblCount As System.Windows.Forms.Label
+    Friend WithEvents txtDH As QE_Creator.DimensionBox
+    Friend WithEvents txtUH As QE_Creator.DimensionBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents txtDW As QE_Creator.DimensionBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Help As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlSizes As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents DoorHelpIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents txtTotal As QE_Creator.DimensionBox
+    Friend WithEvents txtHelp As System.Windows.Forms.TextBox
+    Friend WithEvents btnAddLeftPanel As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewGlass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewBom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents btnAddRightPanel As System.Windows.Forms.Button
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Popup As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblRW As System.Windows.Forms.Label
+    Friend WithEvents lblLW As System.Windows.Forms.Label
+    Friend WithEvents lblR3 As System.Windows.Forms.Label
+    Friend WithEvents lblR2 As System.Windows.Forms.Label
+    Friend WithEvents lblR1 As System.Windows.Forms.Label
+    Friend WithEvents lblL3 As System.Windows.Forms.Label
+    Friend WithEvents lblL2 As System.Windows.Forms.Label
+    Friend WithEvents lblL1 As System.Windows.Forms.Label
+    Friend WithEvents lblPlumbDistL As System.Windows.Forms.Label
+    Friend WithEvents lblPlumbDistR As System.Windows.Forms.Label
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmEuroBypass
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PB1 As PictureBox
+    Friend WithEvents txtPSL As DimensionBox
+    Friend WithEvents txtPEL As DimensionBox
+    Friend WithEvents txtTBL As DimensionBox
+    Friend WithEvents txtPB As DimensionBox
+    Friend WithEvents ckHandleLeft As CheckBox
+    Friend WithEvents Reset As Button
+    Friend WithEvents lblCount As Label
+    Friend WithEvents txtDH As DimensionBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents txtDW As DimensionBox
+    Friend WithEvents pnlSizes As Panel
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents DoorHelpIcon As PictureBox
+    Friend WithEvents txtTotal As DimensionBox
+    Friend WithEvents txtHelp As TextBox
+    Friend WithEvents btnAddLeftPanel As Button
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuNew As ToolStripMenuItem
+    Friend WithEvents mnuExport As ToolStripMenuItem
+    Friend WithEvents mnuImport As ToolStripMenuItem
+    Friend WithEvents mnuCustomer As ToolStripMenuItem
+    Friend WithEvents mnuViewGlass As ToolStripMenuItem
+    Friend WithEvents mnuViewBom As ToolStripMenuItem
+    Friend WithEvents Label10 As Label
+    Friend WithEvents btnAddRightPanel As Button
+    Friend WithEvents mnuOptions As ToolStripMenuItem
+    Friend WithEvents Popup As ContextMenuStrip
+    Friend WithEvents mnuDelete As ToolStripMenuItem
+    Friend WithEvents lblRW As Label
+    Friend WithEvents lblLW As Label
+    Friend WithEvents lblR3 As Label
+    Friend WithEvents lblR2 As Label
+    Friend WithEvents lblR1 As Label
+    Friend WithEvents lblL3 As Label
+    Friend WithEvents lblL2 As Label
+    Friend WithEvents lblL1 As Label
+    Friend WithEvents lblPlumbDistL As Label
+    Friend WithEvents lblPlumbDistR As Label
+    Friend WithEvents ckNORREVO As CheckBox
+    Friend WithEvents cmbGlass As ComboBox
+    Friend WithEvents cmbColor As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents NORREVO_HelpIcon As PictureBox
+    Friend WithEvents pnlOptions As Panel
+    Friend WithEvents Label14 As Label
+    Friend WithEvents cmbStock As ComboBox
+End Class
