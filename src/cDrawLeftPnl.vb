@@ -307,16 +307,16 @@ Public Class cDrawLeftPnl
                 ' A K-Cut shows two labels: the top one uses PlumbL2 when set, otherwise PlumbL.
                 ' The lower one always shows PlumbL.
                 Dim pl As Single = IIf(PlumbL2 = 0, PlumbL, PlumbL2)
-                mDrawCommon.addOutageLabelLeft(grf, xyval, mGlobal.Frac(pl) & "", True)
+                mDrawCommon.addOutageLabelLeft(grf, xyval, mShowerUnit.Frac(pl) & "", True)
             End If
 
             If TaperTL = "" Or TaperTL = "Upper" Then
                 xyval = New Point(frm(2))
-                mDrawCommon.addOutageLabelLeft(grf, xyval, mGlobal.Frac(PlumbL) & "", True)
+                mDrawCommon.addOutageLabelLeft(grf, xyval, mShowerUnit.Frac(PlumbL) & "", True)
 
             ElseIf TaperTL = "K-Cut" Or TaperTL = "Lower" Then
                 xyval = New Point(frm(2).X, (frm(2).Y + frm(3).Y) / 2 + 40)
-                mDrawCommon.addOutageLabelLeft(grf, xyval, mGlobal.Frac(PlumbL) & "", True)
+                mDrawCommon.addOutageLabelLeft(grf, xyval, mShowerUnit.Frac(PlumbL) & "", True)
             End If
         End If
         '-------------------Top Right
@@ -325,27 +325,27 @@ Public Class cDrawLeftPnl
             If TaperTR = "K-Cut" Then
                 xyval = New Point(frm(1))
                 Dim pr As Single = IIf(PlumbR2 = 0, PlumbR, PlumbR2)
-                mDrawCommon.addOutageLabelRight(grf, xyval, mGlobal.Frac(pr) & "", True)
+                mDrawCommon.addOutageLabelRight(grf, xyval, mShowerUnit.Frac(pr) & "", True)
             End If
 
             If TaperTR = "" Or TaperTR = "Upper" Then
                 xyval = New Point(frm(1))
-                mDrawCommon.addOutageLabelRight(grf, xyval, mGlobal.Frac(PlumbR) & "", True)
+                mDrawCommon.addOutageLabelRight(grf, xyval, mShowerUnit.Frac(PlumbR) & "", True)
 
             ElseIf TaperTR = "K-Cut" Or TaperTR = "Lower" Then
                 xyval = New Point(frm(1).X, (frm(1).Y + frm(4).Y) / 2 + 40)
-                mDrawCommon.addOutageLabelRight(grf, xyval, mGlobal.Frac(PlumbR) & "", True)
+                mDrawCommon.addOutageLabelRight(grf, xyval, mShowerUnit.Frac(PlumbR) & "", True)
             End If
         End If
         '-------------------Bottom Left
         If LevelBtm <> 0 Then
             xyval = New Point(frm(3))
-            mDrawCommon.addOutageLabelLeft(grf, xyval, mGlobal.Frac(LevelBtm) & "", True)
+            mDrawCommon.addOutageLabelLeft(grf, xyval, mShowerUnit.Frac(LevelBtm) & "", True)
         End If
         If LevelTop <> 0 Then
             xyval = New Point(frm(2))
             ' The "-T" suffix tells a top level outage apart from the bottom one drawn at frm(3).
-            mDrawCommon.addOutageLabelLeft(grf, xyval, mGlobal.Frac(LevelTop) & "-T", False)
+            mDrawCommon.addOutageLabelLeft(grf, xyval, mShowerUnit.Frac(LevelTop) & "-T", False)
         End If
 
     End Sub

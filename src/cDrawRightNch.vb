@@ -870,7 +870,7 @@ Public Class cDrawRightNch
         dxfO(n) = New DXFFab(location, direction, detail)
     End Sub
     Public Sub BuildDXF(ByRef File As String, show As Boolean)
-        Dim thk As Single = mGlobal.Decm(GlassThick)
+        Dim thk As Single = mShowerUnit.Decm(GlassThick)
         ' Points are rebuilt here, so the file follows the current values even if the panel has
         ' not been drawn since they changed.
         DxfPanelPoints()

@@ -63,30 +63,30 @@ Partial Public Class frmAtlantic
         If optGLColor = "Clear" AndAlso txtTB.Text = 0 AndAlso txtPS.Text = 6 Then
             If AtlDoorOpt = AtlDoorOpts.Framed Or AtlDoorOpt = AtlDoorOpts.FramedCP Then
                 If theVill Then
-                    cmbStock.Items.Add("29 x " & mGlobal.Frac(71.0! + HtAdj)) 'Village hd
+                    cmbStock.Items.Add("29 x " & mShowerUnit.Frac(71.0! + HtAdj)) 'Village hd
                 Else
-                    cmbStock.Items.Add("30 x " & mGlobal.Frac(62.0! + HtAdj)) 'standard
-                    cmbStock.Items.Add("30 x " & mGlobal.Frac(65.0! + HtAdj)) 'standard
-                    cmbStock.Items.Add("30 x " & mGlobal.Frac(66.0! + HtAdj)) 'standard
+                    cmbStock.Items.Add("30 x " & mShowerUnit.Frac(62.0! + HtAdj)) 'standard
+                    cmbStock.Items.Add("30 x " & mShowerUnit.Frac(65.0! + HtAdj)) 'standard
+                    cmbStock.Items.Add("30 x " & mShowerUnit.Frac(66.0! + HtAdj)) 'standard
                     If branch = "03" Or branch = "04" Then 'ct or il
-                        cmbStock.Items.Add("30 x " & mGlobal.Frac(67.0! + HtAdj))
+                        cmbStock.Items.Add("30 x " & mShowerUnit.Frac(67.0! + HtAdj))
                     End If
-                    cmbStock.Items.Add("30 x " & mGlobal.Frac(71.0! + HtAdj)) 'Village hd
-                    cmbStock.Items.Add("30 x " & mGlobal.Frac(75.0! + HtAdj)) 'Madera hd
+                    cmbStock.Items.Add("30 x " & mShowerUnit.Frac(71.0! + HtAdj)) 'Village hd
+                    cmbStock.Items.Add("30 x " & mShowerUnit.Frac(75.0! + HtAdj)) 'Madera hd
                 End If
             ElseIf AtlDoorOpt = AtlDoorOpts.SemiFL Or AtlDoorOpt = AtlDoorOpts.SemiFLCP Then
-                cmbStock.Items.Add("30 x " & mGlobal.Frac(63.75 + HtAdj)) 'standard
-                cmbStock.Items.Add("30 x " & mGlobal.Frac(66.75 + HtAdj)) 'standard
-                cmbStock.Items.Add("30 x " & mGlobal.Frac(67.75 + HtAdj))
+                cmbStock.Items.Add("30 x " & mShowerUnit.Frac(63.75 + HtAdj)) 'standard
+                cmbStock.Items.Add("30 x " & mShowerUnit.Frac(66.75 + HtAdj)) 'standard
+                cmbStock.Items.Add("30 x " & mShowerUnit.Frac(67.75 + HtAdj))
                 If branch = "03" Or branch = "04" Then 'ct or il
-                    cmbStock.Items.Add("30 x " & mGlobal.Frac(68.75 + HtAdj))
+                    cmbStock.Items.Add("30 x " & mShowerUnit.Frac(68.75 + HtAdj))
                 End If
-                cmbStock.Items.Add("30 x " & mGlobal.Frac(72.75 + HtAdj)) 'Village hd
-                cmbStock.Items.Add("30 x " & mGlobal.Frac(76.75 + HtAdj)) 'Madera hd
+                cmbStock.Items.Add("30 x " & mShowerUnit.Frac(72.75 + HtAdj)) 'Village hd
+                cmbStock.Items.Add("30 x " & mShowerUnit.Frac(76.75 + HtAdj)) 'Madera hd
                 If AtlDoorOpt = AtlDoorOpts.SemiFLCP Then
-                    cmbStock.Items.Add("34 x " & mGlobal.Frac(67.75 + HtAdj))
-                    cmbStock.Items.Add("34 x " & mGlobal.Frac(68.75 + HtAdj))
-                    cmbStock.Items.Add("34 x " & mGlobal.Frac(72.75 + HtAdj))
+                    cmbStock.Items.Add("34 x " & mShowerUnit.Frac(67.75 + HtAdj))
+                    cmbStock.Items.Add("34 x " & mShowerUnit.Frac(68.75 + HtAdj))
+                    cmbStock.Items.Add("34 x " & mShowerUnit.Frac(72.75 + HtAdj))
                 End If
             End If
         End If

@@ -32,12 +32,12 @@ Public Class frmBELRATOScan2
     ''' </summary>
     Private Sub readscan()
 
-        If mGlobal.BC_toType(scan) = mGlobal.BC_Types.User And scanType = scanTypes.Admin Then
+        If mBELRATO.BC_toType(scan) = mBELRATO.BC_Types.User And scanType = scanTypes.Admin Then
             Close()
-        ElseIf mGlobal.BC_toType(scan) = mGlobal.BC_Types.Admin OrElse mGlobal.BC_toType(scan) = mGlobal.BC_Types.User And scanType = scanTypes.User Then
+        ElseIf mBELRATO.BC_toType(scan) = mBELRATO.BC_Types.Admin OrElse mBELRATO.BC_toType(scan) = mBELRATO.BC_Types.User And scanType = scanTypes.User Then
             ' And binds tighter than OrElse, so an admin badge is accepted for any scanType.
-            [return] = mGlobal.CleanBC(scan)
-        ElseIf (mGlobal.BC_toType(scan) = mGlobal.BC_Types.Rack Or mGlobal.BC_toType(scan) = mGlobal.BC_Types.Mach Or mGlobal.BC_toType(scan) = mGlobal.BC_Types.Dept) And (scanType <> scanTypes.Admin And Not scanType = scanTypes.User) Then
+            [return] = mBELRATO.CleanBC(scan)
+        ElseIf (mBELRATO.BC_toType(scan) = mBELRATO.BC_Types.Rack Or mBELRATO.BC_toType(scan) = mBELRATO.BC_Types.Mach Or mBELRATO.BC_toType(scan) = mBELRATO.BC_Types.Dept) And (scanType <> scanTypes.Admin And Not scanType = scanTypes.User) Then
             ' Rack, machine and department codes are returned uncleaned, and only when scanType is
             ' other.
             [return] = scan

@@ -137,7 +137,7 @@ Public Class frmDefaultViewer
         compareAndShow(xNode, "optCompressClip", False, optCompressClip)
         compareAndShow(xNode, "optCustHinge", False, optCustHinge)
         compareAndShow(xNode, "optCustChannel", False, optCustChannel)
-        compareAndShow(xNode, "optGTW", 0, mShowerUnit.optGTW, "GTWOptions")
+        compareAndShow(xNode, "optGTW", 0, mPacific.optGTW, "GTWOptions")
         compareAndShow(xNode, "optGTG180", 1, optGTG180, "GTG180Options")
         compareAndShow(xNode, "optSettingBlock", 0, optSettingBlock, "settingBlocks")
         compareAndShow(xNode, "optGlazedKD", "Complete Unit", optGlazedKD)
@@ -332,9 +332,9 @@ Public Class frmDefaultViewer
                 sysDef = System.Enum.Parse(GetType(mPacific.HandlePositions), sysDef).ToString
                 curVal = System.Enum.Parse(GetType(mPacific.HandlePositions), curVal).ToString
             ElseIf enm = "GTWOptions" Then
-                tmp = System.Enum.Parse(GetType(mShowerUnit.GTWOptions), tmp).ToString
-                sysDef = System.Enum.Parse(GetType(mShowerUnit.GTWOptions), sysDef).ToString
-                curVal = System.Enum.Parse(GetType(mShowerUnit.GTWOptions), curVal).ToString
+                tmp = System.Enum.Parse(GetType(mPacific.GTWOptions), tmp).ToString
+                sysDef = System.Enum.Parse(GetType(mPacific.GTWOptions), sysDef).ToString
+                curVal = System.Enum.Parse(GetType(mPacific.GTWOptions), curVal).ToString
             ElseIf enm = "GTG180Options" Then
                 tmp = System.Enum.Parse(GetType(mPacific.GTG180Options), tmp).ToString
                 sysDef = System.Enum.Parse(GetType(mPacific.GTG180Options), sysDef).ToString

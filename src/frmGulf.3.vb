@@ -24,7 +24,7 @@ Partial Public Class frmGulf
             ' The knob flag is set when either phrase appears anywhere in the bar description.
             leftBar.mKnob = InStr(cmbBarL.Text, "with Knob") > 0 Or InStr(cmbBarL.Text, "Back Knob") > 0
             leftBar.mFromBtm = txtPB.Text
-            leftBar.mHoleSize = mGlobal.Decm(cmbHoleL.Text)
+            leftBar.mHoleSize = mShowerUnit.Decm(cmbHoleL.Text)
         End If
 
         Dim rightBar As New mShowerUnit.TbarParam
@@ -34,7 +34,7 @@ Partial Public Class frmGulf
             rightBar.mFromEdge = txtPER.Text
             rightBar.mKnob = InStr(cmbBarR.Text, "with Knob") > 0 Or InStr(cmbBarR.Text, "Back Knob") > 0
             rightBar.mFromBtm = txtPB.Text
-            rightBar.mHoleSize = mGlobal.Decm(cmbHoleR.Text)
+            rightBar.mHoleSize = mShowerUnit.Decm(cmbHoleR.Text)
         End If
 
         Dim leftHandle As New mShowerUnit.HandleParam
@@ -46,7 +46,7 @@ Partial Public Class frmGulf
             ' off. For example, 40 from bottom with a span of 12 puts the handle's low end at 34.
             leftHandle.mHandleFromBtm = txtPB.Text - (leftHandle.mHandleSpan / 2)
             leftHandle.mHandleFromEdge = txtPEL.Text
-            leftHandle.mHoleSize = mGlobal.Decm(cmbHoleL.Text)
+            leftHandle.mHoleSize = mShowerUnit.Decm(cmbHoleL.Text)
             ' Ladder is decided by list position, so reordering the items in cmbBarL or cmbBarR
             ' changes which choices count as ladders.
             leftHandle.mLadder = (cmbBarL.SelectedIndex = 11 Or cmbBarL.SelectedIndex = 17)
@@ -59,7 +59,7 @@ Partial Public Class frmGulf
             rightHandle.mHandleSpan = txtPSR.Text
             rightHandle.mHandleFromBtm = txtPB.Text - (rightHandle.mHandleSpan / 2)
             rightHandle.mHandleFromEdge = txtPER.Text
-            rightHandle.mHoleSize = mGlobal.Decm(cmbHoleR.Text)
+            rightHandle.mHoleSize = mShowerUnit.Decm(cmbHoleR.Text)
             rightHandle.mLadder = (cmbBarR.SelectedIndex = 11 Or cmbBarR.SelectedIndex = 17)
         End If
         m3dPanel.AddBypassTbar_3D(ishower, ipanel, leftBar, rightBar, ckHandleLeft.Checked, leftHandle, rightHandle)
@@ -126,7 +126,7 @@ Partial Public Class frmGulf
             mPacific.BP_Panel(1).pThick = mGulf.GulGlassThickness
             ' Each bypass panel is half the opening width before RoundUp16, e.g. 60 gives 30 for
             ' each. Both panels always get the same width.
-            mPacific.BP_Panel(1).pWidth = mGlobal.RoundUp16(mGlobal.dbl(txtDW.Text) / 2)
+            mPacific.BP_Panel(1).pWidth = mShowerUnit.RoundUp16(mGlobal.dbl(txtDW.Text) / 2)
             mPacific.BP_Panel(1).pHeight = txtDH.Text
             mPacific.BP_Panel(1).uHeight = txtDH.Text
             mPacific.BP_Panel(1).pHeight2 = txtDH.Text
@@ -142,14 +142,14 @@ Partial Public Class frmGulf
                     mPacific.BP_Panel(1).mTbars.mTbarSpan = txtTBL.Text
                     mPacific.BP_Panel(1).mTbars.mFromEdge = txtPEL.Text
                     mPacific.BP_Panel(1).mTbars.mFromBtm = txtPB.Text
-                    mPacific.BP_Panel(1).mTbars.mHoleSize = mGlobal.Decm(cmbHoleL.Text)
+                    mPacific.BP_Panel(1).mTbars.mHoleSize = mShowerUnit.Decm(cmbHoleL.Text)
                     mPacific.BP_Panel(1).mTbars.mDesc = cmbBarL.Text
                 Else
                     mPacific.BP_Panel(1).mHandles.mHandleLocation = mShowerUnit.PanelEdges.LeftEdge
                     mPacific.BP_Panel(1).mHandles.mHandleSpan = txtPSL.Text
                     mPacific.BP_Panel(1).mHandles.mHandleFromEdge = txtPEL.Text
                     mPacific.BP_Panel(1).mHandles.mHandleFromBtm = txtPB.Text - (mPacific.BP_Panel(1).mHandles.mHandleSpan / 2)
-                    mPacific.BP_Panel(1).mHandles.mHoleSize = mGlobal.Decm(cmbHoleL.Text)
+                    mPacific.BP_Panel(1).mHandles.mHoleSize = mShowerUnit.Decm(cmbHoleL.Text)
                     mPacific.BP_Panel(1).mHandles.mDesc = cmbBarL.Text
                 End If
             End If
@@ -164,7 +164,7 @@ Partial Public Class frmGulf
             mPacific.BP_Panel(2).pIndex = 2
             mPacific.BP_Panel(2).pGlColor = cmbGlass.Text
             mPacific.BP_Panel(2).pThick = mGulf.GulGlassThickness
-            mPacific.BP_Panel(2).pWidth = mGlobal.RoundUp16(mGlobal.dbl(txtDW.Text) / 2)
+            mPacific.BP_Panel(2).pWidth = mShowerUnit.RoundUp16(mGlobal.dbl(txtDW.Text) / 2)
             mPacific.BP_Panel(2).pHeight = txtDH.Text
             mPacific.BP_Panel(2).uHeight = txtDH.Text
             mPacific.BP_Panel(2).pHeight2 = txtDH.Text
@@ -176,7 +176,7 @@ Partial Public Class frmGulf
                     mPacific.BP_Panel(2).mTbars.mTbarSpan = txtTBR.Text
                     mPacific.BP_Panel(2).mTbars.mFromEdge = txtPER.Text
                     mPacific.BP_Panel(2).mTbars.mFromBtm = txtPB.Text
-                    mPacific.BP_Panel(2).mTbars.mHoleSize = mGlobal.Decm(cmbHoleR.Text)
+                    mPacific.BP_Panel(2).mTbars.mHoleSize = mShowerUnit.Decm(cmbHoleR.Text)
                     mPacific.BP_Panel(2).mTbars.mDesc = cmbBarR.Text
                 Else
                     'handles
@@ -184,7 +184,7 @@ Partial Public Class frmGulf
                     mPacific.BP_Panel(2).mHandles.mHandleSpan = txtPSR.Text
                     mPacific.BP_Panel(2).mHandles.mHandleFromEdge = txtPER.Text
                     mPacific.BP_Panel(2).mHandles.mHandleFromBtm = txtPB.Text - (mPacific.BP_Panel(2).mHandles.mHandleSpan / 2)
-                    mPacific.BP_Panel(2).mHandles.mHoleSize = mGlobal.Decm(cmbHoleR.Text)
+                    mPacific.BP_Panel(2).mHandles.mHoleSize = mShowerUnit.Decm(cmbHoleR.Text)
                     mPacific.BP_Panel(2).mHandles.mDesc = cmbBarR.Text
                 End If
             End If

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports QE_Creator.mGlobal
 Imports QE_Creator.m3dPanel
-Imports QE_Creator.cDraw
+Imports QE_Creator.mDrawCommon
 Imports QE_Creator.cDrawPivotDoor
 Imports PdfSharp.Drawing
 Imports PdfSharp.Pdf

@@ -1,4 +1,11 @@
 Partial Module mAtlanticPartsCalc
+    Public Structure cutInfo
+        Public cutLen As Single
+        Public cutMiterL As String
+        Public cutMiterR As String
+        Public cutCmt As String
+    End Structure
+
     Private _B_Thold As List(Of cutInfo)
     Private _W_Jamb As List(Of cutInfo)
     Private vinyl_V36 As Integer

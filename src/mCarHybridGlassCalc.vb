@@ -73,7 +73,7 @@ Partial Module mCarHybridGlassCalc
       dr.branch = mGlobal.branch
       dr.norrevo = mPacific.optNORREVO
       dr.Quantity = 1
-      dr.GlassThick = mGlobal.Frac(d.pThick)
+      dr.GlassThick = mShowerUnit.Frac(d.pThick)
       dr.GlassColor = d.pGlColor
       dr.EdgeWork = mShowerUnit.edgeWork.Polished
       dr.HingeLocation = thisHingeLoc(d)
@@ -88,20 +88,20 @@ Partial Module mCarHybridGlassCalc
          ' On a jamb mount the door takes only plumb outages beyond 1/4 either way; the smaller
          ' negative ones are taken up by the fixed panel beside the door. On a wall mount any
          ' nonzero outage goes to the door.
-         If mGlobal.dblVOutage(d.plumbRW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbR = mGlobal.dblVOutage(d.plumbRW)
-         If mGlobal.dblVOutage(d.plumbRW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbR = mGlobal.dblVOutage(d.plumbRW)
-         If Not mGlobal.dblVOutage(d.plumbRW) = 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then dr.PlumbR = mGlobal.dblVOutage(d.plumbRW)
+         If mShowerUnit.dblVOutage(d.plumbRW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
+         If mShowerUnit.dblVOutage(d.plumbRW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
+         If Not mShowerUnit.dblVOutage(d.plumbRW) = 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then dr.PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
       End If
       If d.mHingeLocation = m3dPanel.iLoc.iDoorLeft Then
          flip = mShowerUnit.PanelEdges.LeftEdge
-         If mGlobal.dblVOutage(d.plumbLW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbL = mGlobal.dblVOutage(d.plumbLW)
-         If mGlobal.dblVOutage(d.plumbLW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbL = mGlobal.dblVOutage(d.plumbLW)
-         If Not mGlobal.dblVOutage(d.plumbLW) = 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then dr.PlumbL = mGlobal.dblVOutage(d.plumbLW)
+         If mShowerUnit.dblVOutage(d.plumbLW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
+         If mShowerUnit.dblVOutage(d.plumbLW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then dr.PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
+         If Not mShowerUnit.dblVOutage(d.plumbLW) = 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then dr.PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
       End If
       ' Two hinges go 8 in from the top and bottom edges. A third goes at half the cut height when
       ' Car3Hinges is set. The hinges must be added after ApplyDoorDeducts has set gHeight.
       dr.AddHingeFab(mShowerUnit.HingeTypes.Caribbean, flip, mShowerUnit.PanelEdges.TopEdge, 8, mShowerUnit.cutoutDetails.CAR_MM)
-      If mCaribbean.Car3Hinges Then dr.AddHingeFab(mShowerUnit.HingeTypes.Caribbean, flip, mShowerUnit.PanelEdges.BtmEdge, mGlobal.RoundUp16(gHeight / 2), mShowerUnit.cutoutDetails.CAR_MM)
+      If mCaribbean.Car3Hinges Then dr.AddHingeFab(mShowerUnit.HingeTypes.Caribbean, flip, mShowerUnit.PanelEdges.BtmEdge, mShowerUnit.RoundUp16(gHeight / 2), mShowerUnit.cutoutDetails.CAR_MM)
       dr.AddHingeFab(mShowerUnit.HingeTypes.Caribbean, flip, mShowerUnit.PanelEdges.BtmEdge, 8, mShowerUnit.cutoutDetails.CAR_MM)
       DoorHandle(dr, d)
       dr.DrawPanel(grf, 1)
@@ -159,7 +159,7 @@ Partial Module mCarHybridGlassCalc
       Dim depthDeduct As Single = 0
       gWidth = d.pWidth - depthDeduct
       gHeight = d.pHeight - doorHeightDeduct(d)
-      If d.mHingeLocation = m3dPanel.iLoc.iDoorRight Then gHeight += mGlobal.dblHOutage(d.levelL1)
+      If d.mHingeLocation = m3dPanel.iLoc.iDoorRight Then gHeight += mShowerUnit.dblHOutage(d.levelL1)
    End Sub
 
    ''' <summary>
@@ -167,17 +167,17 @@ Partial Module mCarHybridGlassCalc
    ''' </summary>
    Public Function panelthresholdDeduct() As Single
       If mAtlantic.AtlCurbOpt = mAtlantic.AtlCurbOpts.Full Then
-         Return mGlobal.Decm("1/2")
+         Return mShowerUnit.Decm("1/2")
       ElseIf mPacific.atBtm = m3dPanel.PanelStyles.Clamp Then
-         Return mGlobal.Decm(mPacific.dedBCL)
+         Return mShowerUnit.Decm(mPacific.dedBCL)
       ElseIf mPacific.atBtm = m3dPanel.PanelStyles.Clip Then
-         Return mGlobal.Decm(mPacific.dedBCP)
+         Return mShowerUnit.Decm(mPacific.dedBCP)
       ElseIf mPacific.atBtm = m3dPanel.PanelStyles.Hi Then
-         Return mGlobal.Decm(mPacific.dedBHI)
+         Return mShowerUnit.Decm(mPacific.dedBHI)
       ElseIf mPacific.atBtm = m3dPanel.PanelStyles.Low Then
-         Return mGlobal.Decm(mPacific.dedBLO)
+         Return mShowerUnit.Decm(mPacific.dedBLO)
       ElseIf mPacific.atBtm = m3dPanel.PanelStyles.none Then
-         Return mGlobal.Decm(mPacific.dedBNO)
+         Return mShowerUnit.Decm(mPacific.dedBNO)
       Else
          Return 0
       End If
@@ -188,13 +188,13 @@ Partial Module mCarHybridGlassCalc
    Public Function panelTopDeduct() As Single
       Dim res As Single
       If mPacific.atTop = m3dPanel.PanelStyles.Header Then
-         res = mGlobal.Decm("1/2")
+         res = mShowerUnit.Decm("1/2")
       ElseIf mPacific.atTop = m3dPanel.PanelStyles.Clamp Then
-         res = mGlobal.Decm(mPacific.dedTCL)
+         res = mShowerUnit.Decm(mPacific.dedTCL)
       ElseIf mPacific.atTop = m3dPanel.PanelStyles.Clip Then
-         res = mGlobal.Decm(mPacific.dedTCP)
+         res = mShowerUnit.Decm(mPacific.dedTCP)
       ElseIf mPacific.atTop = m3dPanel.PanelStyles.Hi Then
-         res = mGlobal.Decm(mPacific.dedTHI)
+         res = mShowerUnit.Decm(mPacific.dedTHI)
       End If
       Return res
    End Function
@@ -210,10 +210,10 @@ Partial Module mCarHybridGlassCalc
          pan.Seat2 = gSeat2
          pan.Rise1 = gRise1
          pan.Rise2 = d.pRise2
-         pan.LevelSeat1 = mGlobal.dblHOutage(d.levelL2)
-         pan.LevelSeat2 = mGlobal.dblHOutage(d.levelL3)
-         pan.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
-         pan.PlumbRise2 = mGlobal.dblVOutage(d.plumbR2)
+         pan.LevelSeat1 = mShowerUnit.dblHOutage(d.levelL2)
+         pan.LevelSeat2 = mShowerUnit.dblHOutage(d.levelL3)
+         pan.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
+         pan.PlumbRise2 = mShowerUnit.dblVOutage(d.plumbR2)
       ElseIf m3dPanel.isNotchPanel(d.pType) Then
 
          pan = New cDrawLeftNch
@@ -223,10 +223,10 @@ Partial Module mCarHybridGlassCalc
          pan.Rise1 = gRise1
 
          pan.LevelSeat1 = glevel2
-         pan.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
+         pan.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
          If m3dPanel.isButtressPanel(d.pType) Then '!!!one of 4 places that inline/buttress are combined.
             pan.Rise1 = d.pRise2
-            pan.PlumbRise1 = mGlobal.dblVOutage(d.plumbR2)
+            pan.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR2)
          End If
       Else
          pan = New cDrawLeftPnl
@@ -340,7 +340,7 @@ Partial Module mCarHybridGlassCalc
       ' clamp deduct when it has those clamps, and the standard wall deduct otherwise. A level
       ' panel before a buttress takes a deduct that depends on the buttress kind.
       If d.lastPanelLeft AndAlso (index = 2 OrElse mPacific.LeftPanel(index + 1) Is Nothing) AndAlso mShowerUnit.hasHDGTWclampsL(index) Then
-         wallDeduct = mGlobal.Decm(mPacific.dedWHD)
+         wallDeduct = mShowerUnit.Decm(mPacific.dedWHD)
       ElseIf d.lastPanelLeft AndAlso (index = 2 OrElse mPacific.LeftPanel(index + 1) Is Nothing) Then
          wallDeduct = mPacificGlassCalculation.panelWallDeduct
       ElseIf m3dPanel.isLevelPanel(d.pType) AndAlso mGlobal.nextPanelIsButtressInline(d) Then
@@ -409,16 +409,16 @@ Partial Module mCarHybridGlassCalc
          '!!!there are 4 routines where inline/buttress are combined
          gWidth = d.pSeat1
          gSeat1 = d.pSeat2
-         glevel1 = mGlobal.dblHOutage(d.levelL2)
-         glevel2 = mGlobal.dblHOutage(d.levelL3)
+         glevel1 = mShowerUnit.dblHOutage(d.levelL2)
+         glevel2 = mShowerUnit.dblHOutage(d.levelL3)
       Else
          gWidth = d.pWidth
          gRise1 = d.pRise1 - diffDeduct
          gSeat1 = d.pSeat1
          gSeat2 = d.pSeat2
-         glevel1 = mGlobal.dblHOutage(d.levelL1)
-         glevel2 = mGlobal.dblHOutage(d.levelL2)
-         glevel3 = mGlobal.dblHOutage(d.levelL3)
+         glevel1 = mShowerUnit.dblHOutage(d.levelL1)
+         glevel2 = mShowerUnit.dblHOutage(d.levelL2)
+         glevel3 = mShowerUnit.dblHOutage(d.levelL3)
       End If
       ' For notch panels the overlap and wall deduct go onto the seat, not the width. The bottom
       ' deduct is taken from the width and given back to the seat.
@@ -446,8 +446,8 @@ Partial Module mCarHybridGlassCalc
       ' On a jamb mount, a door-wall outage between -1/4 and 0 is taken up by this panel's width,
       ' not by the door. Outages beyond 1/4 go to the door instead. At exactly -1/4 only this
       ' panel takes it.
-      If d.pIndex = 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbRW) < 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbRW) >= -0.25 Then
-         If mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then gWidth += mGlobal.dblVOutage(mPacific.DoorPanel.plumbRW)
+      If d.pIndex = 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbRW) < 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbRW) >= -0.25 Then
+         If mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then gWidth += mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbRW)
       End If
       ' Buttress panels sit on the normal bottom deduct. Other panels use the threshold deduct,
       ' which a full curb or the bottom style can change.
@@ -468,20 +468,20 @@ Partial Module mCarHybridGlassCalc
          pan.Seat2 = gSeat2
          pan.Rise1 = gRise1
          pan.Rise2 = d.pRise2
-         pan.LevelSeat1 = mGlobal.dblHOutage(d.levelL2)
-         pan.LevelSeat2 = mGlobal.dblHOutage(d.levelL3)
-         pan.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
-         pan.PlumbRise2 = mGlobal.dblVOutage(d.plumbR2)
+         pan.LevelSeat1 = mShowerUnit.dblHOutage(d.levelL2)
+         pan.LevelSeat2 = mShowerUnit.dblHOutage(d.levelL3)
+         pan.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
+         pan.PlumbRise2 = mShowerUnit.dblVOutage(d.plumbR2)
       ElseIf m3dPanel.isNotchPanel(d.pType) Then
          pan = New cDrawRightNch
          SetRightPanelCommon(pan, d)
          pan.Seat1 = gSeat1
          pan.Rise1 = gRise1
          pan.LevelSeat1 = glevel2
-         pan.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
+         pan.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
          If m3dPanel.isButtressPanel(d.pType) Then '!!!one of 4 places that inline/buttress are combined.
             pan.Rise1 = d.pRise2
-            pan.PlumbRise1 = mGlobal.dblVOutage(d.plumbR2)
+            pan.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR2)
          End If
       Else
          pan = New cDrawRightPnl
@@ -579,7 +579,7 @@ Partial Module mCarHybridGlassCalc
       If index < UBound(mPacific.RightPanel) AndAlso mPacific.RightPanel(index + 1) IsNot Nothing Then post2 = Math.Abs(mPacific.RightPanel(index + 1).pAngle)
 
       If d.lastPanelRight AndAlso (index = 2 OrElse mPacific.RightPanel(index + 1) Is Nothing) AndAlso mShowerUnit.hasHDGTWclampsR(index) Then
-         wallDeduct = mGlobal.Decm(mPacific.dedWHD)
+         wallDeduct = mShowerUnit.Decm(mPacific.dedWHD)
       ElseIf d.lastPanelRight AndAlso (index = 2 OrElse mPacific.RightPanel(index + 1) Is Nothing) Then
          wallDeduct = mPacificGlassCalculation.panelWallDeduct
       ElseIf m3dPanel.isLevelPanel(d.pType) AndAlso mGlobal.nextPanelIsButtressInline(d) Then
@@ -636,16 +636,16 @@ Partial Module mCarHybridGlassCalc
          '  !!!there are 4 routines where inline/buttress are combined
          gWidth = d.pSeat1
          gSeat1 = d.pSeat2
-         glevel1 = mGlobal.dblHOutage(d.levelL2)
-         glevel2 = mGlobal.dblHOutage(d.levelL3)
+         glevel1 = mShowerUnit.dblHOutage(d.levelL2)
+         glevel2 = mShowerUnit.dblHOutage(d.levelL3)
       Else
          gWidth = d.pWidth
          gRise1 = d.pRise1 - diffDeduct
          gSeat1 = d.pSeat1
          gSeat2 = d.pSeat2
-         glevel1 = mGlobal.dblHOutage(d.levelL1)
-         glevel2 = mGlobal.dblHOutage(d.levelL2)
-         glevel3 = mGlobal.dblHOutage(d.levelL3)
+         glevel1 = mShowerUnit.dblHOutage(d.levelL1)
+         glevel2 = mShowerUnit.dblHOutage(d.levelL2)
+         glevel3 = mShowerUnit.dblHOutage(d.levelL3)
       End If
       If m3dPanel.isDoubleNotch(d.pType) Then
          gWidth = miterBack + gWidth - bottomDeduct
@@ -662,8 +662,8 @@ Partial Module mCarHybridGlassCalc
          gWidth -= 0.6875 'clip overlap
       End If
       ' Mirror of the left side, reading the door panel's left wall outage.
-      If d.pIndex = 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbLW) < 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbLW) >= -0.25 Then
-         If mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then gWidth += mGlobal.dblVOutage(mPacific.DoorPanel.plumbLW)
+      If d.pIndex = 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbLW) < 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbLW) >= -0.25 Then
+         If mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then gWidth += mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbLW)
       End If
       ' As on the left, buttress panels use the bottom deduct and the rest use the threshold
       ' deduct.

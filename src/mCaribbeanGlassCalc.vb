@@ -78,7 +78,7 @@ Partial Module mCaribbeanGlassCalc
             .branch = mGlobal.branch
             .norrevo = mPacific.optNORREVO
             .Quantity = 1
-            .GlassThick = mGlobal.Frac(d.pThick)
+            .GlassThick = mShowerUnit.Frac(d.pThick)
             .GlassColor = d.pGlColor
             .EdgeWork = mShowerUnit.edgeWork.Polished
             .HingeLocation = thisHingeLoc(d)
@@ -96,27 +96,27 @@ Partial Module mCaribbeanGlassCalc
                 ' into the door. A small negative outage, from -0.25 up to but not including 0, is
                 ' taken off the first side panel instead. With a wall mount, any nonzero outage
                 ' goes into the door.
-                If mGlobal.dblVOutage(d.plumbRW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
-                    .PlumbR = mGlobal.dblVOutage(d.plumbRW)
+                If mShowerUnit.dblVOutage(d.plumbRW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
+                    .PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
                 End If
-                If mGlobal.dblVOutage(d.plumbRW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
-                    .PlumbR = mGlobal.dblVOutage(d.plumbRW)
+                If mShowerUnit.dblVOutage(d.plumbRW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
+                    .PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
                 End If
-                If mGlobal.dblVOutage(d.plumbRW) <> 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then
-                    .PlumbR = mGlobal.dblVOutage(d.plumbRW)
+                If mShowerUnit.dblVOutage(d.plumbRW) <> 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then
+                    .PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
                 End If
 
             End If
             If d.mHingeLocation = m3dPanel.iLoc.iDoorLeft Then
                 sWall = mShowerUnit.PanelEdges.LeftEdge
-                If mGlobal.dblVOutage(d.plumbLW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
-                    .PlumbL = mGlobal.dblVOutage(d.plumbLW)
+                If mShowerUnit.dblVOutage(d.plumbLW) > 0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
+                    .PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
                 End If
-                If mGlobal.dblVOutage(d.plumbLW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
-                    .PlumbL = mGlobal.dblVOutage(d.plumbLW)
+                If mShowerUnit.dblVOutage(d.plumbLW) < -0.25 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
+                    .PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
                 End If
-                If mGlobal.dblVOutage(d.plumbLW) <> 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then
-                    .PlumbL = mGlobal.dblVOutage(d.plumbLW)
+                If mShowerUnit.dblVOutage(d.plumbLW) <> 0 And mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.WallMount Then
+                    .PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
                 End If
             End If
 
@@ -125,7 +125,7 @@ Partial Module mCaribbeanGlassCalc
             ' before RoundUp16.
             .AddHingeFab(mShowerUnit.HingeTypes.Caribbean, sWall, mShowerUnit.PanelEdges.TopEdge, 8, mShowerUnit.cutoutDetails.CAR_MM)
             If mCaribbean.Car3Hinges Then
-                .AddHingeFab(mShowerUnit.HingeTypes.Caribbean, sWall, mShowerUnit.PanelEdges.BtmEdge, mGlobal.RoundUp16(gHeight / 2), mShowerUnit.cutoutDetails.CAR_MM)
+                .AddHingeFab(mShowerUnit.HingeTypes.Caribbean, sWall, mShowerUnit.PanelEdges.BtmEdge, mShowerUnit.RoundUp16(gHeight / 2), mShowerUnit.cutoutDetails.CAR_MM)
             End If
             .AddHingeFab(mShowerUnit.HingeTypes.Caribbean, sWall, mShowerUnit.PanelEdges.BtmEdge, 8, mShowerUnit.cutoutDetails.CAR_MM)
 
@@ -166,7 +166,7 @@ Partial Module mCaribbeanGlassCalc
         If d.mHingeLocation = m3dPanel.iLoc.iDoorRight Then
             ' Only a right-hinged door has the first level outage added to its height. A
             ' left-hinged door keeps the plain deducted height.
-            gHeight += mGlobal.dblHOutage(d.levelL1)
+            gHeight += mShowerUnit.dblHOutage(d.levelL1)
         End If
     End Sub
 
@@ -305,10 +305,10 @@ Partial Module mCaribbeanGlassCalc
             mpPanel.Rise2 = d.pRise2
             ' Double-notch level outages are read directly from the panel rather than from the
             ' glevel fields.
-            mpPanel.LevelSeat1 = mGlobal.dblHOutage(d.levelL2)
-            mpPanel.LevelSeat2 = mGlobal.dblHOutage(d.levelL3)
-            mpPanel.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
-            mpPanel.PlumbRise2 = mGlobal.dblVOutage(d.plumbR2)
+            mpPanel.LevelSeat1 = mShowerUnit.dblHOutage(d.levelL2)
+            mpPanel.LevelSeat2 = mShowerUnit.dblHOutage(d.levelL3)
+            mpPanel.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
+            mpPanel.PlumbRise2 = mShowerUnit.dblVOutage(d.plumbR2)
 
 
         ElseIf m3dPanel.isNotchPanel(d.pType) Then
@@ -317,11 +317,11 @@ Partial Module mCaribbeanGlassCalc
             mpPanel.Seat1 = gSeat1
             mpPanel.Rise1 = gRise1
             mpPanel.LevelSeat1 = glevel2
-            mpPanel.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
+            mpPanel.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
             ' A buttress notch panel takes its rise and rise plumb from the second rise.
             If m3dPanel.isButtressPanel(d.pType) Then
                 mpPanel.Rise1 = d.pRise2
-                mpPanel.PlumbRise1 = mGlobal.dblVOutage(d.plumbR2)
+                mpPanel.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR2)
             End If
         Else
             mpPanel = New cDrawLeftPnl
@@ -405,16 +405,16 @@ Partial Module mCaribbeanGlassCalc
             gWidth = d.pSeat1
             gSeat1 = d.pSeat2
             gRise1 = d.pRise2
-            glevel1 = mGlobal.dblHOutage(d.levelL2)
-            glevel2 = mGlobal.dblHOutage(d.levelL3)
+            glevel1 = mShowerUnit.dblHOutage(d.levelL2)
+            glevel2 = mShowerUnit.dblHOutage(d.levelL3)
         Else
             gWidth = d.pWidth
             gRise1 = d.pRise1 - panelDiff
             gSeat1 = d.pSeat1
             gSeat2 = d.pSeat2
-            glevel1 = mGlobal.dblHOutage(d.levelL1)
-            glevel2 = mGlobal.dblHOutage(d.levelL2)
-            glevel3 = mGlobal.dblHOutage(d.levelL3)
+            glevel1 = mShowerUnit.dblHOutage(d.levelL1)
+            glevel2 = mShowerUnit.dblHOutage(d.levelL2)
+            glevel3 = mShowerUnit.dblHOutage(d.levelL3)
         End If
 
         If m3dPanel.isDoubleNotch(d.pType) Then
@@ -444,15 +444,15 @@ Partial Module mCaribbeanGlassCalc
 
         ' An inline buttress with a positive plumb loses one minus that outage. An outage of 0.25
         ' takes 0.75 off.
-        If m3dPanel.isButtressPanel(d.pType) And m3dPanel.isInline(d.pAngle) And mGlobal.dblVOutage(d.plumbR1) > 0 Then
-            gWidth -= (1 - mGlobal.dblVOutage(d.plumbR1))
+        If m3dPanel.isButtressPanel(d.pType) And m3dPanel.isInline(d.pAngle) And mShowerUnit.dblVOutage(d.plumbR1) > 0 Then
+            gWidth -= (1 - mShowerUnit.dblVOutage(d.plumbR1))
         ElseIf m3dPanel.isFullheightPanel(d.pType) Then
             ' A full-height panel next to a buttress whose first rise leans negative is narrowed
             ' by that outage.
             If iPanel < UBound(mPacific.LeftPanel) Then
                 If mPacific.LeftPanel(iPanel + 1) IsNot Nothing AndAlso m3dPanel.isButtressPanel(mPacific.LeftPanel(iPanel + 1).pType) Then
-                    If mGlobal.dblVOutage(mPacific.LeftPanel(iPanel + 1).plumbR1) < 0 Then
-                        gWidth += mGlobal.dblVOutage(mPacific.LeftPanel(iPanel + 1).plumbR1)
+                    If mShowerUnit.dblVOutage(mPacific.LeftPanel(iPanel + 1).plumbR1) < 0 Then
+                        gWidth += mShowerUnit.dblVOutage(mPacific.LeftPanel(iPanel + 1).plumbR1)
                     End If
                 End If
             End If
@@ -461,17 +461,17 @@ Partial Module mCaribbeanGlassCalc
         ' for a leaning buttress.
         If iPanel = 0 And m3dPanel.isFullheightPanel(d.pType) Then
             If mPacific.RightPanel(0) IsNot Nothing AndAlso m3dPanel.isButtressPanel(mPacific.RightPanel(0).pType) Then
-                If mGlobal.dblVOutage(mPacific.RightPanel(0).plumbR1) < 0 Then
-                    gWidth += mGlobal.dblVOutage(mPacific.RightPanel(0).plumbR1)
+                If mShowerUnit.dblVOutage(mPacific.RightPanel(0).plumbR1) < 0 Then
+                    gWidth += mShowerUnit.dblVOutage(mPacific.RightPanel(0).plumbR1)
                 End If
             End If
         End If
         ' This is the other half of the door's jamb-mount rule. A slight negative right-wall
         ' outage on the door narrows the first left panel. For example, an outage of -0.125 takes
         ' 0.125 off gWidth. Larger outages were already cut into the door.
-        If iPanel = 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbRW) < 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbRW) >= -0.25 Then
+        If iPanel = 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbRW) < 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbRW) >= -0.25 Then
             If mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
-                gWidth += mGlobal.dblVOutage(mPacific.DoorPanel.plumbRW)
+                gWidth += mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbRW)
             End If
         End If
         ' The edge work is decided by the first test that matches, so the order matters. On the
@@ -504,10 +504,10 @@ Partial Module mCaribbeanGlassCalc
             mpPanel.Seat2 = gSeat2
             mpPanel.Rise1 = gRise1
             mpPanel.Rise2 = d.pRise2
-            mpPanel.LevelSeat1 = mGlobal.dblHOutage(d.levelL2)
-            mpPanel.LevelSeat2 = mGlobal.dblHOutage(d.levelL3)
-            mpPanel.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
-            mpPanel.PlumbRise2 = mGlobal.dblVOutage(d.plumbR2)
+            mpPanel.LevelSeat1 = mShowerUnit.dblHOutage(d.levelL2)
+            mpPanel.LevelSeat2 = mShowerUnit.dblHOutage(d.levelL3)
+            mpPanel.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
+            mpPanel.PlumbRise2 = mShowerUnit.dblVOutage(d.plumbR2)
 
         ElseIf m3dPanel.isNotchPanel(d.pType) Then
             mpPanel = New cDrawRightNch
@@ -515,10 +515,10 @@ Partial Module mCaribbeanGlassCalc
             mpPanel.Seat1 = gSeat1
             mpPanel.Rise1 = gRise1
             mpPanel.LevelSeat1 = glevel2
-            mpPanel.PlumbRise1 = mGlobal.dblVOutage(d.plumbR1)
+            mpPanel.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR1)
             If m3dPanel.isButtressPanel(d.pType) Then
                 mpPanel.Rise1 = d.pRise2
-                mpPanel.PlumbRise1 = mGlobal.dblVOutage(d.plumbR2)
+                mpPanel.PlumbRise1 = mShowerUnit.dblVOutage(d.plumbR2)
             End If
         Else
             mpPanel = New cDrawRightPnl
@@ -592,16 +592,16 @@ Partial Module mCaribbeanGlassCalc
             gWidth = d.pSeat1
             gSeat1 = d.pSeat2
             gRise1 = d.pRise2
-            glevel1 = mGlobal.dblHOutage(d.levelL2)
-            glevel2 = mGlobal.dblHOutage(d.levelL3)
+            glevel1 = mShowerUnit.dblHOutage(d.levelL2)
+            glevel2 = mShowerUnit.dblHOutage(d.levelL3)
         Else
             gWidth = d.pWidth
             gRise1 = d.pRise1 - panelDiff
             gSeat1 = d.pSeat1
             gSeat2 = d.pSeat2
-            glevel1 = mGlobal.dblHOutage(d.levelL1)
-            glevel2 = mGlobal.dblHOutage(d.levelL2)
-            glevel3 = mGlobal.dblHOutage(d.levelL3)
+            glevel1 = mShowerUnit.dblHOutage(d.levelL1)
+            glevel2 = mShowerUnit.dblHOutage(d.levelL2)
+            glevel3 = mShowerUnit.dblHOutage(d.levelL3)
         End If
 
         If m3dPanel.isDoubleNotch(d.pType) Then
@@ -621,29 +621,29 @@ Partial Module mCaribbeanGlassCalc
             gHeight = d.pHeight - panelThreshhold - panelTop
         End If
 
-        If m3dPanel.isButtressPanel(d.pType) And m3dPanel.isInline(d.pAngle) And mGlobal.dblVOutage(d.plumbR1) > 0 Then
-            gWidth -= (1 - mGlobal.dblVOutage(d.plumbR1))
+        If m3dPanel.isButtressPanel(d.pType) And m3dPanel.isInline(d.pAngle) And mShowerUnit.dblVOutage(d.plumbR1) > 0 Then
+            gWidth -= (1 - mShowerUnit.dblVOutage(d.plumbR1))
         ElseIf m3dPanel.isFullheightPanel(d.pType) Then
             If iPanel < UBound(mPacific.RightPanel) Then
                 If mPacific.RightPanel(iPanel + 1) IsNot Nothing AndAlso m3dPanel.isButtressPanel(mPacific.RightPanel(iPanel + 1).pType) Then
-                    If mGlobal.dblVOutage(mPacific.RightPanel(iPanel + 1).plumbR1) < 0 Then
-                        gWidth += mGlobal.dblVOutage(mPacific.RightPanel(iPanel + 1).plumbR1)
+                    If mShowerUnit.dblVOutage(mPacific.RightPanel(iPanel + 1).plumbR1) < 0 Then
+                        gWidth += mShowerUnit.dblVOutage(mPacific.RightPanel(iPanel + 1).plumbR1)
                     End If
                 End If
             End If
         End If
         If iPanel = 0 And m3dPanel.isFullheightPanel(d.pType) Then
             If mPacific.LeftPanel(0) IsNot Nothing AndAlso m3dPanel.isButtressPanel(mPacific.LeftPanel(0).pType) Then
-                If mGlobal.dblVOutage(mPacific.LeftPanel(0).plumbR1) < 0 Then
-                    gWidth += mGlobal.dblVOutage(mPacific.LeftPanel(0).plumbR1)
+                If mShowerUnit.dblVOutage(mPacific.LeftPanel(0).plumbR1) < 0 Then
+                    gWidth += mShowerUnit.dblVOutage(mPacific.LeftPanel(0).plumbR1)
                 End If
             End If
         End If
         ' This mirrors the left side: a slight negative left-wall outage on a jamb-mounted door
         ' narrows the first right panel by that amount.
-        If iPanel = 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbLW) < 0 And mGlobal.dblVOutage(mPacific.DoorPanel.plumbLW) >= -0.25 Then
+        If iPanel = 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbLW) < 0 And mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbLW) >= -0.25 Then
             If mCaribbean.CarDoorOpt = mCaribbean.CarDoorOpts.JambMount Then
-                gWidth += mGlobal.dblVOutage(mPacific.DoorPanel.plumbLW)
+                gWidth += mShowerUnit.dblVOutage(mPacific.DoorPanel.plumbLW)
             End If
         End If
         If panelBottom = 0.125 Then

@@ -217,8 +217,8 @@ Public Module mContract
         If DoorPanel.mTbars.mTbarSpan > 0 Then Return {0, 0}
         If AtlCurbOpt <> AtlCurbOpts.None Then Return {0, 0}
         If AtlStrikeOpt <> AtlStrikeOpts.None Then Return {0, 0}
-        If AtlAngleWallL <> AtlAngWallOpts.None Then Return {0, 0}
-        If AtlAngleWallR <> AtlAngWallOpts.None Then Return {0, 0}
+        If AtlAngleWallL <> AtlAngleWallOpts.noAngle Then Return {0, 0}
+        If AtlAngleWallR <> AtlAngleWallOpts.noAngle Then Return {0, 0}
         If K_Count() > 0 Then Return {0, 0}     ' exclude all contracts with K-62 part numbers
         Dim RC As Integer = ripCount()          ' how many rips do we have
         Dim OC As Integer = oosCount()          ' how many oos do we have

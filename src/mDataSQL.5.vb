@@ -180,7 +180,7 @@ Partial Module mDataSQL
                 cmdDBx.Parameters.AddWithValue("@br", glass(2))
                 cmdDBx.Parameters.AddWithValue("@rush", glass(11))
                 cmdDBx.Parameters.AddWithValue("@note", glass(12))
-                cmdDBx.Parameters.AddWithValue("@dfinote", glass(13))
+                cmdDBx.Parameters.AddWithValue("@norrevoNote", glass(13))
 
                 cmdDBx.Parameters.AddWithValue("@ordered", glass(14))
                 cmdDBx.Parameters.AddWithValue("@duedate", glass(15))

@@ -563,7 +563,7 @@ Partial Module mDataSQL
     Public Function dbProjectID(ByVal id As String) As String()
         dbSession()
         Dim proj() As String = {}
-        Dim qry As String = String.Format("SELECT * FROM pro_master WHERE prodID = {0} ", SqlNumberValue(id))
+        Dim qry As String = String.Format("SELECT * FROM pro_master WHERE ProID = {0} ", SqlNumberValue(id))
         ReadQuery_R(qry, proj)
         Return proj
     End Function

@@ -650,21 +650,6 @@ Partial Module mDataSQL
     End Enum
 
     ''' <summary>
-    ''' CustomerNet, CustomerQuote and Disabled have fixed values. Members added before CustomerList
-    ''' would shift CustomerList's value.
-    ''' </summary>
-    Public Enum UserRole
-        undefined
-        Admin
-        CSR
-        Production
-        CustomerList
-        CustomerNet = 8
-        CustomerQuote = 11
-        Disabled = 99
-    End Enum
-
-    ''' <summary>
     ''' Members serve as positions in the user record; MyUser(UserData.UserId) reads index 1. The
     ''' order must stay in line with that record's field order.
     ''' </summary>

@@ -7,7 +7,7 @@ Partial Module mDataSQL
     Private Adp As SqlDataAdapter
     Public Dev As Boolean = False
     Public DevColor As Color = Color.PeachPuff
-    Private serverIP As String = "sql.example"
+    Private serverIP As String = System.Configuration.ConfigurationManager.AppSettings("sqlServer")
 
     Private Function sCon() As String
         Dim myTimeOut As String = "Connection Timeout = 80;"

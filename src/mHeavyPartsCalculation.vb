@@ -17,9 +17,9 @@ Module mHeavyPartsCalculation
     Dim totChanHi As Single
     Dim totChanLo As Single
     Dim totChan12 As Single
-    Public Hardware As mShowerUnit.BOM
-    Public StkDoor As mShowerUnit.BOM
-    Public CustGLs() As mShowerUnit.BOM = {}
+    Public Hardware As qeBOM
+    Public StkDoor As qeBOM
+    Public CustGLs() As qeBOM = {}
 
     ''' <summary>
     ''' Builds the panel code sequence for the unit description, read left to right. For example,
@@ -94,7 +94,7 @@ Module mHeavyPartsCalculation
     ''' accumulates across calls, so callers pass one running total per BOM. The first matching row
     ''' in HeavyParts wins.
     ''' </summary>
-    Public Sub addBomItem(ByRef bom As mShowerUnit.BOM, ByVal Part As String, ByVal Qty As Single, ByRef price As Double, Optional ByVal Instruction As String = "")
+    Public Sub addBomItem(ByRef bom As qeBOM, ByVal Part As String, ByVal Qty As Single, ByRef price As Double, Optional ByVal Instruction As String = "")
         Dim partIsInList As Boolean
         ' A zero quantity adds no line and no price. Callers rely on this to pass counts that may
         ' be zero without checking them first.
@@ -131,12 +131,12 @@ Module mHeavyPartsCalculation
         clearTmpVar()
         ' unitDescription is evaluated here and calls panelSequence, which sets lThick and rThick.
         ' The channel code in setHardwareItems depends on those values.
-        mHeavy.unitBOM = New mShowerUnit.BOM("SHWD-" & mHeavy.SerialNum & mDataSQL.D(), unitDescription)
+        mHeavy.unitBOM = New qeBOM("SHWD-" & mHeavy.SerialNum & mDataSQL.D(), unitDescription)
         ' Without a customer, Discount keeps whatever value the BOM constructor gives it.
         If Not customer Is Nothing Then mHeavy.unitBOM.Discount = customer(10)
 
         If mHeavy.optGlazedKD = "Complete Unit" OrElse mHeavy.optGlazedKD = "Hardware Only" Then
-            Hardware = New mShowerUnit.BOM("HRDWR-" & mHeavy.SerialNum & mDataSQL.D(), "Heavy Glass Hardware (Set-up)")
+            Hardware = New qeBOM("HRDWR-" & mHeavy.SerialNum & mDataSQL.D(), "Heavy Glass Hardware (Set-up)")
             setHardwareItems()
         End If
 
@@ -244,7 +244,7 @@ Module mHeavyPartsCalculation
                 ' price.
                 If mHeavy.optNoStockDoorLite Then Exit Sub
 
-                StkDoor = New mShowerUnit.BOM("STKDR-" & mHeavy.SerialNum & mDataSQL.D(), "Stock Door Lite: " & dr.StockDoorPart)
+                StkDoor = New qeBOM("STKDR-" & mHeavy.SerialNum & mDataSQL.D(), "Stock Door Lite: " & dr.StockDoorPart)
                 addBomItem(StkDoor, dr.StockDoorPart, 1, tmpDbl)
                 If mHeavy.optNORREVO Then addBomItem(StkDoor, "T-NORREVO-CUBE-STOCKDOOR", 1, tmpDbl)
                 mHeavy.unitBOM.AddBom(StkDoor, tmpDbl, lite)
@@ -255,7 +255,7 @@ Module mHeavyPartsCalculation
                 IndexTmp = UBound(CustGLs, 1) + 1
                 ReDim Preserve CustGLs(IndexTmp)
 
-                CustGLs(IndexTmp) = New mShowerUnit.BOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(dr.PanelWidth) & " x " & mShowerUnit.Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick)
+                CustGLs(IndexTmp) = New qeBOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(dr.PanelWidth) & " x " & mShowerUnit.Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick)
                 addBomItem(CustGLs(IndexTmp), GlsPartNumber(dr.GlassColor, dr.GlassThick), dr.glassSqFoot, tmpTrans)
                 ' Any thickness other than "3/8" takes the T12 fabrication prefix, so a value
                 ' GlsPartNumber does not recognize still gets 1/2 charges.
@@ -274,7 +274,7 @@ Module mHeavyPartsCalculation
             IndexTmp = UBound(CustGLs, 1) + 1
             ReDim Preserve CustGLs(IndexTmp)
 
-            CustGLs(IndexTmp) = New mShowerUnit.BOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(tr.PanelWidth) & " x " & mShowerUnit.Frac(tr.PanelHeight) & " " & tr.GlassColor & " " & tr.GlassThick)
+            CustGLs(IndexTmp) = New qeBOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(tr.PanelWidth) & " x " & mShowerUnit.Frac(tr.PanelHeight) & " " & tr.GlassColor & " " & tr.GlassThick)
             addBomItem(CustGLs(IndexTmp), GlsPartNumber(tr.GlassColor, tr.GlassThick), tr.glassSqFoot, tmpTrans)
             tempstr = IIf(tr.GlassThick = "3/8", "T38", "T12")
             addBomItem(CustGLs(IndexTmp), tempstr & "EFP", tr.polishInch, tmpTrans)
@@ -291,7 +291,7 @@ Module mHeavyPartsCalculation
             IndexTmp = UBound(CustGLs, 1) + 1
             ReDim Preserve CustGLs(IndexTmp)
 
-            CustGLs(IndexTmp) = New mShowerUnit.BOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(dr.topWidth) & " x " & mShowerUnit.Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick)
+            CustGLs(IndexTmp) = New qeBOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(dr.topWidth) & " x " & mShowerUnit.Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick)
             addBomItem(CustGLs(IndexTmp), GlsPartNumber(dr.GlassColor, dr.GlassThick), dr.glassSqFoot, tmpPr)
             tempstr = IIf(dr.GlassThick = "3/8", "T38", "T12")
             ' With UChanBtm set, tmpHand is 0. All polish is then billed as EFP, and the EHP line
@@ -316,7 +316,7 @@ Module mHeavyPartsCalculation
             IndexTmp = UBound(CustGLs, 1) + 1
             ReDim Preserve CustGLs(IndexTmp)
 
-            CustGLs(IndexTmp) = New mShowerUnit.BOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(dr.topWidth) & " x " & mShowerUnit.Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick)
+            CustGLs(IndexTmp) = New qeBOM("TEMP-" & SerialNum & "-" & IndexTmp + 1 & mDataSQL.D(), mShowerUnit.Frac(dr.topWidth) & " x " & mShowerUnit.Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick)
             addBomItem(CustGLs(IndexTmp), GlsPartNumber(dr.GlassColor, dr.GlassThick), dr.glassSqFoot, tmpPr)
             tempstr = IIf(dr.GlassThick = "3/8", "T38", "T12")
             ' Same polish split as on the left side: EFP gets polishInch minus tmpHand, and EHP

@@ -66,7 +66,7 @@ Module mNiagaraPartsCalc
         uTop = uTop & String.Format("{0}: {1}", itemCount, mGlobal.panelSequence())
 
         uTop = uTop & String.Format("   HT1-{0}  HT2-{1}  {2}",
-                        mGlobal.Frac(mPacific.doorHeight), mGlobal.Frac(mPacific.unitHeight), uDesc)
+                        mShowerUnit.Frac(mPacific.doorHeight), mShowerUnit.Frac(mPacific.unitHeight), uDesc)
 
         uTop = uTop & String.Format(" - {0}", My.Forms.frmNiagara.tBuilder.Text)
 

@@ -1987,7 +1987,7 @@ Module mPdfCreate
         textSWCentered(grfx, color, f3, bmpW)
 
         bmpX.RotateFlip(RotateFlipType.Rotate90FlipNone)
-        Dim _pdfImage As PdfSharp.Drawing.XImage = PdfSharp.Drawing.XImage.FromGdiPlusImage(bmpX)
+        Dim _pdfImage As PdfSharp.Drawing.XImage = FromGdiPlusImage(bmpX)
         ' Width and height are swapped because the bitmap has been rotated.
         grf.DrawImage(_pdfImage, curX, curY, bmpH / scl, bmpW / scl)
 
@@ -2012,7 +2012,7 @@ Module mPdfCreate
         textSWCentered(grfx, route, szFnt, bmpW)
 
         bmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
-        Dim _pdfImage As XImage = XImage.FromGdiPlusImage(bmp)
+        Dim _pdfImage As XImage = FromGdiPlusImage(bmp)
         grf.DrawImage(_pdfImage, curX, curY, bmpH / scale, bmpW / scale)
 
     End Sub
@@ -2884,7 +2884,7 @@ Module mPdfCreate
     ''' </summary>
     Private Sub drawPic(gr As XGraphics, p As Image, x As Int32, y As Int32, Optional sz As Double = 0.9)
         Dim bmp As Bitmap = New Bitmap(p)
-        Dim pdfImg As XImage = XImage.FromGdiPlusImage(bmp)
+        Dim pdfImg As XImage = FromGdiPlusImage(bmp)
 
         gr.DrawImage(pdfImg, x, y, pdfImg.PixelWidth * sz, pdfImg.PixelHeight * sz)
     End Sub
@@ -2906,9 +2906,18 @@ Module mPdfCreate
         For i As Int32 = 0 To gRow - 1
             Dim rc As Rectangle = New Rectangle(gH * i, 0, gH, gW)
             Dim bmp1 As Bitmap = bmp.Clone(rc, bmp.PixelFormat)
-            Dim pdfImg As XImage = XImage.FromGdiPlusImage(bmp1)
+            Dim pdfImg As XImage = FromGdiPlusImage(bmp1)
             gr.DrawImage(pdfImg, x, y + i * pdfImg.PixelHeight * sz, pdfImg.PixelWidth * sz, pdfImg.PixelHeight * sz)
         Next
     End Sub
+
+    ''' <summary>
+    ''' This PDFsharp build reads images only from a file or a stream, so the bitmap goes in as PNG.
+    ''' </summary>
+    Private Function FromGdiPlusImage(img As Image) As XImage
+        Dim ms As New MemoryStream
+        img.Save(ms, Imaging.ImageFormat.Png)
+        Return XImage.FromStream(ms)
+    End Function
 
 End Module

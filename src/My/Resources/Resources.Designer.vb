@@ -548,6 +548,326 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property BB_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Beveled_Pivot_Hinge() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Beveled_Pivot_Hinge", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Square_Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Square_Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Square_Pivot_Hinge() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Square_Pivot_Hinge", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BB_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BB_Vienna", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Beveled_GTW_Vertical_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Beveled_GTW_Vertical_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Beveled_GTW_Vertical_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Beveled_GTW_Vertical_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Beveled_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Beveled_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Beveled_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Beveled_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Beveled_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Beveled_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_EasyLock_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_EasyLock_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Maxum() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Maxum", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square__Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square__Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_GTG_135() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_GTG_135", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_GTG_180() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_GTG_180", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_GTG_90() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_GTG_90", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_Jamb_Mount() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_Jamb_Mount", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property BN_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BN_Vienna", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property brz() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("brz", resourceCulture)
@@ -742,6 +1062,15 @@ Namespace My.Resources
             Get
                 Dim obj As Object = ResourceManager.GetObject("CVT", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.IO.UnmanagedMemoryStream similar to System.IO.MemoryStream.
+        '''</summary>
+        Friend ReadOnly Property ding_126626() As System.IO.UnmanagedMemoryStream
+            Get
+                Return ResourceManager.GetStream("ding_126626", resourceCulture)
             End Get
         End Property
         
@@ -1196,6 +1525,176 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property MB_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Beveled_GTW_Vertical_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Beveled_GTW_Vertical_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Beveled_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Beveled_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Beveled_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Beveled_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Maxum() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Maxum", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Square_Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Square_Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Square_Jamb_Mount() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Square_Jamb_Mount", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Square_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Square_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MB_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MB_Vienna", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MG_Square_Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MG_Square_Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property MG_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("MG_Vienna", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property MidPtInL() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("MidPtInL", resourceCulture)
@@ -1236,9 +1735,309 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property No_Img_available() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("No_Img_available", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Beveled_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Beveled_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Beveled_Offset_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Beveled_Offset_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Beveled_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Beveled_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_EasyLock_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_EasyLock_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Maxum() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Maxum", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_GTG_135() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_GTG_135", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_GTG_180() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_GTG_180", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_GTG_90() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_GTG_90", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property OB_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("OB_Vienna", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property p62() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("p62", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Beveled_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Beveled_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Maxum() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Maxum", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property PN_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("PN_Vienna", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1308,6 +2107,16 @@ Namespace My.Resources
         Friend ReadOnly Property Question() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Question", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Question_on() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Question_on", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1845,9 +2654,329 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property SB_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Beveled_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Beveled_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Square_Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Square_Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Square_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Square_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SB_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SB_Vienna", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property SettingBlock() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SettingBlock", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Beveled_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Beveled_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Beveled_GTW_Pivot_Vertical() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Beveled_GTW_Pivot_Vertical", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Beveled_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Beveled_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Beveled_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Beveled_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Beveled_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Beveled_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_EasyLock_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_EasyLock_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Geneva() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Geneva", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Maxum() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Maxum", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Pinnacle() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Pinnacle", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Prima() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Prima", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_135_GTG() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_135_GTG", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_180_GTG() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_180_GTG", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_90_GTG() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_90_GTG", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_Full_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_Full_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_GTW_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_GTW_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_Jamb_Mount() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_Jamb_Mount", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_Offset_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_Offset_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_Pivot() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_Pivot", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Square_Short_Plate() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Square_Short_Plate", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property SL_Vienna() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("SL_Vienna", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1878,6 +3007,26 @@ Namespace My.Resources
         Friend ReadOnly Property SLTR() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SLTR", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Square_H_Back() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Square_H_Back", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Square_Jamb_Mount() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Square_Jamb_Mount", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property

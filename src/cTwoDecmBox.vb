@@ -1,0 +1,36 @@
+Class cTwoDecmBox
+    Inherits System.Windows.Forms.TextBox
+    Sub New(ByVal Container As System.ComponentModel.IContainer)
+        Me.New()
+        Container.Add(Me)
+    End Sub
+    Sub New()
+        MyBase.New()
+        InitializeComponent()
+        Text = "0"
+        Multiline = False
+        ForeColor = Color.Black
+        Dim myFont As New Font("Microsoft Sans Serif", 10.2, FontStyle.Bold)
+        Font = myFont
+    End Sub
+    Protected Overrides Sub OnDoubleClick(e As EventArgs)
+        MyBase.OnDoubleClick(e)
+        SelectAll()
+    End Sub
+    Protected Overrides Sub OnLeave(e As EventArgs)
+        MyBase.OnLeave(e)
+        If Text = "" Then
+            Text = "0"
+        End If
+        ' A leading $ is accepted for prices.
+        If Text.StartsWith("$") Then Text = Text.Substring(1)
+        If IsNumeric(Text) Then
+            Text = Math.Round(CDbl(dbl(Text)), 2)
+        Else
+            MsgBox("Entry Not Accepted", MsgBoxStyle.Critical, "Error")
+            Text = "0"
+            Focus()
+            SelectAll()
+        End If
+    End Sub
+End Class
