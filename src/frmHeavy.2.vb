@@ -136,7 +136,7 @@ Partial Public Class frmHeavy
             If optDoorDam = "Include Dam" Then
                 x &= "! Door Dam Not available in this color" & vbNewLine
             End If
-            If Hng_Piv = HngPiv.Pivot Then
+            If DrType = DrTypes.Pivot Then
                 x &= "! Pivots Not available in this color" & vbNewLine
             End If
             If optGTW = GTWFabOptions.V Then
@@ -251,10 +251,10 @@ Partial Public Class frmHeavy
                 x &= "! Glass to wall pivots not availabe in Prima Series" & vbNewLine
             End If
         End If
-        If Hng_Piv = HngPiv.Hinge Then
+        If DrType = DrTypes.Hinge Then
             If DoorPanel IsNot Nothing Then
                 If DoorPanel.glassLite IsNot Nothing Then
-                    ' The panel is converted to cDrawHingeDoor without a check, so when Hng_Piv is
+                    ' The panel is converted to cDrawHingeDoor without a check, so when DrType is
                     ' Hinge the door lite must hold a hinge door or the conversion throws.
                     Dim c As cDrawHingeDoor = DoorPanel.glassLite.panel
                     If c IsNot Nothing Then
@@ -290,10 +290,10 @@ Partial Public Class frmHeavy
                     End If
                 End If
             End If
-        ElseIf Hng_Piv = HngPiv.Pivot Then
+        ElseIf DrType = DrTypes.Pivot Then
             If DoorPanel IsNot Nothing Then
                 If DoorPanel.glassLite IsNot Nothing Then
-                    ' Same rule as the hinge branch: with Hng_Piv set to Pivot the door lite must
+                    ' Same rule as the hinge branch: with DrType set to Pivot the door lite must
                     ' hold a cDrawPivotDoor.
                     Dim c As cDrawPivotDoor = DoorPanel.glassLite.panel
                     If c IsNot Nothing Then

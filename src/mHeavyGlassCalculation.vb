@@ -33,8 +33,8 @@ Partial Module mHeavyGlassCalculation
         ' A piece that is not a door, transom, left or right panel leaves the bitmap blank, and
         ' mp.panel is not set.
         If m3dPanel.isDoorPanel(d.pType) Then
-            If Hng_Piv = HngPiv.Hinge Then SetHingeDoorObject(grf, mp, d)
-            If Hng_Piv = HngPiv.Pivot Then SetPivotDoorObject(grf, mp, d)
+            If DrType = DrTypes.Hinge Then SetHingeDoorObject(grf, mp, d)
+            If DrType = DrTypes.Pivot Then SetPivotDoorObject(grf, mp, d)
         Else
             If d.pType = m3dPanel.panelTypes.Transom Then
                 SetTransomObject(grf, mp, d)
@@ -225,7 +225,7 @@ Partial Module mHeavyGlassCalculation
     Public Function doorBottomDeduct() As Single
         Dim b As Single
         b = mShowerUnit.Decm(dedBtm)
-        If Hng_Piv = HngPiv.Pivot Then b = b + mShowerUnit.Decm("1/16")
+        If DrType = DrTypes.Pivot Then b = b + mShowerUnit.Decm("1/16")
         If optDoorSweep = "Include Sweep" Then b = b + mShowerUnit.Decm(dedSW)
         If optDoorDam = "Include Dam" Then b = b + mShowerUnit.Decm(dedDD)
         Return b
@@ -238,9 +238,9 @@ Partial Module mHeavyGlassCalculation
         Dim t As Single = 0
         If doorHt = unitHt Then
             If atTop = m3dPanel.PanelStyles.Header Then t = t + mShowerUnit.Decm("1 1/2")
-            If Hng_Piv = HngPiv.Hinge Then
+            If DrType = DrTypes.Hinge Then
                 If atTop = m3dPanel.PanelStyles.Clamp OrElse atTop = m3dPanel.PanelStyles.Clip OrElse atTop = m3dPanel.PanelStyles.Hi Then t = t + mShowerUnit.Decm(dedTop)
-            ElseIf Hng_Piv = HngPiv.Pivot Then
+            ElseIf DrType = DrTypes.Pivot Then
                 If atTop = m3dPanel.PanelStyles.Clamp OrElse atTop = m3dPanel.PanelStyles.Clip OrElse atTop = m3dPanel.PanelStyles.Hi Then t = t + mShowerUnit.Decm("3/8")
             End If
         End If

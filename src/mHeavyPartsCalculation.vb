@@ -1,3 +1,4 @@
+Imports mHeavy = QE_Creator.mPacific
 Module mHeavyPartsCalculation
     Public hasMissingPart As Boolean
 
@@ -92,27 +93,27 @@ Module mHeavyPartsCalculation
     ''' <summary>
     ''' Adds one priced line to bom and adds Qty times the list price to price. price is ByRef and
     ''' accumulates across calls, so callers pass one running total per BOM. The first matching row
-    ''' in HeavyParts wins.
+    ''' in NS_Parts wins.
     ''' </summary>
     Public Sub addBomItem(ByRef bom As qeBOM, ByVal Part As String, ByVal Qty As Single, ByRef price As Double, Optional ByVal Instruction As String = "")
         Dim partIsInList As Boolean
         ' A zero quantity adds no line and no price. Callers rely on this to pass counts that may
         ' be zero without checking them first.
         If Qty = 0 Then Exit Sub
-        For i = 0 To UBound(mHeavy.HeavyParts, 1)
-            If mHeavy.HeavyParts(i, 0) = Part Then
+        For i = 0 To UBound(mHeavy.NS_Parts, 1)
+            If mHeavy.NS_Parts(i, 0) = Part Then
                 partIsInList = True
                 ' The running total uses the undiscounted list price (column 4). The discount only
                 ' affects the per-unit price shown on the line.
-                price = price + (Qty * mHeavy.HeavyParts(i, 4))
+                price = price + (Qty * mHeavy.NS_Parts(i, 4))
                 ' The discount is a multiplier on list price, rounded to 2 places. For example,
                 ' 12.345 times 0.8 gives 9.88.
-                Dim pr As Double = Math.Round(mHeavy.HeavyParts(i, 4) * mHeavy.unitBOM.Discount, 2)
-                bom.addItem(Part, mHeavy.HeavyParts(i, 1), Qty, mHeavy.HeavyParts(i, 3), mHeavy.HeavyParts(i, 4), pr, mHeavy.HeavyParts(i, 5), Instruction)
+                Dim pr As Double = Math.Round(mHeavy.NS_Parts(i, 4) * mGlobal.unitBOM.Discount, 2)
+                bom.addItem(Part, mHeavy.NS_Parts(i, 1), Qty, mHeavy.NS_Parts(i, 3), mHeavy.NS_Parts(i, 4), pr, mHeavy.NS_Parts(i, 5), Instruction)
                 Exit For
             End If
         Next
-        ' Any part number with no row in HeavyParts, including an empty string from a selector
+        ' Any part number with no row in NS_Parts, including an empty string from a selector
         ' that matched no case, still gets a line at zero price. It also sets hasMissingPart so
         ' the caller can tell the quote is incomplete.
         If Not partIsInList Then
@@ -131,12 +132,12 @@ Module mHeavyPartsCalculation
         clearTmpVar()
         ' unitDescription is evaluated here and calls panelSequence, which sets lThick and rThick.
         ' The channel code in setHardwareItems depends on those values.
-        mHeavy.unitBOM = New qeBOM("SHWD-" & mHeavy.SerialNum & mDataSQL.D(), unitDescription)
+        mGlobal.unitBOM = New qeBOM("SHWD-" & mGlobal.SerialNum & mDataSQL.D(), unitDescription)
         ' Without a customer, Discount keeps whatever value the BOM constructor gives it.
-        If Not customer Is Nothing Then mHeavy.unitBOM.Discount = customer(10)
+        If Not customer Is Nothing Then mGlobal.unitBOM.Discount = customer(10)
 
         If mHeavy.optGlazedKD = "Complete Unit" OrElse mHeavy.optGlazedKD = "Hardware Only" Then
-            Hardware = New qeBOM("HRDWR-" & mHeavy.SerialNum & mDataSQL.D(), "Heavy Glass Hardware (Set-up)")
+            Hardware = New qeBOM("HRDWR-" & mGlobal.SerialNum & mDataSQL.D(), "Heavy Glass Hardware (Set-up)")
             setHardwareItems()
         End If
 
@@ -244,10 +245,10 @@ Module mHeavyPartsCalculation
                 ' price.
                 If mHeavy.optNoStockDoorLite Then Exit Sub
 
-                StkDoor = New qeBOM("STKDR-" & mHeavy.SerialNum & mDataSQL.D(), "Stock Door Lite: " & dr.StockDoorPart)
+                StkDoor = New qeBOM("STKDR-" & mGlobal.SerialNum & mDataSQL.D(), "Stock Door Lite: " & dr.StockDoorPart)
                 addBomItem(StkDoor, dr.StockDoorPart, 1, tmpDbl)
                 If mHeavy.optNORREVO Then addBomItem(StkDoor, "T-NORREVO-CUBE-STOCKDOOR", 1, tmpDbl)
-                mHeavy.unitBOM.AddBom(StkDoor, tmpDbl, lite)
+                mGlobal.unitBOM.AddBom(StkDoor, tmpDbl, lite)
             Else
 
                 ' The new index is one past the current upper bound. For an empty array that is 0,
@@ -265,7 +266,7 @@ Module mHeavyPartsCalculation
                 addBomItem(CustGLs(IndexTmp), tempstr & "HS", dr.holeCount, tmpTrans)
                 addBomItem(CustGLs(IndexTmp), tempstr & "OS", dr.outOfSquare, tmpTrans)
                 If mHeavy.optNORREVO Then addBomItem(CustGLs(IndexTmp), "T-NORREVO-CUBE", 1, tmpTrans)
-                mHeavy.unitBOM.AddBom(CustGLs(IndexTmp), tmpTrans, lite)
+                mGlobal.unitBOM.AddBom(CustGLs(IndexTmp), tmpTrans, lite)
             End If
         ElseIf lite.panel.GetType Is GetType(cDrawTransom) Then
             Dim tr As cDrawTransom
@@ -283,7 +284,7 @@ Module mHeavyPartsCalculation
             addBomItem(CustGLs(IndexTmp), tempstr & "OS", tr.outOfSquare, tmpTrans)
 
             If mHeavy.optNORREVO Then addBomItem(CustGLs(IndexTmp), "T-NORREVO-CUBE", 1, tmpTrans)
-            mHeavy.unitBOM.AddBom(CustGLs(IndexTmp), tmpTrans, lite)
+            mGlobal.unitBOM.AddBom(CustGLs(IndexTmp), tmpTrans, lite)
         ElseIf lite.panel.GetType Is GetType(cDrawLeftPnl) Or lite.panel.GetType Is GetType(cDrawLeftNch) Or lite.panel.GetType Is GetType(cDrawLeftDbl) Then
             Dim tmpPr As Double = 0
             Dim dr As Object = lite.panel
@@ -308,7 +309,7 @@ Module mHeavyPartsCalculation
             addBomItem(CustGLs(IndexTmp), tempstr & "NC", dr.cornerNotch, tmpPr)
             addBomItem(CustGLs(IndexTmp), tempstr & "EHP", tmpHand, tmpPr)  '  this is the weld of the lite to the hand polished edge of the lite
             If mHeavy.optNORREVO Then addBomItem(CustGLs(IndexTmp), "T-NORREVO-CUBE", 1, tmpPr)
-            mHeavy.unitBOM.AddBom(CustGLs(IndexTmp), tmpPr, lite)
+            mGlobal.unitBOM.AddBom(CustGLs(IndexTmp), tmpPr, lite)
         ElseIf lite.panel.GetType Is GetType(cDrawRightPnl) Or lite.panel.GetType Is GetType(cDrawRightNch) Or lite.panel.GetType Is GetType(cDrawRightDbl) Then
             Dim tmpPr As Double = 0
             Dim dr As Object = lite.panel
@@ -331,7 +332,7 @@ Module mHeavyPartsCalculation
             addBomItem(CustGLs(IndexTmp), tempstr & "NC", dr.cornerNotch, tmpPr)
             addBomItem(CustGLs(IndexTmp), tempstr & "EHP", tmpHand, tmpPr) '  this is the weld of the lite to the hand polished edge of the lite
             If mHeavy.optNORREVO Then addBomItem(CustGLs(IndexTmp), "T-NORREVO-CUBE", 1, tmpPr)
-            mHeavy.unitBOM.AddBom(CustGLs(IndexTmp), tmpPr, lite)
+            mGlobal.unitBOM.AddBom(CustGLs(IndexTmp), tmpPr, lite)
         End If
     End Sub
     ''' <summary>
@@ -413,8 +414,8 @@ Module mHeavyPartsCalculation
         If mHeavy.HngBack = mShowerUnit.HingeBacks.JambMt Then addBomItem(Hardware, "E-JMS-" & colorSuffix(), Math.Round(CDbl(mHeavy.doorHeight) / 12, 2), tmpPr, " - " & mShowerUnit.Frac(mHeavy.doorHeight) & " inches")
 
         If Not mHeavy.optExcludeHinge Then
-            If mHeavy.Hng_Piv = mHeavy.HngPiv.Hinge Then addHinges(tmpPr)
-            If mHeavy.Hng_Piv = mHeavy.HngPiv.Pivot Then addPivots(tmpPr)
+            If mHeavy.DrType = mHeavy.DrTypes.Hinge Then addHinges(tmpPr)
+            If mHeavy.DrType = mHeavy.DrTypes.Pivot Then addPivots(tmpPr)
         End If
         addClamps(tmpPr)
         addClips(tmpPr)
@@ -448,7 +449,7 @@ Module mHeavyPartsCalculation
         addBomItem(Hardware, IIf(mHeavy.optSettingBlock = mHeavy.settingBlocks.oneQuarter, "M-SB-14", "M-SB-18"), settingBlock, tmpPr, "bag screws, anchors & setting blocks")
 
         ' Hardware is not tied to a lite, so Nothing is passed in place of one.
-        mHeavy.unitBOM.AddBom(Hardware, tmpPr, Nothing)
+        mGlobal.unitBOM.AddBom(Hardware, tmpPr, Nothing)
     End Sub
     ''' <summary>
     ''' Any hinge location other than iLeft is reported as "R".

@@ -92,6 +92,8 @@ Public Class Engine
                     res.Add(Run(r, params))
                 Catch ex As Exception
                     Dim e = ToError(ex)
+                    Dim v = Regex.Match(e.ErrMessage, """(@\w+)""")   ' the variable as the batch spells it
+                    If e.ErrNumber = 137 AndAlso v.Success Then e.ErrMessage = e.ErrMessage.Replace(v.Value, """" & Regex.Match(batch, Regex.Escape(v.Groups(1).Value) & "\b", RegexOptions.IgnoreCase).Value & """")
                     res.Add(e)
                     Program.LogReject(Label, rw.Restore(stmt).Trim(), If(r Is Nothing, "", r.Main), e.ErrMessage)
                     Exit For

@@ -28,7 +28,7 @@ Public Module Program
             End Select
             i += 1
         End While
-        schemaDir = If(schemaDir, FindSchema())
+        If ports.Values.Any(Function(f) Not File.Exists(Path.Combine(dataDir, f))) Then schemaDir = If(schemaDir, FindSchema())
         Directory.CreateDirectory(dataDir)
         logFile = Path.Combine(dataDir, "rejected.log")
         For Each kv In ports
