@@ -172,12 +172,12 @@ Partial Public Class frmMultiSalesOrder
         ' The order is recorded against serials(0) only, with quantity 1 and area 0, because one
         ' sales order covers all serials.
         If writeResponse.status.isSuccess Then
-            SO_NSID = writeResponse.baseRef.internalId
+            SO_NSID = CType(writeResponse.baseRef, RecordRef).internalId
             soNumber = GetSalesOrderNumber(SO_NSID, serials(0))
             logTransaction(serials(0), tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text, 0)
             SO_Complete()
         ElseIf errorAfterSubmit(writeResponse.status) Then
-            SO_NSID = writeResponse.baseRef.internalId
+            SO_NSID = CType(writeResponse.baseRef, RecordRef).internalId
             soNumber = GetSalesOrderNumber(SO_NSID, serials(0))
             logTransaction(serials(0), tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text, 0)
             SO_Complete()
@@ -322,7 +322,7 @@ Partial Public Class frmMultiSalesOrder
         Try
 
             If writeResponse.status.isSuccess Then
-                searchID = writeResponse.baseRef.internalId
+                searchID = CType(writeResponse.baseRef, RecordRef).internalId
                 TextBox1.Text &= vbNewLine & "Work Order created successfully" & vbNewLine & "Internal ID=" & searchID
                 Dim woNumber As String = GetWorkOrderNumber(searchID, thisSerial)
                 logTransaction(thisSerial, name, "W", loc, shipAt(tTracking.Text), searchID, woNumber, qty, due, sqft)
@@ -392,7 +392,7 @@ Partial Public Class frmMultiSalesOrder
         Try
 
             If writeResponse.status.isSuccess Then
-                searchID = writeResponse.baseRef.internalId
+                searchID = CType(writeResponse.baseRef, RecordRef).internalId
                 TextBox1.Text &= vbNewLine & "Transfer Order created successfully" & vbNewLine & "Internal ID=" & searchID
                 Dim toNumber As String = GetTransferOrderNumber(searchID, thisSerial)
                 ' The from and to branches are logged in the same order as the build and ship

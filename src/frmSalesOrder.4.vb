@@ -202,7 +202,7 @@ Partial Public Class frmSalesOrder
         Next
         closeStatus()
         If Response.status.isSuccess = True Then
-            searchID = Response.baseRef.internalId
+            searchID = CType(Response.baseRef, RecordRef).internalId
             TextBox1.Text += vbNewLine & "Assembly Item created successfully" & vbNewLine & "Internal ID=" & searchID
             logTransaction(thisSerial, part, "A", buildAt(tLoc.Text), shipAt(tTracking.Text), searchID, part, qty, , sqft)
         Else
@@ -379,13 +379,13 @@ Partial Public Class frmSalesOrder
         Next
         closeStatus()
         If Response.status.isSuccess = True Then
-            SO_NSID = Response.baseRef.internalId
+            SO_NSID = CType(Response.baseRef, RecordRef).internalId
             soNumber = GetSalesOrderNumber(SO_NSID, thisSerial)
 
             logTransaction(thisSerial, tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text)
             SO_Complete()
         ElseIf errorAfterSubmit(Response.status) Then
-            SO_NSID = Response.baseRef.internalId
+            SO_NSID = CType(Response.baseRef, RecordRef).internalId
             soNumber = GetSalesOrderNumber(SO_NSID, thisSerial)
 
             logTransaction(thisSerial, tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text)

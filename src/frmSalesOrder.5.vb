@@ -73,7 +73,7 @@ Partial Public Class frmSalesOrder
         ' submission failures.
         Try
             If writeResponse.status.isSuccess Then
-                searchID = writeResponse.baseRef.internalId
+                searchID = CType(writeResponse.baseRef, RecordRef).internalId
                 TextBox1.Text &= vbNewLine & "Work Order created successfully" & vbNewLine & "Internal ID=" & searchID
                 Dim woNum = GetWorkOrderNumber(searchID, thisSerial)
                 logTransaction(thisSerial, name, "W", loc, shipAt(tTracking.Text), searchID, woNum, qty, due, sqft)
@@ -148,7 +148,7 @@ Partial Public Class frmSalesOrder
 
         Try
             If writeResponse.status.isSuccess Then
-                searchID = writeResponse.baseRef.internalId
+                searchID = CType(writeResponse.baseRef, RecordRef).internalId
                 TextBox1.Text &= vbNewLine & "Transfer Order created successfully" & vbNewLine & "Internal ID=" & searchID
                 Dim toNum = GetTransferOrderNumber(searchID, thisSerial)
                 logTransaction(thisSerial, name, "T", from, [to], searchID, toNum, qty, due, sqft)

@@ -83,8 +83,9 @@ Public Module mDrawCommon
     End Sub
 
     ''' <summary>
-    ''' A dimension line from p1 to p2 with arrow heads and the value as a fraction at its middle,
-    ''' on the side away from the panel corner ref and labelGap points further out.
+    ''' A dimension line from p1 to p2 with arrow heads and the value as a fraction at its middle:
+    ''' beside a level line on the side away from the panel corner ref (labelGap points further
+    ''' out), across a plumb line over a white box, so that it stays inside the picture.
     ''' </summary>
     Public Sub addLineWithArrowsAndLabel(ByVal grf As Graphics, ByVal p1 As Point, ByVal p2 As Point, ByVal value As Single, ByVal ref As Point, Optional ByVal labelGap As Integer = 0)
         Using pn As New Pen(Color.Black, 1)
@@ -99,8 +100,6 @@ Public Module mDrawCommon
         Dim y As Single = m.Y - sz.Height / 2
         If Math.Abs(p1.Y - p2.Y) <= Math.Abs(p1.X - p2.X) Then
             y = IIf(m.Y <= ref.Y, m.Y - sz.Height - 2 - labelGap, m.Y + 2 + labelGap)
-        Else
-            x = IIf(m.X <= ref.X, m.X - sz.Width - 2 - labelGap, m.X + 2 + labelGap)
         End If
         grf.FillRectangle(Brushes.White, x, y, sz.Width, sz.Height)
         grf.DrawString(txt, dimFont, Brushes.Black, x, y)
@@ -132,15 +131,15 @@ Public Module mDrawCommon
     End Sub
 
     ''' <summary>
-    ''' The temper bug (stamp) in the corner at pt, set inward to the right of a left corner or to
-    ''' the left of a right corner.
+    ''' The temper bug (stamp) in the corner at pt, set inward: to the left of a right corner
+    ''' (rightCorner True) or to the right of a left corner.
     ''' </summary>
-    Public Sub BugMark(ByVal grf As Graphics, ByVal x As Integer, ByVal y As Integer, ByVal leftCorner As Boolean)
-        BugMark(grf, New Point(x, y), leftCorner)
+    Public Sub BugMark(ByVal grf As Graphics, ByVal x As Integer, ByVal y As Integer, ByVal rightCorner As Boolean)
+        BugMark(grf, New Point(x, y), rightCorner)
     End Sub
-    Public Sub BugMark(ByVal grf As Graphics, ByVal pt As Point, Optional ByVal leftCorner As Boolean = False)
+    Public Sub BugMark(ByVal grf As Graphics, ByVal pt As Point, Optional ByVal rightCorner As Boolean = False)
         Const w As Integer = 26, h As Integer = 12
-        Dim x As Integer = IIf(leftCorner, pt.X + 4, pt.X - 4 - w)
+        Dim x As Integer = IIf(rightCorner, pt.X - 4 - w, pt.X + 4)
         Dim y As Integer = IIf(pt.Y > 325, pt.Y - 4 - h, pt.Y + 4)
         grf.DrawRectangle(Pens.Blue, x, y, w, h)
         DrawTextCentered(grf, x + w / 2, y + h / 2, "BUG", False, edgeFont, Brushes.Blue)

@@ -255,7 +255,7 @@ Module mEuroGlide
     ''' Writes Left/RightPanels holding the count and one Left1..LeftN element a panel, each with
     ''' its Hardware list, in the layout HeavyConfigSave uses.
     ''' </summary>
-    Private Sub addPanels(xml As XmlDocument, root As XmlNode, side As String, panels() As m3dPanel.PanelDims)
+    Public Sub addPanels(xml As XmlDocument, root As XmlNode, side As String, panels() As m3dPanel.PanelDims)
         Dim count As Integer = 0
         For Each p In panels
             If p IsNot Nothing Then count += 1
@@ -315,7 +315,7 @@ Module mEuroGlide
             Next
         Next
     End Sub
-    Private Sub readPanels(xml As XmlNode, side As String, ByRef panels() As m3dPanel.PanelDims)
+    Public Sub readPanels(xml As XmlNode, side As String, ByRef panels() As m3dPanel.PanelDims)
         Dim c As Integer = CInt(dbl(readNodeItem(xml, side & "Panels", 0)))
         If c > panels.Length Then ReDim Preserve panels(c - 1)
         For cnt As Integer = 0 To c - 1

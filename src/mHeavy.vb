@@ -9,6 +9,10 @@ Partial Module mPacific
     ''' </summary>
     Public optNoStockDoorLite As Boolean = False
     ''' <summary>
+    ''' Part number of the stock door the door lite matches, beside StockDoor.
+    ''' </summary>
+    Public StockDoorPart As String = ""
+    ''' <summary>
     ''' The panels stand in U-channel at the bottom, so no edge is hand polished there.
     ''' </summary>
     Public ReadOnly Property UChanBtm As Boolean

@@ -489,7 +489,7 @@ Module mNetSuite
         closeStatus()
 
         If response.status.isSuccess Then
-            str_assyid = response.baseRef.internalId
+            str_assyid = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
             ' The logged tag is the part name when no G- tag was found. Otherwise it is the tag
             ' followed by the getStock_Glass result.
             If tag = "" Then
@@ -582,7 +582,7 @@ Module mNetSuite
         closeStatus()
 
         If response.status.isSuccess Then
-            str_woid = response.baseRef.internalId
+            str_woid = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
             ' The work order number is read back with a single call that is not retried. An
             ' exception there reaches the public loop's catch after the work order already exists.
             mDataSQL.logTransaction(serial, name, "W", forloc, toLoc, str_woid, GetWorkOrder(str_woid), qty, due, sqft)
@@ -699,7 +699,7 @@ Module mNetSuite
         closeStatus()
 
         If response.status.isSuccess Then
-            str_toid = response.baseRef.internalId
+            str_toid = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
             ' The transfer order number is read back without a retry. An exception there
             ' propagates after the order has been created.
             mDataSQL.logTransaction(serial, name, "T", from, [to], str_toid, GetTransferOrder(str_toid), qty, due, sqft)
@@ -777,7 +777,7 @@ Module mNetSuite
         closeStatus()
 
         If response.status.isSuccess Then
-            str_toid = response.baseRef.internalId
+            str_toid = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
             ' Logged with quantity 1 and sqft 0, whatever the line quantities were.
             mDataSQL.logTransaction(serial, bom.Name, "T", from, [to], str_toid, GetTransferOrder(str_toid), 1, due, 0)
         Else
@@ -845,7 +845,7 @@ Module mNetSuite
         closeStatus()
 
         If response.status.isSuccess Then
-            Dim ff_id As String = response.baseRef.internalId
+            Dim ff_id As String = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
             ' The fulfillment is logged as type "O", and its tag is "1".
             mDataSQL.logTransaction(serial, assyName, "O", tr(3), tr(4), ff_id, "1", qty, "", 0)
 
@@ -903,7 +903,7 @@ Module mNetSuite
         closeStatus()
 
         If response.status.isSuccess Then
-            Dim ff_id As String = response.baseRef.internalId
+            Dim ff_id As String = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
             mDataSQL.logTransaction(serial, assyName, "I", tr(3), tr(4), ff_id, "1", qty, "", 0)
 
             mDataSQL.dbUpdateTransaction(ff_id, loc, qty, rack)
