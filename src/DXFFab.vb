@@ -34,6 +34,7 @@ Friend Class DXFFab
         left
         top
         right
+        clipped
     End Enum
 
 End Class

@@ -41,6 +41,17 @@ Public Class cDrawBypassDoor
         If BugOption = mShowerUnit.BugOptions.oposite Then If HingeLocation = mShowerUnit.PanelEdges.RightEdge Then BugMark(grf, det(5)) Else BugMark(grf, det(4), True)
     End Sub
 
+    Private Sub drawClamps(ByRef grf As Graphics)
+        For Each c As mShowerUnit.pnlHardwareParam In mClamps
+            Dim fromStart As Boolean = c.mOffsetFrom = mShowerUnit.PanelEdges.TopEdge Or c.mOffsetFrom = mShowerUnit.PanelEdges.LeftEdge
+            Select Case c.mHardwareLocation
+                Case mShowerUnit.PanelEdges.RightEdge : drawClampVertNew(grf, rightHeight, c.mHardwareOffset, det(4), det(2), False, fromStart, c.mFabDetail)
+                Case mShowerUnit.PanelEdges.LeftEdge : drawClampVertNew(grf, PanelHeight, c.mHardwareOffset, det(5), det(1), True, fromStart, c.mFabDetail)
+                Case mShowerUnit.PanelEdges.TopEdge : drawClampHorzNew(grf, topWidth, c.mHardwareOffset, det(1), det(2), True, fromStart, c.mFabDetail)
+                Case mShowerUnit.PanelEdges.BtmEdge : drawClampHorzNew(grf, PanelWidth, c.mHardwareOffset, det(5), det(4), False, fromStart, c.mFabDetail)
+            End Select
+        Next
+    End Sub
 
     ''' <summary>
     ''' An edge distance of 0 means there is no handle, and nothing is stored. The count added here

@@ -126,23 +126,23 @@ Public Class cDrawClippedLeft
         det(4) = New Point(frm(4).X + xShift(4), frm(4).Y + yShift(4))
         det(5) = New Point(frm(5).X + xShift(5), frm(5).Y + yShift(5))
 
-        If Radius1 = 0 Then
+        If Radius = 0 Then
             grf.DrawPolygon(p, det)
         Else
             ' Radius is drawn at 10 pixels per unit, in the square at the top right corner,
             ' sweeping 270 to 360 degrees.
-            Dim r As Single = Radius1 * 10
+            Dim r As Single = Radius * 10
             Dim x As Single = 300 - (r / 2)
 
-            grf.DrawLine(p, New Point(x, 100), det(2))
+            grf.DrawLine(p, New Point(300, 100 + (r / 2)), det(2))
 
             grf.DrawLine(p, det(2), det(3))
             grf.DrawLine(p, det(3), det(4))
             grf.DrawLine(p, det(4), det(5))
-            grf.DrawLine(p, det(5), det(6))
+            grf.DrawLine(p, det(5), New Point(x, 100))
 
             grf.DrawArc(p, 300 - r, 100, r, r, 270, 90)
-            DrawTextRight(grf, New Point(300 - (r / 8), 100 + (r / 8)), "R" & Radius1, True, Nothing)
+            DrawTextRight(grf, New Point(300 - (r / 8), 100 + (r / 8)), "R" & Radius, True, Nothing)
 
         End If
 
@@ -685,7 +685,7 @@ Public Class cDrawClippedLeft
             v = v - miterInch
             v = v - HandPolish
 
-            v = v + ((Math.PI * Radius1) / 2)
+            v = v + ((Math.PI * Radius) / 2)
 
             Return RoundUpEven(v)
 
@@ -716,10 +716,10 @@ Public Class cDrawClippedLeft
 
     Public ReadOnly Property HandPolish() As Integer
         Get
-            If Radius1 > 0 Then
+            If Radius > 0 Then
                 ' Quarter circle of the corner radius; the Integer property rounds it, so radius 4
                 ' gives 6.28, returned as 6. Without a radius the clipped edge is hand polished.
-                Return ((Math.PI * Radius1) / 2)
+                Return ((Math.PI * Radius) / 2)
             Else
                 Return RoundUpEven(clippedLength)
             End If
@@ -809,7 +809,7 @@ Public Class cDrawClippedLeft
 
     Public ReadOnly Property Radiused() As Integer
         Get
-            If Radius1 > 0 Then Return 1
+            If Radius > 0 Then Return 1
             Return 0
         End Get
     End Property
@@ -876,7 +876,7 @@ Public Class cDrawClippedLeft
             If miterCount > 0 Then proc += String.Format("{0}M ", miterCount)
             If k_Count > 0 Then proc += String.Format("{0}K ", k_Count)
 
-            If Radius1 > 0 Then proc += "1R "
+            If Radius > 0 Then proc += "1R "
             If ClippedCorner > 0 Then proc += "CC "
 
             Return proc

@@ -110,20 +110,20 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
         det(3) = New Point(frm(3).X + xShift(3), (frm(3).Y + yShift(3)))
         det(4) = New Point(frm(4).X + xShift(4), (frm(4).Y + yShift(4)))
         det(5) = New Point((frm(5).X + xShift(5)), frm(5).Y + yShift(5))
-        If Me.Radius1 = 0 Then
+        If Me.Radius = 0 Then
             grf.DrawPolygon(pen, det)
         Else
-            Dim r As Single = Radius1 * 10
-            Dim start As Single = 300 - (r / 2)
-            grf.DrawLine(pen, New Point(start, 100), det(2))
+            Dim r As Single = Radius * 10
+            Dim start As Single = 100 + (r / 2)
+            grf.DrawLine(pen, det(1), det(2))
             grf.DrawLine(pen, det(2), det(3))
-            grf.DrawLine(pen, det(3), det(4))
-            grf.DrawLine(pen, det(4), det(5))
-            grf.DrawLine(pen, det(5), det(6))
-            grf.DrawArc(pen, (300 - r), 100, r, r, 270, 90)
-            Dim mid As Int32 = 300 - (r / 8)
+            grf.DrawLine(pen, det(3), New Point(100, 100 + (r / 2)))
+            grf.DrawLine(pen, New Point(start, 100), det(5))
+            grf.DrawLine(pen, det(5), det(1))
+            grf.DrawArc(pen, 100, 100, r, r, 180, 90)
+            Dim mid As Int32 = 100 + (r / 8)
             Dim bid As Int32 = 100 + (r / 8)
-            DrawTextRight(grf, New Point(mid, bid), "R" & Me.Radius1, True, Nothing)
+            DrawTextLeft(grf, New Point(mid, bid), "R" & Me.Radius, True, Nothing)
         End If
     End Sub
 
@@ -319,7 +319,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
             Return len
         End Get
     End Property
-    Public Overrides ReadOnly Property clippedSqFt As Single
+    Public ReadOnly Property clippedSqFt As Single
         Get
             ' Triangle area of the clip. 6 by 8 gives 24 square inches, and 24 / 144 is about 0.17
             ' square feet.
@@ -359,7 +359,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
 #End Region
 
 #Region "patterns"
-    Public Overrides ReadOnly Property ClippedCorner As Integer
+    Public ReadOnly Property ClippedCorner As Integer
         Get
             Return 1
         End Get
@@ -497,7 +497,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
             End If
         End Get
     End Property
-    Public Overrides ReadOnly Property holeMin As Single
+    Public ReadOnly Property holeMin As Single
         Get
             calcHolCount_Fab_Count()
             Return hol_Min
@@ -522,11 +522,11 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
                 polishInch = mGlobal.RoundUpEven(Me.PanelHeight) + mGlobal.RoundUpEven(Me.rightHeight)
             End If
             ' The base loses mitered and hand-polished inches, then gains a quarter circle for the
-            ' radius. With Radius1 4 that is pi * 4 * 0.5 = 6.28, stored as 6 in the Integer. An
+            ' radius. With Radius 4 that is pi * 4 * 0.5 = 6.28, stored as 6 in the Integer. An
             ' edge-work value not listed keeps the base at 0, so the result can go below zero.
             polishInch -= Me.miterInch
             polishInch -= HandPolish()
-            polishInch += Math.PI * Radius1 * 0.5
+            polishInch += Math.PI * Radius * 0.5
             Return mGlobal.RoundUpEven(polishInch)
         End Get
     End Property
@@ -541,8 +541,8 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
         Get
             ' A radiused corner is hand polished as a quarter circumference; otherwise the clip
             ' diagonal is.
-            If Radius1 > 0 Then
-                Return Math.PI * Radius1 * 0.5
+            If Radius > 0 Then
+                Return Math.PI * Radius * 0.5
             Else
                 Return mGlobal.RoundUpEven(clippedLength)
             End If
@@ -602,7 +602,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
     End Property
     Public Overrides ReadOnly Property Radiused As Integer
         Get
-            If Radius1 > 0 Then Return 1 Else Return 0
+            If Radius > 0 Then Return 1 Else Return 0
         End Get
     End Property
     Public Overrides ReadOnly Property maxWidth As Single
@@ -645,7 +645,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
             If Me.notchCount > 0 Then gtProc &= String.Format("{0}N ", Me.notchCount)
             If Me.miterCount > 0 Then gtProc &= String.Format("{0}M ", Me.miterCount)
             If Me.k_Count > 0 Then gtProc &= String.Format("{0}K ", Me.k_Count)
-            If Me.Radius1 > 0 Then gtProc &= "1R "
+            If Me.Radius > 0 Then gtProc &= "1R "
             ' ClippedCorner is always 1 here, so CC is always appended.
             If Me.ClippedCorner > 0 Then gtProc &= "CC "
             Return gtProc

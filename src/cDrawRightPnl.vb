@@ -634,7 +634,7 @@ Public Class cDrawRightPnl
 
 #Region "calculation for quoting infomation"
     'function for the panel name
-    Public ReadOnly Property panelName As String
+    Public Overridable ReadOnly Property panelName As String
         Get
             If _niagara Then
                 panelName = "Niagara Panel"
@@ -666,7 +666,7 @@ Public Class cDrawRightPnl
     '''<summary>
     ''' returns the weight of the glass in lbs
     ''' </summary>
-    Public ReadOnly Property glassWeight() As Single
+    Public Overridable ReadOnly Property glassWeight() As Single
         Get
             ' Pounds are the charged square feet, including the 3 sq ft minimum, times SqFtWeight
             ' for the thickness, rounded to 2 places.
@@ -680,7 +680,7 @@ Public Class cDrawRightPnl
     ''' </summary>
     ''' <value></value>
     ''' <remarks></remarks>
-    Public ReadOnly Property glassSqFoot() As Single
+    Public Overridable ReadOnly Property glassSqFoot() As Single
         Get
             ' Uses topWidth, not the longer width. Example: sides of 36 and 72 after RoundUpEven
             ' give 2592 / 144 = 18 sq ft. Sides of 12 and 24 give 2, which is charged as 3. Also
@@ -694,7 +694,7 @@ Public Class cDrawRightPnl
     '''<summary>
     '''number of inches to miters
     ''' </summary>
-    Public ReadOnly Property miterInch() As Integer
+    Public Overridable ReadOnly Property miterInch() As Integer
         Get
             Dim total As Integer
 
@@ -708,7 +708,7 @@ Public Class cDrawRightPnl
 
     ''''''''''''''''''''''''''''start of GT fab processing''''''''''''''''''''''''''''''''
     'function of hinge count
-    Public ReadOnly Property hingeCount As Integer
+    Public Overridable ReadOnly Property hingeCount As Integer
         Get
             calcHolCount_Fab_Count()
             Return hng_Count
@@ -757,14 +757,14 @@ Public Class cDrawRightPnl
         If mEuroHoles.mBtmDist = 0 And mEuroHoles.mRightEdge > 0 Then hol_Count += 1
     End Sub
 
-    Public ReadOnly Property clampCount As Integer
+    Public Overridable ReadOnly Property clampCount As Integer
         Get
             calcHolCount_Fab_Count()
             Return fab_Count
         End Get
     End Property
 
-    Public ReadOnly Property holeCount As Integer
+    Public Overridable ReadOnly Property holeCount As Integer
         Get
             calcHolCount_Fab_Count()
             Return hol_Count
@@ -778,14 +778,14 @@ Public Class cDrawRightPnl
         End Get
     End Property
 
-    Public ReadOnly Property notchCount As Integer
+    Public Overridable ReadOnly Property notchCount As Integer
         Get
             ' Each property re-runs the full count, so this counts twice.
             Return hingeCount() + clampCount()
         End Get
     End Property
 
-    Public ReadOnly Property miterCount As Integer
+    Public Overridable ReadOnly Property miterCount As Integer
         Get
             ' Only positive miters count here, while miterInch deducts any nonzero miter.
             If MiterL > 0 And MiterR > 0 Then
@@ -798,7 +798,7 @@ Public Class cDrawRightPnl
         End Get
     End Property
 
-    Public ReadOnly Property k_Count As Integer
+    Public Overridable ReadOnly Property k_Count As Integer
         Get
             ' Counted from the taper heights alone, not from the TaperTL or TaperTR text.
             If TaperHL > 0 And TaperHR > 0 Then
@@ -811,7 +811,7 @@ Public Class cDrawRightPnl
         End Get
     End Property
 
-    Public ReadOnly Property polishInch As Integer
+    Public Overridable ReadOnly Property polishInch As Integer
         Get
             Dim total As Integer
             If EdgeWork = edgeWork.Swiped Then Return 0
@@ -848,7 +848,7 @@ Public Class cDrawRightPnl
     End Property
 
     '''whether panel is out of square
-    Public ReadOnly Property outOfSquare As Integer
+    Public Overridable ReadOnly Property outOfSquare As Integer
         Get
             ' A tapered panel reports 0 here even when plumbs or levels are set; HandCut counts it
             ' instead.
@@ -863,7 +863,7 @@ Public Class cDrawRightPnl
     ''' Fab processing for hand polishing
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property HandPolish As Integer
+    Public Overridable ReadOnly Property HandPolish As Integer
         Get
             Dim total As Integer     'long edgeworks
 
@@ -885,7 +885,7 @@ Public Class cDrawRightPnl
     ''' Fabrication processing
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property HandCut As Integer
+    Public Overridable ReadOnly Property HandCut As Integer
         Get
             Dim total As Integer
             If TaperTL <> "" Then total += 1
@@ -899,7 +899,7 @@ Public Class cDrawRightPnl
     ''' </summary>
     ''' <value></value>
     ''' <remarks></remarks>
-    Public ReadOnly Property nonStd_Cutouts As Integer
+    Public Overridable ReadOnly Property nonStd_Cutouts As Integer
         Get
             Dim total As Integer = 0
 
@@ -968,7 +968,7 @@ Public Class cDrawRightPnl
     End Property
 
     '' whether panel has a radius  
-    Public ReadOnly Property Radiused() As Integer
+    Public Overridable ReadOnly Property Radiused() As Integer
         Get
             If Radius > 0 Then Return 1
             Return 0
@@ -976,7 +976,7 @@ Public Class cDrawRightPnl
     End Property
 
     '''maximum size of panel width (in inches)
-    Public ReadOnly Property maxWidth As Single
+    Public Overridable ReadOnly Property maxWidth As Single
         Get
             ' The trailing 0 is reached only when a comparison fails both ways, as with NaN.
             If PanelWidth >= topWidth() Then
@@ -990,7 +990,7 @@ Public Class cDrawRightPnl
     End Property
 
     '''Maximum size of panel height (in inches)
-    Public ReadOnly Property maxHeight() As Single
+    Public Overridable ReadOnly Property maxHeight() As Single
         Get
             If PanelHeight >= rightHeight() Then
                 Return PanelHeight
@@ -1003,7 +1003,7 @@ Public Class cDrawRightPnl
     End Property
 
     '''whether panel is square, all four levels/plumbs are zero
-    Public ReadOnly Property shape() As String
+    Public Overridable ReadOnly Property shape() As String
         Get
             If PlumbL <> 0 OrElse PlumbR <> 0 Then Return ""
             If LevelBtm <> 0 OrElse LevelTop <> 0 Then Return ""
@@ -1015,7 +1015,7 @@ Public Class cDrawRightPnl
     End Property
 
     ''GT Measurements'''
-    Public ReadOnly Property gtEdgework As String
+    Public Overridable ReadOnly Property gtEdgework As String
         Get
             ' Any polish or hand polish marks the piece PALL; otherwise it is SEAM.
             If polishInch() + HandPolish() > 0 Then Return "PALL" Else Return "SEAM"
@@ -1023,7 +1023,7 @@ Public Class cDrawRightPnl
     End Property
 
     'descrption of process in GT
-    Public ReadOnly Property gtProcess As String
+    Public Overridable ReadOnly Property gtProcess As String
         Get
             Dim [sTring] As String = ""
 

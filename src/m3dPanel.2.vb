@@ -26,7 +26,7 @@ Partial Public Module m3dPanel
     ''' <summary>
     ''' Any letter not listed returns the enum's zero value, which AddHinge_3D reports.
     ''' </summary>
-    Private Function setCutoutDetailFromLetter(letter As String) As mShowerUnit.cutoutDetails
+    Function setCutoutDetailFromLetter(letter As String) As mShowerUnit.cutoutDetails
         If letter = "A" Then
             setCutoutDetailFromLetter = mShowerUnit.cutoutDetails.A_HD_SQ_DEEP
         ElseIf letter = "B" Then

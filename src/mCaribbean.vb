@@ -254,3 +254,45 @@ Module mCaribbean
     End Function
 #End Region
 End Module
+Partial Module mCaribbeanGlassCalc
+    ''' <summary>
+    ''' Runs the side deducts for a Caribbean panel lite and fills the values every side lite
+    ''' takes; the caller adds the notch and taper values after.
+    ''' </summary>
+    Private Sub SetLeftPanelCommon(pnl As Object, d As m3dPanel.PanelDims)
+        Dim edge As mShowerUnit.edgeWork
+        ApplyLeftDeducts(d, edge)
+        SetSidePanel(pnl, d, edge, thisHingeLoc(d), gWidth, gHeight, glevel1)
+    End Sub
+    Private Sub SetRightPanelCommon(pnl As Object, d As m3dPanel.PanelDims)
+        Dim edge As mShowerUnit.edgeWork
+        ApplyRightDeducts(d, edge)
+        SetSidePanel(pnl, d, edge, thisHingeLoc(d), gWidth, gHeight, glevel1)
+    End Sub
+End Module
+Partial Public Module m3dPanel
+    ''' <summary>
+    ''' Puts the Caribbean hinges on the door in the 3-D unit, as the door lite cuts them: on the
+    ''' hinge edge 8 from the top and 8 from the bottom, with Car3Hinges a third at half the
+    ''' door height.
+    ''' </summary>
+    Public Sub setCaribbean_HingeDetail(ByRef ishower As tShower, ByRef door As PanelDims)
+        If door Is Nothing Then Exit Sub
+        Dim edge As mShowerUnit.PanelEdges = IIf(door.mHingeLocation = iLoc.iDoorRight, mShowerUnit.PanelEdges.RightEdge, mShowerUnit.PanelEdges.LeftEdge)
+        Dim hinges As New List(Of mShowerUnit.HingeParam)
+        hinges.Add(CarHinge(edge, mShowerUnit.PanelEdges.TopEdge, 8))
+        If mCaribbean.Car3Hinges Then hinges.Add(CarHinge(edge, mShowerUnit.PanelEdges.BtmEdge, mShowerUnit.RoundUp16(door.pHeight / 2)))
+        hinges.Add(CarHinge(edge, mShowerUnit.PanelEdges.BtmEdge, 8))
+        door.mHinges = hinges.ToArray
+        SetHingeBlocks(ishower, door)
+    End Sub
+    Private Function CarHinge(edge As mShowerUnit.PanelEdges, from As mShowerUnit.PanelEdges, offset As Single) As mShowerUnit.HingeParam
+        Dim h As New mShowerUnit.HingeParam
+        h.mHingeType = mShowerUnit.HingeTypes.Caribbean
+        h.mHingeLocation = edge
+        h.mOffsetFrom = from
+        h.mHingeOffset = offset
+        h.mFabDetail = mShowerUnit.cutoutDetails.CAR_MM
+        Return h
+    End Function
+End Module

@@ -402,6 +402,38 @@ Module mDFX
         Return result
 
     End Function
+    ''' <summary>
+    ''' The cut across the clipped top left corner, from st on the top edge to ed on the left edge,
+    ''' run out past both edges of the blank by the glass thickness.
+    ''' </summary>
+    Public Function DXF_ClippedCorner_Left(st As PointF, ed As PointF, thickness As Single) As String
+        Return DXF_ClipCut(st, ed, thickness)
+    End Function
+    ''' <summary>
+    ''' As DXF_ClippedCorner_Left, for the clipped top right corner.
+    ''' </summary>
+    Public Function DXF_ClippedCorner_Right(st As PointF, ed As PointF, thickness As Single) As String
+        Return DXF_ClipCut(st, ed, thickness)
+    End Function
+    Private Function DXF_ClipCut(st As PointF, ed As PointF, runOut As Single) As String
+        Dim d As Double = GetDistance(st, ed)
+        If d = 0 Then Return ""
+        Dim ux As Double = (ed.X - st.X) / d, uy As Double = (ed.Y - st.Y) / d
+        Dim result As String = ""
+        result += "  0|LWPOLYLINE|"
+        result += "  5|" & NextEntityHandle() & "|"
+        result += "330|58|"
+        result += "100|AcDbEntity|"
+        result += "  8|Fabrication|"
+        result += "100|AcDbPolyline|"
+        result += " 90|     2|"
+        result += " 70|     0|"
+        result += " 43|0.0|"
+        result += " 10|" & st.X - ux * runOut & "| 20|" & st.Y - uy * runOut & "|"
+        result += " 10|" & ed.X + ux * runOut & "| 20|" & ed.Y + uy * runOut & "|"
+        Return result
+    End Function
+
     Public Function DXF_Corner_UpperRight(st As PointF, cnt As PointF, ed As PointF, thickness As Single) As String
 
         Dim result As String = ""
@@ -755,6 +787,24 @@ Module mDFX
 
         Return hole
 
+    End Function
+
+    ''' <summary>
+    ''' A clamp turned by angle degrees (counterclockwise) about its centre, for a clamp on a
+    ''' clipped edge: the clamp as the 4 argument form writes it, with every point turned.
+    ''' </summary>
+    Public Function DXF_Clamp(side As side, center As PointF, detail As String, from As side, angle As Single) As String
+        Dim parts() As String = Split(DXF_Clamp(side, center, detail, from), "|")
+        If angle = 0 Then Return Join(parts, "|")
+        Dim a As Double = angle * Math.PI / 180
+        For i As Integer = 0 To UBound(parts) - 3
+            If Trim(parts(i)) = "10" AndAlso Trim(parts(i + 2)) = "20" Then
+                Dim x As Double = CDbl(parts(i + 1)) - center.X, y As Double = CDbl(parts(i + 3)) - center.Y
+                parts(i + 1) = CStr(center.X + x * Math.Cos(a) - y * Math.Sin(a))
+                parts(i + 3) = CStr(center.Y + x * Math.Sin(a) + y * Math.Cos(a))
+            End If
+        Next
+        Return Join(parts, "|")
     End Function
 
     Public Function DXF_Clamp(Orientation As orient, Center As PointF, HoleDepth As Single, HoleDiameter As Single, HoleSpan As Single, CutoutDepth As Single, CutoutSpan As Single, from As orient) As String

@@ -148,6 +148,7 @@ Partial Module mPacific
     End Function
     Public Function hasGTGConnection() As Boolean
         For Each side In {LeftPanel, RightPanel}
+            If side Is Nothing Then Continue For
             For i = 1 To UBound(side)
                 Dim p As m3dPanel.PanelDims = side(i)
                 If p Is Nothing OrElse jointAngle(p) = 180 Then Continue For
@@ -161,4 +162,58 @@ Partial Module mPacific
         Next
         Return True
     End Function
+    ''' <summary>
+    ''' Puts the handle holes the 3-D door holds (mHandles) on a door lite of any series.
+    ''' </summary>
+    Public Sub DoorHandle(door As Object, d As m3dPanel.PanelDims)
+        With d.mHandles
+            door.AddHandleFab(.mHandleLocation, .mHandleSpan, .mHandleFromEdge, .mHandleFromBtm, .mTbarSpan, .mHoleSize)
+        End With
+    End Sub
+    ''' <summary>
+    ''' Fills the values every side panel lite takes from its 3-D panel and the deducted glass
+    ''' size, with the hinge and hardware cutouts placed on it. Used by the series glass
+    ''' calculations after their own deducts.
+    ''' </summary>
+    Public Sub SetSidePanel(pnl As Object, d As m3dPanel.PanelDims, edge As mShowerUnit.edgeWork, hingeLoc As mShowerUnit.PanelEdges, width As Single, height As Single, levelBtm As Single)
+        pnl.branch = mGlobal.branch
+        pnl.norrevo = optNORREVO
+        pnl.Quantity = 1
+        pnl.GlassThick = mShowerUnit.Frac(d.pThick)
+        pnl.GlassColor = d.pGlColor
+        pnl.EdgeWork = edge
+        pnl.HingeLocation = hingeLoc
+        pnl.PanelWidth = width
+        pnl.PanelHeight = height
+        pnl.LevelBtm = levelBtm
+        pnl.PlumbL = mShowerUnit.dblVOutage(d.plumbLW)
+        pnl.PlumbR = mShowerUnit.dblVOutage(d.plumbRW)
+        For Each h In d.mHinges
+            pnl.AddHingeFab(h.mHingeType, h.mHingeLocation, h.mOffsetFrom, h.mHingeOffset, h.mFabDetail)
+        Next
+        For Each c In d.mClamps
+            pnl.AddHardwareFab(c.mHardwareType, c.mHardwareLocation, c.mOffsetFrom, c.mHardwareOffset, c.mFabDetail)
+        Next
+        DoorHandle(pnl, d)
+    End Sub
+End Module
+Partial Module mHeavyGlassCalculation
+    ''' <summary>
+    ''' Reads the miters and runs the side deducts for a heavy glass panel lite, then fills the
+    ''' values every side lite takes; the caller adds the notch and taper values after.
+    ''' </summary>
+    Private Sub SetLeftPanelCommon(pnl As Object, d As m3dPanel.PanelDims)
+        ReadLeftMiters(d)
+        ApplyLeftDeducts(d)
+        SetSidePanel(pnl, d, mShowerUnit.edgeWork.Polished, thisHingeLoc(d), gWidth, gHeight, glevel1)
+        pnl.MiterL = lMiter
+        pnl.MiterR = rMiter
+    End Sub
+    Private Sub SetRightPanelCommon(pnl As Object, d As m3dPanel.PanelDims)
+        ReadRightMiters(d)
+        ApplyRightDeducts(d)
+        SetSidePanel(pnl, d, mShowerUnit.edgeWork.Polished, thisHingeLoc(d), gWidth, gHeight, glevel1)
+        pnl.MiterL = lMiter
+        pnl.MiterR = rMiter
+    End Sub
 End Module

@@ -922,6 +922,383 @@ Module mNetSuite
 
 #End Region
 
+#Region " WIP Balance "
+
+    ''' <summary>
+    ''' Items whose item id starts with the WIP category code (WA, ES, EM, DF, KT), read page by
+    ''' page with their location sublists. After three exceptions the list is empty; a failed
+    ''' status is shown and the pages read so far are returned.
+    ''' </summary>
+    Public Function getAssemblyBalance(ByVal filter As String) As com.netsuite.webservices.Record()
+        Dim recs As New List(Of com.netsuite.webservices.Record)
+
+        Dim search As New com.netsuite.webservices.ItemSearchBasic
+        search.itemId = New com.netsuite.webservices.SearchStringField
+        search.itemId.operator = com.netsuite.webservices.SearchStringFieldOperator.startsWith
+        search.itemId.operatorSpecified = True
+        search.itemId.searchValue = filter
+
+        Dim results As New com.netsuite.webservices.SearchResult
+
+        For i = 1 To 3
+            Try
+                showStatus(String.Format("Review NetSuite Stock : {0}{1}", vbCrLf, filter))
+                recs.Clear()
+                mSalesOrder.OpenNS()
+                mSalesOrder.LoginNetSuite()
+                ' The balances are in the locations sublist, which a body-fields-only search leaves
+                ' out.
+                mSalesOrder.myService.searchPreferences.bodyFieldsOnly = False
+                results = mSalesOrder.myService.search(search)
+
+                Dim page As Integer = 1
+                Do While results.status.isSuccess
+                    If results.recordList IsNot Nothing Then recs.AddRange(results.recordList)
+                    If page >= results.totalPages Then Exit Do
+                    page += 1
+                    results = mSalesOrder.myService.searchMoreWithId(results.searchId, page)
+                Loop
+                Exit For
+            Catch ex As Exception
+                mDataSQL.dbLogError("500", "WIP Balance", String.Format("{0} try:{1} {2}", filter, i, ex.Message))
+                closeStatus()
+                If i = 3 Then Return New com.netsuite.webservices.Record() {}
+            End Try
+        Next i
+        closeStatus()
+
+        If Not results.status.isSuccess Then MsgBox(mSalesOrder.GetStatusDetails(results.status, "500", ""))
+        Return recs.ToArray
+    End Function
+
+    ''' <summary>
+    ''' One row per assembly or inventory item and one level per location of that item. Fields:
+    ''' 0 internal id, 1 item id, 2 description, 3 location, 4 on hand, 5 back ordered, 6 on order,
+    ''' 7 reorder point, 8 True when the level is left out of the list: a location other than loc
+    ''' (compared by its first two characters, "01-Sarasota" gives "01"), or a blank level where an
+    ''' item has fewer locations than the others. With loc "" every location is kept. Kept levels
+    ''' come first, so level 0 carries the part and description that the list shows.
+    ''' </summary>
+    Public Function getAssemblyBalance(ByVal recs As com.netsuite.webservices.Record(), ByVal loc As String) As String(,,)
+        Dim items As New List(Of List(Of String()))
+
+        For Each rec As com.netsuite.webservices.Record In recs
+            Dim lvls As New List(Of String())
+            If TypeOf rec Is com.netsuite.webservices.AssemblyItem Then
+                Dim asy As com.netsuite.webservices.AssemblyItem = rec
+                If asy.locationsList IsNot Nothing AndAlso asy.locationsList.locations IsNot Nothing Then
+                    For Each l As com.netsuite.webservices.AssemblyItemLocations In asy.locationsList.locations
+                        lvls.Add(balanceLevel(asy.internalId, asy.itemId, If(asy.description, asy.displayName), l.location, l.quantityOnHand, l.quantityBackOrdered, l.quantityOnOrder, l.reorderPoint, loc))
+                    Next
+                End If
+                If lvls.Count = 0 Then lvls.Add(balanceLevel(asy.internalId, asy.itemId, If(asy.description, asy.displayName), "", 0, 0, 0, 0, loc))
+            ElseIf TypeOf rec Is com.netsuite.webservices.InventoryItem Then
+                Dim inv As com.netsuite.webservices.InventoryItem = rec
+                If inv.locationsList IsNot Nothing AndAlso inv.locationsList.locations IsNot Nothing Then
+                    For Each l As com.netsuite.webservices.InventoryItemLocations In inv.locationsList.locations
+                        lvls.Add(balanceLevel(inv.internalId, inv.itemId, If(inv.description, inv.displayName), l.location, l.quantityOnHand, l.quantityBackOrdered, l.quantityOnOrder, l.reorderPoint, loc))
+                    Next
+                End If
+                If lvls.Count = 0 Then lvls.Add(balanceLevel(inv.internalId, inv.itemId, If(inv.description, inv.displayName), "", 0, 0, 0, 0, loc))
+            Else
+                Continue For
+            End If
+            ' OrderBy is stable, so kept levels stay in NetSuite's order ahead of the others.
+            items.Add(lvls.OrderBy(Function(r) CBool(r(8))).ToList)
+        Next
+
+        If items.Count = 0 Then Return New String(-1, -1, -1) {}
+
+        Dim levels As Integer = items.Max(Function(r) r.Count)
+        Dim bal(items.Count - 1, levels - 1, 8) As String
+        For row As Integer = 0 To items.Count - 1
+            For lvl As Integer = 0 To levels - 1
+                Dim lv As String() = items(row)(Math.Min(lvl, items(row).Count - 1))
+                For f As Integer = 0 To 8
+                    bal(row, lvl, f) = lv(f)
+                Next
+                If lvl >= items(row).Count Then bal(row, lvl, 8) = True.ToString
+            Next
+        Next
+        Return bal
+    End Function
+
+    Private Function balanceLevel(id As String, part As String, desc As String, location As String, oh As Double, bo As Double, oo As Double, ro As Double, loc As String) As String()
+        Dim hide As Boolean = location = "" OrElse (loc <> "" AndAlso mGlobal._Left(location, 2) <> mGlobal._Left(loc, 2))
+        Return New String() {id, part, desc, location, oh, bo, oo, ro, hide.ToString}
+    End Function
+
+#End Region
+
+#Region " WIP Work Order "
+
+    ''' <summary>
+    ''' Creates a firmed, released work order for qty of the assembly at loc (a plant code such as
+    ''' "01"), started today and due on due, and logs it as open WIP work (serial 500, type W,
+    ''' nothing built yet) so that the build form lists it. Returns False when it was not created.
+    ''' </summary>
+    Public Function CreateWIPWorkOrder(ByVal nsid As String, ByVal name As String, ByVal qty As String, ByVal loc As String, ByVal due As String) As Boolean
+        Dim WorkOrder As New com.netsuite.webservices.WorkOrder
+
+        Dim workOrder_subsidiary As New com.netsuite.webservices.RecordRef
+        workOrder_subsidiary.internalId = "2"
+
+        Dim locid As String = mSalesOrder.Location_toLocations(mGlobal._Left(loc, 2))
+        WorkOrder.subsidiary = workOrder_subsidiary
+        WorkOrder.location = mSalesOrder.refRecord(locid, com.netsuite.webservices.RecordType.location)
+
+        WorkOrder.firmed = True
+        WorkOrder.firmedSpecified = True
+
+        WorkOrder.orderStatus = com.netsuite.webservices.WorkOrderOrderStatus._released
+        WorkOrder.orderStatusSpecified = True
+
+        WorkOrder.quantity = qty
+        WorkOrder.quantitySpecified = True
+
+        WorkOrder.assemblyItem = mSalesOrder.refRecord(nsid)
+
+        WorkOrder.startDate = Today
+        WorkOrder.startDateSpecified = True
+        WorkOrder.endDate = due
+        WorkOrder.endDateSpecified = True
+
+        Dim response As New com.netsuite.webservices.WriteResponse
+
+        For i = 1 To 3
+            Try
+                showStatus(String.Format("Create Work Order :{0}{1}", vbCrLf, name))
+
+                mSalesOrder.OpenNS()
+                mSalesOrder.LoginNetSuite()
+                response = mSalesOrder.myService.add(WorkOrder)
+                Exit For
+            Catch ex As Exception
+                mDataSQL.dbLogError("500", "Create WIP WO", String.Format("{0} try:{1} {2}", name, i, ex.Message))
+                closeStatus()
+                If i = 3 Then Return False
+            End Try
+        Next i
+        closeStatus()
+
+        If response.status.isSuccess Then
+            Dim str_woid As String = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
+            mDataSQL.dblogTransaction("500", name, "W", loc, loc, str_woid, GetWorkOrder(str_woid), qty, "W", 0, 0, due, "")
+            Return True
+        Else
+            MsgBox(mSalesOrder.GetStatusDetails(response.status, "500", ""))
+            Return False
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Builds qty of the work order: an assembly build created from it, for its assembly, at its
+    ''' location. bdid gets the build's internal id; the caller logs it.
+    ''' </summary>
+    Public Function BuildWorkOrder(ByVal name As String, ByVal woNsId As String, ByVal woId As String, ByVal qty As Integer, ByRef bdid As String) As Boolean
+        Dim WOtran As com.netsuite.webservices.WorkOrder
+        WOtran = GetWorkOrder(woNsId, woId)
+
+        If WOtran Is Nothing Then Return False
+
+        Dim build As New com.netsuite.webservices.AssemblyBuild
+        build.subsidiary = WOtran.subsidiary
+        build.createdFrom = mSalesOrder.refRecord(woNsId, com.netsuite.webservices.RecordType.workOrder)
+        build.item = WOtran.assemblyItem
+        build.location = WOtran.location
+        build.quantity = qty
+        build.quantitySpecified = True
+
+        Return addAssemblyBuild(build, name, woId, bdid)
+    End Function
+
+    ''' <summary>
+    ''' Builds qty of the assembly at loc without a work order, for quantities built beyond it.
+    ''' bdid gets the build's internal id.
+    ''' </summary>
+    Public Function BuildAssembly(ByVal name As String, ByVal asyId As String, ByVal loc As String, ByVal qty As Integer, ByRef bdid As String) As Boolean
+        Dim build As New com.netsuite.webservices.AssemblyBuild
+
+        Dim build_subsidiary As New com.netsuite.webservices.RecordRef
+        build_subsidiary.internalId = "2"
+
+        Dim locid As String = mSalesOrder.Location_toLocations(mGlobal._Left(loc, 2))
+        build.subsidiary = build_subsidiary
+        build.item = mSalesOrder.refRecord(asyId)
+        build.location = mSalesOrder.refRecord(locid, com.netsuite.webservices.RecordType.location)
+        build.quantity = qty
+        build.quantitySpecified = True
+
+        Return addAssemblyBuild(build, name, name, bdid)
+    End Function
+
+    Private Function addAssemblyBuild(build As com.netsuite.webservices.AssemblyBuild, name As String, note As String, ByRef bdid As String) As Boolean
+        Dim response As New com.netsuite.webservices.WriteResponse
+
+        For i = 1 To 3
+            Try
+                showStatus(String.Format("Build : {0}{1}{2}", note, vbCrLf, name))
+                mSalesOrder.OpenNS()
+                mSalesOrder.LoginNetSuite()
+                response = mSalesOrder.myService.add(build)
+                Exit For
+            Catch ex As Exception
+                mDataSQL.dbLogError("500", "Build ASY", String.Format("{0} {1} try:{2} {3}", note, name, i, ex.Message))
+                closeStatus()
+                If i = 3 Then Return False
+            End Try
+        Next i
+        closeStatus()
+
+        If response.status.isSuccess Then
+            bdid = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
+            Return True
+        Else
+            MsgBox(mSalesOrder.GetStatusDetails(response.status, "500", ""), MsgBoxStyle.Critical, String.Format("{0}: Build", name))
+            Return False
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Closes the work order with what has been built so far (bdid is the last build, if any).
+    ''' Returns False when the order cannot be read or the update fails.
+    ''' </summary>
+    Public Function closeWorkOrder(ByVal name As String, ByVal woNsId As String, ByVal woId As String, ByVal bdid As String) As Boolean
+        Dim WOtran As com.netsuite.webservices.WorkOrder
+        WOtran = GetWorkOrder(woNsId, woId)
+
+        If WOtran Is Nothing Then Return False
+
+        WOtran.orderStatus = com.netsuite.webservices.WorkOrderOrderStatus._closed
+        WOtran.orderStatusSpecified = True
+
+        Dim response As New com.netsuite.webservices.WriteResponse
+
+        For i = 1 To 3
+            Try
+                showStatus(String.Format("Close Work Order : {0}{1}{2}", woId, vbCrLf, name))
+                mSalesOrder.OpenNS()
+                mSalesOrder.LoginNetSuite()
+                response = mSalesOrder.myService.update(WOtran)
+                Exit For
+            Catch ex As Exception
+                mDataSQL.dbLogError("500", "Close WO", String.Format("{0} {1} try:{2} {3}", woId, bdid, i, ex.Message))
+                closeStatus()
+                If i = 3 Then Return False
+            End Try
+        Next i
+        closeStatus()
+
+        If response.status.isSuccess Then
+            Return True
+        Else
+            MsgBox(mSalesOrder.GetStatusDetails(response.status, "500", ""), MsgBoxStyle.Critical)
+            Return False
+        End If
+    End Function
+
+#End Region
+
+#Region " WIP Transfer "
+
+    ''' <summary>
+    ''' Moves qty of the item from locFrom to locTo (plant codes) at once, as an inventory transfer.
+    ''' message gets the transfer's internal id.
+    ''' </summary>
+    Public Function immediateTransfer(ByVal nsid As String, ByVal name As String, ByVal qty As String, ByVal locTo As String, ByVal locFrom As String, ByRef message As String) As Boolean
+        Dim transfer As New com.netsuite.webservices.InventoryTransfer
+
+        Dim transfer_subsidiary As New com.netsuite.webservices.RecordRef
+        transfer_subsidiary.internalId = "2"
+
+        Dim locationid As String = mSalesOrder.Location_toLocations(mGlobal._Left(locFrom, 2))
+        transfer.subsidiary = transfer_subsidiary
+        transfer.location = mSalesOrder.refRecord(locationid, com.netsuite.webservices.RecordType.location)
+        locationid = mSalesOrder.Location_toLocations(mGlobal._Left(locTo, 2))
+        transfer.transferLocation = mSalesOrder.refRecord(locationid, com.netsuite.webservices.RecordType.location)
+        transfer.memo = String.Format("WIP Transfer {0} to {1}", locFrom, locTo)
+
+        Dim transfer_Item(0) As com.netsuite.webservices.InventoryTransferInventory
+        transfer_Item(0) = New com.netsuite.webservices.InventoryTransferInventory
+        transfer_Item(0).item = mSalesOrder.refRecord(nsid)
+        transfer_Item(0).adjustQtyBy = qty
+        transfer_Item(0).adjustQtyBySpecified = True
+
+        transfer.inventoryList = New com.netsuite.webservices.InventoryTransferInventoryList
+        transfer.inventoryList.replaceAll = True
+        transfer.inventoryList.inventory = transfer_Item
+
+        Dim response As New com.netsuite.webservices.WriteResponse
+
+        For i = 1 To 3
+            Try
+                showStatus(String.Format("Transfer : {0}{1}", vbCrLf, name))
+                mSalesOrder.OpenNS()
+                mSalesOrder.LoginNetSuite()
+                response = mSalesOrder.myService.add(transfer)
+                Exit For
+            Catch ex As Exception
+                mDataSQL.dbLogError("500", "WIP Transfer", String.Format("{0} try:{1} {2}", name, i, ex.Message))
+                closeStatus()
+                If i = 3 Then Return False
+            End Try
+        Next i
+        closeStatus()
+
+        If response.status.isSuccess Then
+            message = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
+            Return True
+        Else
+            MsgBox(mSalesOrder.GetStatusDetails(response.status, "500", ""), MsgBoxStyle.Critical, String.Format("{0}: Transfer", name))
+            Return False
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Unbuilds qty of the assembly at loc back into its components. message gets the unbuild's
+    ''' internal id.
+    ''' </summary>
+    Public Function unBuildAssembly(ByVal name As String, ByVal nsid As String, ByVal loc As String, ByVal qty As Integer, ByRef message As String) As Boolean
+        Dim unbuild As New com.netsuite.webservices.AssemblyUnbuild
+
+        Dim unbuild_subsidiary As New com.netsuite.webservices.RecordRef
+        unbuild_subsidiary.internalId = "2"
+
+        Dim locationid As String = mSalesOrder.Location_toLocations(mGlobal._Left(loc, 2))
+        unbuild.subsidiary = unbuild_subsidiary
+        unbuild.item = mSalesOrder.refRecord(nsid)
+        unbuild.location = mSalesOrder.refRecord(locationid, com.netsuite.webservices.RecordType.location)
+        unbuild.quantity = qty
+        unbuild.quantitySpecified = True
+
+        Dim response As New com.netsuite.webservices.WriteResponse
+
+        For i = 1 To 3
+            Try
+                showStatus(String.Format("Unbuild : {0}{1}", vbCrLf, name))
+                mSalesOrder.OpenNS()
+                mSalesOrder.LoginNetSuite()
+                response = mSalesOrder.myService.add(unbuild)
+                Exit For
+            Catch ex As Exception
+                mDataSQL.dbLogError("500", "Unbuild ASY", String.Format("{0} try:{1} {2}", name, i, ex.Message))
+                closeStatus()
+                If i = 3 Then Return False
+            End Try
+        Next i
+        closeStatus()
+
+        If response.status.isSuccess Then
+            message = CType(response.baseRef, com.netsuite.webservices.RecordRef).internalId
+            Return True
+        Else
+            MsgBox(mSalesOrder.GetStatusDetails(response.status, "500", ""), MsgBoxStyle.Critical, String.Format("{0}: Unbuild", name))
+            Return False
+        End If
+    End Function
+
+#End Region
+
 #Region "  Get NS Numbers "
 
     ''' <summary>

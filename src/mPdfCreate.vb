@@ -2226,6 +2226,82 @@ Module mPdfCreate
     End Sub
 
     ' *************************
+    ' WIP Work Sheet
+    ' *************************
+    ''' <summary>
+    ''' Lists the open work orders of one location and WIP category, 30 to a page: part,
+    ''' description, work order, quantity still to build and a line to write the quantity built.
+    ''' Each item is asyId, part, description, work order id, work order name, quantity to build.
+    ''' Returns "" when there is nothing to print.
+    ''' </summary>
+    Public Function CreateWipWorkSheet(loc As String, typ As String, items As List(Of String())) As String
+        Try
+            If items Is Nothing OrElse items.Count = 0 Then Return ""
+            Dim grf As XGraphics = Nothing
+            Dim fName As String = $"{tmpPath}{_Left(loc, 2)}-{typ} WIP Work Sheet.pdf"
+            Dim outputPDF As New PdfDocument
+
+            With outputPDF
+                .Info.Title = "WIP Work Sheet"
+                .Info.Author = "Harbor Glassworks"
+                .Info.Subject = $"{loc} {typ}"
+            End With
+
+            Const lines As Int32 = 30
+            Dim pages As Int32 = (items.Count + lines - 1) \ lines
+            For p As Int32 = 1 To pages
+                grf = XGraphics.FromPdfPage(pdfPageSize(outputPDF))
+                WipWorkSheetFormat(grf, loc, typ, p, pages)
+                For i As Int32 = (p - 1) * lines To Math.Min(p * lines, items.Count) - 1
+                    WipWorkSheetLine(grf, items(i))
+                Next
+            Next
+
+            'Save the PDF Document
+            outputPDF.Save(fName)
+            outputPDF = Nothing
+            Return fName
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Return ""
+
+    End Function
+
+    Private Sub WipWorkSheetFormat(grf As XGraphics, loc As String, typ As String, page As Int32, pages As Int32)
+        Dim pen As New XPen(XColors.Black, 1)
+        curY = 30
+        TextCenter(grf, "WIP WORK SHEET", 13, True, newline:=True)
+        curY += 10
+        Text(grf, "Location : ", 11, indent, True)
+        Text(grf, loc, 11, newline:=True)
+        Text(grf, "Category : ", 11, indent, True)
+        Text(grf, typ, 11, newline:=True)
+        Text(grf, "Printed : ", 11, indent, True)
+        Text(grf, Now.ToString("MM/dd/yyyy h:mm tt"), 11)
+        TextRight(grf, $"Page {page} of {pages}", fSZ.med, newline:=True)
+        curY += 15
+        Text(grf, "Part", 9, indent, True)
+        Text(grf, "Description", 9, 130, True)
+        Text(grf, "Work Order", 9, 360, True)
+        Text(grf, "To Build", 9, 440, True)
+        Text(grf, "Built", 9, 510, True, newline:=True)
+        grf.DrawLine(pen, 15, curY - 8, 575, curY - 8)
+        curY += 8
+    End Sub
+
+    Private Sub WipWorkSheetLine(grf As XGraphics, itm As String())
+        Dim pen As New XPen(XColors.Gray, 0.5)
+        Text(grf, itm(1), 9, indent)
+        Text(grf, _Left(itm(2), 45), 9, 130)
+        Text(grf, itm(4), 9, 360)
+        Text(grf, itm(5), 9, 440)
+        grf.DrawLine(pen, 500, curY + 2, 575, curY + 2)
+        curY += 20
+        curX = indent
+    End Sub
+
+    ' *************************
     ' BELRATO Label Print Routine
     ' *************************
     Public Function Create_BELRATO_Labels(IDs As String()) As String

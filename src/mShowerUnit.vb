@@ -107,6 +107,7 @@ Public Module mShowerUnit
         HNG_1O
         HNG_2O
         SLOT
+        D_SD_MM90
     End Enum
     Public Structure HingeParam
         Public mHingeType As HingeTypes
@@ -192,6 +193,7 @@ Public Module mShowerUnit
             Case cutoutDetails.A_HD_SQ_DEEP : Return mPacific.A_HD_SQ_DEEP
             Case cutoutDetails.B_HD_MM : Return mPacific.B_HD_MM
             Case cutoutDetails.B_HD_MM90 : Return mPacific.B_HD_MM90
+            Case cutoutDetails.D_SD_MM90 : Return mPacific.D_SD_MM90
             Case cutoutDetails.C_SD_MM_CRL : Return mPacific.C_SD_MM_CRL
             Case cutoutDetails.D_SD_MM : Return mPacific.D_SD_MM
             Case cutoutDetails.E_SD_PV : Return mPacific.E_SD_PV
@@ -221,11 +223,12 @@ Public Module mShowerUnit
     ''' <summary>
     ''' The standard measures of each cutout, the values mPacific starts with.
     ''' </summary>
-    Private Function stdCutoutDetails(ByVal detail As cutoutDetails) As String
+    Public Function stdCutoutDetails(ByVal detail As cutoutDetails) As String
         Select Case detail
             Case cutoutDetails.A_HD_SQ_DEEP : Return "1.6875, 0.5, 2.5, 1.9375, 3"
             Case cutoutDetails.B_HD_MM : Return "1.5625, 0.625, 2.75, 1.8125, 3"
             Case cutoutDetails.B_HD_MM90 : Return "1.4375, 0.625, 2, 0, 0"
+            Case cutoutDetails.D_SD_MM90 : Return "1.4375, 0.625, 2.25, 0, 0"
             Case cutoutDetails.C_SD_MM_CRL : Return "1.5, 0.625, 2.25, 1.75, 2.5"
             Case cutoutDetails.D_SD_MM : Return "1.5, 0.75, 2.375, 1.75, 2.5625"
             Case cutoutDetails.E_SD_PV : Return "1.25, 0.5, 1.875, 1.5, 2.375"
@@ -273,6 +276,7 @@ Public Module mShowerUnit
             Case cutoutDetails.A_HD_SQ_DEEP : mPacific.A_HD_SQ_DEEP = std
             Case cutoutDetails.B_HD_MM : mPacific.B_HD_MM = std
             Case cutoutDetails.B_HD_MM90 : mPacific.B_HD_MM90 = std
+            Case cutoutDetails.D_SD_MM90 : mPacific.D_SD_MM90 = std
             Case cutoutDetails.C_SD_MM_CRL : mPacific.C_SD_MM_CRL = std
             Case cutoutDetails.D_SD_MM : mPacific.D_SD_MM = std
             Case cutoutDetails.E_SD_PV : mPacific.E_SD_PV = std
