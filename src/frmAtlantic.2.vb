@@ -311,7 +311,7 @@ Partial Public Class frmAtlantic
         Draw(Shower)
         PB1.Image = Camera.Bmp
     End Sub
-    Private Sub Set_3D_Left2(sender As Object, e As EventArgs)
+    Private Sub Set_3D_Left2(sender As Object, e As EventArgs) Handles Button9.Click
         Dim angle As Single = -0.78
         my3d()
         wheelP = 0
@@ -325,7 +325,7 @@ Partial Public Class frmAtlantic
         Camera.Z = Camera.FOV * 9
         Draw(Shower)
     End Sub
-    Private Sub Set_3D_Left(sender As Object, e As EventArgs)
+    Private Sub Set_3D_Left(sender As Object, e As EventArgs) Handles Button8.Click
         Dim angle As Single = -0.39
         my3d()
         wheelP = 0
@@ -337,7 +337,7 @@ Partial Public Class frmAtlantic
         Camera.Z = Camera.FOV * 9
         Draw(Shower)
     End Sub
-    Private Sub Reset_3D(sender As Object, e As EventArgs)
+    Private Sub Reset_3D(sender As Object, e As EventArgs) Handles Reset.Click
         my3d()
         wheelP = 0
         Camera.X = 0
@@ -348,7 +348,7 @@ Partial Public Class frmAtlantic
         Camera.Z = Camera.FOV * 9
         Draw(Shower)
     End Sub
-    Private Sub Set_3D_Right(sender As Object, e As EventArgs)
+    Private Sub Set_3D_Right(sender As Object, e As EventArgs) Handles Button7.Click
         Dim angle As Single = 0.39
         my3d()
         wheelP = 0
@@ -360,7 +360,7 @@ Partial Public Class frmAtlantic
         Camera.Z = Camera.FOV * 9
         Draw(Shower)
     End Sub
-    Private Sub Set_3D_Right2(sender As Object, e As EventArgs)
+    Private Sub Set_3D_Right2(sender As Object, e As EventArgs) Handles Button10.Click
         Dim angle As Single = 0.78
         my3d()
         wheelP = 0
@@ -372,7 +372,7 @@ Partial Public Class frmAtlantic
         Camera.Z = Camera.FOV * 9
         Draw(Shower)
     End Sub
-    Private Sub PB1_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PB1_MouseMove(sender As Object, e As MouseEventArgs) Handles PB1.MouseMove, PB1.MouseWheel
         ' Deltas are measured from the mouse-down point, not the last move, so each drag sets the
         ' view absolutely from where it began.
         Dim mDeltaX As Single = mouseD.X, mDeltaY As Single = mouseD.Y
@@ -415,11 +415,11 @@ Partial Public Class frmAtlantic
         ' This counts redraws made by mouse moves; my3d resets it to 0.
         lblCount.Text = CInt(lblCount.Text) + 1
     End Sub
-    Private Sub PB1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PB1_MouseDown(sender As Object, e As MouseEventArgs) Handles PB1.MouseDown
         mouseD = e.Location
     End Sub
 
-    Private Sub btnMungo_Click(sender As Object, e As EventArgs)
+    Private Sub btnMungo_Click(sender As Object, e As EventArgs) Handles btnMungo.Click
         Dim msg = "Four unit parameters combine to create a Panoramic Plus style:" & vbCrLf &
             "Semi-FL C-Pull, Poly Strike, No Buttress Metal & Aquarium Corners" & vbCrLf & vbCrLf &
             "This will set those options at once"
@@ -436,7 +436,7 @@ Partial Public Class frmAtlantic
 
     End Sub
 
-    Private Sub btnPano_Click(sender As Object, e As EventArgs)
+    Private Sub btnPano_Click(sender As Object, e As EventArgs) Handles btnPano.Click
         Dim msg = "Two unit parameters combine to create a 'Panoramic' style install" & vbCrLf &
             "Semi-FL Cpull and Poly Strike Option" & vbCrLf & vbCrLf &
             "This will set those options at once"
@@ -448,7 +448,7 @@ Partial Public Class frmAtlantic
 
     End Sub
 
-    Private Sub btnPano2_Click(sender As Object, e As EventArgs)
+    Private Sub btnPano2_Click(sender As Object, e As EventArgs) Handles btnPano2.Click
         Dim msg = "Two unit parameters combine to create a 'Panoramic' style install" & vbCrLf &
             "Semi-FL Cpull and Poly Strike Option" & vbCrLf & vbCrLf &
             "This will set those options at once"
@@ -460,18 +460,19 @@ Partial Public Class frmAtlantic
 
     End Sub
 
-    Private Sub tPO_MouseClick(sender As Object, e As EventArgs)
+    Private Sub tPO_MouseClick(sender As Object, e As EventArgs) Handles tPO.DoubleClick, tBuilder.DoubleClick
         ' SelectAll is called late-bound, so this handler suits only controls that have it.
         sender.SelectAll()
     End Sub
 
-    Private Sub txtUH_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtUH_GotFocus(sender As Object, e As EventArgs) Handles txtDH.GotFocus
         ' oldHeight holds the height from when the box got focus, which the lost-focus handler
         ' compares against.
         oldHeight = sender.Text
     End Sub
 
-    Private Sub TextBox_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox_LostFocus(sender As Object, e As EventArgs) Handles txtPS.LostFocus, txtPE.LostFocus, txtTB.LostFocus, txtPB.LostFocus,
+        txtDH.LostFocus, txtDW.LostFocus, txtTotal.LostFocus, tPO.Leave, tBuilder.Leave, txtMultiplier.TextChanged
         If sender.name = "txtDH" AndAlso sender.text <> oldHeight Then
             ' Only the door height moves other panels: going from 72 to 76 passes 4 to
             ' AdjustPanelHeights, and the handle is then centered again.

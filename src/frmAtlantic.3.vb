@@ -7,14 +7,16 @@ Imports QE_Creator.mAtlanticGlassCalc
 Partial Public Class frmAtlantic
     Inherits System.Windows.Forms.Form
 
-    Private Sub CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles ckFabDoor.CheckedChanged, ckNORREVO.CheckedChanged, ckButtGlaze.CheckedChanged, ckHandleLeft.CheckedChanged
         ' Only ckNORREVO changes optNORREVO. Other checkboxes just rebuild the panels and refresh.
         If sender.name = "ckNORREVO" Then optNORREVO = sender.checked
         setPanels()
         Display()
     End Sub
 
-    Private Sub DropDown_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub DropDown_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTop.SelectedIndexChanged, cmbDoor.SelectedIndexChanged,
+        cmbDrStrike.SelectedIndexChanged, cmbCurb.SelectedIndexChanged, cmbBaseL.SelectedIndexChanged, cmbBaseR.SelectedIndexChanged,
+        cmbHole.SelectedIndexChanged, cmbAWL.SelectedIndexChanged, cmbAWR.SelectedIndexChanged
         cmbTop.Tag = cmbTop.Text
         If theVill And sender.name = "cmbTop" Then
             ' The height is set before setPanels so the panels are built with the new Village top
@@ -36,7 +38,7 @@ Partial Public Class frmAtlantic
         End If
     End Sub
 
-    Private Sub hardware_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub hardware_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGlass.SelectedIndexChanged, cmbColor.SelectedIndexChanged
         ' A glass change overwrites the glass color of every existing panel on both sides.
         If sender.name = "cmbGlass" Then resetPanelGlass()
         Display()
@@ -52,10 +54,10 @@ Partial Public Class frmAtlantic
     End Sub
 
 
-    Private Sub cmbStock_DropDown(sender As Object, e As EventArgs)
+    Private Sub cmbStock_DropDown(sender As Object, e As EventArgs) Handles cmbStock.DropDown
         ' This offset is worked out once and added to every listed height, so all labels move
         ' together.
-        Dim HtAdj As Single = doorHeightDeduct(1.0, 1.0)
+        Dim HtAdj As Single = mAtlanticGlassCalc.doorHeightDeduct(1.0, 1.0)
         cmbStock.Items.Clear()
         ' Stock sizes are listed only for clear glass with txtTB 0 and txtPS 6. Otherwise the list
         ' stays empty after clearing. Clearing first keeps repeated drop-downs from adding
@@ -106,7 +108,7 @@ Partial Public Class frmAtlantic
         Return Decm(Mid(cmbStock.SelectedItem, i).Trim)
     End Function
 
-    Private Sub cmbStock_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbStock_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbStock.SelectedIndexChanged
         If cmbStock.SelectedIndex >= 0 Then
             Dim totW As String = readWidth()
             Dim totH As String = readHeight()
@@ -126,7 +128,7 @@ Partial Public Class frmAtlantic
     Function centerHandle() As Double
         Dim hh, pb As Double
         ' txtDH and txtPS are converted implicitly, so text that isn't numeric throws here.
-        hh = txtDH.Text - doorHeightDeduct(txtDH.Text, txtDH.Text)
+        hh = txtDH.Text - mAtlanticGlassCalc.doorHeightDeduct(txtDH.Text, txtDH.Text)
         ' Heights above 79.5625 are capped, so the handle is centred on 79.5625 instead. Otherwise
         ' pb is RoundUp16(hh / 2) minus half of txtPS. If hh is 0 or less, pb stays 0.
         If hh > 79.5625 Then 'special case heavy hd
@@ -137,7 +139,7 @@ Partial Public Class frmAtlantic
         Return pb
     End Function
 
-    Private Sub cmbHandle_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbHandle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHandle.SelectedIndexChanged
         ' txtPE is 3 for every handle except Wrap, which sets 2 below.
         txtPE.Text = 3 'default
         txtPS.Enabled = False
@@ -186,7 +188,7 @@ Partial Public Class frmAtlantic
 
     End Sub
 
-    Private Sub txtTotal_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub txtTotal_DoubleClick(sender As Object, e As EventArgs) Handles txtTotal.DoubleClick
         txtTotal.Text = LevelOpening(txtDW.Text)
         Display()
     End Sub
@@ -213,7 +215,7 @@ Partial Public Class frmAtlantic
         oldHeight = txtDH.Text
     End Sub
 
-    Private Sub btnAddLeftPanel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddLeftPanel_Click(sender As Object, e As EventArgs) Handles btnAddLeftPanel.Click
         Dim p As Integer
         For p = 0 To Microsoft.VisualBasic.UBound(LeftPanel)
             ' A message is shown only when the last slot is taken. The loop stops at the first
@@ -243,7 +245,7 @@ Partial Public Class frmAtlantic
         Display()
     End Sub
 
-    Private Sub btnAddRightPanel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddRightPanel_Click(sender As Object, e As EventArgs) Handles btnAddRightPanel.Click
         Dim p As Integer
         For p = 0 To Microsoft.VisualBasic.UBound(RightPanel)
             If p = Microsoft.VisualBasic.UBound(RightPanel) And RightPanel(p) IsNot Nothing Then
@@ -272,45 +274,45 @@ Partial Public Class frmAtlantic
     End Sub
 
 
-    Private Sub mnuConvertDirect_Click(sender As Object, e As EventArgs)
+    Private Sub mnuConvertDirect_Click(sender As Object, e As EventArgs) Handles mnuToDirect.Click
         saveAsDirectGlass()
     End Sub
 
-    Private Sub mnuExport_Click(sender As Object, e As EventArgs)
+    Private Sub mnuExport_Click(sender As Object, e As EventArgs) Handles mnuExport.Click
         If hasErrors() Then Exit Sub
         saveAtlantic()
     End Sub
 
-    Private Sub mnuImport_Click(sender As Object, e As EventArgs)
+    Private Sub mnuImport_Click(sender As Object, e As EventArgs) Handles mnuImport.Click
         openAtlantic()
     End Sub
 
-    Private Sub mnuReset_Click(sender As Object, e As EventArgs)
+    Private Sub mnuReset_Click(sender As Object, e As EventArgs) Handles mnuReset.Click
         AtlanticReset()
         loadDefaults()
         Display()
     End Sub
 
 
-    Private Sub mnuExit_Click(sender As Object, e As EventArgs)
+    Private Sub mnuExit_Click(sender As Object, e As EventArgs) Handles mnuExit.Click
         Me.Close()
         Me.Dispose()
     End Sub
 
 
-    Private Sub mnuSettings_Click(sender As Object, e As EventArgs)
+    Private Sub mnuSettings_Click(sender As Object, e As EventArgs) Handles mnuSettings.Click
         frmSettings.ShowDialog()
         frmSettings.Dispose()
         Display()
     End Sub
 
-    Private Sub mnuOptions_Click(sender As Object, e As EventArgs)
+    Private Sub mnuOptions_Click(sender As Object, e As EventArgs) Handles mnuOptions.Click
         frmAtlanticOptions.ShowDialog()
         frmAtlanticOptions.Dispose()
         Display()
     End Sub
 
-    Private Sub mnuAttach_Click(sender As Object, e As EventArgs)
+    Private Sub mnuAttach_Click(sender As Object, e As EventArgs) Handles mnuAttach.Click
         saveThis(True)
         frmAttach.OK_toMaintain = OK_toMaintain
         frmAttach.ShowDialog()
@@ -319,7 +321,7 @@ Partial Public Class frmAtlantic
     End Sub
 
 
-    Private Sub mnuViewGlass_Click(sender As Object, e As EventArgs)
+    Private Sub mnuViewGlass_Click(sender As Object, e As EventArgs) Handles mnuViewGlass.Click
         ' Programmer() lets the glass view open despite errors, so results can be inspected.
         If hasErrors() And Not Programmer() Then Exit Sub
         CalculateAtlanticParts()
@@ -328,7 +330,7 @@ Partial Public Class frmAtlantic
         Display()
     End Sub
 
-    Private Sub mnuViewBom_Click(sender As Object, e As EventArgs)
+    Private Sub mnuViewBom_Click(sender As Object, e As EventArgs) Handles mnuViewBom.Click
         ' Programmer() lets the parts list open despite errors, as for the glass view.
         If hasErrors() And Not Programmer() Then Exit Sub
         CalculateAtlanticParts()
@@ -337,7 +339,7 @@ Partial Public Class frmAtlantic
         Display()
     End Sub
 
-    Private Sub mnuSubmit_Click(sender As Object, e As EventArgs)
+    Private Sub mnuSubmit_Click(sender As Object, e As EventArgs) Handles mnuSubmit.Click
         ' The configuration is saved before the error check, so it is kept even when submission
         ' stops.
         saveThis(True)
@@ -395,11 +397,11 @@ Partial Public Class frmAtlantic
 
     End Sub
 
-    Private Sub mnuDefaults_Click(sender As Object, e As EventArgs)
+    Private Sub mnuDefaults_Click(sender As Object, e As EventArgs) Handles mnuDefaults.Click
 
     End Sub
 
-    Private Sub tCust1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub tCust1_TextChanged(sender As Object, e As EventArgs) Handles tCust1.TextChanged
         tCust2.Text = dbCustomerName(tCust1.Text)
 
     End Sub
@@ -445,11 +447,11 @@ Partial Public Class frmAtlantic
         Return thisProj
     End Function
 
-    Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs)
+    Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles mnuSaveAs.Click
         createNew()
     End Sub
 
-    Private Sub mnuCustomer_Click(sender As Object, e As EventArgs)
+    Private Sub mnuCustomer_Click(sender As Object, e As EventArgs) Handles mnuCustomer.Click, tCust1.DoubleClick
         If theVill Then Exit Sub
         selectCustomer()
         Display()
@@ -484,7 +486,7 @@ Partial Public Class frmAtlantic
         End If
     End Function
 
-    Private Sub btnReviseDate_Click(sender As Object, e As EventArgs)
+    Private Sub btnReviseDate_Click(sender As Object, e As EventArgs) Handles btnReviseDate.Click
         Dim mybuttons As MsgBoxStyle = MsgBoxStyle.YesNoCancel
         Dim yn As MsgBoxResult
         Dim X As String = String.Format("Yes - Change Dates{0}No - Do Nothing{1}Cancel - Cancel Order", vbCrLf, vbCrLf)
@@ -503,7 +505,7 @@ Partial Public Class frmAtlantic
 
     End Sub
 
-    Private Sub btnSave_Click(sender As Object, e As EventArgs)
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If hasErrors() Then Exit Sub
         saveThis(False)
     End Sub

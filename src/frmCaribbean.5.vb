@@ -5,7 +5,7 @@ Imports SpeedGauge
 Partial Public Class frmCaribbean
     Inherits System.Windows.Forms.Form
 
-    Private heavy$, unit$, fab$
+    Private heavy$
 
 
 #Region "Updates"

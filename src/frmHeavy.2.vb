@@ -470,4 +470,26 @@ Partial Public Class frmHeavy
     End Sub
 
 
+    Private Sub setHinges(ByRef p As PanelDims, ByVal location As iLoc)
+        Dim fab As String = lblFab.Text
+        ' No hinges are added without a door or a hinge type.
+        If noDoor Or HngType = HingeTypes.None Then Exit Sub
+
+        ' A 3rd hinge of 0 sits at half the door glass height.
+        Dim middle As Double = 0
+        If HngCount = 3 Then middle = IIf(dbl(txt3rd.Text) = 0, RoundUp16(DoorPanel.glassLite.panel.panelheight / 2), dbl(txt3rd.Text))
+
+        If isDoorPanel(p.pType) Then
+            m3dPanel.AddHinge_3D(Shower, p, location, PanelEdges.BtmEdge, HngEdgeBtm, fab)
+            If HngCount = 3 Then m3dPanel.AddHinge_3D(Shower, p, location, PanelEdges.BtmEdge, middle, fab)
+            m3dPanel.AddHinge_3D(Shower, p, location, PanelEdges.TopEdge, HngEdgeTop, fab)
+        Else
+            ' On the panel beside the door the top hinge is measured from the unit top, so the
+            ' difference between unit and door height is added.
+            m3dPanel.AddHinge_3D(Shower, p, location, PanelEdges.BtmEdge, HngEdgeBtm, fab)
+            If HngCount = 3 Then m3dPanel.AddHinge_3D(Shower, p, location, PanelEdges.BtmEdge, middle, fab)
+            m3dPanel.AddHinge_3D(Shower, p, location, PanelEdges.TopEdge, DoorPanel.uHeight - DoorPanel.DoorHeight + HngEdgeTop, fab)
+        End If
+    End Sub
+
 End Class

@@ -99,7 +99,7 @@ Partial Public Class frmHybrid
 
     'Edit Height of the plumb line
     Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs) Handles lblLW.MouseDown, lblRW.MouseDown
-      Dim prevPanel As m3dPanel
+      Dim prevPanel As m3dPanel.PanelDims
       Dim HWL As String
       HWL = _Left(sender.Tag, 1)
       Dim LeftOrRight As String = IIf(HWL = "L", lblPlumbDistL.Text, lblPlumbDistR.Text)

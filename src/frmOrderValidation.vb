@@ -9,17 +9,26 @@ Partial Public Class frmOrderValidation
     Friend WithEvents ckHardware As CheckBox
     Friend WithEvents LvHardware As ListView
     Friend WithEvents ckNORREVO As CheckBox
+    Dim panelLoc As Integer
 
-    Private Sub Label1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub frmOrderValidation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The lists read the configuration that is open.
+        ishower = m3dPanel.Shower
+        LLength = UBound(m3dPanel.Shower.LeftOfDoor) + 1
+        RLength = UBound(m3dPanel.Shower.RightOfDoor) + 1
+        loadDetails()
+    End Sub
+
+    Private Sub Label1_DoubleClick(sender As Object, e As EventArgs) Handles Label1.DoubleClick
         Dim link As String = url & "Documents/Clamp_Cutouts.jpg"
         openLink(link)
     End Sub
 
-    Private Sub btnCancel_Click(sender As Object, e As EventArgs)
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
 
-    Private Sub btnSubmit_Click(sender As Object, e As EventArgs)
+    Private Sub btnSubmit_Click(sender As Object, e As EventArgs) Handles btnSubmit.Click
         ' Logging and validation run only when all four boxes are ticked and the form is not in
         ' order-summary mode; in summary mode Submit just closes.
         If ckHardware.Checked = True And ckFab.Checked = True And ckUnit.Checked = True And ckNORREVO.Checked = True And orderSummary = False Then

@@ -464,7 +464,7 @@ Partial Public Class frmPacific
     ''' <summary>
     ''' ry and X are both double those of Set_3D_Left (-0.78 vs -0.39, 600 vs 300).
     ''' </summary>
-    Private Sub Set_3D_Left2(sender As Object, e As EventArgs)
+    Private Sub Set_3D_Left2(sender As Object, e As EventArgs) Handles Button9.Click
 
         Dim a As Single = -0.78
         my3d()
@@ -481,7 +481,7 @@ Partial Public Class frmPacific
     ''' <summary>
     ''' The same Z as the default (500 * 9 = 4500), so switching views also resets zoom.
     ''' </summary>
-    Private Sub Set_3D_Left(sender As Object, e As EventArgs)
+    Private Sub Set_3D_Left(sender As Object, e As EventArgs) Handles Button8.Click
 
         Dim a As Single = -0.39
         my3d()

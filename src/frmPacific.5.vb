@@ -7,7 +7,7 @@ Partial Public Class frmPacific
 
     Friend WithEvents ckNORREVO As CheckBox
 
-    Private Sub Reset_3D(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Reset_3D(ByVal sender As Object, ByVal e As System.EventArgs) Handles Reset.Click
         my3d()
         wheelP = 0
         m3dPanel.Camera.X = 0
@@ -22,7 +22,7 @@ Partial Public Class frmPacific
     End Sub
 
 
-    Private Sub Set_3D_Right(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Set_3D_Right(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim sngThird As Single
         sngThird = 0.39
         my3d()
@@ -36,7 +36,7 @@ Partial Public Class frmPacific
         m3dShower.Draw(m3dPanel.Shower)
     End Sub
 
-    Private Sub Set_3D_Right2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Set_3D_Right2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim sngThird As Single
         sngThird = 0.39 * 2
         my3d()
@@ -52,7 +52,7 @@ Partial Public Class frmPacific
     End Sub
 
 
-    Private Sub PB1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PB1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PB1.MouseMove, PB1.MouseWheel
         Dim mHC, mVC, oHC, oVC As Single
         Dim mRX, mRY As Single
         Dim mShift As Single
@@ -98,7 +98,7 @@ Partial Public Class frmPacific
         lblCount.Text = CInt(lblCount.Text) + 1
     End Sub
 
-    Private Sub PB1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PB1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PB1.MouseDown
         mouseD = e.Location
     End Sub
 
@@ -106,12 +106,13 @@ Partial Public Class frmPacific
         sender.SelectAll()
     End Sub
 
-    Private Sub txtUH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUH_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUH.GotFocus, txtDH.GotFocus
         oldHeight = sender.Text
     End Sub
 
     Private Sub TextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles tPO.Leave, tBuilder.Leave
+    Handles tPO.Leave, tBuilder.Leave, txtUH.LostFocus, txtDH.LostFocus, txtDW.LostFocus, txtTotal.LostFocus, _
+    txtPS.LostFocus, txtTB.LostFocus, txtPE.LostFocus, txtPB.LostFocus, txt3rd.LostFocus, txtMultiplier.TextChanged
         If sender.name = "txtUH" Then
             ' An up height below the down height is reset to the down height and the transom is
             ' turned off. Otherwise the panels move by the change since focus, so 72 to 76 gives
@@ -139,7 +140,7 @@ Partial Public Class frmPacific
         Display()
     End Sub
 
-    Private Sub txtUH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtUH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUH.TextChanged, txtDH.TextChanged
 
         '2) Up Height - Down Height > 5 = Transom Panel Option turned on 
         If dbl(txtUH.Text) - dbl(txtDH.Text) > 5 And DrType = DrTypes.Hinge Then
@@ -154,7 +155,8 @@ Partial Public Class frmPacific
     End Sub
 
     Private Sub CheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles ck3Hinge.CheckedChanged, ckHook.CheckedChanged, ckAlt.CheckedChanged, ckAdj.CheckedChanged
+    Handles ck3Hinge.CheckedChanged, ckHook.CheckedChanged, ckAlt.CheckedChanged, ckAdj.CheckedChanged, _
+    ckNORREVO.CheckedChanged, ckHandleLeft.CheckedChanged, ckFabDoor.CheckedChanged, ckTwoPoints.CheckedChanged
 
         If sender.name = "ckNORREVO" Then optNORREVO = sender.checked
 
@@ -260,7 +262,8 @@ Partial Public Class frmPacific
     End Sub
 
     Private Sub hardware_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHingePivot.SelectedIndexChanged _
-    , cmbTransom.SelectedIndexChanged, cmbStdHeavy.SelectedIndexChanged, cmbHngPivModel.SelectedIndexChanged
+    , cmbTransom.SelectedIndexChanged, cmbStdHeavy.SelectedIndexChanged, cmbHngPivModel.SelectedIndexChanged _
+    , cmbGlass.SelectedIndexChanged, cmbColor.SelectedIndexChanged
         If sender.name = "cmbGlass" Then
             resetPanelGlass()
 

@@ -71,14 +71,14 @@ Partial Public Class frmPacific
         Display()
     End Sub
 
-    Private Sub txtTotal_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub txtTotal_DoubleClick(sender As Object, e As EventArgs) Handles txtTotal.DoubleClick
         ' Changes the unit height to opening height that's on the label
         'if passed LEVEL this is the official opening - T30
         txtTotal.Text = LevelOpening()
         Display()
     End Sub
 
-    Private Sub txtUH_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub txtUH_DoubleClick(sender As Object, e As EventArgs) Handles txtUH.DoubleClick
         ' Changed the Door Height based on passed unit height
         'these label locations state unit height, door height to the 16th
         'if passed Plumb, this is OPENING -1/4, DOOR Equal opening - T43
@@ -88,7 +88,7 @@ Partial Public Class frmPacific
         AdjustPanelHeights(htDif)
         Display()
     End Sub
-    Private Sub txtH_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub txtH_DoubleClick(sender As Object, e As EventArgs) Handles txtDH.DoubleClick
         'changes the overall height of door by changing how much the jamb is set into the floor channel
         'if passed PLUMB, this is A23 OPENING -1/4,  DOOR Equal opening
         txtDH.Text = txtUH.Text
@@ -119,7 +119,7 @@ Partial Public Class frmPacific
         oldHeight = txtUH.Text
     End Sub
 
-    Private Sub btnAddLeftPanel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddLeftPanel_Click(sender As Object, e As EventArgs) Handles btnAddLeftPanel.Click
         For x = 0 To UBound(LeftPanel)
             ' This is reached on the last slot only when every earlier slot is filled, so the
             ' message means the side is full.
@@ -170,7 +170,7 @@ Partial Public Class frmPacific
         Display()
     End Sub
 
-    Private Sub btnAddRightPanel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddRightPanel_Click(sender As Object, e As EventArgs) Handles btnAddRightPanel.Click
         For x = 0 To UBound(RightPanel)
             If x = UBound(RightPanel) And RightPanel(x) IsNot Nothing Then
                 MsgBox(RightPanel.Length & " panels to one side of the door allowed", MsgBoxStyle.Critical, "Max Panels")
@@ -219,16 +219,16 @@ Partial Public Class frmPacific
         Display()
     End Sub
 
-    Private Sub mnuConvertDirect_Click(sender As Object, e As EventArgs)
+    Private Sub mnuConvertDirect_Click(sender As Object, e As EventArgs) Handles mnuToDirect.Click
         saveAsDirectGlass()
     End Sub
 
-    Private Sub mnuExport_Click(sender As Object, e As EventArgs)
+    Private Sub mnuExport_Click(sender As Object, e As EventArgs) Handles mnuExport.Click
         If hasErrors() Then Exit Sub
         saveHeavy()
     End Sub
 
-    Private Sub mnuImport_Click(sender As Object, e As EventArgs)
+    Private Sub mnuImport_Click(sender As Object, e As EventArgs) Handles mnuImport.Click
         openHeavy()
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class frmPacific
         Display()
     End Sub
 
-    Private Sub mnuOptions_Click(sender As Object, e As EventArgs)
+    Private Sub mnuOptions_Click(sender As Object, e As EventArgs) Handles mnuOptions.Click
         frmOptions.ShowDialog()
         frmOptions.Dispose()
         Display()
@@ -272,7 +272,7 @@ Partial Public Class frmPacific
         mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"
     End Sub
 
-    Private Sub mnuViewGlass_Click(sender As Object, e As EventArgs)
+    Private Sub mnuViewGlass_Click(sender As Object, e As EventArgs) Handles mnuViewGlass.Click
         ' Programmer users can view output even while errors are listed.
         If hasErrors() And Not Programmer() Then Exit Sub
         ' Parts are recalculated so the view reflects the current configuration.
@@ -282,7 +282,7 @@ Partial Public Class frmPacific
         Display()
     End Sub
 
-    Private Sub mnuViewBom_Click(sender As Object, e As EventArgs)
+    Private Sub mnuViewBom_Click(sender As Object, e As EventArgs) Handles mnuViewBom.Click
         If hasErrors() And Not Programmer() Then Exit Sub
         CalculatePacificParts()
         frmBomView.ShowDialog()

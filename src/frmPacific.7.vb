@@ -111,7 +111,7 @@ Partial Public Class frmPacific
         mDataSQL.dbConfigUpdateDetails(mGlobal.SerialNum, modelSizeFinsh, modeGlass, modelHeight, norrevo, stock, fabdoor, heavy, unit, fab, panelStdCount, panelHvyCount, seal, hingeOpt, jambopt, HH, SH, Qy, weight, Rail, mGlobal.prodDetail)
     End Sub
 
-    Private Sub btnReviseDate_Click(sender As Object, e As EventArgs)
+    Private Sub btnReviseDate_Click(sender As Object, e As EventArgs) Handles btnReviseDate.Click
 
         Dim msg = "Yes - Change Dates" & vbCrLf &
                   "No - Do Nothing" & vbCrLf &
@@ -235,23 +235,23 @@ Partial Public Class frmPacific
         Call Display()
     End Sub
 
-    Private Sub btnLoad_Click_1(sender As Object, e As EventArgs)
+    Private Sub btnLoad_Click_1(sender As Object, e As EventArgs) Handles btnLoad.Click
         createPdf(mPdfCreate.pdfs.Load)
     End Sub
 
-    Private Sub btnProd_Click(sender As Object, e As EventArgs)
+    Private Sub btnProd_Click(sender As Object, e As EventArgs) Handles btnProd.Click
         createPdf(mPdfCreate.pdfs.Prod)
     End Sub
 
-    Private Sub btnGlass_Click(sender As Object, e As EventArgs)
+    Private Sub btnGlass_Click(sender As Object, e As EventArgs) Handles btnGlass.Click
         createPdf(mPdfCreate.pdfs.Glass)
     End Sub
 
-    Private Sub btnLabel_Click(sender As Object, e As EventArgs)
+    Private Sub btnLabel_Click(sender As Object, e As EventArgs) Handles btnLabel.Click
         createPdf(mPdfCreate.pdfs.Label)
     End Sub
 
-    Private Sub btnQuote_Click(sender As Object, e As EventArgs)
+    Private Sub btnQuote_Click(sender As Object, e As EventArgs) Handles btnQuote.Click
         createPdf(mPdfCreate.pdfs.Quote)
     End Sub
 
@@ -492,7 +492,7 @@ Partial Public Class frmPacific
 
     End Function
 
-    Private Sub btnMailQuote_Click(sender As Object, e As EventArgs)
+    Private Sub btnMailQuote_Click(sender As Object, e As EventArgs) Handles btnMailQuote.Click
 
         saveThis(True)
         If hasErrors(False) Then Exit Sub

@@ -17,7 +17,7 @@ Partial Public Class frmPacific
         mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"
     End Sub
 
-    Private Sub btnProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProject.Click
 
         ShowProjectDetail()
 
@@ -49,12 +49,12 @@ Partial Public Class frmPacific
         End If
     End Sub
 
-    Private Sub txtHelp_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtHelp_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHelp.GotFocus
         ' The help box passes focus on, so it is never a tab stop.
         SelectNextControl(ActiveControl, True, True, True, False)
     End Sub
 
-    Private Sub btnTransaction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTransaction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransaction.Click
         With frmAssemblyStatus
             .Serial = CStr(SerialNum)
             .ShowDialog()

@@ -244,7 +244,7 @@ Public Class frmRipped
                 ' date field 19, the same rule as the Rip Due column.
                 If cmbLoc.Text = "07" Then
                     Dim BOM As qeBOM = loadBOM(serial)
-                    Dim RippedBOM As qeBOM = rippedBom(serial, BOM)
+                    Dim RippedBOM As qeBOM = mGlobal.rippedBom(serial, BOM)
                     Dim due As String = calculateDaysBefore(2, values(19), "")
                     prepNS(Me)
                     CreateRipTransfer(serial, RippedBOM, fromLoc, cmbLoc.Text, due)
@@ -471,7 +471,7 @@ Public Class frmRipped
         Dim ripDueDate As String = values(11)
 
         Dim BOM As qeBOM = loadBOM(serial)
-        Dim RippedBOM As qeBOM = rippedBom(serial, BOM)
+        Dim RippedBOM As qeBOM = mGlobal.rippedBom(serial, BOM)
         Dim file As String = ""
         If pdf = pdfs.Ripped Then
             'Created required PDF document

@@ -135,4 +135,245 @@ Public Module mAtlantic
         If optHDColor = "PC Satin Brass" Then Return "BN"
         Return ""
     End Function
+    ''' <summary>
+    ''' A Palm Hollow (The Villages) specified and contracted unit: asked when a configuration is
+    ''' made for a customer that has such contracts, and kept with the configuration.
+    ''' </summary>
+    Public theVill As Boolean = False
+    ''' <summary>
+    ''' Width the door gives up to an angled-wall return beside it: 1 for each side whose first
+    ''' panel is an angled-wall return laid out with the deduction (frmAtlAddPanel's ckDeduct).
+    ''' </summary>
+    Public Function AtlDoorAdjAngWall() As Single
+        Dim adj As Single = 0
+        For Each p As m3dPanel.PanelDims In {LeftPanel(0), RightPanel(0)}
+            If p IsNot Nothing AndAlso p.pName = "Angled Wall - Return" AndAlso p.deductForAngledWall Then adj += 1
+        Next
+        Return adj
+    End Function
+    ''' <summary>
+    ''' Returns the module and camera to a blank Atlantic state. Form controls are not touched here.
+    ''' </summary>
+    Public Sub AtlanticReset()
+        Camera.X = 0
+        Camera.Y = 0
+        Camera.rx = 0
+        Camera.ry = 0
+        Camera.rz = 0
+        Camera.Z = Camera.FOV * 9
+
+        Shower = New tShower
+        CameraAngle = "0,0,4500,0,0,0"
+        branch = ""
+        Product = "Atlantic"
+        UnitQty = 1
+
+        DoorPanel = Nothing
+        ReDim LeftPanel(2)
+        ReDim RightPanel(2)
+        unitBOM = Nothing
+        hasMissingPart = False
+        modifiedDescription = ""
+        additionalNotes = ""
+        optHDColor = ""
+        optGLColor = ""
+        optNORREVO = False
+        optGlazedKD = "Complete Unit"
+        HeaderFab = hdrFab.Plus2Mitered
+        ChannelFab = chanFab.ExactCut
+        noDoor = False
+        trapped = False
+        threshold = False
+
+        ' -1 matches no member and marks "nothing chosen", as in euroBypassReset.
+        AtlDoorOpt = -1
+        AtlCurbOpt = -1
+        AtlStrikeOpt = -1
+        AtlTopOpt = -1
+        AtlBaseOptL = -1
+        AtlBaseOptR = -1
+        AtlAngleWallL = AtlAngleWallOpts.noAngle
+        AtlAngleWallR = AtlAngleWallOpts.noAngle
+        AtlButtGlazed = False
+        curbLeveler = False
+        curbLevelVal = "0"
+        hasRip = False
+        BeautyBar = False
+        BeautyBar2 = False
+        BB_length = 0
+        trappedDed = "1 1/4"
+        theVill = False
+    End Sub
+#Region "Save File"
+    Public Sub saveAtlantic()
+        Dim fdlg As New SaveFileDialog
+        If lastFolder = "" Then
+            lastFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+            fdlg.InitialDirectory = lastFolder
+        End If
+        fdlg.Filter = "XML Data|*.xml"
+        fdlg.Title = "Save EDI File"
+        fdlg.ShowDialog()
+        If fdlg.FileName <> "" Then AtlanticConfigSave(fdlg.FileName)
+    End Sub
+    ''' <summary>
+    ''' Writes the configuration under an AtlanticConfig root; the names are the keys
+    ''' AtlanticConfigOpen reads, the side panels use the Euro Glide panel layout.
+    ''' </summary>
+    Public Sub AtlanticConfigSave(ByVal File As String)
+        Dim xml As New Xml.XmlDocument
+        xml.LoadXml("<AtlanticConfig/>")
+        Dim root As Xml.XmlNode = xml.SelectSingleNode("//AtlanticConfig")
+        Dim f As frmAtlantic = frmAtlantic
+
+        addElement(xml, root, "Configuration", "Atlantic")
+        addElement(xml, root, "Creator", MyUser(1))
+        addElement(xml, root, "CreatedDate", Today.ToString("M/d/yy"))
+        addElement(xml, root, "modifiedDescription", modifiedDescription)
+        addElement(xml, root, "additionalNotes", additionalNotes)
+        addElement(xml, root, "CameraAngle", getCameraAngle())
+        addElement(xml, root, "txtMultiplier", f.txtMultiplier.Text)
+        addElement(xml, root, "project", f.ckFabDoor.Checked)
+        addElement(xml, root, "UnitQty", UnitQty)
+        addElement(xml, root, "theVill", theVill)
+        addElement(xml, root, "optNORREVO", optNORREVO)
+        addElement(xml, root, "optGlazedKD", optGlazedKD)
+        addElement(xml, root, "HeaderFab", CInt(HeaderFab))
+        addElement(xml, root, "ChannelFab", CInt(ChannelFab))
+        addElement(xml, root, "noDoor", noDoor)
+        addElement(xml, root, "trapped", trapped)
+        addElement(xml, root, "trappedDed", trappedDed)
+        addElement(xml, root, "BeautyBar", BeautyBar)
+        addElement(xml, root, "BeautyBar2", BeautyBar2)
+        addElement(xml, root, "BB_length", BB_length)
+        addElement(xml, root, "curbLeveler", curbLeveler)
+        addElement(xml, root, "curbLevelVal", curbLevelVal)
+        addElement(xml, root, "cmbColor", f.cmbColor.SelectedIndex)
+        addElement(xml, root, "cmbGlass", f.cmbGlass.SelectedIndex)
+        addElement(xml, root, "cmbDoor", f.cmbDoor.SelectedIndex)
+        addElement(xml, root, "cmbDrStrike", f.cmbDrStrike.SelectedIndex)
+        addElement(xml, root, "cmbTop", f.cmbTop.SelectedIndex)
+        addElement(xml, root, "cmbCurb", f.cmbCurb.SelectedIndex)
+        addElement(xml, root, "cmbBaseL", f.cmbBaseL.SelectedIndex)
+        addElement(xml, root, "cmbBaseR", f.cmbBaseR.SelectedIndex)
+        addElement(xml, root, "cmbAWL", f.cmbAWL.SelectedIndex)
+        addElement(xml, root, "cmbAWR", f.cmbAWR.SelectedIndex)
+        addElement(xml, root, "ckButtGlaze", f.ckButtGlaze.Checked)
+        addElement(xml, root, "ckHandleLeft", f.ckHandleLeft.Checked)
+        addElement(xml, root, "txtDW", f.txtDW.Text)
+        addElement(xml, root, "txtDH", f.txtDH.Text)
+        addElement(xml, root, "txtTotal", f.txtTotal.Text)
+        addElement(xml, root, "lblLev", f.lblLev.Text)
+        addElement(xml, root, "lblLW", f.lblLW.Text)
+        addElement(xml, root, "lblRW", f.lblRW.Text)
+        addElement(xml, root, "lblPlumbDistL", f.lblPlumbDistL.Text)
+        addElement(xml, root, "lblPlumbDistR", f.lblPlumbDistR.Text)
+        addElement(xml, root, "cmbHandle", f.cmbHandle.SelectedIndex)
+        addElement(xml, root, "txtPS", f.txtPS.Text)
+        addElement(xml, root, "txtPE", f.txtPE.Text)
+        addElement(xml, root, "txtTB", f.txtTB.Text)
+        addElement(xml, root, "txtPB", f.txtPB.Text)
+        addElement(xml, root, "cmbHole", f.cmbHole.Text)
+
+        mEuroGlide.addPanels(xml, root, "Left", LeftPanel)
+        mEuroGlide.addPanels(xml, root, "Right", RightPanel)
+
+        xml.Save(File)
+    End Sub
+#End Region
+#Region "Open File"
+    Public Sub openAtlantic()
+        Dim fdlg As New OpenFileDialog
+        If lastFolder = "" Then
+            lastFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+            fdlg.InitialDirectory = lastFolder
+        End If
+        fdlg.Filter = "XML Data|*.xml"
+        fdlg.Title = "Open EDI File"
+        fdlg.ShowDialog()
+        If fdlg.FileName <> "" Then AtlanticConfigOpen(fdlg.FileName)
+    End Sub
+    ''' <summary>
+    ''' Reads a file written by AtlanticConfigSave. A file of another series is refused and the
+    ''' current configuration is kept. The combo indexes are the option values.
+    ''' </summary>
+    Public Sub AtlanticConfigOpen(ByVal file As String)
+        Dim config As New Xml.XmlDocument
+        config.XmlResolver = Nothing
+        config.Load(file)
+        Dim x As Xml.XmlNode = config
+        Dim f As frmAtlantic = frmAtlantic
+
+        Dim typeNode As String = readNode(x, "Configuration")
+        If typeNode <> "Atlantic" Then MsgBox("Configuration: " & typeNode & vbCrLf & "Invalid Configuration Type for this form", vbInformation, "Configuration Load") : Exit Sub
+
+        Loading = True
+        AtlanticReset()
+
+        modifiedDescription = readNode(x, "modifiedDescription")
+        additionalNotes = readNode(x, "additionalNotes")
+        CameraAngle = readNode(x, "CameraAngle", CameraAngle)
+        f.txtMultiplier.Text = readNode(x, "txtMultiplier", "1")
+        f.ckFabDoor.Checked = readNode(x, "project", "False")
+        UnitQty = readNode(x, "UnitQty", "1")
+        theVill = readNode(x, "theVill", "False")
+        optNORREVO = readNode(x, "optNORREVO", "False")
+        f.ckNORREVO.Checked = optNORREVO
+        optGlazedKD = readNode(x, "optGlazedKD", "Complete Unit")
+        HeaderFab = CInt(readNode(x, "HeaderFab", CInt(HeaderFab)))
+        ChannelFab = CInt(readNode(x, "ChannelFab", CInt(ChannelFab)))
+        noDoor = readNode(x, "noDoor", "False")
+        trapped = readNode(x, "trapped", "False")
+        trappedDed = readNode(x, "trappedDed", trappedDed)
+        BeautyBar = readNode(x, "BeautyBar", "False")
+        BeautyBar2 = readNode(x, "BeautyBar2", "False")
+        BB_length = readNode(x, "BB_length", "0")
+        curbLeveler = readNode(x, "curbLeveler", "False")
+        curbLevelVal = readNode(x, "curbLevelVal", "0")
+
+        Dim idx = Function(name As String, cmb As ComboBox) As Integer
+                      Dim i As Integer = CInt(readNode(x, name, "-1"))
+                      If i < cmb.Items.Count Then cmb.SelectedIndex = i
+                      Return cmb.SelectedIndex
+                  End Function
+        idx("cmbColor", f.cmbColor)
+        idx("cmbGlass", f.cmbGlass)
+        optHDColor = f.cmbColor.SelectedItem
+        optGLColor = f.cmbGlass.SelectedItem
+        AtlDoorOpt = idx("cmbDoor", f.cmbDoor)
+        AtlStrikeOpt = idx("cmbDrStrike", f.cmbDrStrike)
+        AtlTopOpt = idx("cmbTop", f.cmbTop)
+        AtlCurbOpt = idx("cmbCurb", f.cmbCurb)
+        AtlBaseOptL = idx("cmbBaseL", f.cmbBaseL)
+        AtlBaseOptR = idx("cmbBaseR", f.cmbBaseR)
+        AtlAngleWallL = Math.Max(0, idx("cmbAWL", f.cmbAWL))
+        AtlAngleWallR = Math.Max(0, idx("cmbAWR", f.cmbAWR))
+        AtlButtGlazed = readNode(x, "ckButtGlaze", "False")
+        f.ckButtGlaze.Checked = AtlButtGlazed
+        f.ckHandleLeft.Checked = readNode(x, "ckHandleLeft", "False")
+        f.txtDW.Text = readNode(x, "txtDW")
+        f.txtDH.Text = readNode(x, "txtDH")
+        f.txtTotal.Text = readNode(x, "txtTotal")
+        f.lblLev.Text = readNode(x, "lblLev", "Level")
+        f.lblLW.Text = readNode(x, "lblLW", "Plumb")
+        f.lblRW.Text = readNode(x, "lblRW", "Plumb")
+        f.lblPlumbDistL.Text = readNode(x, "lblPlumbDistL", "0")
+        f.lblPlumbDistR.Text = readNode(x, "lblPlumbDistR", "0")
+        ' The handle sizes are set after the handle, whose change handler fills in its standard sizes.
+        idx("cmbHandle", f.cmbHandle)
+        f.txtPS.Text = readNode(x, "txtPS")
+        f.txtPE.Text = readNode(x, "txtPE")
+        f.txtTB.Text = readNode(x, "txtTB")
+        f.txtPB.Text = readNode(x, "txtPB")
+        f.cmbHole.Text = readNode(x, "cmbHole", "7/16")
+
+        mEuroGlide.readPanels(x, "Left", LeftPanel)
+        mEuroGlide.readPanels(x, "Right", RightPanel)
+
+        Loading = False
+        f.setPanels()
+        f.Set_3D(CameraAngle)
+        f.Display()
+    End Sub
+#End Region
 End Module

@@ -163,7 +163,7 @@ Public Module mContract
         Dim OC As Integer = oosCount()          ' how many oos do we have
 
         ' FramedGulfStandAlone (U-5)
-        If isStandAloneBypass() And GulDoorOpt = GulfDoorOpts.Framed And optGlazedKD = "Complete Unit" Then
+        If isStandAloneBypass() And GulDoorOpt = GulDoorOpts.Framed And optGlazedKD = "Complete Unit" Then
             p = LevelOpening()      'Framed Gulf/Atl
             ' The type number passed to dbGetContracts equals the value of the matching
             ' contractUnitTypes member (5 = FramedGulfStandAlone, 6 = Semi14GulfStandAlone_24).
@@ -189,7 +189,7 @@ Public Module mContract
             Next
 
         'Semi14GulfStandAlone_24  (U-30)
-        ElseIf isStandAloneBypass() And GulDoorOpt = GulfDoorOpts.SemiFL14 And optGlazedKD = "Complete Unit" And
+        ElseIf isStandAloneBypass() And GulDoorOpt = GulDoorOpts.SemiFL14 And optGlazedKD = "Complete Unit" And
                 myform.cmbBarL.Text = "T-Bar 24" And myform.cmbBarR.Text = "T-Bar 24" Then
             p = LevelOpening()      'Framed Gulf/Atl
             ct = dbGetContracts(CInt(custNumb), 6, optHDColor, optGLColor)    ' '[6]  [tblContract]

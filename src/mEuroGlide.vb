@@ -291,6 +291,11 @@ Module mEuroGlide
             addElement(xml, node, "pADJ", p.pADJ)
             addElement(xml, node, "tAngle", p.tAngle)
             addElement(xml, node, "sMiter", p.sMiter)
+            addElement(xml, node, "pStep", p.pStep)
+            addElement(xml, node, "pBeauty", p.pBeauty)
+            addElement(xml, node, "pBeauty2", p.pBeauty2)
+            addElement(xml, node, "isTrapped", p.isTrapped)
+            addElement(xml, node, "deductForAngledWall", p.deductForAngledWall)
             With p.mTbars
                 addElement(xml, node, "mTbarLocation", CInt(.mTbarLocation))
                 addElement(xml, node, "mTbarSpan", .mTbarSpan)
@@ -345,6 +350,11 @@ Module mEuroGlide
             p.pADJ = readNode(node, "pADJ", False)
             p.tAngle = readNode(node, "tAngle", "")
             p.sMiter = readNode(node, "sMiter", "")
+            p.pStep = readNode(node, "pStep", "0")
+            p.pBeauty = readNode(node, "pBeauty", "0")
+            p.pBeauty2 = readNode(node, "pBeauty2", "0")
+            p.isTrapped = readNode(node, "isTrapped", "False")
+            p.deductForAngledWall = readNode(node, "deductForAngledWall", "False")
             With p.mTbars
                 .mTbarLocation = readNode(node, "mTbarLocation", CInt(1))
                 .mTbarSpan = readNode(node, "mTbarSpan", CInt(0))

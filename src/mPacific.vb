@@ -11,6 +11,7 @@ Public Module mPacific
     Public hingeHasAlt As Boolean = False
     Public hingeHasAdj As Boolean = False
     Public Product As String
+    Public CameraAngle As String = "0,0,4500,0,0,0"
     Public HngCount As Integer = 2
     Public StockDoor As Boolean
     Public doorHeight As String

@@ -19,6 +19,7 @@ Module mPdfCreate
         Quote
         Powder
         pcLabel
+        WipLabel
     End Enum
 
     ''' <summary>
@@ -70,6 +71,10 @@ Module mPdfCreate
     ''' commonHeader, AddLogo and LabelHeader all read it.
     ''' </summary>
     Dim thisOrder() As String
+    ''' <summary>
+    ''' Days a quote's prices hold, printed on the quote sheet.
+    ''' </summary>
+    Const quoteValidDays As Int32 = 30
 
     ''' <summary>
     ''' Joins every page of a ";;"-separated list of PDF files into tmpPath &amp; TID &amp; the
@@ -107,6 +112,13 @@ Module mPdfCreate
         End Try
         Return ""
 
+    End Function
+
+    ''' <summary>
+    ''' The shipping weight line, for example "Weight: 85.5 lbs".
+    ''' </summary>
+    Private Function printWeight(bom As qeBOM) As String
+        Return $"Weight: {BomWeight(bom)} lbs"
     End Function
 
     ''' <summary>
@@ -397,7 +409,7 @@ Module mPdfCreate
         Dim Brush As Brush = Drawing.Brushes.Black
         Dim pen As Pen = New Pen(Brush, 2)
         curY += 12
-        grf.DrawLine(pen, 15, curY, 575, curY)
+        grf.DrawLine(FromGdiPlusPen(pen), 15, curY, 575, curY)
 
         'Column headers 
         curY -= 5
@@ -465,7 +477,7 @@ Module mPdfCreate
 
 #Region "Glass Sheet"
         Dim drawImg As PdfSharp.Drawing.XImage
-        drawImg = New Bitmap(img)
+        drawImg = FromGdiPlusImage(img)
         ' The picture is drawn at half its pixel size at (15, 230).
         grf.DrawImage(drawImg, 15, 230, drawImg.PixelWidth * 0.5, drawImg.PixelHeight * 0.5)
         ' A picture under 25 pixels wide counts as no picture. The weight, unit summary and BOM
@@ -816,7 +828,7 @@ Module mPdfCreate
         Dim Brush As Brush = Drawing.Brushes.Black
         Dim pen As Pen = New Pen(Brush, 2)
         curY += 15
-        grf.DrawLine(pen, 15, curY, 575, curY)
+        grf.DrawLine(FromGdiPlusPen(pen), 15, curY, 575, curY)
 
 
         'Column headers 
@@ -840,7 +852,7 @@ Module mPdfCreate
         ' graphics object. We need this re-direct new output.
         grf = XGraphics.FromPdfPage(pdfPageSize(s_doc))  ' Create new page
         Dim drawImg As PdfSharp.Drawing.XImage
-        drawImg = New Bitmap(img)
+        drawImg = FromGdiPlusImage(img)
         grf.DrawImage(drawImg, 380, 15, drawImg.PixelWidth * 0.43, drawImg.PixelHeight * 0.43)
 
         'Page Header: Logo, page number, tracing information
@@ -855,7 +867,7 @@ Module mPdfCreate
         ' vill = "1" adds the theVill resource image at 60% at (270, 170).
         If vill = "1" Then
             Dim theVill As XImage
-            theVill = New Bitmap(My.Resources.theVill)
+            theVill = FromGdiPlusImage(My.Resources.theVill)
             grf.DrawImage(theVill, 270, 170, theVill.PixelWidth * 0.6, theVill.PixelHeight * 0.6)
         End If
         curY = 225
@@ -1022,7 +1034,7 @@ Module mPdfCreate
         grf = XGraphics.FromPdfPage(pdfPageSize(s_doc))
         ' Door pages draw the picture at 45%, slightly larger than setup pages.
         Dim drawImg As PdfSharp.Drawing.XImage
-        drawImg = New Bitmap(img)
+        drawImg = FromGdiPlusImage(img)
         grf.DrawImage(drawImg, 380, 15, drawImg.PixelWidth * 0.45, drawImg.PixelHeight * 0.45)
 
         'Page Header: Logo, page number, tracing information
@@ -1040,7 +1052,7 @@ Module mPdfCreate
 
         If vill = "1" Then
             Dim theVill As XImage
-            theVill = New Bitmap(My.Resources.theVill)
+            theVill = FromGdiPlusImage(My.Resources.theVill)
             grf.DrawImage(theVill, 270, 170, theVill.PixelWidth * 0.6, theVill.PixelHeight * 0.6)
         End If
         curY = 225
@@ -1263,7 +1275,7 @@ Module mPdfCreate
         ' graphics object. We need this re-direct new output.
         grf = XGraphics.FromPdfPage(pdfPageSize(s_doc))  ' Create new page
         Dim drawImg As PdfSharp.Drawing.XImage
-        drawImg = New Bitmap(img)
+        drawImg = FromGdiPlusImage(img)
         grf.DrawImage(drawImg, 380, 15, drawImg.PixelWidth * 0.43, drawImg.PixelHeight * 0.43)
 
         'Page Header: Logo, page number, tracing information
@@ -1889,7 +1901,7 @@ Module mPdfCreate
             ' The band edges are 41.4 points either side of a point 10 points above the middle. On
             ' the 432-point label the lines fall at 164.6 and 247.4.
             curY = grf.PageSize.Height / 2 - 41.4 - 10
-            grf.DrawLine(pen, 0, curY, grf.PageSize.Width, curY)
+            grf.DrawLine(FromGdiPlusPen(pen), 0, curY, grf.PageSize.Width, curY)
 
             curY = 180
 
@@ -1919,7 +1931,7 @@ Module mPdfCreate
             printSmBarCode(grf, nsid, ntxt, 35)
 
             curY = grf.PageSize.Height / 2 + 41.4 - 10
-            grf.DrawLine(pen, 0, curY, grf.PageSize.Width, curY)
+            grf.DrawLine(FromGdiPlusPen(pen), 0, curY, grf.PageSize.Width, curY)
 
             curX = 5
             ' The lower block starts 15 points below the lower band line, at 262.4.
@@ -2135,7 +2147,7 @@ Module mPdfCreate
 
 #Region "Place Image unscaled"
         Dim drawImg As PdfSharp.Drawing.XImage
-        drawImg = New Bitmap(img)
+        drawImg = FromGdiPlusImage(img)
         ' The picture is drawn at 65% at (15, 155).
         grf.DrawImage(drawImg, 15, 155, drawImg.PixelWidth * 0.65, drawImg.PixelHeight * 0.65)
 #End Region
@@ -2155,7 +2167,7 @@ Module mPdfCreate
         curY = 470
         Text(grf, "Quote #", 13, col1, True)
         Text(grf, "Description", 13, col2, True, newline:=True)
-        grf.DrawLine(pen, 15, curY - 10, 570, curY - 10)
+        grf.DrawLine(FromGdiPlusPen(pen), 15, curY - 10, 570, curY - 10)
         'Quote numbers
         curY = curY + 5
         Text(grf, ser, 13, col1, True)
@@ -2301,6 +2313,42 @@ Module mPdfCreate
         curX = indent
     End Sub
 
+    ''' <summary>
+    ''' Makes a 4 x 2 WIP part label: the part and its description over a barcode of the NetSuite
+    ''' item id. Returns the file path, or "" after an error.
+    ''' </summary>
+    Public Function WipLabel(part As String, desc As String, nsid As String) As String
+        Try
+            Dim grf As XGraphics = Nothing
+            Dim fName As String = $"{tmpPath}{part} WIP Label.pdf"
+            Dim outputPDF As New PdfDocument
+
+            With outputPDF
+                .Info.Title = "WIP Label"
+                .Info.Author = "Harbor Glassworks"
+                .Info.Subject = $"{part} {desc}"
+            End With
+
+            grf = XGraphics.FromPdfPage(pdfPageSize(outputPDF, 4, 2))
+
+            curY = 20
+            TextCenter(grf, part, 13, True, newline:=True)
+            TextCenter(grf, _Left(desc, 50), 9, newline:=True)
+            curY = 50
+            printBarCode(grf, nsid, 14)
+
+            'Save the PDF Document
+            outputPDF.Save(fName)
+            outputPDF = Nothing
+            Return fName
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Return ""
+
+    End Function
+
     ' *************************
     ' BELRATO Label Print Routine
     ' *************************
@@ -2340,7 +2388,7 @@ Module mPdfCreate
         grf = XGraphics.FromPdfPage(pdfPageSize(s_doc, 4, 6))
 
         Dim _pdfImage As XImage
-        _pdfImage = My.Resources.QE_LOGO
+        _pdfImage = FromGdiPlusImage(My.Resources.QE_LOGO)
 
         Dim scls As Single = 0.08
 
@@ -2385,7 +2433,7 @@ Module mPdfCreate
         scmd = $"s{thisItem(23)}"
         Dim imgSymbl As System.Drawing.Bitmap = My.Resources.ResourceManager.GetObject(scmd)
         scls = 0.35
-        grf.DrawImage(imgSymbl, 15, 230, imgSymbl.Width * scls, imgSymbl.Height * scls)
+        grf.DrawImage(FromGdiPlusImage(imgSymbl), 15, 230, imgSymbl.Width * scls, imgSymbl.Height * scls)
 
         'Order Number
         curY = 240
@@ -2407,7 +2455,7 @@ Module mPdfCreate
         If thisItem(30) <> 0 Then
             scls = 1
             Dim NorreVoSymbol As Bitmap = My.Resources.ResourceManager.GetObject("NORREVO_Blue")
-            grf.DrawImage(NorreVoSymbol, 215, 255, NorreVoSymbol.Width * scls, NorreVoSymbol.Height * scls)
+            grf.DrawImage(FromGdiPlusImage(NorreVoSymbol), 215, 255, NorreVoSymbol.Width * scls, NorreVoSymbol.Height * scls)
         End If
 
         curY = 375
@@ -2683,7 +2731,7 @@ Module mPdfCreate
             hPoints(3) = New XPoint(x + sz.Width, curY + 2)
             hPoints(2) = New XPoint(x + sz.Width, curY - sz.Height + 2)
             Dim dim_pen = New Pen(Drawing.Color.Yellow)
-            grf.DrawPolygon(dim_pen, XBrushes.Yellow, hPoints, XFillMode.Winding)
+            grf.DrawPolygon(FromGdiPlusPen(dim_pen), XBrushes.Yellow, hPoints, XFillMode.Winding)
         End If
 
         grf.DrawString(txt, fib, XBrushes.Black, x, curY)
@@ -2733,7 +2781,7 @@ Module mPdfCreate
             hPoints(3) = New XPoint(cx + sz.Width, curY + 2)
             hPoints(2) = New XPoint(cx + sz.Width, curY - sz.Height + 2)
             Dim dim_pen = New Pen(Drawing.Color.Yellow)
-            grf.DrawPolygon(dim_pen, XBrushes.Yellow, hPoints, XFillMode.Winding)
+            grf.DrawPolygon(FromGdiPlusPen(dim_pen), XBrushes.Yellow, hPoints, XFillMode.Winding)
         End If
 
         grf.DrawString(txt, fib, XBrushes.Black, cx, curY)
@@ -2781,7 +2829,7 @@ Module mPdfCreate
             hPoints(3) = New XPoint(x + sz.Width, y + 2)
             hPoints(2) = New XPoint(x + sz.Width, y - sz.Height + 2)
             Dim dim_pen = New Pen(Drawing.Color.Yellow)
-            grf.DrawPolygon(dim_pen, XBrushes.Yellow, hPoints, XFillMode.Winding)
+            grf.DrawPolygon(FromGdiPlusPen(dim_pen), XBrushes.Yellow, hPoints, XFillMode.Winding)
         End If
 
         grf.DrawString(txt, fib, XBrushes.Black, rw, format)
@@ -2898,7 +2946,7 @@ Module mPdfCreate
     ''' small-label layout with a 9 pt name line.
     ''' </summary>
     Private Sub AddLogo(grf As XGraphics, Optional scale As Single = 0.07)
-        Dim pdfImg As XImage = My.Resources.QE_LOGO
+        Dim pdfImg As XImage = FromGdiPlusImage(My.Resources.QE_LOGO)
 
         grf.DrawImage(pdfImg, grf.PageSize.Width - pdfImg.PixelWidth * scale - 15, grf.PageSize.Height - pdfImg.PixelHeight * scale - 15, pdfImg.PixelWidth * scale, pdfImg.PixelHeight * scale)
         If scale < 0.07 Then
@@ -2994,6 +3042,11 @@ Module mPdfCreate
         Dim ms As New MemoryStream
         img.Save(ms, Imaging.ImageFormat.Png)
         Return XImage.FromStream(ms)
+    End Function
+
+    ''' <summary>The same pen for PDFsharp: its colour and width.</summary>
+    Private Function FromGdiPlusPen(pen As Pen) As XPen
+        Return New XPen(XColor.FromArgb(pen.Color.ToArgb()), pen.Width)
     End Function
 
 End Module
