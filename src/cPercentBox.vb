@@ -24,7 +24,7 @@ Class cPercentBox
         End If
         ' A trailing % sign is accepted and dropped.
         If Text.EndsWith("%") Then Text = Trim(Text.Substring(0, Text.Length - 1))
-        If IsNumeric(Text) AndAlso CDbl(dbl(Text)) >= 0 AndAlso CDbl(dbl(Text)) <= 100 Then
+        If IsNumeric(Text) Then
             Text = Math.Round(CDbl(dbl(Text)), 1)
         Else
             MsgBox("Entry Not Accepted", MsgBoxStyle.Critical, "Error")

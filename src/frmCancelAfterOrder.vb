@@ -164,7 +164,7 @@ Public Class frmCancelAfterOrder
             Dim r() = dbConfig(serials(n, 0))
             ' Attachments from each configuration are separated by ";;".
             If n > 0 Then att &= ";;"
-            att &= createLoadSheet(r)
+            att &= mSalesOrder.createLoadSheet(r)
         Next
 
         Dim s As String = CStr(IIf(UBound(serials) > 0, "s", "")) 'pluralize

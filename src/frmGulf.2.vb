@@ -380,7 +380,7 @@ Partial Class frmGulf
             If tBuilder.Text.Trim = "" Then pt2 &= "! Builder & Lot Information required" & vbCrLf
         End If
 
-        If mPacificPartsCalculation.hasMissingPart Then pt &= "! BOM has missing part" & vbCrLf
+        If mHeavyPartsCalculation.hasMissingPart Then pt &= "! BOM has missing part" & vbCrLf
         If mPacificPartsCalculation.ComingSoon <> "" Then pt &= "! Part cannot be used : " & mPacificPartsCalculation.ComingSoon & vbCrLf
         If mPacificPartsCalculation.SupplyIssue <> "" Then pt &= "! Supply Chain Issue : " & mPacificPartsCalculation.SupplyIssue & vbCrLf & "  Check ETA calculator for recommended alternatives" & vbCrLf
 

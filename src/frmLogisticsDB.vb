@@ -677,7 +677,7 @@ Public Class frmLogisticsDB
         ' the door documents. They must stay paired with the pdfs value. An unmatched type returns
         ' "".
         If pdf = pdfs.Load Then
-            _file = CreateLoadSheet(_sn, _modelNum, soNum, transferId, route, _shipDate, _orderNote, wt, ori_image,
+            _file = mPdfCreate.CreateLoadSheet(_sn, _modelNum, soNum, transferId, route, _shipDate, _orderNote, wt, ori_image,
              COLOR_BOM, productName, initials, project, copies)
         ElseIf pdf = pdfs.Prod_S Then
             _file = CreateProdSheet(_sn, _modelNum, soNum, transferId, route, _shipDate, _orderNote, wt, ori_image,

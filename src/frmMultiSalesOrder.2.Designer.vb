@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frmMultiSalesOrder
     Inherits System.Windows.Forms.Form
 
@@ -69,4 +70,15 @@ Partial Class frmMultiSalesOrder
     Friend WithEvents price As System.Windows.Forms.ColumnHeader
     Friend WithEvents itmName As System.Windows.Forms.ColumnHeader
     Friend WithEvents bm As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ckCPU As System.Windows.Forms.CheckBox
+    Friend WithEvents btnMinus As System.Windows.Forms.Button
+    Friend WithEvents btnPlus As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Status1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ssName As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssRole As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssEmail As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssLocation As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssVersion As System.Windows.Forms.ToolStripStatusLabel
 End Class

@@ -328,7 +328,7 @@ Partial Class frmPacific
         Me.Reset.Location = New System.Drawing.Point(1058, 580)
         Me.Reset.Margin = New System.Windows.Forms.Padding(4)
         Me.Reset.Name = "Reset"
-        Me.Reset.Size = New System.Drawing.Size(52, 23)
+        Me.Reset.Size = New System.Drawing.Size(52, 28)
         Me.Reset.TabIndex = 13
         Me.Reset.TabStop = False
         Me.Reset.Text = "Reset"
@@ -950,7 +950,6 @@ Partial Class frmPacific
         Me.mnuAttach.Name = "mnuAttach"
         Me.mnuAttach.Size = New System.Drawing.Size(104, 24)
         Me.mnuAttach.Text = "Attachments"
-        Me.mnuAttach.Visible = False
         '
         'mnuOptions
         '
@@ -1268,7 +1267,7 @@ Partial Class frmPacific
         '
         Me.btnSave.Location = New System.Drawing.Point(968, 722)
         Me.btnSave.Name = "btnSave"
-        Me.btnSave.Size = New System.Drawing.Size(76, 25)
+        Me.btnSave.Size = New System.Drawing.Size(76, 28)
         Me.btnSave.TabIndex = 4
         Me.btnSave.Text = "Save"
         Me.btnSave.UseVisualStyleBackColor = True
@@ -1277,7 +1276,7 @@ Partial Class frmPacific
         '
         Me.btnNew.Location = New System.Drawing.Point(851, 722)
         Me.btnNew.Name = "btnNew"
-        Me.btnNew.Size = New System.Drawing.Size(111, 24)
+        Me.btnNew.Size = New System.Drawing.Size(111, 28)
         Me.btnNew.TabIndex = 35
         Me.btnNew.Text = "Create New"
         Me.btnNew.UseVisualStyleBackColor = True
@@ -1376,7 +1375,7 @@ Partial Class frmPacific
         Me.Button7.Location = New System.Drawing.Point(1116, 580)
         Me.Button7.Margin = New System.Windows.Forms.Padding(4)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(52, 23)
+        Me.Button7.Size = New System.Drawing.Size(52, 28)
         Me.Button7.TabIndex = 69
         Me.Button7.TabStop = False
         Me.Button7.Text = ">"
@@ -1387,7 +1386,7 @@ Partial Class frmPacific
         Me.Button8.Location = New System.Drawing.Point(998, 580)
         Me.Button8.Margin = New System.Windows.Forms.Padding(4)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(52, 23)
+        Me.Button8.Size = New System.Drawing.Size(52, 28)
         Me.Button8.TabIndex = 70
         Me.Button8.TabStop = False
         Me.Button8.Text = "<"
@@ -1398,7 +1397,7 @@ Partial Class frmPacific
         Me.Button9.Location = New System.Drawing.Point(938, 580)
         Me.Button9.Margin = New System.Windows.Forms.Padding(4)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(52, 23)
+        Me.Button9.Size = New System.Drawing.Size(52, 28)
         Me.Button9.TabIndex = 71
         Me.Button9.TabStop = False
         Me.Button9.Text = "<<"
@@ -1409,7 +1408,7 @@ Partial Class frmPacific
         Me.Button10.Location = New System.Drawing.Point(1176, 580)
         Me.Button10.Margin = New System.Windows.Forms.Padding(4)
         Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(52, 23)
+        Me.Button10.Size = New System.Drawing.Size(52, 28)
         Me.Button10.TabIndex = 72
         Me.Button10.TabStop = False
         Me.Button10.Text = ">>"

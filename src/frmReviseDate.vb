@@ -243,7 +243,7 @@ Public Class frmReviseDate
             Dim vals() As String = dbConfig(Serials(n, 0))
             ' Load sheets for multiple configurations are joined with ";;".
             If n > 0 Then body += ";;"
-            body += createLoadSheet(vals)
+            body += mSalesOrder.createLoadSheet(vals)
         Next
 
         ' "s" is added when more than one configuration shares the TID.

@@ -1,6 +1,8 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frmSalesOrder
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents txtCustomer As TextBox
     Friend WithEvents TextBox1 As TextBox
     Friend WithEvents btnCustomer As Button

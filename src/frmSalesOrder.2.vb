@@ -17,6 +17,27 @@ Partial Public Class frmSalesOrder
     Dim newStatus As ConfigStatus
     Dim heavy As String
     Dim fab As String
+    ' Set by the configurators before ShowDialog.
+    Public thisPO As String = ""
+    Public thisBuilder As String = ""
+    Public thisPrice As String = ""
+    Public thisNORREVO As Boolean
+    Public restrictItemize As Boolean
+    Public isThin As Boolean
+    Public thisVPO As String = ""
+    Public thisShipDt As String = ""
+    Dim StartDt As DateTime
+    Dim SO_NSID As String = ""
+    Dim soNumber As String = ""
+    Dim ProjectResults(,) As String = New String(-1, -1) {}
+    Dim ProjectName As String = ""
+
+    ''' <summary>
+    ''' CSRs need an admin's approval for a price more than 5% off the BOM price.
+    ''' </summary>
+    Private Function restrictZero() As Boolean
+        Return RoleIsCSR()
+    End Function
 
     Private Function totalLeadtime() As Integer
         leadTimes = BLS(heavy, fab, _Left(tTracking.Text, 2))  ''Main Lead Times
@@ -382,7 +403,7 @@ Partial Public Class frmSalesOrder
         toolTipPercentage()
     End Sub
 
-    Private Sub frmSalesOrder_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmSalesOrder_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' A request is offered only when the status changed to price request during this session.
         If curStatus <> newStatus And newStatus = ConfigStatus.priceRequest And restrictZero() Then
             If MsgBox("Request this price to be approved by an Admin", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then

@@ -204,7 +204,7 @@ Partial Public Class frmSalesOrder
         If Response.status.isSuccess = True Then
             searchID = CType(Response.baseRef, RecordRef).internalId
             TextBox1.Text += vbNewLine & "Assembly Item created successfully" & vbNewLine & "Internal ID=" & searchID
-            logTransaction(thisSerial, part, "A", buildAt(tLoc.Text), shipAt(tTracking.Text), searchID, part, qty, , sqft)
+            logTransaction(thisSerial, part, "A", buildAt(tLoc.Text), shipAt(tTracking.Text), searchID, part, qty, "", sqft)
         Else
             TextBox1.Text += vbNewLine & GetStatusDetails(Response.status, thisSerial)
         End If
@@ -382,13 +382,13 @@ Partial Public Class frmSalesOrder
             SO_NSID = CType(Response.baseRef, RecordRef).internalId
             soNumber = GetSalesOrderNumber(SO_NSID, thisSerial)
 
-            logTransaction(thisSerial, tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text)
+            logTransaction(thisSerial, tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text, 0)
             SO_Complete()
         ElseIf errorAfterSubmit(Response.status) Then
             SO_NSID = CType(Response.baseRef, RecordRef).internalId
             soNumber = GetSalesOrderNumber(SO_NSID, thisSerial)
 
-            logTransaction(thisSerial, tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text)
+            logTransaction(thisSerial, tTracking.Text, "S", buildAt(tLoc.Text), shipAt(tTracking.Text), SO_NSID, soNumber, 1, dtETA.Text, 0)
             SO_Complete()
         Else
             ssSO.Text = "Import Failed"

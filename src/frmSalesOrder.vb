@@ -43,7 +43,7 @@ Partial Public Class frmSalesOrder
         ' Elapsed seconds are rounded to two places; 1.234 shows as 1.23.
         lblT.Text = Math.Round(diffDt.TotalSeconds, 2)
     End Sub
-    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Enter moves focus to the next control in tab order and suppresses the key, except in
         ' txtShipTo, which keeps Enter for itself.
         If e.KeyCode = Keys.Enter And Me.ActiveControl.Name <> "txtShipTo" Then
@@ -54,7 +54,7 @@ Partial Public Class frmSalesOrder
 
 #End Region
 #Region "Form Load, Shown"
-    Private Sub frmSalesOrder_Load(sender As Object, e As EventArgs)
+    Private Sub frmSalesOrder_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Dev Then Me.BackColor = DevColor
         tPO.Text = thisPO.ToUpper
         tBuilder.Text = thisBuilder
@@ -126,7 +126,7 @@ Partial Public Class frmSalesOrder
             readBOM()
         End If
     End Sub
-    Private Sub frmSalesOrder_Shown(sender As Object, e As EventArgs)
+    Private Sub frmSalesOrder_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         formLoaded = True
         If inhouse Then
             btnSubmit.Visible = False

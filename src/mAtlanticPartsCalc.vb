@@ -122,7 +122,7 @@ Partial Module mAtlanticPartsCalc
                 ' For a KD door, door parts go on the hardware list instead of the door assembly,
                 ' and dr_label is blank instead of "X".
                 If optGlazedKD = "KD Door KD Panel" Then
-                    DoorAssy = mPacificPartsCalculation.Hardware
+                    DoorAssy = mHeavyPartsCalculation.Hardware
                 End If
                 If AtlDoorOpt = AtlDoorOpts.SemiFL Or AtlDoorOpt = AtlDoorOpts.SemiFLCP Then
                     doorHeight = mPacific.DoorPanel.glassLite.panel.panelheight

@@ -94,8 +94,10 @@ Module mHeavyPartsCalculation
     ''' Adds one priced line to bom and adds Qty times the list price to price. price is ByRef and
     ''' accumulates across calls, so callers pass one running total per BOM. The first matching row
     ''' in NS_Parts wins.
+    ''' desc follows the part's description; noPrice leaves price alone (a grid price pays the
+    ''' line); section and uom go onto the line.
     ''' </summary>
-    Public Sub addBomItem(ByRef bom As qeBOM, ByVal Part As String, ByVal Qty As Single, ByRef price As Double, Optional ByVal Instruction As String = "")
+    Public Sub addBomItem(ByRef bom As qeBOM, ByVal Part As String, ByVal Qty As Single, ByRef price As Double, Optional ByVal Instruction As String = "", Optional ByVal desc As String = "", Optional ByVal noPrice As Boolean = False, Optional ByVal section As String = "", Optional ByVal uom As String = "")
         Dim partIsInList As Boolean
         ' A zero quantity adds no line and no price. Callers rely on this to pass counts that may
         ' be zero without checking them first.
@@ -105,11 +107,11 @@ Module mHeavyPartsCalculation
                 partIsInList = True
                 ' The running total uses the undiscounted list price (column 4). The discount only
                 ' affects the per-unit price shown on the line.
-                price = price + (Qty * mHeavy.NS_Parts(i, 4))
+                If Not noPrice Then price = price + (Qty * mHeavy.NS_Parts(i, 4))
                 ' The discount is a multiplier on list price, rounded to 2 places. For example,
                 ' 12.345 times 0.8 gives 9.88.
                 Dim pr As Double = Math.Round(mHeavy.NS_Parts(i, 4) * mGlobal.unitBOM.Discount, 2)
-                bom.addItem(Part, mHeavy.NS_Parts(i, 1), Qty, mHeavy.NS_Parts(i, 3), mHeavy.NS_Parts(i, 4), pr, mHeavy.NS_Parts(i, 5), Instruction)
+                bom.addItem(Part, Trim(mHeavy.NS_Parts(i, 1) & " " & desc), Qty, IIf(uom = "", mHeavy.NS_Parts(i, 3), uom), mHeavy.NS_Parts(i, 4), pr, mHeavy.NS_Parts(i, 5), Instruction, section)
                 Exit For
             End If
         Next

@@ -75,7 +75,7 @@ Module mNiagaraPartsCalc
     End Function
 
     Private Sub clearTmpVar()
-        mPacificPartsCalculation.hasMissingPart = False
+        mHeavyPartsCalculation.hasMissingPart = False
         mPacificPartsCalculation.ComingSoon = ""
         mPacificPartsCalculation.SupplyIssue = ""
         channel_hi = New List(Of cutInfo)

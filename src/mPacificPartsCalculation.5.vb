@@ -1,39 +1,14 @@
 Partial Module mPacificPartsCalculation
-    ' Shared by the series' parts calculations: the BOMs being built, the part flags and the pricing
-    ' from mPacific.NS_Parts (itemid, description, oldDesc, uom, price, internalId, ...), the grid
-    ' prices (part, description, price) and the customer prices (customer, part, price).
+    ' Shared by the series' parts calculations (beside mHeavyPartsCalculation's Hardware, CustGLs,
+    ' hasMissingPart and addBomItem): the door assemblies, the part notices and the pricing from
+    ' mPacific.NS_Parts (itemid, description, oldDesc, uom, price, internalId, ...), the grid prices
+    ' (part, description, price) and the customer prices (customer, part, price).
 
-    Public Hardware As qeBOM
     Public DoorAssy(2) As qeBOM
-    Public CustGLs() As qeBOM = {}
-    Public hasMissingPart As Boolean
     Public ComingSoon As String = ""
     Public SupplyIssue As String = ""
     Public totPCHandle, totPCHinge, totPCClamp, totPCExt As Integer
     Public custPrice(,) As String
-
-    ''' <summary>
-    ''' Adds one line to bom at the part's list price, and Qty times that price to price unless
-    ''' noPrice (the line is paid through a grid price). desc follows the part's description;
-    ''' instruction lines are split by ";"; section "X" keeps the line off the production sheet.
-    ''' A zero Qty adds nothing; a part not in NS_Parts gets a zero line and sets hasMissingPart.
-    ''' </summary>
-    Public Sub addBomItem(ByRef bom As qeBOM, ByVal Part As String, ByVal Qty As Single, ByRef price As Double,
-                          Optional ByVal Instruction As String = "", Optional ByVal desc As String = "",
-                          Optional ByVal noPrice As Boolean = False, Optional ByVal section As String = "",
-                          Optional ByVal uom As String = "")
-        If Qty = 0 OrElse bom Is Nothing Then Exit Sub
-        Dim i As Integer = partRow(Part)
-        If i < 0 Then
-            bom.addItem(Part, Trim("***Part not found**** " & desc), Qty, uom, 0, 0, "", Instruction, section)
-            hasMissingPart = True
-            Exit Sub
-        End If
-        Dim list As Double = dbl(mPacific.NS_Parts(i, 4))
-        If Not noPrice Then price += Qty * list
-        bom.addItem(Part, Trim(mPacific.NS_Parts(i, 1) & " " & desc), Qty, IIf(uom = "", mPacific.NS_Parts(i, 3), uom),
-                    list, Math.Round(list * bom.Discount, 2), CStr(mPacific.NS_Parts(i, 5)), Instruction, section)
-    End Sub
 
     Private Function partRow(ByVal part As String) As Integer
         If mPacific.NS_Parts Is Nothing Then Return -1

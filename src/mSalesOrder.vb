@@ -102,6 +102,27 @@ Module mSalesOrder
         End If
     End Function
     ''' <summary>
+    ''' The build plant entry of the order forms' location list for a customer's location: 03, 04,
+    ''' 06 and 08 are built at Albemarle, 07 at Port Orange, the rest at Sarasota.
+    ''' </summary>
+    Public Function buildLocation(series As String, custLoc As String) As String
+        Select Case custLoc
+            Case "03", "04", "06", "08" : Return "06 - Albemarle"
+            Case "07" : Return "07 - Port Orange"
+            Case Else : Return "01 - Sarasota"
+        End Select
+    End Function
+    ''' <summary>
+    ''' The two-character plant code of a build location ("01 - Sarasota") or a tracking number
+    ''' ("03-1234-2"), as tbl_trans_log keeps it.
+    ''' </summary>
+    Public Function buildAt(loc As String) As String
+        Return _Left(loc, 2)
+    End Function
+    Public Function shipAt(tracking As String) As String
+        Return _Left(tracking, 2)
+    End Function
+    ''' <summary>
     ''' Unknown codes, and 05's neighbours that are not listed, fall back to Sarasota, so a typo in
     ''' a code is not reported.
     ''' </summary>

@@ -1,12 +1,6 @@
 ' Stand-in for NetSuite SuiteTalk (SOAP web services 2021_1): an HTTP server on 127.0.0.1 that answers the
 ' operations QE Creator calls (getDataCenterUrls, add, get, update, delete, search, searchMoreWithId) from
 ' the records it holds (Records.vb), reading and writing the SOAP bodies with the program's own proxy classes.
-Imports System.IO
-Imports System.Net
-Imports System.Text
-Imports System.Xml
-Imports System.Xml.Serialization
-Imports QE_Creator.com.netsuite.webservices
 
 Namespace NetSuiteStub
     Public Module Program

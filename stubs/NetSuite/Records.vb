@@ -1,10 +1,6 @@
 ' Stand-in for NetSuite SuiteTalk: the records of the stand-in account, kept in memory and in
 ' <data>/records.xml (the proxy's own XML form), with add, get, update and delete as NetSuite answers them.
 ' Assembly builds and unbuilds and inventory transfers change the items' on-hand quantity per location.
-Imports System.IO
-Imports System.Reflection
-Imports System.Xml.Serialization
-Imports QE_Creator.com.netsuite.webservices
 
 Namespace NetSuiteStub
     Public Class StoreFile

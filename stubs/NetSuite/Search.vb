@@ -2,7 +2,6 @@
 ' Item searches (ItemSearchBasic: itemId) find assembly and inventory items with their locations;
 ' transaction searches (TransactionSearch.basic: type, entity, tranId, otherRefNum, tranDate) find transactions.
 ' Results come in pages of the searchPreferences page size.
-Imports QE_Creator.com.netsuite.webservices
 
 Namespace NetSuiteStub
     Partial Public Class Records
