@@ -102,12 +102,12 @@ Public Class frmMultiConfigOrder
                 End If
                 .SubItems.Add(BOMs(i).Qty)
                 .SubItems.Add(BOMs(i).Desc)
-                ' Status 10 shows field 21, and Completed or a positive field 22 shows field 22.
+                ' Status 10 shows field 21, and priceApprove or a positive field 22 shows field 22.
                 ' Otherwise the BOM net price is shown. Column 4 always holds the BOM net price,
                 ' the baseline for variance.
                 If cfgData(2) = 10 Then
                     .SubItems.Add(cfgData(21))
-                ElseIf cfgData(2) = ConfigStatus.Completed Or cfgData(22) > 0 Then
+                ElseIf cfgData(2) = ConfigStatus.priceApprove Or cfgData(22) > 0 Then
                     .SubItems.Add(cfgData(22))
                 Else
                     .SubItems.Add(BOMs(i).BomNetPrice)
@@ -142,11 +142,11 @@ Public Class frmMultiConfigOrder
 
                 ' Restores the reason saved with the pending request so the admin approves under
                 ' the same reason.
-                If cfgData(2) = ConfigStatus.PendingRetry And RoleIsAdmin() Then
+                If cfgData(2) = ConfigStatus.priceRequest And RoleIsAdmin() Then
                     cmbReason.SelectedIndex = cfgData(23)
                     btnApprove.Visible = True
                 End If
-                If cfgData(2) = ConfigStatus.Completed And RoleIsInhouse() Then
+                If cfgData(2) = ConfigStatus.priceApprove And RoleIsInhouse() Then
                     cmbReason.SelectedIndex = cfgData(23)
                     allowPriceChange = False
                 End If
@@ -292,14 +292,14 @@ Public Class frmMultiConfigOrder
 
     Private Sub frmMultiConfigOrder_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
 
-        ' Every row is written as PendingRetry with its original price, current price and reason
+        ' Every row is written as priceRequest with its original price, current price and reason
         ' index, not just the rows over 5%.
         If RoleIsCSR() And priceOver5percent Then
             If allowPriceChange Then
                 Dim ret As Integer = MsgBox("Request prices to be approved by an Admin", vbYesNo)
                 If ret = MsgBoxResult.Yes Then
                     For i = 0 To LV1.Items.Count - 1
-                        dbConfigPrice(LV1.Items(i).Text, ConfigStatus.PendingRetry, LV1.Items(i).SubItems(4).Text, LV1.Items(i).SubItems(3).Text, cmbReason.SelectedIndex)
+                        dbConfigPrice(LV1.Items(i).Text, ConfigStatus.priceRequest, LV1.Items(i).SubItems(4).Text, LV1.Items(i).SubItems(3).Text, cmbReason.SelectedIndex)
                     Next
                 End If
             End If
@@ -317,7 +317,7 @@ Public Class frmMultiConfigOrder
         Dim ret As Integer = MsgBox("Are you sure you want to approve this price change request?", vbYesNo)
         If ret = MsgBoxResult.Yes Then
             For i = 0 To LV1.Items.Count - 1
-                dbConfigPriceApprove(LV1.Items(i).Text, ConfigStatus.Completed, LV1.Items(i).SubItems(4).Text, LV1.Items(i).SubItems(3).Text, cmbReason.SelectedIndex)
+                dbConfigPriceApprove(LV1.Items(i).Text, ConfigStatus.priceApprove, LV1.Items(i).SubItems(4).Text, LV1.Items(i).SubItems(3).Text, cmbReason.SelectedIndex)
             Next
             Me.Close()
         End If

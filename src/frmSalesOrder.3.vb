@@ -7,7 +7,7 @@ Partial Public Class frmSalesOrder
 
     Private dupePO As String
     Private masterItem As Boolean
-    Private bld_shp_reason As String
+    Private bld_shp_reason As String = ""
     Public createdThis As Boolean
 
 #Region "Create Order"

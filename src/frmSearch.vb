@@ -21,6 +21,45 @@ Public Class frmSearch
       bomPrice = 17
    End Enum
 
+   ''' <summary>
+   ''' Columns of a configuration row as dbConfig and dbConfigSearch return it (view_config, in the
+   ''' order of ConfigData).
+   ''' </summary>
+   Public Enum cConfig
+      serialNumber = ConfigData.ConfigID
+      product = ConfigData.Product
+      QE_Status = ConfigData.Status
+      QE_Location = ConfigData.Location
+      po_number = ConfigData.POnumber
+      builder = ConfigData.builder
+      create_by = ConfigData.createdBy
+      create_date = ConfigData.createdDt
+      last_edit_by = ConfigData.lastMaintBy
+      last_edit_date = ConfigData.lastMaintDt
+      TEMP_ID = ConfigData.trackingId
+      Proposal_Notes = ConfigData.orderNotes
+      revenueDate = ConfigData.shipDt
+      bom_price = ConfigData.bomPrice
+      OnHoldStatus = ConfigData.SubmitHold
+      Ready_to_Order = ConfigData.QTtoSO
+      customer = ConfigData.custName
+      QE_Team = ConfigData.custTeam
+      rush = ConfigData.priority
+      Rush_reason = ConfigData.addon
+      cUpdateNotes = ConfigData.internalNote
+      Sales_Order_Number = ConfigData.soNumber
+      Qty = ConfigData.quantity
+      status_detail = ConfigData.built
+      OnHoldReason = ConfigData.cxlReason
+      Callout_Notes = ConfigData.ProdDetail
+      Ticket_Number = ConfigData._open1_int
+      sdShipDate = ConfigData.shipped
+      Collab_by = ConfigData._lastField + 8       ' statusBy
+      Collab_Date = ConfigData._lastField + 9     ' statusDate
+      Requested_By = Collab_by
+      Cancel_Date = Collab_Date
+   End Enum
+
    Private frmLoaded As Boolean
    Private Sub frm_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
       ' Enter moves focus like Tab; this needs KeyPreview, which the designer sets.

@@ -204,6 +204,95 @@ Public Module mAtlantic
         trappedDed = "1 1/4"
         theVill = False
     End Sub
+#Region "Contract layouts"
+    ''' <summary>
+    ''' The panels of one side from the door outward, each as a code: B buttress, N notched, L
+    ''' level, then I inline or R return; e.g. "LI-BR" is a level inline then a buttress return.
+    ''' </summary>
+    Private Function sideLayout(ByVal panels() As m3dPanel.PanelDims) As String
+        Dim codes As New List(Of String)
+        For Each p In panels
+            If p Is Nothing Then Continue For
+            Dim c As String = "X"
+            If m3dPanel.isLevelPanel(p.pType) Then c = "L"
+            If m3dPanel.isNotchPanel(p.pType) Then c = "N"
+            If m3dPanel.isButtressPanel(p.pType) Then c = "B"
+            codes.Add(c & IIf(m3dPanel.isInline(p.pAngle), "I", "R"))
+        Next
+        Return String.Join("-", codes)
+    End Function
+    ''' <summary>
+    ''' The door with panels on one side only, laid out as given; the other side is empty.
+    ''' </summary>
+    Private Function doorWithOneSide(ByVal layout As String) As Boolean
+        If noDoor Then Return False
+        Dim l As String = sideLayout(LeftPanel), r As String = sideLayout(RightPanel)
+        Return (l = layout And r = "") Or (r = layout And l = "")
+    End Function
+    Private Function doorWithBothSides(ByVal layout As String) As Boolean
+        If noDoor Then Return False
+        Return sideLayout(LeftPanel) = layout And sideLayout(RightPanel) = layout
+    End Function
+    Public Function isStandAloneDoor() As Boolean
+        Return doorWithOneSide("")
+    End Function
+    Public Function IsDoor_and_LevInline() As Boolean
+        Return doorWithOneSide("LI")
+    End Function
+    Public Function isAtlanticDoor_NotchInline() As Boolean
+        Return doorWithOneSide("NI")
+    End Function
+    Public Function isAtlanticDoor_LevInline_ButInline() As Boolean
+        Return doorWithOneSide("LI-BI")
+    End Function
+    Public Function isAtlanticDoor_LevInline_ButReturn() As Boolean
+        Return doorWithOneSide("LI-BR")
+    End Function
+    Public Function isAtlanticDoor_NotchInline_ButtReturn() As Boolean
+        Return doorWithOneSide("NI-BR")
+    End Function
+    Public Function isAtlanticDoor_LevInline_ButInline_ButReturn() As Boolean
+        Return doorWithOneSide("LI-BI-BR")
+    End Function
+    Public Function hasDoor_OneButInline_OneButReturn_SameSide() As Boolean
+        Return doorWithOneSide("BI-BR")
+    End Function
+    Public Function isAtlanticLevInline_Door_LevInline() As Boolean
+        Return doorWithBothSides("LI")
+    End Function
+    Public Function isAtlanticButInline_Door_ButInline() As Boolean
+        Return doorWithBothSides("BI")
+    End Function
+    ''' <summary>
+    ''' The opening at the top: the door opening plus the full top width (seats and rise outages
+    ''' included) of the inline panels beside it, up to the first return on each side. Level
+    ''' layouts use LevelOpening, which counts the panel widths alone.
+    ''' </summary>
+    Public Function TotalOpening() As Single
+        Dim width As Single = DoorOpening()
+        For Each side In {LeftPanel, RightPanel}
+            For Each p In side
+                If p Is Nothing Then Continue For
+                If Not m3dPanel.isInline(p.pAngle) Then Exit For
+                width += p.pWidth + dblVOutage(p.plumbR1) + p.pSeat1 + dblVOutage(p.plumbR2) + p.pSeat2
+            Next
+        Next
+        Return width
+    End Function
+    ''' <summary>
+    ''' The width of the first return panel (left side first), 0 when there is none.
+    ''' </summary>
+    Public Function ReturnOpening() As Single
+        For Each side In {LeftPanel, RightPanel}
+            For Each p In side
+                If p IsNot Nothing AndAlso Not m3dPanel.isInline(p.pAngle) Then
+                    Return p.pWidth + dblVOutage(p.plumbR1) + p.pSeat1 + dblVOutage(p.plumbR2) + p.pSeat2
+                End If
+            Next
+        Next
+        Return 0
+    End Function
+#End Region
 #Region "Save File"
     Public Sub saveAtlantic()
         Dim fdlg As New SaveFileDialog

@@ -247,7 +247,7 @@ Public Module mContract
                 End If
             Next
 
-        ElseIf isAtlanticDoor_LevInline() And AtlDoorOpt = AtlDoorOpts.Framed And optGlazedKD = "Complete Unit" _
+        ElseIf IsDoor_and_LevInline() And AtlDoorOpt = AtlDoorOpts.Framed And optGlazedKD = "Complete Unit" _
                     And AtlTopOpt = AtlTopOpts.Header Then
             ' FramedAtlanticDoorInline(U-20)
             p = LevelOpening()      'Framed Gulf/Atl
@@ -283,7 +283,7 @@ Public Module mContract
                 End If
             Next
 
-        ElseIf isAtlanticDoor_LevInline() And AtlDoorOpt = AtlDoorOpts.SemiFL And optGlazedKD = "Complete Unit" _
+        ElseIf IsDoor_and_LevInline() And AtlDoorOpt = AtlDoorOpts.SemiFL And optGlazedKD = "Complete Unit" _
                         And AtlTopOpt = AtlTopOpts.Header Then
             ' SemiKoAtlanticDoorInline(U-22)
             p = LevelOpening()      'Framed Gulf/Atl
@@ -300,7 +300,7 @@ Public Module mContract
                 End If
             Next
 
-        ElseIf isAtlanticDoor_LevInline() And AtlDoorOpt = AtlDoorOpts.SemiFLCP And optGlazedKD = "Complete Unit" _
+        ElseIf IsDoor_and_LevInline() And AtlDoorOpt = AtlDoorOpts.SemiFLCP And optGlazedKD = "Complete Unit" _
                             And AtlTopOpt = AtlTopOpts.Header And myform.cmbHandle.Text = "6 C-Pull" Then
             ' SemiCpAtlanticDoorInline(U-23)
             p = LevelOpening()      'Framed Gulf/Atl
@@ -436,7 +436,7 @@ Public Module mContract
                 End If
             Next
 
-        ElseIf isAtlanticDoor_LevInline() And AtlDoorOpt = AtlDoorOpts.Framed And optGlazedKD = "Glazed Door KD Panel" _
+        ElseIf IsDoor_and_LevInline() And AtlDoorOpt = AtlDoorOpts.Framed And optGlazedKD = "Glazed Door KD Panel" _
                     And AtlTopOpt = AtlTopOpts.Header Then
             ' FramedAtlanticDoorInlineGzKd
             p = LevelOpening()

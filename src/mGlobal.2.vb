@@ -42,13 +42,6 @@ Partial Module mGlobal
         Return CInt(Math.Ceiling(Math.Round(value, 4)))
     End Function
 
-    ''' <summary>Centres a form on the screen that holds the cursor.</summary>
-    Public Sub CenterForm(ByVal frm As Form)
-        Dim area As Rectangle = Screen.FromPoint(Cursor.Position).WorkingArea
-        frm.StartPosition = FormStartPosition.Manual
-        frm.Location = New Point(area.Left + (area.Width - frm.Width) \ 2, area.Top + (area.Height - frm.Height) \ 2)
-    End Sub
-
     ''' <summary>
     ''' The rows of a (row, column) array sorted by the given columns in turn, as text, descending
     ''' when descending is set.

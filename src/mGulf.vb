@@ -86,6 +86,18 @@ Public Module mGulf
         Return False
     End Function
     ''' <summary>
+    ''' The bypass doors alone, with no side panel.
+    ''' </summary>
+    Public Function isStandAloneBypass() As Boolean
+        For i As Integer = 0 To UBound(LeftPanel)
+            If LeftPanel(i) IsNot Nothing Then Return False
+        Next
+        For i As Integer = 0 To UBound(RightPanel)
+            If RightPanel(i) IsNot Nothing Then Return False
+        Next
+        Return True
+    End Function
+    ''' <summary>
     ''' Returns the module and camera to a blank Gulf state. Form controls are not touched here.
     ''' </summary>
     Public Sub GulfReset()

@@ -20,6 +20,8 @@ Module mPdfCreate
         Powder
         pcLabel
         WipLabel
+        Ripped
+        RipLabel
     End Enum
 
     ''' <summary>
@@ -179,6 +181,7 @@ Module mPdfCreate
         If docType = "Glass" Then Text(grf, "GLASS SHEET", 13, 240, newline:=True)
         If docType = "GlassD" Then Text(grf, "GLASS SHEET", 13, 240, newline:=True)
         If docType = "Powder" Then Text(grf, "POWDERCOAT SHEET", 13, 240, newline:=True)
+        If docType = "Ripped" Then Text(grf, "RIPPED SHEET", 13, 240, newline:=True)
 
         curY = 30
         Text(grf, prodDesc & ser, 11, uline:=True, newline:=True)
@@ -275,6 +278,12 @@ Module mPdfCreate
                 Text(grf, $"Deliver to Powdercoat: {pDate}", 13, 35, True, newline:=True)
                 curY += 4
                 Text(grf, $"Return from Powdercoat: {rDate}", 13, 35, True, newline:=True)
+            End If
+
+            ' Ripped pages print the rip due date, two days before the ship date in field 19.
+            If docType = "Ripped" Then
+                curY = 147
+                Text(grf, $"Rip Due Date: {calculateDaysBefore(2, thisOrder(19), "M/d/yy")}", 13, 35, True, newline:=True)
             End If
 
         Else
@@ -1507,6 +1516,116 @@ Module mPdfCreate
             printSmBarCode(grf, nsid, ntxt, 35)
         Next
     End Sub
+
+    ' *************************
+    ' Ripped Sheet
+    ' *************************
+    Public Function CreateRippedSheet(ser As String, trk As String, cust As String, po As String, job As String, ship As String, tran As String, color As String, img As Image, bom As qeBOM, prodDesc As String, route As String) As String
+        ' Builds a single-copy sheet of the unit's ripped parts and returns its path, or "" when
+        ' the ripped assembly has no items or on error.
+        Try
+            thisOrder = dbConfig(ser)
+            Dim grf As XGraphics = Nothing
+            Dim fName As String = $"{tmpPath}{ser}-Ripped Sheet.pdf"
+            Dim outputPDF As New PdfDocument
+
+            With outputPDF
+                .Info.Title = "Ripped Sheet"
+                .Info.Author = "Harbor Glassworks"
+                .Info.Subject = $"{ser} PO#:{po}"
+            End With
+
+            Dim LineCount As Int32 = bom.ItemCount
+            If LineCount = 0 Then Return ""
+            Dim pages As Int32 = 1
+            If LineCount > ProdLineCount Then pages += 1
+            For t As Int32 = 1 To pages
+                RippedFormat(grf, outputPDF, ser, trk, cust, po, job, ship, tran, color, img, bom, prodDesc, t, pages, route, LineCount)
+            Next
+
+            'Save the PDF Document
+            outputPDF.Save(fName)
+            outputPDF = Nothing
+            Return fName
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Return ""
+
+    End Function
+
+    Private Sub RippedFormat(grf As XGraphics, s_doc As PdfDocument, ser As String, trk As String, cust As String, po As String, job As String, ship As String, tran As String, color As String, img As Image, bom As qeBOM, prodDesc As String, page As Int32, pages As Int32, route As String, LineCount As Int32)
+        grf = XGraphics.FromPdfPage(pdfPageSize(s_doc))  ' Create new page
+        Dim drawImg As XImage = FromGdiPlusImage(img)
+        grf.DrawImage(drawImg, 380, 15, drawImg.PixelWidth * 0.43, drawImg.PixelHeight * 0.43)
+
+        commonHeader(grf, ser, trk, cust, po, job, color, ship, tran, prodDesc, "Ripped", "", route)
+
+        curY = 225
+        Call printBOM_ColumnHeaders(grf, bom, 0)
+        If LineCount <= ProdLineCount Then
+            If page = 1 Then Call printBOM_Detail(grf, bom, 1, 0, trk, tran)
+        Else
+            Call printBOM_Detail(grf, bom, 1, page, trk, tran)
+        End If
+
+        'Page Number
+        curY = grf.PageSize.Height - 23
+        TextCenter(grf, $"Page:{page} of {pages}", 9, newline:=True)
+        If page < pages Then TextCenter(grf, "CONTINUED ON NEXT PAGE", 9, Bold:=True)
+
+        FinishWatermarkText(grf, color)
+    End Sub
+
+    ' *************************
+    ' Rip Label
+    ' *************************
+    Public Function CreateRipLabel(ser As String, trk As String, cust As String, po As String, job As String, ship As String, tran As String, color As String, img As Image, bom As qeBOM, prodDesc As String, route As String) As String
+        ' One 4 x 6 label for the unit's ripped assembly; "" when it has no items or on error.
+        Try
+            thisOrder = dbConfig(ser)
+            Dim fName As String = $"{tmpPath}{ser}-Rip Label.pdf"
+            Dim outputPDF As New PdfDocument
+
+            With outputPDF
+                .Info.Title = "Rip Label"
+                .Info.Author = "Harbor Glassworks"
+                .Info.Subject = $"{ser} PO#:{po}"
+            End With
+
+            If bom.ItemCount = 0 Then Return ""
+            Dim grf As XGraphics = XGraphics.FromPdfPage(pdfPageSize(outputPDF, 4, 6))
+
+            curY = 30
+            TextRight(grf, bom.Desc, fSZ._sm, newline:=True)
+            LabelHeader(grf, trk, cust, po, job, color, ship, tran, route)
+
+            curY = 150
+            TextRight(grf, "Rip Due:", fSZ.med, bold:=True, newline:=True)
+            TextRight(grf, calculateDaysBefore(2, thisOrder(19), "M/d/yy"), fSZ.med, bold:=True, newline:=True)
+
+            curX = 10
+            curY = 130
+            drawPic(grf, img, curX, curY, 0.35)
+
+            curY = 314
+            Text(grf, bom.Name, 11, bold:=True, newline:=True)
+            Text(grf, bom.Desc, 11, bold:=True, newline:=True)
+            Dim nsid As String = dbGetAssemblyNSID(bom.Name)
+            printSmBarCode(grf, nsid, $"NSID {nsid} for {bom.Name}", 35)
+
+            'Save the PDF Document
+            outputPDF.Save(fName)
+            outputPDF = Nothing
+            Return fName
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        Return ""
+
+    End Function
 
     ' *************************
     ' Glass Sheet
