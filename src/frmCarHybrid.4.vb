@@ -99,9 +99,9 @@ Partial Public Class frmCarHybrid
         Dim deductDoor As Single
         deductDoor = 0
         If txtUH.Text > txtDH.Text Then
-            deductDoor = doorHeightDeduct(1, 2)
+            deductDoor = mCarHybridGlassCalc.doorHeightDeduct(1, 2)
         Else
-            deductDoor = doorHeightDeduct(1, 1)
+            deductDoor = mCarHybridGlassCalc.doorHeightDeduct(1, 1)
         End If
         cmbStock.Items.Clear()
         If optGLColor = "Clear" Then
@@ -172,7 +172,7 @@ Partial Public Class frmCarHybrid
     ''' txtPS 8 this is RoundUp16(35) - 4. A net height of zero or less returns 0.
     ''' </summary>
     Public Function centerHandle() As Double
-        Dim ht As Double = txtDH.Text - doorHeightDeduct(txtDH.Text, txtUH.Text)
+        Dim ht As Double = txtDH.Text - mCarHybridGlassCalc.doorHeightDeduct(txtDH.Text, txtUH.Text)
         ' Above 79.5625 the centre is fixed at 39.78125, which is half of 79.5625, so taller doors
         ' do not raise the handle.
         If ht > 79.5625 Then

@@ -18,7 +18,7 @@ Partial Public Class frmCaribbean
     End Sub
 
     Private Sub cmbStock_DropDown(sender As Object, e As EventArgs) Handles cmbStock.DropDown
-        Dim junk As Single = doorHeightDeduct(1, 1)
+        Dim junk As Single = mCaribbeanGlassCalc.doorHeightDeduct(1, 1)
         cmbStock.Items.Clear()
     End Sub
     ''' <summary>
@@ -64,7 +64,7 @@ Partial Public Class frmCaribbean
     Function centerHandle() As Double
         Dim newPH, wk, lowLim As Double
         newPH = Nothing
-        wk = CDbl(txtDH.Text) - doorHeightDeduct(txtDH.Text, txtDH.Text)
+        wk = CDbl(txtDH.Text) - mCaribbeanGlassCalc.doorHeightDeduct(txtDH.Text, txtDH.Text)
         lowLim = 39.78125
         If wk > 2 * lowLim Then
             Return RoundUp16(lowLim) - (txtPS.Text) / 2

@@ -556,6 +556,13 @@ Public Class frmContracts
     ''' Rows 0, 3, 6 and so on are shaded, not every other row. This also refills LV1 from LoadList,
     ''' which shows the new sort order.
     ''' </summary>
+    ''' <summary>
+    ''' Shows the list in LV1 with its shaded rows.
+    ''' </summary>
+    Private Sub fillListView(list As List(Of ListViewItem))
+        LoadList = list
+        colorEveryOther()
+    End Sub
     Private Sub colorEveryOther()
         LV1.Items.Clear()
         LV1.Items.AddRange(LoadList.ToArray)

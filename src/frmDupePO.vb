@@ -5,6 +5,7 @@
 Public Class frmDupePO
     Public dupePO, dupeSO, dupeCreated, dupeAmount As String
     Public Orders() As String
+    Public dupeReason As String = ""
     Dim dupeOrder(,) As String
     Dim myCust() As String
 
@@ -48,7 +49,7 @@ Public Class frmDupePO
             Dim iDepartment = dupeOrder(i, 95)
             Dim iCreatInit As String = dupeOrder(i, 11) & " / " & dupeOrder(i, 12)
             Dim iUnion As String = dupeOrder(i, 53)
-            Dim pdfPath As String = mPdfCreate.CreateLoadSheet(mySo, myCSO, iCustPO, iParts, iHrs, ord, iDWG, iCreatInit, img, BOM, iConfig, iUnion, iContact, iDepartment, 1)
+            Dim pdfPath As String = mPdfCreate.CreateLoadSheet(mySo, myCSO, iCustPO, iParts, iHrs, ord, iDWG, iCreatInit, img, BOM, iConfig, iUnion, iContact, 1)
             ' Paths are joined with ";;" and one more is added at the end, so two sheets give
             ' "a;;b;;".
             If strFiles = "" Then
@@ -85,7 +86,7 @@ Public Class frmDupePO
             Dim iDepartment = myOrder(95)
             Dim iCreatInit As String = myOrder(11) & " / " & myOrder(12)
             Dim iUnion As String = myOrder(53)
-            Dim pdfPath As String = mPdfCreate.CreateLoadSheet(mySo, myCSO, iCustPO, iParts, iHrs, ord, iDWG, iCreatInit, img, BOM, iConfig, iUnion, iContact, iDepartment, 1)
+            Dim pdfPath As String = mPdfCreate.CreateLoadSheet(mySo, myCSO, iCustPO, iParts, iHrs, ord, iDWG, iCreatInit, img, BOM, iConfig, iUnion, iContact, 1)
             If strFiles = "" Then
                 strFiles = pdfPath
             Else

@@ -134,7 +134,7 @@ Partial Public Class frmGulf
     End Sub
 
     Private Sub cmbStock_DropDown(sender As Object, e As EventArgs) Handles cmbStock.DropDown
-        Dim hDeduct As Single : hDeduct = doorHeightDeduct()
+        Dim hDeduct As Single : hDeduct = mGulfGlassCalc.doorHeightDeduct()
         cmbStock.Items.Clear()
         ' Only clear glass or theVill gets stock sizes; any other case leaves the list empty.
         If optGLColor = "Clear" And theVill = False Then
@@ -201,7 +201,7 @@ Partial Public Class frmGulf
 
     '-----Sets P.B. (Panel to Bevel) & P.E. (Panel End)-----
     Public Sub centerHandle()
-        Dim handHeight As Double : handHeight = txtDH.Text - doorHeightDeduct()
+        Dim handHeight As Double : handHeight = txtDH.Text - mGulfGlassCalc.doorHeightDeduct()
         ' Above 81.375 the offset is fixed at half of that cap, 40.6875; a height of 0 or less
         ' leaves txtPB unchanged.
         If handHeight > 81.375 Then
@@ -217,7 +217,7 @@ Partial Public Class frmGulf
         ElseIf dbl(txtTBL.Text) <> 0 Then
             ' With a door width of 59, a bar length of 24 and a width deduct of 0.5, this is
             ' RoundUp16((RoundUp16(29.5) - 0.5 - 24) / 2).
-            txtPEL.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2) - doorWidthDeduct() - txtTBL.Text) / 2))
+            txtPEL.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2) - mGulfGlassCalc.doorWidthDeduct() - txtTBL.Text) / 2))
         Else
             ' A post or hole with no bar length falls back to a fixed 3.
             txtPEL.Text = 3
@@ -225,7 +225,7 @@ Partial Public Class frmGulf
         If txtPSR.Text = "0" And txtTBR.Text = "0" And cmbHoleR.Text = "0" Then
             txtPER.Text = 0
         ElseIf dbl(txtTBR.Text) <> 0 Then
-            txtPER.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2) - doorWidthDeduct() - txtTBR.Text) / 2))
+            txtPER.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2) - mGulfGlassCalc.doorWidthDeduct() - txtTBR.Text) / 2))
         Else
             txtPER.Text = 3
         End If

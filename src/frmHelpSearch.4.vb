@@ -353,6 +353,13 @@ Partial Public Class frmHelpSearch
 
     End Sub
 
+    ''' <summary>
+    ''' Shows the list in LV1 with its shaded rows.
+    ''' </summary>
+    Private Sub fillListView(list As List(Of ListViewItem))
+        LoadList = list
+        colorEveryOther()
+    End Sub
     Private Sub colorEveryOther()
         LV1.Items.Clear()
         LV1.Items.AddRange(LoadList.ToArray)
@@ -406,9 +413,9 @@ Partial Public Class frmHelpSearch
     Private Sub btnFile_click(sender As Object, e As EventArgs) Handles btnFile.Click
         Dim filePath As String = ""
 
-        ' This is the WPF dialog. Its result is ignored, and FileName stays empty on cancel, which
-        ' the check below relies on.
-        Dim ofd As New Microsoft.Win32.OpenFileDialog
+        ' The dialog's result is ignored; FileName stays empty on cancel, which the check below
+        ' relies on.
+        Dim ofd As New OpenFileDialog
         ofd.Title = "Select File"
         ofd.ShowDialog()
         filePath = ofd.FileName

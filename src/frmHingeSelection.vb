@@ -136,7 +136,7 @@ Public Class frmHingeSelection
         ' Runs for both layouts, since the pivot indices are the same either way.
         Select Case cmbType.SelectedIndex
             Case clsShared.gtgHingeTypeCmb.StdPivot  '2
-                If mPacific.pacificOpenTop() Then
+                If pacificOpenTop() Then
                     cmbHinge.Items.Add("Roosevelt | Beveled | GTW")
                 Else
                     cmbHinge.Items.Add("Roosevelt | Beveled")
@@ -145,7 +145,7 @@ Public Class frmHingeSelection
                 End If
 
             Case clsShared.gtgHingeTypeCmb.HDPivot  '3
-                If mPacific.pacificOpenTop() Then
+                If pacificOpenTop() Then
                     cmbHinge.Items.Add("Roosevelt | Square | GTW")
                     cmbHinge.Items.Add("Roosevelt | Beveled | GTW")
                     ' Signature is listed only when mDataSQL.Programmer() is true. setCurrent
@@ -176,9 +176,9 @@ Public Class frmHingeSelection
         End If
 
         If hingeType = "Hinge" Then
-            mPacific.DrType = mPacific.PacDrTypes.Hinge
+            mPacific.DrType = mPacific.DrTypes.Hinge
         ElseIf hingeType = "Pivot" Then
-            mPacific.DrType = mPacific.PacDrTypes.Pivot
+            mPacific.DrType = mPacific.DrTypes.Pivot
         End If
         ' Any duty other than "Standard" saves as heavy duty.
         If hingeDuty = "Standard" Then mPacific.HngType = mShowerUnit.HingeTypes.DeluxeHinge _
@@ -202,7 +202,7 @@ Public Class frmHingeSelection
         ElseIf hingeName = "EasyLock" Then
             mPacific.HngModel = mShowerUnit.HingeModels.EasyLock
         ElseIf hingeName = "Signature" Then 'NoFab pivot with staniless steel hardware
-            mPacific.DrType = mPacific.PacDrTypes.NoFabPivot
+            mPacific.DrType = mPacific.DrTypes.NoFabPivot
             mPacific.HngType = mShowerUnit.HingeTypes.HeavyDutyHinge
             mPacific.HngModel = mShowerUnit.HingeModels.signature
         End If
@@ -253,7 +253,7 @@ Public Class frmHingeSelection
 
         ' hingetypeCmb and gtgHingeTypeCmb both give 2 for the standard pivot, so this test holds
         ' with or without GTG.
-        If cmbType.SelectedIndex = clsShared.hingetypeCmb.StdPivot AndAlso mPacific.pacificOpenTop Then
+        If cmbType.SelectedIndex = clsShared.hingetypeCmb.StdPivot AndAlso pacificOpenTop() Then
             ckVertGTW.Visible = True
         Else
             ckVertGTW.Checked = False
@@ -1030,6 +1030,12 @@ Public Class frmHingeSelection
         End If
     End Sub
 
+    ''' <summary>
+    ''' True for the Pacific tops with no header ("Open Top - No Header", "Open Top With Sleeve-Over").
+    ''' </summary>
+    Private Function pacificOpenTop() As Boolean
+        Return mPacific.optOptionTop.StartsWith("Open Top")
+    End Function
     Private Function hasErrors(Optional silent As Boolean = False) As Boolean
         ' The "ERRORS" header written by liveFeedback is the only signal checked here, so the two
         ' must stay in step. Warnings alone do not block saving.
@@ -1060,7 +1066,7 @@ Public Class frmHingeSelection
         hingePic.Image = My.Resources.No_Img_available
         fabPic.Image = My.Resources.No_Img_available
 
-        If (mPacific.DrType = mPacific.PacDrTypes.Hinge) Then 'only 2 option for hinges.
+        If (mPacific.DrType = mPacific.DrTypes.Hinge) Then 'only 2 option for hinges.
             If (mPacific.HngType = mShowerUnit.HingeTypes.HeavyDutyHinge) Then
 
                 If (Not useGTG) Then
@@ -1133,7 +1139,7 @@ Public Class frmHingeSelection
             If (mPacific.HngType = mShowerUnit.HingeTypes.HeavyDutyHinge) Then
                 cmbType.SelectedIndex = clsShared.hingetypeCmb.HDPivot
 
-                If mPacific.pacificOpenTop Then
+                If pacificOpenTop() Then
                     If (mPacific.HngModel = mShowerUnit.HingeModels.Roosevelt) Then
                         If (mPacific.HngFace = mShowerUnit.HingeFaces.Squared) Then
                             cmbHinge.SelectedIndex = clsShared.HDPivot.RVSQ
@@ -1154,7 +1160,7 @@ Public Class frmHingeSelection
 
             Else ' Standard pivots
                 cmbType.SelectedIndex = clsShared.hingetypeCmb.StdPivot
-                If mPacific.pacificOpenTop Then
+                If pacificOpenTop() Then
                     ' The open-top standard pivot list holds only the Roosevelt GTW item.
                     cmbHinge.SelectedIndex = clsShared.StdPivot.RVBV
                 Else

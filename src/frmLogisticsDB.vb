@@ -514,6 +514,17 @@ Public Class frmLogisticsDB
         Process.Start("""" & txtFolder.Text & """")
     End Sub
 
+    ''' <summary>
+    ''' Asks once whether the documents or report about to be made mark their configurations as
+    ''' printed.
+    ''' </summary>
+    Private Function FlagPrinted() As Boolean
+        Return MsgBox("Set the printed flag for these configurations?", vbYesNo, "Printed Flag") = MsgBoxResult.Yes
+    End Function
+    Private Function FlagReported() As Boolean
+        Return MsgBox("Set the printed flag for the configurations in this report?", vbYesNo, "Printed Flag") = MsgBoxResult.Yes
+    End Function
+
     Private Sub collectOutputs()
         outputs = Nothing
         ReDim outputs(LoadList.Count - 1, pdfs.last)
@@ -905,6 +916,35 @@ Public Class frmLogisticsDB
         CancelAfterOrderReport(dtOrder.Value.ToShortDateString, "L")
     End Sub
 
+    ''' <summary>
+    ''' Configurations cancelled after they were ordered, from the date forward; each one listed is
+    ''' logged for the department.
+    ''' </summary>
+    Private Sub CancelAfterOrderReport(dt As String, dept As String)
+        Dim data(,) As String = dbConfigCancelledAfterOrder(dt)
+        If UBound(data) = -1 Then
+            MsgBox("Nothing to report")
+            Exit Sub
+        End If
+        Dim header As String = "$Serial_70,$TID_100,Unit Qty_40,$Product_100,Ship Date_100,$Customer_250,$SO Number_100,$Cancelled By_100,Cancelled_100,$Reason_300"
+        Dim rpt(UBound(data), 9) As String
+        Dim userName As String = MyUser(3)
+        For idx = 0 To UBound(data)
+            rpt(idx, 0) = data(idx, ConfigData.ConfigID)
+            rpt(idx, 1) = data(idx, ConfigData.trackingId)
+            rpt(idx, 2) = data(idx, ConfigData.quantity)
+            rpt(idx, 3) = data(idx, ConfigData.Product)
+            rpt(idx, 4) = CDate_(data(idx, ConfigData.shipDt), "MM/dd/yyyy")
+            rpt(idx, 5) = data(idx, ConfigData.custName)
+            rpt(idx, 6) = data(idx, ConfigData.soNumber)
+            rpt(idx, 7) = data(idx, ConfigData.lastMaintBy)
+            rpt(idx, 8) = CDate_(data(idx, ConfigData.lastMaintDt), "MM/dd/yyyy")
+            rpt(idx, 9) = data(idx, ConfigData.cxlReason)
+            dbLogPrintEvent(data(idx, 0), dept, userName & " viewed in Cancelled after Order Report")
+        Next
+        ShowReport("Cancelled after Order", header, rpt)
+    End Sub
+
     Private Sub btnPickList_Click(sender As Object, e As EventArgs) Handles btnPickList.Click
         Dim msg_ As MsgBoxResult = MsgBox("Summary of all Hardware for configurations shown in the Logistics dashboard. Triggers Printed Flag.", vbOKCancel)
         If msg_ = vbCancel Then Exit Sub
@@ -947,6 +987,26 @@ Public Class frmLogisticsDB
         For x = 0 To BOM.BomItemCount - 1
             If isSetup(BOM(x).Name) Then
                 assyPickList(BOM(x), unitQty, picklist)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds the parts of an assembly, times the unit quantity, to their rows of the pick list
+    ''' (item, description, quantity); a sub-assembly's parts are counted through it.
+    ''' </summary>
+    Private Sub assyPickList(assy As qeBOM, unitQty As Integer, picklist(,) As String)
+        For x = 0 To assy.ItemCount - 1
+            Dim part As qeBOM = assy(x)
+            If part.ItemCount > 0 Then
+                assyPickList(part, unitQty * part.Qty, picklist)
+            Else
+                For idx = 0 To UBound(picklist)
+                    If picklist(idx, 0) = part.Name Then
+                        picklist(idx, 2) = dbl(picklist(idx, 2)) + part.Qty * unitQty
+                        Exit For
+                    End If
+                Next
             End If
         Next
     End Sub

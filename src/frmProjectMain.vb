@@ -179,6 +179,14 @@ Public Class frmProjectMain
         lv.SmallImageList = iml
     End Sub
     ''' <summary>
+    ''' Shows the list in LV1 with its shaded rows.
+    ''' </summary>
+    Private Sub fillListView(list As List(Of ListViewItem))
+        LV1.Items.Clear()
+        LV1.Items.AddRange(list.ToArray)
+        colorEveryOther()
+    End Sub
+    ''' <summary>
     ''' change background colors of every 2 rows
     ''' </summary>
     Private Sub colorEveryOther()
@@ -270,7 +278,7 @@ Public Class frmProjectMain
         Dim kept As New List(Of ListViewItem)
         For Each item In ItemList
             Dim add As Boolean = True
-            For Each val In values
+            For Each val As String In values
                 ' This is a case-insensitive substring match on the status text. A status
                 ' containing any listed value is dropped.
                 If item.SubItems(Col.status).Text.ToLower.Contains(val.ToLower.Trim) Then

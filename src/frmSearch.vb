@@ -313,6 +313,13 @@ Public Class frmSearch
       il.ImageSize = New Size(1, ht)
       lv.SmallImageList = il
    End Sub
+   ''' <summary>
+   ''' Shows the list in LV1 with its shaded rows.
+   ''' </summary>
+   Private Sub fillListView(list As List(Of ListViewItem))
+      LoadList = list
+      colorEveryOther()
+   End Sub
    Private Sub colorEveryOther()
       ' Rebuilds the view from LoadList in its sorted order; the tint lands on every third row,
       ' not every other.

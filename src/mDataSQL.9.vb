@@ -318,6 +318,14 @@ Partial Module mDataSQL
         Return res
     End Function
 
+    ' Configurations cancelled after order (status 12) from the date forward.
+    Public Function dbConfigCancelledAfterOrder(ByVal dt As String) As String(,)
+        Dim res(-1, -1) As String
+        ReadParams("SELECT * FROM view_config WHERE status = @Status AND last_maintained >= @Dt ORDER BY last_maintained, id",
+                   res, "@Status", CInt(ConfigStatus.CancelledAfterOrder), "@Dt", CDate(dt).Date)
+        Return res
+    End Function
+
     ''' <summary>
     ''' Powder coated configurations (colour names carry "PC"); a blank serial lists every open one.
     ''' </summary>
@@ -806,10 +814,10 @@ Partial Module mDataSQL
     End Sub
 
     ''' <summary>
-    ''' Closes a work order (nsid woId) at the finished quantity, so nothing stays outstanding.
+    ''' Closes a work order (its number, ns_name) at the finished quantity, so nothing stays outstanding.
     ''' </summary>
     Public Sub dbCloseTransaction(ByVal woId As String, ByVal qty As Integer)
-        ExecParams("UPDATE tbl_trans_log SET qty = @qty, qty_done = @qty WHERE nsid = @nsid AND tran_type = 'W'", "@qty", qty, "@nsid", If(woId, ""))
+        ExecParams("UPDATE tbl_trans_log SET qty = @qty, qty_done = @qty WHERE ns_name = @name AND tran_type = 'W'", "@qty", qty, "@name", If(woId, ""))
     End Sub
 
     ''' <summary>
@@ -822,7 +830,7 @@ Partial Module mDataSQL
                              FROM tbl_trans_log AS t LEFT JOIN tbl_heavy_parts AS h ON h.itemid = t.item_code
                              WHERE t.tran_type = 'W' AND t.build_at = @Loc AND t.qty_done < t.qty "
         If Not all Then sql &= "AND (t.due IS NULL OR t.due = '' OR CAST(t.due AS DATE) <= @Today) "
-        ReadParams(sql & "ORDER BY t.item_code, t.ns_name", res, "@Loc", If(loc, ""), "@Today", Today)
+        ReadParams(sql & "ORDER BY t.item_code, t.ns_name", res, "@Loc", _Left(loc, 2), "@Today", Today)
         Return res
     End Function
 

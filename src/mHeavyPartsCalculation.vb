@@ -466,7 +466,7 @@ Module mHeavyPartsCalculation
     ''' part. With no top or a sleeve top there is a wall part instead. A face, type or model
     ''' combination not listed here leaves its part number empty.
     ''' </summary>
-    Private Sub addPivots(ByRef prc As Double)
+    Friend Sub addPivots(ByRef prc As Double)
         Dim pvCt As Integer = mHeavy.DoorPanel.mHinges.Length
         Dim pv As Integer = 1
         Dim pvh As Integer = 0
@@ -534,7 +534,7 @@ Module mHeavyPartsCalculation
     ''' 2 at the wall give 2 glass-to-wall and 1 glass-to-glass. Requires at least one entry in
     ''' mHinges.
     ''' </summary>
-    Private Sub addHinges(ByRef prc As Double)
+    Friend Sub addHinges(ByRef prc As Double)
         Dim hgCt As Integer = mHeavy.DoorPanel.mHinges.Length
         Dim hgTW As Integer = 0
         Dim hg90 As Integer = 0
@@ -720,19 +720,19 @@ Module mHeavyPartsCalculation
         ' values come from pThick or the literals here.
         If thick = 0.375 Then
             If deep = m3dPanel.PanelStyles.Hi Then
-                If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.Silver Then Return "E-UCD38-S-144"
+                If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.SLV Then Return "E-UCD38-S-144"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.BN Then Return "E-UCD38-BN-144"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.ORB Then Return "E-UCD38-ORB-144"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.MB Then Return "E-UCD38-MB-144"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.PN Then Return "E-UCD38-PN-144"
             ElseIf deep = m3dPanel.PanelStyles.Low Then
-                If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.Silver Then Return "E-UCS38-S-98"
+                If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.SLV Then Return "E-UCS38-S-98"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.BN Then Return "E-UCS38-BN-98"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.ORB Then Return "E-UCS38-ORB-98"
             End If
         ElseIf thick = 0.5 Then
             If deep = m3dPanel.PanelStyles.Hi Then
-                If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.Silver Then Return "E-UCD12-S"
+                If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.SLV Then Return "E-UCD12-S"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.BN Then Return "E-UCD12-BN"
                 If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.ORB Then Return "E-UCD12-ORB"
             End If
@@ -1588,8 +1588,8 @@ Module mHeavyPartsCalculation
     ''' "CH". An unrecognized color returns an empty string.
     ''' </summary>
     Private Function colorSuffix(Optional ByVal chFlag As String = "") As String
-        If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.Silver And chFlag <> "" Then Return "CH"
-        If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.Silver And chFlag = "" Then Return "S"
+        If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.SLV And chFlag <> "" Then Return "CH"
+        If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.SLV And chFlag = "" Then Return "S"
         If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.BN Then Return "BN"
         If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.ORB Then Return "ORB"
         If mHeavy.translateHdColor(mHeavy.optHDColor) = m3dPanel.pHdColor.MB Then Return "MB"

@@ -713,7 +713,7 @@ Module mNetSuite
     ''' One transfer line per BOM item, each with its own quantity. The memo names the destination
     ''' and the serial.
     ''' </summary>
-    Public Sub CreatePCTransfer(ByVal serial As String, bom As mGlobal.qeBOM, ByVal from As String, ByVal [to] As String, due As String)
+    Public Sub CreatePCTransfer(ByVal serial As String, bom As mGlobal.qeBOM, ByVal from As String, ByVal [to] As String, due As String, Optional ByVal materials As String = "Powdercoat Materials")
         Dim str_toid As String = ""
         Dim transfer_Order As New com.netsuite.webservices.TransferOrder
 
@@ -736,7 +736,7 @@ Module mNetSuite
         transfer_Order.useItemCostAsTransferCost = True
         transfer_Order.useItemCostAsTransferCostSpecified = True
 
-        transfer_Order.memo = String.Format("Powdercoat Materials for {0}-{1}", [to], serial)
+        transfer_Order.memo = String.Format("{2} for {0}-{1}", [to], serial, materials)
 
         Dim transferItemList As New com.netsuite.webservices.TransferOrderItemList
 
@@ -783,6 +783,14 @@ Module mNetSuite
         Else
             MsgBox(mSalesOrder.GetStatusDetails(response.status, serial, ""))
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The ripped metal of a configuration moved to the plant that processes it, as the powder coat
+    ''' transfer does.
+    ''' </summary>
+    Public Sub CreateRipTransfer(ByVal serial As String, bom As mGlobal.qeBOM, ByVal from As String, ByVal [to] As String, due As String)
+        CreatePCTransfer(serial, bom, from, [to], due, "Ripped Metal")
     End Sub
 
     ''' <summary>

@@ -1754,12 +1754,12 @@ Module mNiagara
             ' This offset is measured from the top edge, and DoorPanel must be set. Example:
             ' pHeight 76, panelTopDeduct() 0.25, door height 72 and vClampEdge 3 give 76 - 0.25 -
             ' 72 + 3 = 6.75.
-            Dim myHeight As Double = thisPanel.pHeight - panelTopDeduct() - DoorPanel.pHeight + vClampEdge
+            Dim myHeight As Double = thisPanel.pHeight - mPacificGlassCalculation.panelTopDeduct() - DoorPanel.pHeight + vClampEdge
             AddHardware_3D(ishower, thisPanel, pnlHardwareTypes.GTG, PanelEdges.LeftEdge, CSng(myHeight), PanelEdges.TopEdge, clampOpt)
             AddHardware_3D(ishower, thisPanel, pnlHardwareTypes.GTG, PanelEdges.LeftEdge, vClampEdge, PanelEdges.BtmEdge, clampOpt)
         End If
         If thisPanel.pLocation = iLoc.iRight And thisPanel.pName = "Full End-Cap Panel" Then
-            Dim myHeight As Double = thisPanel.pHeight - panelTopDeduct() - DoorPanel.pHeight + vClampEdge
+            Dim myHeight As Double = thisPanel.pHeight - mPacificGlassCalculation.panelTopDeduct() - DoorPanel.pHeight + vClampEdge
             AddHardware_3D(ishower, thisPanel, pnlHardwareTypes.GTG, PanelEdges.RightEdge, CSng(myHeight), PanelEdges.TopEdge, clampOpt)
             AddHardware_3D(ishower, thisPanel, pnlHardwareTypes.GTG, PanelEdges.RightEdge, vClampEdge, PanelEdges.BtmEdge, clampOpt)
         End If

@@ -278,9 +278,9 @@ Partial Module mPacificPartsCalculation
                         If p = 0 And RightPanel(p).pAngle = 0 Then
                             'cio40 subtract 3/8 on w/fr comp.
                             If LeftPanel(0) IsNot Nothing AndAlso LeftPanel(0).pAngle = 0 Then
-                                channelRT(iRT).cutLen -= RoundUp16(doorWidthDeduct() / 2)
+                                channelRT(iRT).cutLen -= RoundUp16(mPacificGlassCalculation.doorWidthDeduct() / 2)
                             Else 'i think cio131
-                                channelRT(iRT).cutLen -= IIf(noDoor = True And optTransom = Transom.None, 0, doorWidthDeduct())
+                                channelRT(iRT).cutLen -= IIf(noDoor = True And optTransom = Transom.None, 0, mPacificGlassCalculation.doorWidthDeduct())
                             End If
                         End If
 

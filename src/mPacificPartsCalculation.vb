@@ -263,9 +263,9 @@ Partial Module mPacificPartsCalculation
                                 ' otherwise this side takes all of it. A deduction of 30 gives 15
                                 ' before RoundUp16. IIf evaluates both arms, so doorWidthDeduct is
                                 ' called even when the result is 0.
-                                channelLT(t).cutLen -= IIf(noDoor And optTransom = Transom.None, 0, RoundUp16(doorWidthDeduct() / 2))
+                                channelLT(t).cutLen -= IIf(noDoor And optTransom = Transom.None, 0, RoundUp16(mPacificGlassCalculation.doorWidthDeduct() / 2))
                             Else
-                                channelLT(t).cutLen -= IIf(noDoor And optTransom = Transom.None, 0, doorWidthDeduct)
+                                channelLT(t).cutLen -= IIf(noDoor And optTransom = Transom.None, 0, mPacificGlassCalculation.doorWidthDeduct)
                             End If
                         End If
                         channelLT(t).cutLen += channelMiterAdderH(LeftPanel(i), True, True)
@@ -334,17 +334,17 @@ Partial Module mPacificPartsCalculation
                 If RightPanel(0) IsNot Nothing AndAlso RightPanel(0).pAngle = 0 Then
                     ' Same split as the top channel: half each when both first panels are
                     ' straight, else the whole deduction on this side.
-                    length -= IIf(noDoor And optTransom = Transom.None, 0, RoundUp16(doorWidthDeduct() / 2))
+                    length -= IIf(noDoor And optTransom = Transom.None, 0, RoundUp16(mPacificGlassCalculation.doorWidthDeduct() / 2))
                 Else
-                    length -= IIf(noDoor And optTransom = Transom.None, 0, doorWidthDeduct)
+                    length -= IIf(noDoor And optTransom = Transom.None, 0, mPacificGlassCalculation.doorWidthDeduct)
                 End If
             End If
         Else
             If index = 0 And panel.pAngle = 0 Then
                 If LeftPanel(0) IsNot Nothing AndAlso LeftPanel(0).pAngle = 0 Then
-                    length -= IIf(noDoor And optTransom = Transom.None, 0, RoundUp16(doorWidthDeduct() / 2))
+                    length -= IIf(noDoor And optTransom = Transom.None, 0, RoundUp16(mPacificGlassCalculation.doorWidthDeduct() / 2))
                 Else
-                    length -= IIf(noDoor And optTransom = Transom.None, 0, doorWidthDeduct)
+                    length -= IIf(noDoor And optTransom = Transom.None, 0, mPacificGlassCalculation.doorWidthDeduct)
                 End If
             End If
         End If

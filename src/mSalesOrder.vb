@@ -1184,4 +1184,33 @@ Module mSalesOrder
         Return loadSheet
     End Function
 #End Region
+    ''' <summary>
+    ''' Opens a saved configuration in its product's configurator, as the main window opens a new
+    ''' one; the caller resets SerialNum afterwards.
+    ''' </summary>
+    Public Sub openConfiguration(ByVal serial As String)
+        Dim config() As String = If(IsNumeric(serial), dbConfig(serial), {})
+        If config.Length = 0 OrElse config(0) = "" Then
+            MsgBox(String.Format("Configuration {0} not found", serial), MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim frm As Form
+        Select Case config(ConfigData.Product)
+            Case "Pacific Series" : frm = frmPacific
+            Case "Atlantic Series" : frm = frmAtlantic
+            Case "Atl-Hybrid Series" : frm = frmHybrid
+            Case "Caribbean Series" : frm = frmCaribbean
+            Case "Car-Hybrid Series" : frm = frmCarHybrid
+            Case "Gulf Series" : frm = frmGulf
+            Case "Niagara" : frm = frmNiagara
+            Case "EuroBypass" : frm = frmEuroBypass
+            Case "EuroGlide" : frm = frmEuroGlide
+            Case Else
+                MsgBox(String.Format("{0} configurations have no configurator to open in", config(ConfigData.Product)), MsgBoxStyle.Exclamation)
+                Exit Sub
+        End Select
+        SerialNum = CLng(serial)
+        frm.ShowDialog()
+        frm.Dispose()
+    End Sub
 End Module
