@@ -636,7 +636,7 @@ Public Class frmBELRATO_Entry
                 For ix As Integer = 0 To LV1.Items.Count - 1
                     If LV1.Items(ix).SubItems(2).Text = serial Then
                         Dim gid As String = LV1.Items(ix).Tag
-                        belratoSetOrdStatus(gid, OrderStatus.Hold)
+                        belratoSetOrdStatus(gid, belratoOrdStatus.Hold)
                         logBELRATOScan(gid, "HOLD", "From Proceed")
                     End If
                 Next
@@ -652,7 +652,7 @@ Public Class frmBELRATO_Entry
                 For ix As Integer = 0 To LV1.Items.Count - 1
                     If LV1.Items(ix).SubItems(2).Text = serial Then
                         Dim gid As String = LV1.Items(ix).Tag
-                        belratoSetOrdStatus(gid, OrderStatus.Cancel)
+                        belratoSetOrdStatus(gid, belratoOrdStatus.Cancel)
                         logBELRATOScan(gid, "CANCEL", "From Proceed")
                     End If
                 Next

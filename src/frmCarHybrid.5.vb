@@ -5,6 +5,19 @@ Partial Public Class frmCarHybrid
     Dim fab As String
 
     Dim Project() As String
+
+    ''' <summary>
+    ''' The tbl_config status values (MyOrder(2)) under the names this form uses.
+    ''' </summary>
+    Private Enum Status
+        inactive = ConfigStatus.Initiated
+        active = ConfigStatus.Submitted
+        docs = ConfigStatus.Ordered
+        shipped = ConfigStatus.Shipped
+        onorder = ConfigStatus.priceRequest
+        converted = ConfigStatus.priceApprove
+        stock = ConfigStatus.Quoted
+    End Enum
 #Region "save"
     Private Sub mnuSubmit_Click(sender As Object, e As EventArgs) Handles mnuSubmit.Click
         ' The silent save must run before hasErrors. A status clash detected during the save

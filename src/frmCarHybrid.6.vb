@@ -98,6 +98,22 @@ Partial Public Class frmCarHybrid
 
     End Function
 
+    ' Positions in MyOrder (view_config) and in the customer record that the sheets read.
+    Private Const iUnitName As Integer = 14
+    Private Const iSpecialinstruction As Integer = 15
+    Private Const iFinished As Integer = 19
+    Private Const iSizeTitle As Integer = 20
+    Private Const iPrice2 As Integer = 35
+    Private Const iShip As Integer = 38
+
+    ''' <summary>
+    ''' The optGlazedKD build choices that change the finish text.
+    ''' </summary>
+    Private Class optLabel
+        Public Const iGlassOnly As String = "Glass Only"
+        Public Const iHardwareOnly As String = "Hardware Only"
+    End Class
+
     Public Enum HybTopOpt
         OpenTop
         Sleeve

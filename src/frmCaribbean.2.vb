@@ -11,7 +11,7 @@ Partial Public Class frmCaribbean
     Friend WithEvents lblPlumbDistL As System.Windows.Forms.Label
     Friend WithEvents lblPlumbDistR As System.Windows.Forms.Label
 
-    Private Sub mnuDelete_Click(sender As Object, e As EventArgs)
+    Private Sub mnuDelete_Click(sender As Object, e As EventArgs) Handles mnuDelete.Click
         'Selects “Delete Panel” from the panel’s context menu
         If MsgBox("Are you sure you want to delete " & PanelDelete.Text & "?" & vbCrLf & "This will delete this and any panels after this one!", MsgBoxStyle.YesNo) = vbYes Then
             Dim strSide As String = _Left(PanelDelete.Tag, 1)
@@ -71,7 +71,7 @@ Partial Public Class frmCaribbean
         liveFeedback()
     End Sub
 
-    Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs) Handles lblLW.MouseDown, lblRW.MouseDown
         Dim side As String = _Left(sender.Tag, 1)
         ' A right click on a "P" label, or any click on an "L", "K" or "U" label, opens the plumb
         ' dialog.

@@ -386,7 +386,7 @@ Partial Class frmCaribbean
     End Sub
 
 
-    Private Sub Reset_3D(sender As Object, e As EventArgs)
+    Private Sub Reset_3D(sender As Object, e As EventArgs) Handles Reset.Click
         Call my3d()
         wheelP = 0
         Camera.X = 0
@@ -424,7 +424,7 @@ Partial Class frmCaribbean
     End Sub
 
 
-    Private Sub PB1_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PB1_MouseMove(sender As Object, e As MouseEventArgs) Handles PB1.MouseMove, PB1.MouseWheel
         ' The names are crossed: Yo holds the press X and Xo holds the press Y.
         Dim Yo As Single = CSng(mouseD.X)
         Dim Xo As Single = CSng(mouseD.Y)
@@ -472,7 +472,7 @@ Partial Class frmCaribbean
 
     End Sub
 
-    Private Sub PB1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PB1_MouseDown(sender As Object, e As MouseEventArgs) Handles PB1.MouseDown
         mouseD = e.Location
     End Sub
 
@@ -484,12 +484,13 @@ Partial Class frmCaribbean
     ''' <summary>
     ''' The height at focus is remembered so the lost-focus handler can apply only the change.
     ''' </summary>
-    Private Sub txtDH_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtDH_GotFocus(sender As Object, e As EventArgs) Handles txtDH.GotFocus
         oldHeight = sender.Text
     End Sub
 
 
-    Private Sub TextBox_LostFocus(sender As Object, e As EventArgs) Handles tPO.Leave, tBuilder.Leave, txtMultiplier.TextChanged
+    Private Sub TextBox_LostFocus(sender As Object, e As EventArgs) Handles tPO.Leave, tBuilder.Leave, txtMultiplier.TextChanged,
+        txtPS.LostFocus, txtPE.LostFocus, txtTB.LostFocus, txtPB.LostFocus, txtDH.LostFocus, txtDW.LostFocus, txtTotal.LostFocus
         ' A height change shifts every panel height by the difference from the value held at
         ' focus. The handle is then re-centered for the new door height.
         If sender.name = "txtDH" AndAlso sender.text <> oldHeight Then
@@ -508,7 +509,7 @@ Partial Class frmCaribbean
         Display()
     End Sub
 
-    Private Sub CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles ckFabDoor.CheckedChanged, ck3Hinge.CheckedChanged
+    Private Sub CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles ckFabDoor.CheckedChanged, ck3Hinge.CheckedChanged, ckNORREVO.CheckedChanged, ckHandleLeft.CheckedChanged
         If sender.name = "ckNORREVO" Then
             optNORREVO = sender.checked
         End If
@@ -551,7 +552,8 @@ Partial Class frmCaribbean
     End Sub
 
 
-    Private Sub hardware_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCurb.SelectedIndexChanged, cmbBaseR.SelectedIndexChanged, cmbBaseL.SelectedIndexChanged, cmbDoor.SelectedIndexChanged
+    Private Sub hardware_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCurb.SelectedIndexChanged, cmbBaseR.SelectedIndexChanged, cmbBaseL.SelectedIndexChanged, cmbDoor.SelectedIndexChanged,
+        cmbGlass.SelectedIndexChanged, cmbColor.SelectedIndexChanged
         If sender.name = "cmbGlass" Then resetPanelGlass()
 
         ' Only Display runs here, so the 3D preview is not rebuilt for these choices.

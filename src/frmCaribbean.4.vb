@@ -153,12 +153,12 @@ Partial Public Class frmCaribbean
         If optHandlePosition = HandlePositions.System Then cmbHole.Text = "7/16"
         Display()
     End Sub
-    Private Sub txtTotal_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub txtTotal_DoubleClick(sender As Object, e As EventArgs) Handles txtTotal.DoubleClick
         txtTotal.Text = LevelOpening(txtDW.Text)
         Display()
     End Sub
 
-    Private Sub txtH_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub txtH_DoubleClick(sender As Object, e As EventArgs) Handles txtDH.DoubleClick
         Display()
     End Sub
     ''' <summary>
@@ -184,7 +184,7 @@ Partial Public Class frmCaribbean
         oldHeight = txtDH.Text
     End Sub
 
-    Private Sub btnAddLeftPanel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddLeftPanel_Click(sender As Object, e As EventArgs) Handles btnAddLeftPanel.Click
         Dim x As Integer
         For x = 0 To UBound(mPacific.LeftPanel)
             ' This is only reached when every earlier slot is filled. A panel goes into the first
@@ -219,7 +219,7 @@ Partial Public Class frmCaribbean
         Next x
         Display()
     End Sub
-    Private Sub btnAddRightPanel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddRightPanel_Click(sender As Object, e As EventArgs) Handles btnAddRightPanel.Click
         Dim x As Integer
         For x = 0 To UBound(mPacific.RightPanel)
             If x = UBound(mPacific.RightPanel) And Not mPacific.RightPanel(x) Is Nothing Then
@@ -254,11 +254,11 @@ Partial Public Class frmCaribbean
     Private Sub mnuConvertDirect_Click(sender As Object, e As EventArgs) Handles mnuToDirect.Click
         saveAsDirectGlass()
     End Sub
-    Private Sub mnuExport_Click(sender As Object, e As EventArgs)
+    Private Sub mnuExport_Click(sender As Object, e As EventArgs) Handles mnuExport.Click
         If hasErrors() Then Exit Sub
         saveCaribbean()
     End Sub
-    Private Sub mnuImport_Click(sender As Object, e As EventArgs)
+    Private Sub mnuImport_Click(sender As Object, e As EventArgs) Handles mnuImport.Click
         openCaribbean()
     End Sub
     Private Sub mnuReset_Click(sender As Object, e As EventArgs) Handles mnuReset.Click
@@ -273,7 +273,7 @@ Partial Public Class frmCaribbean
     Private Sub mnuSettings_Click(sender As Object, e As EventArgs) Handles mnuSettings.Click
 
     End Sub
-    Private Sub mnuOptions_Click(sender As Object, e As EventArgs)
+    Private Sub mnuOptions_Click(sender As Object, e As EventArgs) Handles mnuOptions.Click
         frmCaribbeanOptions.ShowDialog()
         frmCaribbeanOptions.Dispose()
         Display()
@@ -291,14 +291,14 @@ Partial Public Class frmCaribbean
         frmAttach.Dispose()
         mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"
     End Sub
-    Private Sub mnuViewGlass_Click(sender As Object, e As EventArgs)
+    Private Sub mnuViewGlass_Click(sender As Object, e As EventArgs) Handles mnuViewGlass.Click
         If hasErrors() And Not Programmer() Then Exit Sub
         CalculateCaribbeanParts()
         frmGlassView.ShowDialog()
         frmGlassView.Dispose()
         Display()
     End Sub
-    Private Sub mnuViewBom_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuViewBom_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuViewBom.Click
         If hasErrors() And Not Programmer() Then Exit Sub
         CalculateCaribbeanParts()
         frmBomView.ShowDialog()
@@ -411,10 +411,10 @@ Partial Public Class frmCaribbean
             projectName = ""
         End Try
     End Function
-    Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles btnNew.Click
+    Private Sub mnuSaveAs_Click(sender As Object, e As EventArgs) Handles mnuNew.Click, btnNew.Click
         createNew()
     End Sub
-    Private Sub mnuCustomer_Click(sender As Object, e As EventArgs) Handles tCust1.DoubleClick
+    Private Sub mnuCustomer_Click(sender As Object, e As EventArgs) Handles mnuCustomer.Click, tCust1.DoubleClick
         selectCustomer()
         Display()
     End Sub

@@ -453,7 +453,7 @@ Partial Public Class frmCaribbean
         pdfFile = ""
 
         If pdf = pdfs.Load Then
-            pdfFile = CreateLoadSheet(SerialNum, customerPoNum, CustomerName, tPO.Text, tBuilder.Text, quoteStatus, Builder, myFinish, PB1.Image, unitBOM, WindowType, Hinge, customerCSR, 1)
+            pdfFile = mPdfCreate.CreateLoadSheet(SerialNum, customerPoNum, CustomerName, tPO.Text, tBuilder.Text, quoteStatus, Builder, myFinish, PB1.Image, unitBOM, WindowType, Hinge, customerCSR, 1)
         ElseIf pdf = pdfs.Prod Then
             pdfFile = CreateProdSheet(SerialNum, customerPoNum, CustomerName, tPO.Text, tBuilder.Text, quoteStatus, Builder, myFinish, PB1.Image, unitBOM, WindowType, Hinge, customerCSR, 0, False, False)
         ElseIf pdf = pdfs.Glass Then
@@ -599,7 +599,7 @@ Partial Public Class frmCaribbean
 #Region "Help"
 
 
-    Private Sub txtHelp_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtHelp_GotFocus(sender As Object, e As EventArgs) Handles txtHelp.GotFocus
 
         ' Focus is passed on to the next control in tab order, so the help box cannot be typed
         ' into.

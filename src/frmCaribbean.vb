@@ -385,28 +385,31 @@ Partial Public Class frmCaribbean
     End Sub
 
 #Region " HELP ICONS "
-    Private Sub NORREVO_HelpIcon_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub NORREVO_HelpIcon_DoubleClick(sender As Object, e As EventArgs) Handles NORREVO_HelpIcon.DoubleClick
         Dim url As String = mGlobal.url & "Documents/NORREVO_Info.png"
         openLink(url)
     End Sub
 
-    Private Sub Door_HelpIcon_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Door_HelpIcon_DoubleClick(sender As Object, e As EventArgs) Handles DoorHelpIcon.DoubleClick
         Dim url As String = mGlobal.url & "Documents/Door_Opening.png"
         openLink(url)
     End Sub
 #End Region
 
 #Region " Labels "
-    Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter
+    Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblL1.MouseEnter, lblL2.MouseEnter, lblL3.MouseEnter,
+        lblLev.MouseEnter, lblLW.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter, lblRW.MouseEnter
         Dim labelFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Bold Or FontStyle.Underline)
         sender.Font = labelFont
     End Sub
-    Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave
+    Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblL1.MouseLeave, lblL2.MouseLeave, lblL3.MouseLeave,
+        lblLev.MouseLeave, lblLW.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave, lblRW.MouseLeave
         Dim labelFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Regular)
         sender.Font = labelFont
     End Sub
 #End Region
-    Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs) Handles lblL1.MouseDown, lblL2.MouseDown, lblL3.MouseDown,
+        lblR1.MouseDown, lblR2.MouseDown, lblR3.MouseDown
         If e.Button = MouseButtons.Right Then
             ' The label is stored so the popup menu knows which panel to act on.
             PanelDelete = sender

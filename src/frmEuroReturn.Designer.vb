@@ -65,7 +65,6 @@ Partial Class frmEuroReturn
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.lblNote)
         Me.Controls.Add(Me.Image1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "frmEuroReturn"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent

@@ -87,7 +87,7 @@ Partial Public Class frmMultiSalesOrder
             totalSqT += dbl(conf(47))
             For k = 0 To BOMs(i).BomItemCount - 1
                 Dim itm As qeBOM = BOMs(i)(k)
-                ItemList.Add(New ListViewItem({serials(i), "", i, itm.Qty * unitQty(i), itm.Name, itm.Desc, "", itm.InternalId, ""}))
+                ItemList.Add(New ListViewItem(New String() {serials(i), "", i, itm.Qty * unitQty(i), itm.Name, itm.Desc, "", itm.InternalId, ""}))
                 For j = 0 To itm.ItemCount - 1
                     If itm(j).Part = "CS" Then Has3rdPartyHardware = True
                     If _Left(itm(j).Desc, 11) = "(Powdercoat" Then
@@ -96,7 +96,7 @@ Partial Public Class frmMultiSalesOrder
                     End If
                 Next
             Next
-            ItemList.Add(New ListViewItem({serials(i), "M", i, unitQty(i), BOMs(i).Name, BOMs(i).Desc, prices(i), BOMs(i).InternalId, ""}))
+            ItemList.Add(New ListViewItem(New String() {serials(i), "M", i, unitQty(i), BOMs(i).Name, BOMs(i).Desc, prices(i), BOMs(i).InternalId, ""}))
             txtBom.Text += BOMs(i).Name & vbNewLine
         Next
         LV1.Items.Clear()

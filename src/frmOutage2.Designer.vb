@@ -140,7 +140,7 @@ Partial Class frmOutage2
         Me.AcceptButton = Me.btnOK
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(580, 64)
+        Me.ClientSize = New System.Drawing.Size(580, 70)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.txtDist)
@@ -153,7 +153,6 @@ Partial Class frmOutage2
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblOutage)
         Me.Controls.Add(Me.lblReset)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "frmOutage2"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent

@@ -319,6 +319,7 @@ Partial Public Module m3dPanel
         ButtressNotchPanel
         Wall
         AngledWall
+        Empty
     End Enum
     Public Enum PanelStyles
         none

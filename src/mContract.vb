@@ -873,4 +873,23 @@ Public Module mContract
 #End Region
 
 
+    ''' <summary>
+    ''' The customer takes the AGM contracts (customer -116) when its own give no price.
+    ''' </summary>
+    Public Function isAGM() As Boolean
+        Return customer IsNot Nothing AndAlso CStr(customer(mDataSQL.CustData.AGM)) = "1"
+    End Function
+    ''' <summary>
+    ''' The customer's discount factor for the product being quoted (1 without a customer or factor).
+    ''' </summary>
+    Public Function CustDisc() As Single
+        If customer Is Nothing Then Return 1
+        Dim f As mDataSQL.CustData = mDataSQL.CustData.pacific
+        If Product = "Gulf" Then f = mDataSQL.CustData.gulf
+        If Product = "Atlantic" Then f = mDataSQL.CustData.atlantic
+        If Product = "Atl-Hybrid" Then f = mDataSQL.CustData.hybrid
+        Dim d As Single = dbl(customer(f))
+        Return IIf(d > 0, d, 1)
+    End Function
+
 End Module

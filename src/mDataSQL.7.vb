@@ -350,6 +350,8 @@ Partial Module mDataSQL
         _H11
         _T16
         _H16
+        _C11
+        _C16
     End Enum
 
 
@@ -381,6 +383,10 @@ Partial Module mDataSQL
                 Return "T16"
             Case buckets._H16
                 Return "H16"
+            Case buckets._C11
+                Return "C11"
+            Case buckets._C16
+                Return "C16"
             Case Else
                 Return ""
         End Select
@@ -537,6 +543,14 @@ Partial Module mDataSQL
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Sets the Max of the location's existing buckets from the start date forward.
+    ''' </summary>
+    Public Sub updateBuckets(start As String, loc As String, val As String)
+        ExecParams("UPDATE tbl_bucket_value SET bucket = @val WHERE location = @loc AND CONVERT(DATETIME, eta) >= @St",
+                   "@val", val, "@loc", loc, "@St", CDate(start).Date)
     End Sub
 
     ''' <summary>

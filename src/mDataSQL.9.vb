@@ -221,6 +221,15 @@ Partial Module mDataSQL
         ExecParams("UPDATE tbl_config SET validated = @Time WHERE id = @ID", "@Time", Now, "@ID", CLng(serial))
     End Sub
 
+    ''' <summary>
+    ''' True once the open configuration (SerialNum) has been validated.
+    ''' </summary>
+    Public Function ValidationStatus() As Boolean
+        Dim res As String() = {}
+        ReadParams_C("SELECT validated FROM tbl_config WHERE id = @ID", res, "@ID", CLng(SerialNum))
+        Return res.Length > 0 AndAlso If(res(0), "") <> ""
+    End Function
+
     Public Function dbGetSerialsByTID(ByVal tid As String) As String(,)
         Dim res(-1, -1) As String
         ReadParams("SELECT id FROM tbl_config WHERE trackingId = @Tid AND status = @Status ORDER BY id", res,
@@ -880,6 +889,17 @@ Partial Module mDataSQL
         ReadParams_C("SELECT altUom FROM tbl_heavy_parts WHERE itemid = @Part", res, "@Part", If(part, ""))
         If res.Length = 0 Then Return Nothing
         Return If(res(0), "")
+    End Function
+
+    ''' <summary>
+    ''' True when a stock door part is fabbed ("F") at the branch; its flags hold one character a
+    ''' plant: 01, 07, 06.
+    ''' </summary>
+    Public Function checkDB_IfFabbed(ByVal part As String, ByVal branch As String) As Boolean
+        If If(part, "") = "" Then Return False
+        Dim pos As Integer = Array.IndexOf({"01", "07", "06"}, _Left(branch, 2))
+        Dim flag As String = If(dbGetStockFlag(part), "")
+        Return pos >= 0 AndAlso flag.Length > pos AndAlso flag(pos) = "F"c
     End Function
 
     ' Flag and bucket changes are logged with their code (110 stock flags, 250/270 buckets).

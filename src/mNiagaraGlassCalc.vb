@@ -72,12 +72,12 @@ Partial Module mNiagaraGlassCalc
     Public Function doorWidthDeduct() As Single
         Dim numPnl As Single = 0.0F
         If LeftPanel(0) Is Nothing Then
-            numPnl = numPnl + panelWallDeduct()
+            numPnl = numPnl + mPacificGlassCalculation.panelWallDeduct()
         Else
             numPnl = numPnl + LeftPanel(0).pThick
         End If
         If RightPanel(0) Is Nothing Then
-            numPnl = numPnl + panelWallDeduct()
+            numPnl = numPnl + mPacificGlassCalculation.panelWallDeduct()
         Else
             numPnl = numPnl + RightPanel(0).pThick
         End If
@@ -87,7 +87,7 @@ Partial Module mNiagaraGlassCalc
         Return numPnl
     End Function
     Public Function doorBottomDeduct() As Single
-        Dim numPnl As Single = panelBottomDeduct()
+        Dim numPnl As Single = mPacificGlassCalculation.panelBottomDeduct()
         Return numPnl
     End Function
     ''' <summary>

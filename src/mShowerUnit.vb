@@ -502,4 +502,29 @@ Public Module mShowerUnit
         Return Math.Ceiling(Math.Round(val * parts, 6)) / parts
     End Function
 #End Region
+
+    ''' <summary>A hardware edge as the hardware lists show it (Top, Left, Right, Bottom, Seat, Rise), and back.</summary>
+    Public Function location_toString(ByVal edge As PanelEdges) As String
+        Select Case edge
+            Case PanelEdges.TopEdge : Return "Top"
+            Case PanelEdges.LeftEdge : Return "Left"
+            Case PanelEdges.RightEdge : Return "Right"
+            Case PanelEdges.BtmEdge : Return "Bottom"
+            Case PanelEdges.S1Edge : Return "Seat"
+            Case PanelEdges.R1Edge : Return "Rise"
+        End Select
+        Return edge.ToString
+    End Function
+    Public Function location_fromString(ByVal text As String) As PanelEdges
+        Select Case text
+            Case "Top" : Return PanelEdges.TopEdge
+            Case "Left" : Return PanelEdges.LeftEdge
+            Case "Right" : Return PanelEdges.RightEdge
+            Case "Bottom" : Return PanelEdges.BtmEdge
+            Case "Seat" : Return PanelEdges.S1Edge
+            Case "Rise" : Return PanelEdges.R1Edge
+        End Select
+        Return [Enum].Parse(GetType(PanelEdges), text)
+    End Function
+
 End Module
