@@ -448,4 +448,147 @@ Partial Public Class frmCaribbean
             Display()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Errors block the BOM, notices come from the parts supply, warnings only alert. The help box
+    ''' shows the most severe list that is not empty.
+    ''' </summary>
+    Private Sub liveFeedback()
+        Dim sWarning As String = ""
+        Dim sNotice As String = ""
+        Dim sError As String = ""
+
+        If cmbColor.SelectedIndex = -1 Or cmbColor.Text = "" Then sError &= "! Select Unit Color" & vbNewLine
+        If cmbGlass.SelectedIndex = -1 Or cmbGlass.Text = "" Then sError &= "! Select Glass Color" & vbNewLine
+        If cmbDoor.SelectedIndex = -1 Then sError &= "! Select Door Mount" & vbNewLine
+        If cmbCurb.SelectedIndex = -1 Then sError &= "! Select Curb Option" & vbNewLine
+
+        If dbl(txtTotal.Text) <> LevelOpening(txtDW.Text) Then
+            sWarning &= "! Total Opening is NOT equal to Door plus Inline(s)" & vbNewLine
+            sWarning &= "   >> Double_click Total Opening to make it equal to Door + Inline(s)" & vbNewLine
+            sWarning &= "   >> Add a Panel OR Edit Panel and Double_click Panel Width" & vbNewLine
+            sError &= "! Total Opening is NOT equal to Door plus Inline(s)" & vbNewLine
+        End If
+        If dbl(txtTotal.Text) = 0 Then
+            sError &= "! Enter Dimension for Total Opening" & vbNewLine
+            txtTotal.ForeColor = Color.Red
+        Else
+            txtTotal.ForeColor = Color.Black
+        End If
+        If dbl(txtDW.Text) = 0 Then
+            sError &= "! Door Width Required" & vbNewLine
+            txtDW.ForeColor = Color.Red
+        Else
+            txtDW.ForeColor = Color.Black
+        End If
+        If dbl(txtDH.Text) = 0 Then
+            sError &= "! Door Height Required" & vbNewLine
+            txtDH.ForeColor = Color.Red
+        Else
+            txtDH.ForeColor = Color.Black
+        End If
+
+        ' Glass capacity, the industry minimum width and towel bars are checked on every panel.
+        For i As Integer = 0 To UBound(LeftPanel)
+            If LeftPanel(i) IsNot Nothing Then
+                If LeftPanel(i).glassLite IsNot Nothing AndAlso LeftPanel(i).glassLite.panel IsNot Nothing Then
+                    With LeftPanel(i).glassLite.panel
+                        sError += GlassCapacityFeedback(.topwidth, .panelheight, .glasscolor, .glassthick)
+                        If .PanelWidth < 1.5 Then sError += "! 1 1/2"" minimum width limit. LeftPanel(" & i + 1 & ") " & Frac(.panelwidth) & vbNewLine
+                    End With
+                End If
+                sError += TowelBarValidation(LeftPanel(i))
+            End If
+            If RightPanel(i) IsNot Nothing Then
+                If RightPanel(i).glassLite IsNot Nothing AndAlso RightPanel(i).glassLite.panel IsNot Nothing Then
+                    With RightPanel(i).glassLite.panel
+                        sError += GlassCapacityFeedback(.topwidth, .panelheight, .glasscolor, .glassthick)
+                        If .PanelWidth < 1.5 Then sError += "! 1 1/2"" minimum width limit. RightPanel(" & i + 1 & ") " & Frac(.panelwidth) & vbNewLine
+                    End With
+                End If
+                sError += TowelBarValidation(RightPanel(i))
+            End If
+        Next
+        sError &= TowelBarValidation(DoorPanel)
+
+        ' A notched panel cannot sit on a buttress threshold.
+        If AtlBaseOptL = AtlBaseOpts.Thold And hasNotchedPanelL() Then sError &= "! Buttress Threshold not for use with for Notched Panels. Change Left Panel Base" & vbNewLine
+        If AtlBaseOptR = AtlBaseOpts.Thold And hasNotchedPanelR() Then sError &= "! Buttress Threshold not for use with for Notched Panels. Change Right Panel Base" & vbNewLine
+
+        ' Curb leveler works only over a full curb base without rises or returns.
+        If curbLeveler = True Then
+            If hasNotchedPanel() Or hasButtressPanel() Or hasReturnPanel() Then sError &= "! Curb Leveler is not compatable with Rises or Returns" & vbNewLine
+            If Not AtlCurbOpt = AtlCurbOpts.CurbBase Then sError &= "! Curb Leveler for use with Full Curb Base" & vbNewLine
+        End If
+
+        If panelsHaveBaseOrTopOutage() Then sError &= "! Set panel base and top outages to 'Level' for configurations with a door" & vbNewLine
+
+        sError += validatePanelHeights(txtDH.Text, lblLev.Text, "Level")
+        checkBomOverSizePatternGlass(sError, unitBOM)
+
+        If inhouse = True Then
+            If tPO.Text.Trim = "" Then sError &= "! PO required" & vbNewLine
+            If tBuilder.Text.Trim = "" Then sError &= "! Builder & Lot Information required" & vbNewLine
+        End If
+
+        If hasMissingPart Then sNotice &= "! BOM has missing part" & vbNewLine
+        If ComingSoon <> "" Then sNotice &= "! Part cannot be used : " & ComingSoon & vbNewLine
+        If SupplyIssue <> "" Then sNotice &= "! Supply Chain Issue : " & SupplyIssue & vbNewLine & "  Check ETA calculator for recommended alternatives" & vbNewLine
+
+        If PowderCoat(cmbColor.Text) Then sWarning &= "! Powder Coated color option, Extended lead time " & vbNewLine
+        sWarning += SoldAsIs()
+        sWarning += glassOversizedForTruck()
+        checkBomNegatives(sError, unitBOM)
+
+        txtHelp.Text = ""
+        ToolTip1.SetToolTip(txtHelp, "")
+        If Len(sWarning) > 0 Then
+            txtHelp.ForeColor = Color.Orange
+            txtHelp.Text = "ATTENTION : " & vbNewLine & sWarning
+            ToolTip1.SetToolTip(txtHelp, txtHelp.Text)
+        End If
+        If Len(sNotice) > 0 Then
+            txtHelp.ForeColor = Color.Red
+            txtHelp.Text = "ERROR_C : " & vbNewLine & sNotice
+        End If
+        If Len(sError) > 0 Then
+            txtHelp.ForeColor = Color.Red
+            txtHelp.Text = "ERRORS : " & vbNewLine & sError
+        End If
+
+        lblIsStock.Text = IIf(StockDoor = True, "Stock Door", "Custom Door")
+
+        If unitBOM Is Nothing OrElse hasErrors(True) Then
+            lblPrice.Text = 0
+        Else
+            lblPrice.Text = Math.Round(unitBOM.BomListPrice, 2).ToString("#.00")
+        End If
+        If inhouse = True AndAlso customer IsNot Nothing AndAlso unitBOM IsNot Nothing Then
+            displayPrice(lblPrice, ToolTip1)
+        ElseIf inhouse = False AndAlso RoleIsCustomerNet() AndAlso unitBOM IsNot Nothing AndAlso txtMultiplier.Text = "" Then
+            displayPrice(lblPrice, ToolTip1)
+        Else
+            displayPrice(lblPrice, ToolTip1, txtMultiplier)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the handle on the 3D door; nothing is drawn while the door width or height box holds "0".
+    ''' </summary>
+    Private Sub setHandle(p As m3dPanel.PanelDims, location As m3dPanel.iLoc)
+        If txtDW.Text = "0" Or txtDH.Text = "0" Then Exit Sub
+        If noDoor Then Exit Sub
+        ' Handle choices 1 and 7 are the ones drawn with the extra hole flag.
+        Dim sHolesbl As Boolean = cmbHandle.SelectedIndex = 1 Or cmbHandle.SelectedIndex = 7
+        m3dPanel.AddHandle_3D(Shower, p, location, txtPS.Text, txtPE.Text, txtPB.Text, txtTB.Text, Decm(cmbHole.Text), sHolesbl)
+    End Sub
+
+    Private Sub btnDefault_Click(sender As Object, e As EventArgs) Handles btnDefault.Click
+        ' Only programmers can unlock maintenance here.
+        If ProgrammerMe() Then
+            OK_toMaintain = True
+            setForm_OK_toMaintain()
+        End If
+    End Sub
+
 End Class

@@ -34,7 +34,7 @@ Partial Public Class frmEuroGlide
         ptr1 = InStr(cmbStock.SelectedItem, "x") + 1
         Return Mid(cmbStock.SelectedItem, ptr1).Trim
     End Function
-    Private Sub cmbStock_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbStock_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbStock.SelectedIndexChanged
         Dim height As String
         Dim width As String
         Dim total As String
@@ -94,7 +94,7 @@ Partial Public Class frmEuroGlide
     End Sub
 
 
-    Private Sub cmbBarL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbBarL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbBarL.SelectedIndexChanged
         'Reads cmbBarL and sets known dimensions
         txtPSL.Enabled = False
         txtTBL.Enabled = False
@@ -203,7 +203,7 @@ Partial Public Class frmEuroGlide
         Display()
     End Sub
 
-    Private Sub txtTotal_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTotal_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTotal.DoubleClick
         txtTotal.Text = mPacific.LevelOpening
         Display()
     End Sub
@@ -229,7 +229,7 @@ Partial Public Class frmEuroGlide
         oldHeight = txtDH.Text
     End Sub
 
-    Private Sub btnAddLeftPanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddLeftPanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddLeftPanel.Click
         Dim i As Integer
         ' Fills the first empty slot. If the last slot is already filled, no panel is added and
         ' the limit is reported as the array length.
@@ -254,7 +254,7 @@ Partial Public Class frmEuroGlide
         my3d()
         Display()
     End Sub
-    Private Sub btnAddRightPanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddRightPanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddRightPanel.Click
         Dim i As Integer
         For i = 0 To UBound(RightPanel)
             If i = UBound(RightPanel) And RightPanel(i) IsNot Nothing Then
@@ -278,11 +278,11 @@ Partial Public Class frmEuroGlide
     Private Sub mnuConvertDirect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToDirect.Click
         saveAsDirectGlass()
     End Sub
-    Private Sub mnuExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExport.Click
         If hasErrors() Then Exit Sub
         mEuroGlide.saveEuroGlide()
     End Sub
-    Private Sub mnuImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImport.Click
         mEuroGlide.openEuroGlide()
     End Sub
     Private Sub mnuReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReset.Click
@@ -299,7 +299,9 @@ Partial Public Class frmEuroGlide
         frmSettings.Dispose()
         Display()
     End Sub
-    Private Sub mnuOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptions.Click
+        frmEuroOptions.ShowDialog()
+        frmEuroOptions.Dispose()
         Display()
     End Sub
 
@@ -315,7 +317,7 @@ Partial Public Class frmEuroGlide
         mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"
     End Sub
 
-    Private Sub mnuViewGlass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuViewGlass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewGlass.Click
         ' Errors block the glass view unless Programmer() returns True; parts are recalculated
         ' before every view.
         If hasErrors() And Not Programmer() Then Exit Sub
@@ -325,7 +327,7 @@ Partial Public Class frmEuroGlide
         Display()
     End Sub
 
-    Private Sub mnuViewBom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuViewBom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewBom.Click
         If hasErrors() And Not Programmer() Then Exit Sub
         mEuroGlidePartsCalc.CalculateEuroGlideParts()
         frmBomView.ShowDialog()
@@ -402,7 +404,10 @@ Partial Public Class frmEuroGlide
     End Sub
 
     Private Sub mnuDefaults_Click(sender As System.Object, e As System.EventArgs) Handles mnuDefaultView.Click
-
+        frmEuroDefaults.CustomerNumber = tCust1.Text
+        frmEuroDefaults.ShowDialog()
+        frmEuroDefaults.Dispose()
+        Display()
     End Sub
 
     Private Sub tCust1_TextChanged(sender As Object, e As EventArgs) Handles tCust1.TextChanged
@@ -452,7 +457,7 @@ Partial Public Class frmEuroGlide
         createNew()
     End Sub
 
-    Private Sub mnuCustomer_Click(sender As Object, e As EventArgs) Handles tCust1.DoubleClick
+    Private Sub mnuCustomer_Click(sender As Object, e As EventArgs) Handles mnuCustomer.Click, tCust1.DoubleClick
         selectCustomer()
         Display()
     End Sub

@@ -376,6 +376,14 @@ Partial Public Class frmGulf
         style = ""
         dbConfigUpdateDetails(SerialNum, color, glass, door, NORREVO, stock, fabDoor, heavy, unit, fab, Thick, Thick2, Count, Theme, shlr, ripFlag, thisVill, Qty, Weight, style, prodDetail())
     End Sub
+    Private Function hasDoorAssembly() As Boolean
+        ' True when the BOM holds a door assembly group.
+        If unitBOM Is Nothing Then Return False
+        For i As Integer = 0 To unitBOM.BomItemCount - 1
+            If isDoorAssy(unitBOM(i).Name) Then Return True
+        Next
+        Return False
+    End Function
     Private Sub saveAsDirectGlass()
         If InStr(txtHelp.Text, "ERRORS") Then
             Exit Sub

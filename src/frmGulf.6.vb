@@ -103,7 +103,7 @@ Partial Public Class frmGulf
 
     Dim filename As String = ""
     If pdf = pdfs.Load Then
-      filename = CreateLoadSheet(SerialNum, SidemarkA, Cust2, tPO.Text, tBuilder.Text, PODate, color, Config, PB1.Image, unitBOM, title1, HingeSide, ShipTo, 1)
+      filename = mPdfCreate.CreateLoadSheet(SerialNum, SidemarkA, Cust2, tPO.Text, tBuilder.Text, PODate, color, Config, PB1.Image, unitBOM, title1, HingeSide, ShipTo, 1)
     ElseIf pdf = pdfs.Prod Then
       filename = CreateProdSheet(SerialNum, SidemarkA, Cust2, tPO.Text, tBuilder.Text, PODate, color, Config, PB1.Image, unitBOM, title1, HingeSide, ShipTo, doorStyle, False, False)
     ElseIf pdf = pdfs.Glass Then

@@ -322,6 +322,18 @@ Partial Public Class frmGulf
         If Not btnQuote.Enabled And Not quoteAttached(SerialNum) Then btnQuote.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' A Palm Hollow (The Villages) unit keeps its contracted customer and price: the customer can't
+    ''' be changed, no multiplier is offered, and the Villages mark is shown.
+    ''' </summary>
+    Private Sub gulfLockDownForVillages()
+        pbVill.Visible = True
+        mnuCustomer.Enabled = False
+        tCust1.Enabled = False
+        lblMultiplier.Visible = False
+        txtMultiplier.Visible = False
+    End Sub
+
     Private Sub StatusOK_toMaintain()
         ssStatus.Text = Status_toString(MyOrder(2), MyOrder(68))
         If RoleIsProduction() Then

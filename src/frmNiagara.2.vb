@@ -9,7 +9,7 @@ Partial Public Class frmNiagara
     Friend WithEvents lblPlumbDistL As Label
     Friend WithEvents lblPlumbDistR As Label
 
-    Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs) Handles lblRW.MouseDown, lblLW.MouseDown
         ' The first character of Tag picks the side; the dialog opens only while every slot of
         ' that side's panel array is Nothing.
         Dim ws As String = _Left(sender.Tag, 1), dist As String

@@ -286,7 +286,7 @@ Partial Public Class frmNiagara
         Draw(Shower)
 
     End Sub
-    Private Sub Reset_3D(sender As System.Object, e As System.EventArgs)
+    Private Sub Reset_3D(sender As System.Object, e As System.EventArgs) Handles Reset.Click
         my3d()
         wheelP = 0
         m3dPanel.Camera.X = 0
@@ -321,7 +321,7 @@ Partial Public Class frmNiagara
         m3dPanel.Camera.Z = m3dPanel.Camera.FOV * 9
         Draw(Shower)
     End Sub
-    Private Sub PB1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PB1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PB1.MouseMove, PB1.MouseWheel
         Dim mx1 As Single = mouseD.X
         Dim my1 As Single = mouseD.Y
         Dim mx2 As Single = e.X
@@ -362,17 +362,17 @@ Partial Public Class frmNiagara
         ' lblCount counts redraws and must always hold a whole number.
         lblCount.Text = CInt(lblCount.Text) + 1
     End Sub
-    Private Sub PB1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PB1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PB1.MouseDown
         mouseD = e.Location
     End Sub
     Private Sub tPO_MouseClick(sender As Object, e As System.EventArgs) Handles tPO.DoubleClick, tBuilder.DoubleClick
         sender.SelectAll()
     End Sub
-    Private Sub txtUH_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtUH_GotFocus(sender As Object, e As System.EventArgs) Handles txtUH.GotFocus
         oldHeight = sender.Text
     End Sub
     Private Sub TextBox_LostFocus(sender As Object, e As System.EventArgs) Handles tPO.Leave, tBuilder.Leave,
-        txtMultiplier.TextChanged, txtPB.LostFocus, txtTB.LostFocus, txtPE.LostFocus
+        txtMultiplier.TextChanged, txtPB.LostFocus, txtTB.LostFocus, txtPE.LostFocus, txtUH.LostFocus, txtDH.LostFocus, txtDW.LostFocus
         If sender.name = "txtUH" Then
             ' Unit height may not be lower than door height. A lower value is reset to the door
             ' height and the side panels are left unchanged.
@@ -389,7 +389,7 @@ Partial Public Class frmNiagara
         Display()
     End Sub
     Private Sub CheckBox_CheckedChanged(sender As Object, e As System.EventArgs) Handles ckTwoPoints.CheckedChanged,
-        ckHandleLeft.CheckedChanged
+        ckHandleLeft.CheckedChanged, ckNORREVO.CheckedChanged
         ' Only the NORREVO box updates optNORREVO; other boxes just rebuild the model.
         If sender.name = "ckNORREVO" Then optNORREVO = sender.checked
         setPanels()
@@ -397,7 +397,7 @@ Partial Public Class frmNiagara
     End Sub
     Private Sub DropDown_SelectedIndexChanged(sender As Object, e As System.EventArgs) _
             Handles cmbPanelInstallW.SelectedIndexChanged, cmbFace.SelectedIndexChanged,
-            cmbHole.SelectedIndexChanged
+            cmbHole.SelectedIndexChanged, cmbOptionGL.SelectedIndexChanged, cmbPanelInstallB.SelectedIndexChanged
         GlassThick = cmbOptionGL.SelectedIndex
         If OK_toMaintain Then  'fix for loadDesign go to customer tab
             ' The face setting is stored one-based.
@@ -407,7 +407,7 @@ Partial Public Class frmNiagara
         setPanels()
         Display()
     End Sub
-    Private Sub hardware_SelectedIndexChanged(sender As Object, e As System.EventArgs)
+    Private Sub hardware_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbGlass.SelectedIndexChanged, cmbColor.SelectedIndexChanged
         If sender.name = "cmbGlass" Then
             resetPanelGlass()
 
@@ -466,7 +466,7 @@ Partial Public Class frmNiagara
 
         Display()
     End Sub
-    Private Sub txtUH_DoubleClick(sender As Object, e As System.EventArgs)
+    Private Sub txtUH_DoubleClick(sender As Object, e As System.EventArgs) Handles txtUH.DoubleClick
         'double click tx to reset unit height to door height
         Dim htDif As Single
         txtUH.Text = txtDH.Text
@@ -475,7 +475,7 @@ Partial Public Class frmNiagara
         Display()
 
     End Sub
-    Private Sub txtH_DoubleClick(sender As Object, e As System.EventArgs)
+    Private Sub txtH_DoubleClick(sender As Object, e As System.EventArgs) Handles txtDH.DoubleClick
         'double click tx to reset door height to unit height
 
         txtDH.Text = txtUH.Text

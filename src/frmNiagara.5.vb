@@ -164,7 +164,7 @@ Partial Public Class frmNiagara
         Dim DocFilename As String = ""
 
         If pdf = pdfs.Load Then
-            DocFilename = CreateLoadSheet(SerialNum, UnitNumber, unitSalesman, tPO.Text, tBuilder.Text, UnitDesiredDate, DoorSwing, UnitGlassColor, PB1.Image, unitBOM, unitSeries, unitNoteEM, unitSalesmanEmail, 1)
+            DocFilename = mPdfCreate.CreateLoadSheet(SerialNum, UnitNumber, unitSalesman, tPO.Text, tBuilder.Text, UnitDesiredDate, DoorSwing, UnitGlassColor, PB1.Image, unitBOM, unitSeries, unitNoteEM, unitSalesmanEmail, 1)
         End If
         If pdf = pdfs.Prod Then
             DocFilename = CreateProdSheet(SerialNum, UnitNumber, unitSalesman, tPO.Text, tBuilder.Text, UnitDesiredDate, DoorSwing, UnitGlassColor, PB1.Image, unitBOM, unitSeries, unitNoteEM, unitSalesmanEmail, CStr(0), False, False)
@@ -285,7 +285,7 @@ Partial Public Class frmNiagara
         End If
     End Sub
 
-    Private Sub txtHelp_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub txtHelp_GotFocus(sender As System.Object, e As System.EventArgs) Handles txtHelp.GotFocus
         ' Focus is passed to the next control, so the help box is never left as the active
         ' control.
         SelectNextControl(ActiveControl, True, True, True, False)
@@ -296,5 +296,372 @@ Partial Public Class frmNiagara
         frmAssemblyStatus.Serial = SerialNum
         frmAssemblyStatus.ShowDialog()
         frmAssemblyStatus.Dispose()
+    End Sub
+    Dim PanelDelete As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Written by updateUnitDetails and read by the submit handler.
+    ''' </summary>
+    Dim heavy, unit, fab As String
+
+    Private Sub btnAddLeftPanel_Click(sender As System.Object, e As System.EventArgs) Handles btnAddLeftPanel.Click
+        AddPanel(LeftPanel, m3dPanel.iLoc.iLeft)
+    End Sub
+    Private Sub btnAddRightPanel_Click(sender As System.Object, e As System.EventArgs) Handles btnAddRightPanel.Click
+        AddPanel(RightPanel, m3dPanel.iLoc.iRight)
+    End Sub
+    ''' <summary>
+    ''' Fills the first empty slot of one side; the panel is kept only when the dialog saved it.
+    ''' </summary>
+    Private Sub AddPanel(panels() As m3dPanel.PanelDims, loc As m3dPanel.iLoc)
+        For i As Integer = 0 To UBound(panels)
+            If i = UBound(panels) And panels(i) IsNot Nothing Then
+                MsgBox(panels.Length & " panels to one side of the door allowed", vbCritical, "Max Panels")
+                Exit For
+            ElseIf panels(i) Is Nothing Then
+                frmNiagaraAddPanel.thisIndex = i
+                frmNiagaraAddPanel.thisLocation = loc
+                frmNiagaraAddPanel.thisThick = readCmbOptionGL()
+                frmNiagaraAddPanel.thisDoorW = txtDW.Text
+                frmNiagaraAddPanel.thisDoorH = txtDH.Text
+                frmNiagaraAddPanel.thisUnitH = txtUH.Text
+                frmNiagaraAddPanel.thisLevB = lblLev.Text
+                frmNiagaraAddPanel.thisGlass = cmbGlass.SelectedItem
+                frmNiagaraAddPanel.ShowDialog()
+                If frmNiagaraAddPanel.saved Then panels(i) = frmNiagaraAddPanel.thisPanel
+                frmNiagaraAddPanel.Dispose()
+                Exit For
+            End If
+        Next
+        my3d()
+        Display()
+    End Sub
+    Private Sub mnuConvertDirect_Click(sender As System.Object, e As System.EventArgs) Handles mnuToDirect.Click
+        saveAsDirectGlass()
+    End Sub
+    Private Sub mnuExport_Click(sender As System.Object, e As System.EventArgs) Handles mnuExport.Click
+        If hasErrors() Then Exit Sub
+        saveNiagara()
+    End Sub
+    Private Sub mnuImport_Click(sender As System.Object, e As System.EventArgs) Handles mnuImport.Click
+        openNiagara()
+    End Sub
+    Private Sub mnuReset_Click(sender As System.Object, e As System.EventArgs) Handles mnuReset.Click
+        NiagaraReset()
+        loadDefaults()
+        Display()
+    End Sub
+    Private Sub mnuExit_Click(sender As System.Object, e As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+        MyBase.Dispose()
+    End Sub
+    Private Sub mnuSettings_Click(sender As System.Object, e As System.EventArgs) Handles mnuSettings.Click
+        frmSettings.ShowDialog()
+        frmSettings.Dispose()
+        Display()
+    End Sub
+    Private Sub mnuOptions_Click(sender As System.Object, e As System.EventArgs) Handles mnuOptions.Click
+        frmNiagaraOptions.ShowDialog()
+        frmNiagaraOptions.Dispose()
+        Display()
+    End Sub
+    Private Sub mnuDeductions_Click(sender As System.Object, e As System.EventArgs) Handles mnuDeductions.Click
+        frmDeductions.showPnlHeavy = False
+        frmDeductions.ShowDialog()
+        frmDeductions.Dispose()
+        Display()
+    End Sub
+    Private Sub mnuAttach_Click(sender As System.Object, e As System.EventArgs) Handles mnuAttach.Click
+        ' Saved first so a new configuration exists under SerialNum before attachments are added.
+        saveThis(True)
+        frmAttach.OK_toMaintain = OK_toMaintain
+        frmAttach.ShowDialog()
+        frmAttach.Dispose()
+        mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"
+    End Sub
+    Private Sub mnuViewGlass_Click(sender As System.Object, e As System.EventArgs) Handles mnuViewGlass.Click
+        If hasErrors() And Not Programmer() Then Exit Sub
+        CalculateNiagaraParts()
+        frmGlassView.ShowDialog()
+        frmGlassView.Dispose()
+        Display()
+    End Sub
+    Private Sub mnuViewBom_Click(sender As System.Object, e As System.EventArgs) Handles mnuViewBom.Click
+        If hasErrors() And Not Programmer() Then Exit Sub
+        CalculateNiagaraParts()
+        frmBomView.ShowDialog()
+        frmBomView.Dispose()
+        Display()
+    End Sub
+    Private Sub mnuSubmit_Click(sender As System.Object, e As System.EventArgs) Handles mnuSubmit.Click
+        ' The silent save may report a changed status in the help box, which then stops the submit.
+        saveThis(True)
+        If hasErrors() Then Exit Sub
+        If tPO.Text.Trim = "" Or tBuilder.Text.Trim = "" Then
+            MsgBox("PO and Builder information required", vbCritical)
+            Exit Sub
+        End If
+        updateUnitDetails()
+        frmSalesOrder.thisPO = tPO.Text
+        frmSalesOrder.thisBuilder = tBuilder.Text
+        frmSalesOrder.leadTimes = heavy & fab
+        frmSalesOrder.thisPrice = CStr(unitBOM.BomNetPrice)
+        If MyOrder(2) = 10 Then frmSalesOrder.thisPrice = MyOrder(21)
+        frmSalesOrder.thisNORREVO = optNORREVO
+        frmSalesOrder.thisBOM = unitBOM
+        frmSalesOrder.thisCust = customer
+        frmSalesOrder.thisOrder = MyOrder
+        frmSalesOrder.thisSerial = SerialNum
+        frmSalesOrder.restrictItemize = True
+        frmSalesOrder.isThin = (heavy = "T")
+        frmSalesOrder.hasPC = IIf(glassOnly(), False, PowderCoat(cmbColor.Text))
+        frmSalesOrder.ShowDialog()
+        If inhouse And frmSalesOrder.createdThis Then
+            MyOrder = dbConfig(CStr(SerialNum))
+            Display()
+            SaveBOM(SerialNum, "Niagara")
+            SaveGlass(SerialNum, True)
+            PB1.Image = Camera.Bmp
+            SaveImage(SerialNum, PB1.Image)
+            If quoteAttached(SerialNum) = False Then saveQuotePdf(False)
+            OK_toMaintain = False
+        ElseIf frmSalesOrder.createdThis Then
+            MyOrder(2) = CStr(2)
+            OK_toMaintain = False
+        ElseIf MyOrder(2) = 8 And RoleIsCSR() Then
+            OK_toMaintain = False
+        ElseIf MyOrder(2) = 9 Then
+            OK_toMaintain = False
+        End If
+        tPO.Text = frmSalesOrder.tPO.Text
+        tBuilder.Text = frmSalesOrder.tBuilder.Text
+        frmSalesOrder.Dispose()
+        mnuSubmit.Enabled = StatusOK_toSubmit()
+        setForm_OK_toMaintain()
+        Display()
+    End Sub
+    Private Sub mnuDefaults_Click(sender As System.Object, e As System.EventArgs) Handles mnuDefaultView.Click
+        frmDefaults.CustomerNumber = tCust1.Text
+        frmDefaults.ShowDialog()
+        frmDefaults.Dispose()
+    End Sub
+    Private Sub tCust1_TextChanged(sender As Object, e As System.EventArgs) Handles tCust1.TextChanged
+        tCust2.Text = dbCustomerName(tCust1.Text)
+    End Sub
+    Private Sub createNew()
+        ' With errors present the copy proceeds without asking.
+        If hasErrors() = False AndAlso MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = MsgBoxResult.No Then Exit Sub
+        ' The attachments are copied from the old serial before SerialNum changes.
+        dbConfigInactive(SerialNum)
+        Dim newSer As Long = dbGetNextSerial()
+        If dbl(dbAttachCount(SerialNum)) > 0 Then dbCopyAttachments(SerialNum, newSer)
+        SerialNum = newSer
+        ssSerial.Tag = "new"
+        OK_toMaintain = True
+        modifiedDescription = ""
+        MyOrder = newOrder(SerialNum)
+        mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"
+        mnuSubmit.Enabled = StatusOK_toSubmit()
+        setForm_OK_toMaintain()
+        btnProject.Visible = False
+        ssSerial.Text = CStr(SerialNum)
+        If inhouse = False Then tPO.Text = ""
+        tBuilder.Text = projectName()
+        ckTwoPoints.Checked = False
+        Display()
+    End Sub
+    Private Function projectName() As String
+        Try
+            Return Project(2)
+        Catch ex As Exception
+        End Try
+        Return ""
+    End Function
+    Private Sub mnuSaveAs_Click(sender As System.Object, e As System.EventArgs) Handles mnuNew.Click, btnNew.Click
+        createNew()
+    End Sub
+    Private Sub mnuCustomer_Click(sender As System.Object, e As System.EventArgs) Handles mnuCustomer.Click, tCust1.DoubleClick
+        selectCustomer()
+        Display()
+    End Sub
+    Private Sub selectCustomer()
+        frmCustomer.cust = tCust2.Text
+        If tLoc.Text = "" Then
+            frmCustomer.cloc = MyUser(5)
+        Else
+            frmCustomer.cloc = tLoc.Text
+        End If
+        frmCustomer.ShowDialog()
+        frmCustomer.Dispose()
+        ' With no customer picked the boxes keep their values.
+        Try
+            tCust1.Text = customer(0)
+            tLoc.Text = customer(3)
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Function hasErrors(Optional silent As Boolean = False) As Boolean
+        If InStr(txtHelp.Text, "ERROR") Then
+            If silent = False Then MsgBox("Check the help box for identified issues", vbCritical, "Correct Errors")
+            Return True
+        End If
+        Return False
+    End Function
+    Private Sub btnReviseDate_Click(sender As System.Object, e As System.EventArgs) Handles btnReviseDate.Click
+        Dim myPrompt As String = String.Format("Yes - Change Dates{0}No - Do Nothing{1}Cancel - Cancel Order", vbNewLine, vbNewLine)
+        Dim myChoice As MsgBoxResult = MsgBox(myPrompt, vbYesNoCancel, "Change or Cancel")
+        If myChoice = MsgBoxResult.Yes Then
+            frmReviseDate.ShowDialog()
+            frmReviseDate.Dispose()
+        ElseIf myChoice = MsgBoxResult.Cancel Then
+            frmCancelAfterOrder.TID = MyOrder(14)
+            frmCancelAfterOrder.ShowDialog()
+            If frmCancelAfterOrder.complete Then Me.Close()
+            frmCancelAfterOrder.Dispose()
+        End If
+    End Sub
+    Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
+        If hasErrors() Then Exit Sub
+        saveThis()
+    End Sub
+    ''' <summary>
+    ''' Writes a maintainable configuration; one that can't be maintained only refreshes its glass
+    ''' and picture.
+    ''' </summary>
+    Private Sub saveThis(Optional silent As Boolean = False)
+        Dim xmlfile As String = tmpPath & SerialNum.ToString & ".xml"
+        If SerialNum > 0 And OK_toMaintain Then
+            If silent OrElse MsgBox("Save Changes", vbYesNo, "Niagara Series") = MsgBoxResult.Yes Then
+                If InStr(txtHelp.Text, "ERRORS") Then Exit Sub
+                If unitBOM Is Nothing Then Exit Sub
+                ' A status changed elsewhere is not overwritten; the help box reports it.
+                Dim CFG() As String = dbConfig(CStr(SerialNum))
+                If CFG(2) IsNot Nothing AndAlso MyOrder(2) <> CFG(2) Then
+                    Dim errMsg As String = String.Format("! Status changed to {0} by {1} at {2}", Status_toString(CInt(CFG(2)), CFG(68)), CFG(9), CFG(10))
+                    txtHelp.Text = String.Format("ERRORS{0}{1}", vbNewLine, errMsg)
+                    Exit Sub
+                End If
+                NiagaraConfigSave(xmlfile)
+                If ssSerial.Tag = "new" Then
+                    dbConfigInsert(SerialNum, xmlfile, "Niagara", "")
+                    dbConfigActive(SerialNum)
+                    ssSerial.Tag = ""
+                Else
+                    dbConfigUpdate(SerialNum, xmlfile)
+                End If
+                dbConfigUpdateCustomer(SerialNum, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
+                updateUnitDetails()
+                SaveBOM(SerialNum, "Niagara")
+                SaveGlass(SerialNum, True)
+                PB1.Image = Camera.Bmp
+                SaveImage(SerialNum, PB1.Image)
+                MyOrder = dbConfig(CStr(SerialNum))
+            End If
+        ElseIf MyOrder(2) <> 1 Then
+            SaveGlass(SerialNum, OK_toMaintain)
+            PB1.Image = Camera.Bmp
+            SaveImage(SerialNum, PB1.Image)
+        End If
+    End Sub
+    Private Sub updateUnitDetails()
+        Dim color As String = cmbColor.Text
+        Dim glass As String = cmbGlass.Text
+        Dim NORREVO As String = IIf(ckNORREVO.Checked, "1", "0")
+        Dim ripFlag As String = IIf(hasRip, "1", "0")
+        Dim Thick As String = "0", Thick2 As String = "0", Count As String = "0"
+        If PowderCoat(color) And InStr(color, "PC") = 0 Then color = "PC_" & color
+        If optGlazedKD = "Glass Only" Then color = ""
+        If optGlazedKD = "Hardware Only" Then glass = "KD"
+        If hasCustomGlass(unitBOM) Then
+            heavy = "H"
+            unit = IIf(optGlazedKD = "Complete Unit", "U", "G")
+            Dim HF As String = "N"
+            Dim thickQty As Single = 0, thick2Qty As Single = 0
+            For i As Integer = 0 To unitBOM.BomItemCount - 1
+                ' Only TEMP groups count toward the glass totals and the fab flag.
+                If _Left(unitBOM(i).Name, 4) = "TEMP" Then
+                    For k As Integer = 0 To unitBOM(i).ItemCount - 1
+                        Dim part As String = unitBOM(i)(k).Part
+                        If InStr(part, "TG-38") > 0 Or InStr(part, "TG-12") > 0 Then thickQty += unitBOM(i)(k).Qty
+                        If InStr(part, "TG-14") > 0 Or InStr(part, "TG-316") > 0 Then thick2Qty += unitBOM(i)(k).Qty
+                        If InStr(part, "EFP") > 0 Or InStr(part, "EM") > 0 Or InStr(part, "NH") > 0 Or InStr(part, "NF") > 0 Or InStr(part, "HS") > 0 Or InStr(part, "HC") > 0 Or InStr(part, "EHP") > 0 Or InStr(part, "NC") > 0 Or InStr(part, "RADIUS") > 0 Then HF = "F"
+                    Next
+                End If
+            Next
+            fab = HF
+            Thick = CStr(thickQty) : Thick2 = CStr(thick2Qty) : Count = PanelCount().ToString
+        Else
+            heavy = "" : unit = "" : fab = ""
+        End If
+        Dim p1p2 As String = IIf(ckTwoPoints.Checked, "1", "")
+        dbConfigUpdateDetails(SerialNum, color, glass, txtUH.Text, NORREVO, "0", "0", heavy, unit, fab, Thick, Thick2, Count, UnitGlass_toString(), "", ripFlag, "0", CStr(unitBOM.Qty), BomWeight(unitBOM), p1p2, prodDetail())
+    End Sub
+    Private Sub saveAsDirectGlass()
+        If InStr(txtHelp.Text, "ERRORS") Then Exit Sub
+        If _Left(cmbColor.Text, 2) = "PC" Then
+            MsgBox("Powder Coated color options are not translatable to Direct Glass", vbOKCancel, "Error")
+            Exit Sub
+        End If
+        ' The source is saved first so its stored records are current before the copy.
+        saveThis(True)
+        Dim newSer As Long = dbGetNextSerial()
+        Dim xmlfile As String = tmpPath & CStr(newSer) & ".xml"
+        If newSer > 0 Then
+            Dim modDesc As String = modifiedDescription
+            modifiedDescription = ""
+            Dim dg As New tDirect
+            Dim hdwList As New List(Of hdwItem)
+            Dim glsList As New List(Of glsLite)
+            ' Setup and door groups become hardware lines, glass groups become lites.
+            For K As Integer = 0 To unitBOM.BomItemCount - 1
+                If isSetup(unitBOM(K).Name) Or isDoorAssy(unitBOM(K).Name) Then
+                    For kK As Integer = 0 To unitBOM(K).ItemCount - 1
+                        Dim hdw As New hdwItem
+                        hdw.part = unitBOM(K)(kK).Part
+                        hdw.desc = unitBOM(K)(kK).Desc
+                        hdw.quantity = Math.Round(CDbl(unitBOM(K)(kK).Qty), 3)
+                        hdw.UOM = unitBOM(K)(kK).Uom
+                        SeparateDescriptionForDirectOrder(unitBOM(K)(kK), hdw, cmbColor.Text)
+                        hdwList.Add(hdw)
+                    Next
+                ElseIf _Left(unitBOM(K).Name, 1) = "T" Or _Left(unitBOM(K).Name, 1) = "S" Then
+                    glsList.Add(unitBOM(K).GlassLite)
+                End If
+            Next
+            dg.hardware = hdwList.ToArray
+            dg.panels = glsList.ToArray
+            DirectConfigSave(xmlfile, dg)
+            dbConfigInsert(newSer, xmlfile, "Direct Glass", CStr(SerialNum))
+            dbConfigUpdateCustomer(newSer, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
+            updateUnitDetails()
+            CalculateDirectGlassBOM(dg)
+            SaveBOM(newSer, "Direct")
+            Dim qStr As String = ""
+            If dbl(dbAttachCount(SerialNum)) > 0 Then
+                dbCopyAttachments(SerialNum, newSer)
+                qStr = " with Attachments included"
+            End If
+            ' Ordered or shipped configurations are not marked converted.
+            If MyOrder(2) <> 4 And MyOrder(2) <> 5 Then
+                dbConfigUpdateStatusConverted(SerialNum, CStr(newSer))
+                OK_toMaintain = False
+                setForm_OK_toMaintain()
+            End If
+            MsgBox("This order has been converted to a Direct Glass order" & qStr & vbNewLine & "New Serial number is : " & CStr(newSer), vbInformation, CStr(newSer) & " Created")
+            MyOrder(74) = CStr(newSer)
+            modifiedDescription = modDesc
+        End If
+        Display()
+    End Sub
+    Private Sub btnLoad_Click(sender As System.Object, e As System.EventArgs) Handles btnLoad.Click
+        createPdf(pdfs.Load, True)
+    End Sub
+    Private Sub btnProd_Click(sender As System.Object, e As System.EventArgs) Handles btnProd.Click
+        createPdf(pdfs.Prod, True)
+    End Sub
+    Private Sub btnGlass_Click(sender As System.Object, e As System.EventArgs) Handles btnGlass.Click
+        createPdf(pdfs.Glass, True)
+    End Sub
+    Private Sub btnLabel_Click(sender As System.Object, e As System.EventArgs) Handles btnLabel.Click
+        createPdf(pdfs.Label, True)
     End Sub
 End Class

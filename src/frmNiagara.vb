@@ -298,9 +298,9 @@ Partial Public Class frmNiagara
             mnuNew.Visible = False
             mnuToDirect.Visible = False
         Else
-            If MyOrder(2) = ConfigStatus.incomplete OrElse allowChangeAfterOrder() Then
+            If MyOrder(2) = ConfigStatus.Initiated OrElse allowChangeAfterOrder() Then
                 OK_toMaintain = True
-            ElseIf MyOrder(2) = ConfigStatus.ordBlocked And RoleIsAdmin() Then
+            ElseIf MyOrder(2) = ConfigStatus.priceRequest And RoleIsAdmin() Then
                 OK_toMaintain = True
             Else
                 OK_toMaintain = False
@@ -323,14 +323,14 @@ Partial Public Class frmNiagara
         If inhouse Then
             If OK_toSubmit() Then
                 StatusOK_toSubmit = True
-            ElseIf MyOrder(2) = ConfigStatus.ordBlocked And RoleIsAdmin() Then
+            ElseIf MyOrder(2) = ConfigStatus.priceRequest And RoleIsAdmin() Then
                 StatusOK_toSubmit = True
             Else : StatusOK_toSubmit = False
             End If
         Else
             ' Outside in-house use, only incomplete or customer-activity configs can be submitted,
             ' and only by roles allowed to submit.
-            If MyOrder(2) = ConfigStatus.incomplete Or MyOrder(2) = ConfigStatus.ordCustomerActivity Then
+            If MyOrder(2) = ConfigStatus.Initiated Or MyOrder(2) = ConfigStatus.Quoted Then
                 StatusOK_toSubmit = True
                 If RoleIsCustomerCanSubmit() = False Then StatusOK_toSubmit = False
             Else : StatusOK_toSubmit = False
@@ -396,11 +396,11 @@ Partial Public Class frmNiagara
         End If
     End Sub
 
-    Private Sub NORREVO_HelpIcon_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub NORREVO_HelpIcon_DoubleClick(sender As Object, e As EventArgs) Handles NORREVO_HelpIcon.DoubleClick
         Dim link As String = url & "Documents/NORREVO_Info.png"
         openLink(link)
     End Sub
-    Private Sub Door_HelpIcon_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Door_HelpIcon_DoubleClick(sender As Object, e As EventArgs) Handles DoorHelpIcon.DoubleClick
         Dim link As String = url & "Documents/Door_Opening.png"
         openLink(link)
     End Sub
@@ -414,7 +414,7 @@ Partial Public Class frmNiagara
         sender.Font = newFont
     End Sub
 
-    Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs) Handles lblR3.MouseDown, lblR2.MouseDown, lblR1.MouseDown, lblL3.MouseDown, lblL2.MouseDown, lblL1.MouseDown
         If e.Button = MouseButtons.Right Then
             ' Remembers the right-clicked label for the popup's delete and add-hardware items.
             PanelDelete = sender
@@ -454,7 +454,7 @@ Partial Public Class frmNiagara
             Display()
         End If
     End Sub
-    Private Sub mnuDelete_Click(sender As Object, e As EventArgs)
+    Private Sub mnuDelete_Click(sender As Object, e As EventArgs) Handles mnuDelete.Click
         If MsgBox("Are you sure you want to delete " & PanelDelete.Text & "?" & vbCrLf &
                   "This will delete this and any panels after this one!", vbYesNo) = MsgBoxResult.Yes Then
             Dim GL As String

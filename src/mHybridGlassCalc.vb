@@ -33,10 +33,8 @@ Module mHybridGlassCalc
         Dim grf As Graphics = Graphics.FromImage(mp.bmp)
         If isDoorPanel(d.pType) Then
             SetHybridDoorObject(grf, mp, d)
-        ElseIf d.pLocation = iLoc.iLeft Then
-            SetSideObject(grf, mp, d, True)
-        ElseIf d.pLocation = iLoc.iRight Then
-            SetSideObject(grf, mp, d, False)
+        ElseIf d.pLocation = iLoc.iLeft Or d.pLocation = iLoc.iRight Then
+            SetPanelObject(grf, mp, d, d.pLocation = iLoc.iLeft, panelThresholdDeduct(), panelTopDeduct())
         End If
     End Sub
 
@@ -115,20 +113,21 @@ Module mHybridGlassCalc
     End Function
 
     ''' <summary>
-    ''' Left and right panels share one routine; panels() is the side's array and the door-side
-    ''' edge is the right edge of a left panel and the left edge of a right panel.
+    ''' A frameless side panel lite: left and right panels share one routine, the door-side edge
+    ''' being the right edge of a left panel and the left edge of a right panel. The series gives
+    ''' its own bottom (threshold) and top deducts; the Euro Glide uses it for its side panels.
     ''' </summary>
-    Private Sub SetSideObject(ByVal grf As Graphics, ByVal mp As glsLite, ByVal d As PanelDims, ByVal isLeft As Boolean)
+    Public Sub SetPanelObject(ByVal grf As Graphics, ByVal mp As glsLite, ByVal d As PanelDims, ByVal isLeft As Boolean, ByVal thresholdDeduct As Single, ByVal topDeduct As Single)
         Dim pan As Object
         If isDoubleNotch(d.pType) Then
-            pan = IIf(isLeft, New cDrawLeftDbl, New cDrawRightDbl)
+            pan = If(isLeft, CObj(New cDrawLeftDbl), New cDrawRightDbl)
         ElseIf isNotchPanel(d.pType) Then
-            pan = IIf(isLeft, New cDrawLeftNch, New cDrawRightNch)
+            pan = If(isLeft, CObj(New cDrawLeftNch), New cDrawRightNch)
         Else
-            pan = IIf(isLeft, New cDrawLeftPnl, New cDrawRightPnl)
+            pan = If(isLeft, CObj(New cDrawLeftPnl), New cDrawRightPnl)
         End If
         ReadMiters(d, isLeft)
-        ApplySideDeducts(d, isLeft)
+        ApplySideDeducts(d, isLeft, thresholdDeduct, topDeduct)
         SetSidePanel(pan, d, edgeWork.Polished, CType(d.mHingeLocation, PanelEdges), gWidth, gHeight, glevel1)
         pan.MiterL = lMiter
         pan.MiterR = rMiter
@@ -210,7 +209,7 @@ Module mHybridGlassCalc
     ''' bottom (5/16), 72 high under an open top, gives 29 11/16 x 71 11/16. The door-side edge
     ''' of the first panel takes no deduct: the door's jambs are within the door opening.
     ''' </summary>
-    Private Sub ApplySideDeducts(ByVal d As PanelDims, ByVal isLeft As Boolean)
+    Private Sub ApplySideDeducts(ByVal d As PanelDims, ByVal isLeft As Boolean, ByVal thresholdDeduct As Single, ByVal topDeduct As Single)
         Dim panels() As PanelDims = sidePanels(isLeft)
         Dim index As Integer = d.pIndex
         Dim isThick As Boolean = d.pThick = 0.5
@@ -238,9 +237,7 @@ Module mHybridGlassCalc
         If index > 0 Then miterBack = cornerAdd(panels(index).sMiter, post1, doorMiter, isThick, True)
         If index < UBound(panels) AndAlso panels(index + 1) IsNot Nothing Then overLap = cornerAdd(panels(index + 1).sMiter, post2, farMiter, isThick, False)
 
-        Dim thresholdDeduct As Single = panelThresholdDeduct()
         Dim bottomDeduct As Single = mPacificGlassCalculation.panelBottomDeduct
-        Dim topDeduct As Single = panelTopDeduct()
         If isButtressPanel(d.pType) Then
             gWidth = d.pSeat1
             gSeat1 = d.pSeat2
