@@ -394,7 +394,7 @@ Public Class cDrawTransom
     ReadOnly Property nonStd_Cutouts As Integer
         Get
             Dim ct As Integer = 0
-            For d = 0 To UBound(Cutouts)
+            For d As Integer = 0 To UBound(Cutouts)
                 Dim detail As String = Cutouts(d).Detail
                 Dim stnd As Boolean = isStandardCutoutDetail(detail, getCutoutDetails(detail))
                 If Not stnd Then ct += 1

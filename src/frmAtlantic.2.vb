@@ -11,6 +11,10 @@ Partial Public Class frmAtlantic
     Friend WithEvents cmbBaseR As ComboBox
 
     Dim frmLoaded As Boolean
+    ''' <summary>
+    ''' False when the configuration was refused at open: FormClosing then skips save and release.
+    ''' </summary>
+    Dim logoutOnClose As Boolean = True
     Dim mouseD As Point, wheelP As Integer, oldHeight As String
     Dim unit As String
     Public doorTBar As mShowerUnit.TbarParam

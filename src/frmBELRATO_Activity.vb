@@ -182,7 +182,7 @@ Public Class frmBELRATO_Activity
         ' Per-day blocks appear when the range has at least two dates, or when any filter is set,
         ' even for a single day.
         If UBound(dates) > 0 Or (sCreated <> "All" Or sEvent <> "All") Then
-            For d = 0 To UBound(dates)
+            For d As Integer = 0 To UBound(dates)
                 If sCreated = "All" And sEvent = "All" Then
                     itms = belratoLoadActivityEventSummary(cmbFacility.Text, dates(d, 0), dates(d, 0))
                 Else

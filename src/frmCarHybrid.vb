@@ -1,5 +1,6 @@
 Partial Public Class frmCarHybrid
     Inherits System.Windows.Forms.Form
+    Dim logoutOnClose As Boolean = True
 
     Friend WithEvents ckFabDoor As CheckBox
     Friend WithEvents lblLev As Label

@@ -3,6 +3,7 @@ Imports QE_Creator.mCaribbean
 Imports QE_Creator.mDataSQL
 Partial Public Class frmCaribbean
     Inherits System.Windows.Forms.Form
+    Dim logoutOnClose As Boolean = True
 
     Friend WithEvents cmbBaseL As System.Windows.Forms.ComboBox
     Friend WithEvents Label4 As System.Windows.Forms.Label

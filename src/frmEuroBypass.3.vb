@@ -526,7 +526,7 @@ exitsub:
 
         Dim rh As Double
 
-        rh = txtDH.Text - mGulfGlassCalc.doorHeightDeduct()
+        rh = txtDH.Text - mEuroBypassGlassCalc.doorHeightDeduct()
         ' Above 79.5625 the handle height is fixed at half of that. Otherwise it is half the
         ' height after the deduction, so 70 gives 35. A value of zero or less leaves txtPB
         ' unchanged.
@@ -540,14 +540,14 @@ exitsub:
         ' No handle, bar or hole puts the edge distance at 0. A towel bar is centered on the
         ' panel: (half width - doorWidthDeduct - bar length) / 2. A handle goes 3 from the edge.
         If txtPSL.Text = "0" And txtTBL.Text = "0" And cmbHoleL.Text = "0" Then txtPEL.Text = 0 Else _
-                If Not dbl(txtTBL.Text) = 0 Then txtPEL.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2)) - mGulfGlassCalc.doorWidthDeduct() - txtTBL.Text) / 2) Else _
+                If Not dbl(txtTBL.Text) = 0 Then txtPEL.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2)) - mEuroBypassGlassCalc.doorWidthDeduct() - txtTBL.Text) / 2) Else _
                  txtPEL.Text = 3
 
         If txtPSR.Text = "0" And txtTBR.Text = "0" And cmbHoleR.Text = "0" Then
             txtPER.Text = 0
         Else
             If Not dbl(txtTBR.Text) = 0 Then
-                txtPER.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2)) - mGulfGlassCalc.doorWidthDeduct() - txtTBR.Text) / 2)
+                txtPER.Text = RoundUp16(((RoundUp16(dbl(txtDW.Text) / 2)) - mEuroBypassGlassCalc.doorWidthDeduct() - txtTBR.Text) / 2)
             Else
                 txtPER.Text = 3
             End If

@@ -1,5 +1,6 @@
 Partial Public Class frmEuroBypass
     Inherits System.Windows.Forms.Form
+    Dim logoutOnClose As Boolean = True
 
     Friend WithEvents Label17 As Label
     Friend WithEvents lblQty As Label

@@ -69,7 +69,7 @@ Partial Public Class frmEuroGlide
         Dim unitCenterHandle As Double
 
         'Re-Calculate center Handle (unitCenterHandle(1,0))
-        unitDoorHeight = CDbl(txtDH.Text) - mGulfGlassCalc.doorHeightDeduct()
+        unitDoorHeight = CDbl(txtDH.Text) - mEuroGlideGlassCalc.doorHeightDeduct()
         If unitDoorHeight > 79.5625 Then
             txtPB.Text = RoundUp16(39.78125)
         ElseIf unitDoorHeight > 0 Then

@@ -3,6 +3,7 @@ Imports QE_Creator.mShowerUnit
 
 Partial Public Class frmEuroGlide
     Inherits System.Windows.Forms.Form
+    Dim logoutOnClose As Boolean = True
 
     Private mouseD As Point
     Private wheelP As Integer

@@ -88,7 +88,7 @@ Public Class frmGlassDetail
             loading = False
         End If
         If reviewList IsNot Nothing Then
-            For d = 0 To reviewList.Count - 1
+            For d As Integer = 0 To reviewList.Count - 1
                 ' Collects every review entry with the same serial and item as the entry at
                 ' ListIndex. ListIndex must therefore be a valid index whenever reviewList is set.
                 If reviewList(d).serial = reviewList(ListIndex).serial And reviewList(d).Item = reviewList(ListIndex).Item Then

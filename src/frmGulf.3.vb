@@ -384,7 +384,7 @@ Partial Public Class frmGulf
         With m3dPanel.Camera
             .PictureBoxName = PB1.Name
             ' GBuf draws into Bmp off screen, while Hdl draws straight onto PB1.
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
             .GBuf = Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics
             .FOV = 500

@@ -2,6 +2,10 @@ Partial Public Class frmHybrid
     Inherits System.Windows.Forms.Form
 
     Private frmLoaded As Boolean
+    ''' <summary>
+    ''' False when the configuration was refused at open: FormClosing then skips save and release.
+    ''' </summary>
+    Private logoutOnClose As Boolean = True
     Private Function HingeLocation() As iLoc
         ' Hinges go on the side opposite the handle.
         Return IIf(ckHandleLeft.Checked, iLoc.iRight, iLoc.iLeft)
@@ -552,7 +556,7 @@ Partial Public Class frmHybrid
             If tBuilder.Text.Trim = "" Then sError &= "! Builder & Lot Information required" & vbNewLine
         End If
 
-        If mPacificPartsCalculation.hasMissingPart Then sNotice &= "! BOM has missing part" & vbNewLine
+        If mHeavyPartsCalculation.hasMissingPart Then sNotice &= "! BOM has missing part" & vbNewLine
         If ComingSoon <> "" Then sNotice &= "! Part cannot be used : " & ComingSoon & vbNewLine
         If SupplyIssue <> "" Then sNotice &= "! Supply Chain Issue : " & SupplyIssue & vbNewLine & "  Check ETA calculator for recommended alternatives" & vbNewLine
 
@@ -664,7 +668,7 @@ Partial Public Class frmHybrid
     ''' the base height plus the door deduction.
     ''' </summary>
     Private Sub cmbStock_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles cmbStock.DropDown
-        Dim deductDoor As Single = IIf(dbl(txtUH.Text) > dbl(txtDH.Text), mAtlanticGlassCalc.doorHeightDeduct(1, 2), mAtlanticGlassCalc.doorHeightDeduct(1, 1))
+        Dim deductDoor As Single = IIf(dbl(txtUH.Text) > dbl(txtDH.Text), mHybridGlassCalc.doorHeightDeduct(1, 2), mHybridGlassCalc.doorHeightDeduct(1, 1))
         cmbStock.Items.Clear()
         If optGLColor = "Clear" AndAlso dbl(txtTB.Text) = 0 AndAlso dbl(txtPS.Text) = 6 Then
             cmbStock.Items.Add("30 x " & Frac(67.75 + deductDoor))
@@ -714,7 +718,7 @@ Partial Public Class frmHybrid
     ''' 79.5625.
     ''' </summary>
     Public Function centerHandle() As Double
-        Dim ht As Double = dbl(txtDH.Text) - mAtlanticGlassCalc.doorHeightDeduct(dbl(txtDH.Text), dbl(txtUH.Text))
+        Dim ht As Double = dbl(txtDH.Text) - mHybridGlassCalc.doorHeightDeduct(dbl(txtDH.Text), dbl(txtUH.Text))
         If ht > 79.5625 Then
             Return RoundUp16(79.5625 / 2) - dbl(txtPS.Text) / 2
         ElseIf ht > 0 Then

@@ -164,10 +164,10 @@ Partial Public Class frmHybrid
             ssSerial.Text = SerialNum
             Dim sFile As String = tmpPath & SerialNum.ToString & ".xml"
             MyOrder = dbConfig(SerialNum)
-            ' A configuration that is Issued and has a value in MyOrder(80) is closed before it is
+            ' A configuration that is Submitted and has a value in MyOrder(80) is closed before it is
             ' marked active. Setting logoutOnClose to False keeps FormClosing from saving it or
             ' calling dbConfigInactive on it.
-            If MyOrder(80) <> "" And MyOrder(2) = ConfigStatus.Issued Then
+            If MyOrder(80) <> "" And MyOrder(2) = ConfigStatus.Submitted Then
                 Dim sMsg = $"{MyOrder(80)} is in this configuration{vbCrLf}{vbCrLf}OK - Close this config"
                 Dim response = MsgBox(sMsg)
                 If response = MsgBoxResult.Ok Then
@@ -320,7 +320,7 @@ Partial Public Class frmHybrid
         order(0) = serial
         order(4) = tCust1.Text
         order(3) = tLoc.Text
-        order(2) = ConfigStatus.InProcess
+        order(2) = ConfigStatus.Initiated
         order(5) = ""
         order(6) = ""
         order(15) = ""
@@ -360,7 +360,7 @@ Partial Public Class frmHybrid
             btnNew.Enabled = False
             mnuNew.Visible = False
             mnuToDirect.Visible = False
-        ElseIf MyOrder(2) = ConfigStatus.InProcess OrElse allowChangeAfterOrder() Then
+        ElseIf MyOrder(2) = ConfigStatus.Initiated OrElse allowChangeAfterOrder() Then
             OK_toMaintain = True
         ElseIf MyOrder(2) = ConfigStatus.Ordered And RoleIsAdmin() Then
             OK_toMaintain = True
@@ -394,7 +394,7 @@ Partial Public Class frmHybrid
                 StatusOK_toSubmit = False
             End If
         Else
-            If MyOrder(2) = ConfigStatus.InProcess Or MyOrder(2) = ConfigStatus.Saved Then
+            If MyOrder(2) = ConfigStatus.Initiated Or MyOrder(2) = ConfigStatus.Quoted Then
                 StatusOK_toSubmit = True
                 If Not RoleIsCustomerCanSubmit() Then StatusOK_toSubmit = False
             Else

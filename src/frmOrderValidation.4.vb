@@ -520,6 +520,12 @@ Partial Public Class frmOrderValidation
             Return ""
         End If
     End Function
+    Private Function hasClampsOnBottom() As Boolean
+        Return mPacific.atBtm = m3dPanel.PanelStyles.Clamp
+    End Function
+    Private Function hasClampsOnWall() As Boolean
+        Return mPacific.atWall = m3dPanel.PanelStyles.Clamp
+    End Function
 
 
 #End Region

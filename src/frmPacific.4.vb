@@ -13,6 +13,7 @@ Partial Public Class frmPacific
     Friend WithEvents ckFabDoor As System.Windows.Forms.CheckBox
 
     Dim frmLoaded As Boolean
+    Dim logoutOnClose As Boolean
     Dim wheelP As Integer
 
     ''' <summary>

@@ -409,9 +409,9 @@ Partial Public Class frmPacific
             ' These dummy heights stand in for down and up height, as centerHandle passes them.
             ' (1, 2) gets the deduction for a door whose up height is above its down height, and
             ' (1, 1) the one for equal heights.
-            iInch = doorHeightDeduct(1, 2)
+            iInch = mPacificGlassCalculation.doorHeightDeduct(1, 2)
         Else
-            iInch = doorHeightDeduct(1, 1)
+            iInch = mPacificGlassCalculation.doorHeightDeduct(1, 1)
         End If
 
         cmbStock.Items.Clear()
@@ -526,7 +526,7 @@ Partial Public Class frmPacific
         Dim iPull, iExt, iPH As Double
         ' The deduction depends on both heights, so a transom step (up above down) changes where
         ' the handle is centred.
-        iExt = doorHeightDeduct(txtDH.Text, txtUH.Text)
+        iExt = mPacificGlassCalculation.doorHeightDeduct(txtDH.Text, txtUH.Text)
         iPull = txtDH.Text - iExt
         'read the value of txtPS.text - handle width of the pull
         'if the door (overall) is 20 + then set the handle on the 20" level

@@ -467,7 +467,7 @@ Partial Public Class frmPacific
         Dim Filename As String = ""
 
         If pdf = mPdfCreate.pdfs.Load Then
-            Filename = CreateLoadSheet(SerialNum, i, c1, tPO.Text, tBuilder.Text, d, mp, m, PB1.Image, unitBOM, t, myactiveEpoxys, nt, 1)
+            Filename = mPdfCreate.CreateLoadSheet(SerialNum, i, c1, tPO.Text, tBuilder.Text, d, mp, m, PB1.Image, unitBOM, t, myactiveEpoxys, nt, 1)
         ElseIf pdf = mPdfCreate.pdfs.Prod Then
             Filename = CreateProdSheet(SerialNum, i, c1, tPO.Text, tBuilder.Text, d, mp, m, PB1.Image, unitBOM, t, myactiveEpoxys, nt, 0, False, False)
         ElseIf pdf = mPdfCreate.pdfs.Glass Then

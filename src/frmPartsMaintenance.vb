@@ -146,7 +146,7 @@ Public Class frmPartsMaintenance
         Dim originalID As String = ""
         Dim filePath As String = ""
 
-        Dim fd As Microsoft.Win32.OpenFileDialog = New Microsoft.Win32.OpenFileDialog()
+        Dim fd As OpenFileDialog = New OpenFileDialog()
         fd.Filter = "CSV Data|*.csv"
         fd.Title = "Select File"
         fd.ShowDialog()

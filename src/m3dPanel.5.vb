@@ -522,6 +522,58 @@ Partial Public Module m3dPanel
         If hasTransom() Then t += 1
         Return t
     End Function
+    Private Function sidePanels(ByVal side() As PanelDims) As IEnumerable(Of PanelDims)
+        If side Is Nothing Then Return New PanelDims() {}
+        Return side.Where(Function(p) p IsNot Nothing)
+    End Function
+    Public Function hasNotchedPanelL() As Boolean
+        Return sidePanels(LeftPanel).Any(Function(p) isNotchPanel(p.pType))
+    End Function
+    Public Function hasNotchedPanelR() As Boolean
+        Return sidePanels(RightPanel).Any(Function(p) isNotchPanel(p.pType))
+    End Function
+    Public Function hasNotchedPanel() As Boolean
+        Return hasNotchedPanelL() OrElse hasNotchedPanelR()
+    End Function
+    Public Function hasButtressPanel() As Boolean
+        Return sidePanels(LeftPanel).Concat(sidePanels(RightPanel)).Any(Function(p) isButtressPanel(p.pType))
+    End Function
+    ''' <summary>
+    ''' A side panel set at an angle (not 0 or 180).
+    ''' </summary>
+    Public Function hasReturnPanel() As Boolean
+        Return sidePanels(LeftPanel).Concat(sidePanels(RightPanel)).Any(Function(p) Not isInline(p.pAngle))
+    End Function
+    ''' <summary>
+    ''' A side panel whose bottom (levelL1) or top (levelS1) outage is set to other than Level.
+    ''' </summary>
+    Public Function panelsHaveBaseOrTopOutage() As Boolean
+        Return sidePanels(LeftPanel).Concat(sidePanels(RightPanel)).Any(
+            Function(p) (p.levelL1 <> "" AndAlso p.levelL1 <> "Level") OrElse (p.levelS1 <> "" AndAlso p.levelS1 <> "Level"))
+    End Function
+    ''' <summary>
+    ''' The first panel of each side starts at the height the add-panel forms give it: the unit
+    ''' height, on the right raised by the bottom less the top level, less its own rise for a half
+    ''' (buttress or level) panel. A panel lower than that was added before the height was raised.
+    ''' </summary>
+    Public Function validatePanelHeights(ByVal height As String, ByVal levelBtm As String, ByVal levelTop As String) As String
+        Dim s As String = ""
+        Dim h As Single = dbl(height)
+        If h <= 0 Then Return s
+        For Each side In {LeftPanel, RightPanel}
+            If side Is Nothing OrElse side(0) Is Nothing Then Continue For
+            With side(0)
+                Dim start As Single = .pHeight
+                If isButtressPanel(.pType) Or isLevelPanel(.pType) Then start += .pRise1
+                Dim expect As Single = h
+                If .pLocation = iLoc.iRight Then expect += levVal(levelBtm) - levVal(levelTop)
+                If start < expect - 1 / 32 Then
+                    s &= String.Format("! {0} panel height {1} is under the unit height {2}. Edit the panel", IIf(side Is LeftPanel, "Left", "Right"), Frac(start), Frac(expect)) & vbNewLine
+                End If
+            End With
+        Next
+        Return s
+    End Function
     ''' <summary>
     ''' Only the first character is tested. Prefixes other than the six listed fall through to the
     ''' default False.

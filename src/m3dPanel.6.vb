@@ -295,8 +295,9 @@ Partial Public Module m3dPanel
         MB
         BB
         SB
+        MG
         ''' <summary>
-        ''' PS and BS are both 8 and compare equal. Values from PC onward run 20 to 25.
+        ''' PS and BS are both 8 and compare equal. Values from PC onward run 20 to 26.
         ''' </summary>
         PS = 8
         BS = 8
@@ -306,6 +307,7 @@ Partial Public Module m3dPanel
         PCSB
         PCWH
         PCOWC
+        PCWV
     End Enum
     Public Enum panelTypes
         Door
@@ -332,6 +334,7 @@ Partial Public Module m3dPanel
         Zclip
         bThold
         wJamb
+        tall
     End Enum
     Public Enum LeftRight
         ''' <summary>

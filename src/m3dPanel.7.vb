@@ -75,6 +75,39 @@ Partial Public Module m3dPanel
         wallChannels(ishower, ipanel)
     End Sub
 
+    ''' <summary>
+    ''' Atlantic semi-frameless door: the hinge jamb outside its hinge edge; on the other edge a
+    ''' strike jamb when the strike stands on the jamb (Standard or poly strike jamb) and the
+    ''' folded pull along the glass when the door has no C-pull (folded).
+    ''' </summary>
+    Sub setSemi_FL_HingeDetail(ByRef ishower As tShower, ByRef door As PanelDims, folded As Boolean, strikeOpt As Integer)
+        If door Is Nothing Then Exit Sub
+        Dim hingeRight As Boolean = door.mHingeLocation = iLoc.iDoorRight
+        doorEdgeRail(ishower, door, hingeRight, -chnH)
+        If strikeOpt = mAtlantic.AtlStrikeOpts.Standard OrElse strikeOpt = mAtlantic.AtlStrikeOpts.PolyStrikeJamb Then doorEdgeRail(ishower, door, Not hingeRight, -chnH)
+        If folded Then doorEdgeRail(ishower, door, Not hingeRight, chnH)
+    End Sub
+    ''' <summary>
+    ''' Atlantic framed door: the hinge jamb outside its hinge edge and the frame round the glass,
+    ''' twice as deep on the strike edge where it is folded into the pull.
+    ''' </summary>
+    Sub setFramed_HingeDetail(ByRef ishower As tShower, ByRef door As PanelDims, folded As Boolean)
+        If door Is Nothing Then Exit Sub
+        Dim hingeRight As Boolean = door.mHingeLocation = iLoc.iDoorRight
+        doorEdgeRail(ishower, door, hingeRight, -chnH)
+        doorEdgeRail(ishower, door, hingeRight, chnH)
+        doorEdgeRail(ishower, door, Not hingeRight, IIf(folded, 2 * chnH, chnH))
+        addEdgeRail(ishower, door, 1, 2, 0, -chnH)
+        addEdgeRail(ishower, door, 0, lastCorner(door), 0, chnH)
+    End Sub
+    ''' <summary>
+    ''' A rail on the left (corners 0-1) or right (3-2) edge of a door, depth into the glass when
+    ''' positive and out from it when negative.
+    ''' </summary>
+    Private Sub doorEdgeRail(ByRef ishower As tShower, ByVal door As PanelDims, rightEdge As Boolean, depth As Single)
+        If rightEdge Then addEdgeRail(ishower, door, 3, 2, -depth, 0) Else addEdgeRail(ishower, door, 0, 1, depth, 0)
+    End Sub
+
     Private Function lastCorner(ByVal ipanel As PanelDims) As Integer
         If ipanel.pane.X Is Nothing Then Return 0
         Return UBound(ipanel.pane.X)

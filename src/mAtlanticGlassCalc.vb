@@ -601,4 +601,14 @@ Module mAtlanticGlassCalc
 
     End Sub
 
+    Private Sub SetLeftPanelCommon(pnl As Object, d As PanelDims)
+        Dim edge As edgeWork
+        ApplyLeftDeducts(d, edge)
+        SetSidePanel(pnl, d, edge, thisHingeLoc(d), gWidth, gHeight, glevel1)
+    End Sub
+    Private Sub SetRightPanelCommon(pnl As Object, d As PanelDims)
+        Dim edge As edgeWork
+        ApplyRightDeducts(d, edge)
+        SetSidePanel(pnl, d, edge, thisHingeLoc(d), gWidth, gHeight, glevel1)
+    End Sub
 End Module

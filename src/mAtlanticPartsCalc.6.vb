@@ -107,15 +107,15 @@ Partial Module mAtlanticPartsCalc
         Return "156-"
     End Function
     ''' <summary>Header and full curb base (threshold with weep holes).</summary>
-    Friend Function E_HEF() As String
+    Private Function E_HEF() As String
         Return "E-HEF-" & stockLen()
     End Function
     ''' <summary>Channel H post between panels.</summary>
-    Friend Function E_CHP() As String
+    Private Function E_CHP() As String
         Return "E-CHP-" & stockLen()
     End Function
     ''' <summary>Wall jamb.</summary>
-    Friend Function E_WJ() As String
+    Private Function E_WJ() As String
         Return "E-WJ-" & stockLen()
     End Function
     ''' <summary>Strike/hinge jamb of the door.</summary>
@@ -279,6 +279,76 @@ Partial Module mAtlanticPartsCalc
         If t Is GetType(cDrawRightDbl) Then p.glassLite.gType = gTypes.RightDouble
     End Sub
 
+    ''' <summary>
+    ''' The Atlantic framing of the panels, for a series that frames its panels the Atlantic way
+    ''' (the Caribbean): header and full curb base with the snap fill over the door opening, curb
+    ''' leveler, posts, jambs, buttress thresholds, beauty bars and bead, then screws, set-on stops,
+    ''' towel bars, wall brackets, setting blocks and the sub box, into Hardware as setHardwareItems
+    ''' bills them (prc gathers the rip grid price). doorWidth is the opening the snap fill spans,
+    ''' doorStops the set-on stops the door takes, cPullBox sends the unit in the 4x6 sub box.
+    ''' </summary>
+    Friend Sub setFramingItems(doorWidth As Single, doorStops As Integer, cPullBox As Boolean, ByRef prc As Double)
+        clearCutLists()
+        If AtlTopOpt = AtlTopOpts.Header Then
+            calculateHeader()
+            setBomList(headers, E_HEF(), prc, "HEADER")
+            If AtlStrikeOpt <> AtlStrikeOpts.PolyStrikeHead Then _S_Fill.Add(itm(doorWidth, "", "", ""))
+        End If
+        If AtlCurbOpt = AtlCurbOpts.Full Then
+            calculateThreshold()
+            setBomList(tholds, E_HEF(), prc, "BASE w/Weep Holes")
+            _S_Fill.Add(itm(doorWidth, "", "", ""))
+        End If
+        setBomList(_S_Fill, "E-SF-126-", prc)
+        If curbLeveler Then
+            Dim riplen As Double = LevelOpening(If(DoorPanel Is Nothing, "0", CStr(DoorPanel.pWidth)))
+            If HeaderFab = hdrFab.Plus2Mitered Then riplen += 2
+            hasRip = True
+            addBomItem(Hardware, "E-BB-144-" & colorSuffixAtl(), toFT2(riplen), 0, $" **Rip Beauty Bar 0 to {curbLevelVal} as Curb Leveler", "- " & Frac(riplen), True)
+            prc += getGridPrice("APNL_+_RIP")
+        End If
+
+        calculatePosts()
+        calculateButtressThold()
+        calculateBaseWallChannel()
+        setBomList(_W_Jamb, E_WJ(), prc)
+        setBomList(_H_Post, E_CHP(), prc)
+        setBomList(_S_Jamb, "E-ILS-", prc)
+        setBomList(_AD_Post, "E-AP-168-", prc)
+        setBomList(_AD_Post, "E-APR-168-", prc)
+        setBomList(_35_Post, "E-135P-168-", prc)
+        setBomList(_90_Snap, "E-90SP-156-", prc)
+        If BeautyBar2 Then
+            addBomItem(Hardware, "E-BB-144-" & colorSuffixAtl(), toFT2(BB_length) * 2, prc, "", "- 2@ " & Frac(BB_length), True)
+            addBomItem(Hardware, E_WJ() & colorSuffixAtl(), 0.25, prc, "", "- 2@ " & Frac(1.1875) & " -Beauty Bar Ceiling mount", True)
+        ElseIf BeautyBar Then
+            addBomItem(Hardware, "E-BB-144-" & colorSuffixAtl(), toFT2(BB_length), prc, "", "- " & Frac(BB_length), True)
+            addBomItem(Hardware, E_WJ() & colorSuffixAtl(), 0.125, prc, "", "- " & Frac(1.1875) & " -Beauty Bar Ceiling mount", True)
+        End If
+        setBomList(_B_Thold, "E-BTH-156-", prc)
+        addBomItem(Hardware, H_PanelBead(), toFT0(vinyl_H) * 2, prc, "", "- " & toFT0(vinyl_H) * 2 & "ft", True)
+        addBomItem(Hardware, V4_PanelBead(), toFT0(vinyl_V14), prc, "", "- " & toFT0(vinyl_V14) & "ft", True)
+        addBomItem(Hardware, V3_PanelBead(), toFT0(vinyl_V36), prc, "", "- " & toFT0(vinyl_V36) & "ft", True)
+
+        calcScrews()
+        addBomItem(Hardware, "M-A-BA", screws, prc, "", "", True)
+        addBomItem(Hardware, "M-S-ES", screws, prc, "", "", True)
+        Dim setonstop As Integer = IIf(AtlTopOpt = AtlTopOpts.Header, Shower.pDims.Length + 1, 0) + doorStops
+        addBomItem(Hardware, "M-S-STHS", setonstop, prc, "", "", True)
+        addBomItem(Hardware, "HA-18SMTB" & colorSuffixAtl(True), count18SM(True), prc, "", "", True)
+        addBomItem(Hardware, "HA-24SMTB" & colorSuffixAtl(True), count24SM(True), prc, "", "", True)
+        addBomItem(Hardware, "HA-24BTBSW" & colorSuffixAtl(True), count24BTB(True), prc, "", "", True)
+        addBomItem(Hardware, "M-HB90", bracket90, prc, "", "", True)
+        addBomItem(Hardware, "M-HB135", bracket135, prc, "", "", True)
+        addBomItem(Hardware, "M-HBADJ", bracketAdj, prc, "", "", True)
+        addBomItem(Hardware, "M-S-FDSS", (bracket90 + bracket135 + bracketAdj) * 4, prc, "", "", True)
+        addBomItem(Hardware, "M-SB-14", settingBlock_14, prc, "", "", True)
+        addBomItem(Hardware, "M-SB-18", settingBlock_18, prc, "", "", True)
+        Dim box As String = IIf(cPullBox, "4X6", "4X4")
+        addBomItem(Hardware, "M-SUB" & box & "X76", 1, prc, "", "", True, "X")
+        If capLength > 0 Or ((BeautyBar Or BeautyBar2) And BB_length > 76) Then addBomItem(Hardware, "M-" & box & "CAP", 1, prc, "", "", True, "X")
+    End Sub
+
 #Region " grid prices "
     ''' <summary>
     ''' The door's grid price: its shape (A36 framed, A14 semi-frameless) by size and colour, then
@@ -397,7 +467,7 @@ Partial Module mAtlanticPartsCalc
         Return temp
     End Function
 
-    Private Function gridColor() As String
+    Friend Function gridColor() As String
         If optHDColor = "Silver" Then Return "SL"
         If optHDColor = "Brushed Nickel" Then Return "BN"
         If optHDColor = "Dark Anodized" Then Return "DA"
@@ -405,7 +475,7 @@ Partial Module mAtlanticPartsCalc
         If optHDColor = "PC White" Or optHDColor = "PC Old World Copper" Or optHDColor = "PC Matte Black" Then Return "PC"
         Return ""
     End Function
-    Private Function gridGlass() As String
+    Friend Function gridGlass() As String
         If optGLColor = "Clear" Then Return "CLR"
         If optGLColor = "Low Iron" Then Return "LOWE"
         If optGLColor = "Aquatex" Then Return "OBS"

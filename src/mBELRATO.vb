@@ -85,6 +85,7 @@ Module mBELRATO
         Dept = 2
         Mach = 3
         User = 4
+        Admin = 5
     End Enum
 
     ''' <summary>

@@ -577,6 +577,12 @@ Partial Module mDataSQL
         Return False
     End Function
 
+    ''' <summary>
+    ''' In-house users who manage projects (tbl_users.projects set).
+    ''' </summary>
+    Public Function RoleIsProductManager() As Boolean
+        Return RoleIsInhouse() AndAlso MyUser(UserData.Projects) = "1"
+    End Function
     Public Function RoleIsCustomerCanSubmit() As Boolean
         If MyUser(4) = UserRole.CustomerList Then Return True
         If MyUser(4) = UserRole.CustomerNet Then Return True

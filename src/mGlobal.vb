@@ -75,6 +75,15 @@ Public Module mGlobal
             Return RoleIsInhouse()
         End Get
     End Property
+    ''' <summary>
+    ''' An ordered configuration stays open to an admin or CSR until production has started on it
+    ''' (ConfigData.built still blank).
+    ''' </summary>
+    Public Function allowChangeAfterOrder() As Boolean
+        If MyOrder Is Nothing OrElse MyOrder.Length <= ConfigData.built Then Return False
+        If dbl(MyOrder(ConfigData.Status)) <> ConfigStatus.Ordered Then Return False
+        Return (RoleIsAdmin() OrElse RoleIsCSR()) AndAlso Trim(MyOrder(ConfigData.built)) = ""
+    End Function
 
     ''' <summary>
     ''' Base address of the help documents; appSettings "docUrl", else the program folder.
@@ -674,6 +683,17 @@ Public Module mGlobal
             End If
         Next
     End Sub
+    ''' <summary>
+    ''' Largest lite the glass is made in, as frmHeavy checks its door: Rain up to 84", every other
+    ''' glass up to 126", either side. "" when the lite fits.
+    ''' </summary>
+    Public Function GlassCapacityFeedback(ByVal width As Double, ByVal height As Double, ByVal color As String, ByVal thick As String) As String
+        Dim max As Integer = If(color = "Rain", 84, 126)
+        Dim s As String = ""
+        If height > max Then s &= "! Glass height exceeded for " & thick & " " & color & " glass. Max Height = " & max & vbNewLine
+        If width > max Then s &= "! Glass width exceeded for " & thick & " " & color & " glass. Max Width = " & max & vbNewLine
+        Return s
+    End Function
     ''' <summary>
     ''' Lites over 75 x 75 do not fit the truck decks.
     ''' </summary>

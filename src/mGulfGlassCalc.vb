@@ -452,4 +452,14 @@ Module mGulfGlassCalc
             panelEdge = edgeWork.Swiped
         End If
     End Sub
+    Private Sub SetLeftPanelCommon(pnl As Object, d As PanelDims)
+        Dim edge As edgeWork
+        ApplyLeftDeducts(d, edge)
+        SetSidePanel(pnl, d, edge, CType(d.mHingeLocation, PanelEdges), gWidth, gHeight, glevel1)
+    End Sub
+    Private Sub SetRightPanelCommon(pnl As Object, d As PanelDims)
+        Dim edge As edgeWork
+        ApplyRightDeducts(d, edge)
+        SetSidePanel(pnl, d, edge, CType(d.mHingeLocation, PanelEdges), gWidth, gHeight, glevel1)
+    End Sub
 End Module

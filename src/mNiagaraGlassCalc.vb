@@ -167,4 +167,12 @@ Partial Module mNiagaraGlassCalc
         gWidth = d.pWidth
         gHeight = d.pHeight - botDeduct - topDeduct
     End Sub
+    Private Sub SetLeftPanelCommon(pnl As Object, d As m3dPanel.PanelDims)
+        ApplyLeftDeducts(d)
+        SetSidePanel(pnl, d, mShowerUnit.edgeWork.Polished, thisHingeLoc(d), gWidth, gHeight, 0)
+    End Sub
+    Private Sub SetRightPanelCommon(pnl As Object, d As m3dPanel.PanelDims)
+        ApplyRightDeducts(d)
+        SetSidePanel(pnl, d, mShowerUnit.edgeWork.Polished, thisHingeLoc(d), gWidth, gHeight, 0)
+    End Sub
 End Module

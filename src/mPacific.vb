@@ -50,6 +50,10 @@ Public Module mPacific
     Public optCompressClip As Boolean = False
     Public optExcludeHinge As Boolean = False
     Public optCustDoor As Boolean = False
+    Public optCustHinge As Boolean = False
+    Public optCustChannel As Boolean = False
+    Public optAltClamps As Boolean = False
+    Public optGTG180 As GTG180Options = GTG180Options.Operable
     Public optStockDoortoTempering As Boolean = False
     Public overrideMounting As Boolean = False
     Public optSettingBlock As settingBlocks = settingBlocks.oneEighth
@@ -110,6 +114,8 @@ Public Module mPacific
     Public dedBtmP As Object = "7/16"
     Public dedStr As String = "3/16"
     Public dedTop As String = "3/16"
+    Public dedFrn As String = "1/8"
+    Public minOutage As String = "1/8"
     Public dedHS As String = "0"
     Public dedSL As String = "0"
     Public dedSW As String = "1/16"
@@ -200,12 +206,14 @@ Public Module mPacific
         custPull
         custTbar
         custCombo
+        NoDoor
     End Enum
     Public Enum DrTypes
         Hinge
         Pivot
         Framed
         SemiFL
+        NoFabPivot
     End Enum
     Public Enum GLKD
         Complete
@@ -266,6 +274,14 @@ Public Module mPacific
         Clamp
         Clips
         None
+    End Enum
+    ''' <summary>
+    ''' The 180 degree glass-to-glass clamps: fixed or operable (cutoutDetails GTG_180_Fixed or
+    ''' GTG_180_Oper).
+    ''' </summary>
+    Public Enum GTG180Options
+        Fixed
+        Operable
     End Enum
     Public Enum settingBlocks
         oneEighth
@@ -579,6 +595,7 @@ Public Module mPacific
         If c = "Matte Black" Then Return m3dPanel.pHdColor.MB
         If c = "Brushed Bronze" Then Return m3dPanel.pHdColor.BB
         If c = "Satin Brass" Then Return m3dPanel.pHdColor.SB
+        If c = "Modern Gold" Then Return m3dPanel.pHdColor.MG
         If c = "Powder Coat" Then Return m3dPanel.pHdColor.PC
         If c = "PC Matte Black" Then Return m3dPanel.pHdColor.PCMB
         If c = "PC Brushed Bronze" Then Return m3dPanel.pHdColor.PCBB
@@ -1846,6 +1863,21 @@ Public Module mPacific
             End If
         End If
         Return False
+    End Function
+    ''' <summary>
+    ''' The transom over the door ends on a return: the first panel of either side meets the door
+    ''' at an angle.
+    ''' </summary>
+    Public Function meetsReturnPanel() As Boolean
+        If LeftPanel(0) IsNot Nothing AndAlso Not isInline(LeftPanel(0).pAngle) Then Return True
+        If RightPanel(0) IsNot Nothing AndAlso Not isInline(RightPanel(0).pAngle) Then Return True
+        Return False
+    End Function
+    ''' <summary>
+    ''' The hinge detent is made for the house hinges only, not for hinges the customer supplies.
+    ''' </summary>
+    Public Function Detent_non_QE_Hinges() As Boolean
+        Return optDetentHinge AndAlso optCustHinge AndAlso Not noDoor
     End Function
     Public Function doorStrikesWall() As Boolean
         If optHandleLocation = m3dPanel.iLoc.iLeft Then

@@ -323,8 +323,8 @@ Module mPacificGlassCalculation
     ''' </summary>
     Private Function doorStrikeDeduct() As Single
         doorStrikeDeduct = Decm(dedStr)
-        If optDoorStriker <> sealOpt.None Then doorStrikeDeduct += Decm(dedSL)
-        If optHingeSeal <> sealOpt.None Then doorStrikeDeduct += Decm(dedHS)
+        If optDoorStriker <> sealOpt.noSeal Then doorStrikeDeduct += Decm(dedSL)
+        If optHingeSeal <> sealOpt.noSeal Then doorStrikeDeduct += Decm(dedHS)
 
         If (optDoorStriker = sealOpt.metal_JMS) Then
             doorStrikeDeduct += Decm("1/4")
@@ -1186,4 +1186,18 @@ Module mPacificGlassCalculation
 
     End Function
 
+    Private Sub SetLeftPanelCommon(pnl As Object, d As PanelDims)
+        ReadLeftMiters(d)
+        ApplyLeftDeducts(d)
+        SetSidePanel(pnl, d, edgeWork.Polished, thisHingeLoc(d), gWidth, gHeight, glevel1)
+        pnl.MiterL = lMiter
+        pnl.MiterR = rMiter
+    End Sub
+    Private Sub SetRightPanelCommon(pnl As Object, d As PanelDims)
+        ReadRightMiters(d)
+        ApplyRightDeducts(d)
+        SetSidePanel(pnl, d, edgeWork.Polished, thisHingeLoc(d), gWidth, gHeight, glevel1)
+        pnl.MiterL = lMiter
+        pnl.MiterR = rMiter
+    End Sub
 End Module
