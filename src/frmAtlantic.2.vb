@@ -285,7 +285,7 @@ Partial Public Class frmAtlantic
             .PictureBoxName = PB1.Name
             ' The bitmap is sized to the picture box at the time of the call, so a new size needs
             ' a new call.
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, Drawing.Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, Drawing.Imaging.PixelFormat.Format32bppRgb)
             .GBuf = Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics
             .FOV = 500

@@ -314,7 +314,7 @@ Partial Class frmCaribbean
         With Camera
             .PictureBoxName = PB1.Name
             ' The bitmap is recreated at the picture box's current size on every call.
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, Imaging.PixelFormat.Format32bppRgb)
             .GBuf = Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics()
             .FOV = 500

@@ -162,7 +162,7 @@ Partial Public Class frmEuroBypass
         With m3dPanel.Camera
             .PictureBoxName = PB1.Name       'Must Set First from Calling Form !!!
             ' The bitmap is recreated at the picture box's current size on every call.
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
             .GBuf = System.Drawing.Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics
             .FOV = 500

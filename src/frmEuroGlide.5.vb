@@ -362,7 +362,7 @@ Partial Public Class frmEuroGlide
     Public Sub my3d()
         With Camera
             .PictureBoxName = PB1.Name
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
             .GBuf = System.Drawing.Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics
             .FOV = 500

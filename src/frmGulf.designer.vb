@@ -829,9 +829,9 @@ Partial Class frmGulf
         'txtPB
         '
         Me.txtPB.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtPB.Location = New System.Drawing.Point(90, 130)
+        Me.txtPB.Location = New System.Drawing.Point(110, 130)
         Me.txtPB.Name = "txtPB"
-        Me.txtPB.Size = New System.Drawing.Size(52, 24)
+        Me.txtPB.Size = New System.Drawing.Size(60, 24)
         Me.txtPB.TabIndex = 19
         Me.txtPB.Text = "36"
         '

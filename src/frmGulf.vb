@@ -23,6 +23,7 @@ Partial Public Class frmGulf
     Friend WithEvents ssRole As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ssEmail As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ssLocation As System.Windows.Forms.ToolStripStatusLabel
+    Dim logoutOnClose As Boolean = True
 
     Sub Display()
         ' Resize fires before Shown sets frmLoaded and before MyOrder is filled. This guard keeps

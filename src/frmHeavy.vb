@@ -95,7 +95,7 @@ Partial Public Class frmHeavy
     Private Sub draw3d()
         With m3dPanel.Camera
             .PictureBoxName = PB1.Name
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
             .GBuf = Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics
             .FOV = 500

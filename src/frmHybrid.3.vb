@@ -272,7 +272,7 @@ Partial Public Class frmHybrid
     Public Sub my3d()
         With Camera
             .PictureBoxName = PB1.Name
-            .Bmp = New Bitmap(PB1.Width, PB1.Height, Imaging.PixelFormat.Format16bppRgb555)
+            .Bmp = New Bitmap(PB1.Width, PB1.Height, Imaging.PixelFormat.Format32bppRgb)
             .GBuf = Graphics.FromImage(.Bmp)
             .Hdl = PB1.CreateGraphics
             .FOV = 500

@@ -11,6 +11,7 @@ Partial Public Class frmNiagara
     Friend WithEvents ssRole As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ssEmail As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ssLocation As System.Windows.Forms.ToolStripStatusLabel
+    Dim logoutOnClose As Boolean = True
 
     Sub Display()
         ' Resize can fire before Shown or during a load, so nothing is drawn until the form is

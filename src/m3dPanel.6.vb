@@ -336,6 +336,10 @@ Partial Public Module m3dPanel
         wJamb
         tall
     End Enum
+    ''' <summary>A wall or bottom mounting that is left unselected (PanelStyles.none).</summary>
+    Public Enum iPlumbSelect
+        left
+    End Enum
     Public Enum LeftRight
         ''' <summary>
         ''' The ±1 values allow use as sign multipliers.

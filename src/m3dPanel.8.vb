@@ -6,8 +6,8 @@ Partial Public Module m3dPanel
     ''' </summary>
     Private Const euroBypassGap As Single = 0.5
     ''' <summary>
-    ''' The two lites run in the rail's two tracks, 1" apart. The lite on the handle side (ckHandleLeft)
-    ''' runs inside (+Z), the other outside, so each bar sits on the face away from the other lite.
+    ''' The two lites run in the rail's two tracks, 1" apart: the left lite inside (+Z) when handleLeft
+    ''' (ckHandleLeft), else the right one, so each bar sits on the face away from the other lite.
     ''' </summary>
     Private Function euroBypassLiteZ(leftLite As Boolean, handleLeft As Boolean) As Single
         Return IIf(leftLite = handleLeft, sc(0.5), -sc(0.5))

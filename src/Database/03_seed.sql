@@ -51,7 +51,7 @@ INSERT INTO tbl_users (user_name, full_name, role, location, email, account, ses
                        UserGlass, projects, StockGlass, BELRATO, sfBuild, sfTransfer, sfShip, sfUnship,
                        BELRATOProd, BELRATOAdmin, Deliver, Billing)
 VALUES ('admin', 'Administrator', 1, '01', 'admin@localhost', '', 0, 'setup',
-        0xF69E51D5F6F5D1F576026788CC811560D6C3A571FA004E4246148EC026ADCAF03CF06840F1BDB49FBEABD6E18BF2E9B71F9914FAC4ADDC5CFCC55B33BA4853A2,
+        0xDD81018A99F7A162320FE7BD251627D5A636C1EBB72658E6FC8227C7EF7BF8FBBCAABA1FB0946F377938C5676A711CEF620F35F62A04080A54C09B8A8E4A2171,
         1, 'admin', 1, 'admin', '', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
 GO
 
