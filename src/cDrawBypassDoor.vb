@@ -757,7 +757,7 @@ Public Class cDrawBypassDoor
                 sw.WriteLine("")
                 sw.WriteLine("DXF file will need to be created manually.")
             End Using
-            If show Then Process.Start(File)
+            If show Then openLink(File)
             Return
         End If
 
@@ -773,7 +773,7 @@ Public Class cDrawBypassDoor
                 sw.WriteLine("")
                 sw.WriteLine("DXF file is not needed.")
             End Using
-            If show Then Process.Start(File)
+            If show Then openLink(File)
             Return
         End If
 

@@ -1833,7 +1833,7 @@ Public Class cDrawHingeDoor
                 End Using
 
                 ' The note opens in the program associated with .txt.
-                If show Then System.Diagnostics.Process.Start(File)
+                If show Then openLink(File)
 
             End If
 
@@ -1846,7 +1846,7 @@ Public Class cDrawHingeDoor
                 sw.WriteLine("DXF file will need to be created manually.")
             End Using
 
-            If show Then System.Diagnostics.Process.Start(File)
+            If show Then openLink(File)
 
             'cant fab with taper outage
 

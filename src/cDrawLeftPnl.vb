@@ -1230,7 +1230,7 @@ Public Class cDrawLeftPnl
                     writer.WriteLine("DXF file is not needed.")
                 End Using
                 ' Opens the note with whatever the system associates with .txt files.
-                If show Then Process.Start(File)
+                If show Then openLink(File)
 
             End If
 
@@ -1241,7 +1241,7 @@ Public Class cDrawLeftPnl
                 writer.WriteLine("")
                 writer.WriteLine("DXF file will need to be created manually.")
             End Using
-            If show Then Process.Start(File)
+            If show Then openLink(File)
 
         End If
 

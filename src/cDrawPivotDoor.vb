@@ -630,7 +630,7 @@ Public Class cDrawPivotDoor
             End Using
             ' Opens the note with the program Windows associates with .txt files.
             If show = True Then
-                Process.Start(File)
+                openLink(File)
             End If
         End If
     End Sub

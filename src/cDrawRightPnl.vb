@@ -1429,7 +1429,7 @@ Public Class cDrawRightPnl
                     sw.WriteLine("DXF file is not needed.")
                 End Using
                 ' Opens the note in the program registered for .txt files.
-                If show Then System.Diagnostics.Process.Start(File)
+                If show Then openLink(File)
             End If
 
 
@@ -1440,7 +1440,7 @@ Public Class cDrawRightPnl
                 sw.WriteLine("")
                 sw.WriteLine("DXF file will need to be created manually.")
             End Using
-            If show Then System.Diagnostics.Process.Start(File)
+            If show Then openLink(File)
 
         End If
     End Sub

@@ -157,7 +157,7 @@ Public Class cDrawUser
             log.WriteLine("")
             log.WriteLine("DXF file will need to be created manually.")
         End Using
-        If show Then Process.Start(File)
+        If show Then openLink(File)
     End Sub
 
 End Class

@@ -79,7 +79,7 @@ Public Class frmAssemblyStatus
 				Dim arr() As String = Split(Loc, ",")
 				If IsNumeric(arr(0)) And IsNumeric(arr(1)) Then
 					Dim url As String = "http://Google.com/maps?q=" & Loc
-					Process.Start(url)
+					openLink(url)
 				End If
 			End If
 		End If

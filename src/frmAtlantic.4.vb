@@ -562,7 +562,7 @@ Partial Public Class frmAtlantic
             pdfFile = mPdfCreate.CreateQuoteSheet(SerialNum, tCust2.Text, tPO.Text, tBuilder.Text, myFinish, PB1.Image, unitBOM, "Atlantic Series Custom Ordering : ", tCust1.Text, collectQuoteData(), collectQuotePrice(), additionalNotes & helpNotes)
         End If
         Try
-            If show Then Process.Start(pdfFile)
+            If show Then openLink(pdfFile)
         Catch ex As Exception
         End Try
         Return pdfFile

@@ -686,7 +686,7 @@ Public Class frmBELRATO_Entry
             ' An empty name means no PDF to open. The list is still reloaded to show the new
             ' flags.
             Dim pdfName As String = Create_BELRATO_Labels(belratoList.ToArray)
-            If pdfName <> "" Then Process.Start(pdfName)
+            If pdfName <> "" Then openLink(pdfName)
             Call loadData()
         End If
     End Sub
@@ -718,7 +718,7 @@ Public Class frmBELRATO_Entry
         ' then print labels for selected items
         If belratoList.Count > 0 Then
             Dim pdfName As String = Create_BELRATO_Labels(belratoList.ToArray)
-            If pdfName <> "" Then Process.Start(pdfName)
+            If pdfName <> "" Then openLink(pdfName)
             Call loadData()
         End If
     End Sub
@@ -746,7 +746,7 @@ Public Class frmBELRATO_Entry
         End If
         ' Runs even with nothing selected, with an empty name list.
         Dim labels As String = combinePdfs(pdf, "", "Final Labels")
-        If labels <> "" Then Process.Start(labels)
+        If labels <> "" Then openLink(labels)
     End Sub
     Private Sub mnuCopyCell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyCell.Click
         If Not (hit.SubItem Is Nothing) Then

@@ -452,7 +452,7 @@ Public Class frmBELRATO_Items
         End If
         If IDlist.Count > 0 Then
             Dim pdfPath As String = Create_BELRATO_Labels(IDlist.ToArray())
-            If pdfPath <> "" Then Process.Start(pdfPath)
+            If pdfPath <> "" Then openLink(pdfPath)
         End If
     End Sub
     Private Sub mnuFinalLabel_Click(sender As Object, e As EventArgs) Handles mnuFinalLabel.Click
@@ -466,7 +466,7 @@ Public Class frmBELRATO_Items
                 Dim AR() As String = Split(gID, "-")
                 Dim br() As String = Split(AR(1), ".")
                 Dim file As String = createFinalLabel(AR(0), br(0))
-                If file <> "" Then Process.Start(file)
+                If file <> "" Then openLink(file)
                 Dim u As String = MyUser(3)
                 logBELRATOScan(ID, "Office Print", u, "Tempering Final Label", "")
             Next

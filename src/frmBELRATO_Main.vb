@@ -79,7 +79,7 @@ Public Class frmBELRATO_Main
         ' Callers must assign myFrm first. Each call adds a new tab, so one screen can be open
         ' more than once.
         With myFrm
-            .MdiParent = Me
+            ' No MdiParent: Mono refuses a form with an MDI parent inside a tab page.
             'suppress close button
             .ControlBox = False
             ' A form must be non-top-level before it can be parented to the TabPage below.
@@ -101,6 +101,8 @@ Public Class frmBELRATO_Main
     'close 
     Private Sub mnuClose_Click(sender As Object, e As EventArgs) Handles mnuClose.Click, popupClose.Click
         If TabControl1.SelectedTab IsNot Nothing Then
+            ' Focus leaves the page first: Mono moves it out of a removed page through a stale tab index.
+            ActiveControl = TabControl1
             ' Disposing the page also takes it off the TabControl and disposes the form it holds.
             TabControl1.SelectedTab.Dispose()
         End If

@@ -265,7 +265,7 @@ Public Class frmBELRATO_OPT
     End Sub
 
     Private Sub btnView_Click(sender As Object, e As EventArgs) Handles btnView.Click
-        Process.Start(Chr(34) & txtFolder.Text & Chr(34))
+        openLink(Chr(34) & txtFolder.Text & Chr(34))
     End Sub
 
     Private Sub txtFolder_DoubleClick(sender As Object, e As EventArgs) Handles lblFolder.DoubleClick, txtFolder.DoubleClick
@@ -304,7 +304,7 @@ Public Class frmBELRATO_OPT
             Exit Sub
         End If
         generateOpt()
-        Process.Start(String.Format("{0}{1}{2}", Chr(34), txtFolder.Text, Chr(34)))
+        openLink(String.Format("{0}{1}{2}", Chr(34), txtFolder.Text, Chr(34)))
         ' Queue and Print become available only after an export file is written.
         btnQueue.Enabled = True
         btnPrint.Enabled = True
@@ -398,7 +398,7 @@ Public Class frmBELRATO_OPT
         End If
         If BELRATO_LBs.Count > 0 Then
             Dim myfile As String = Create_BELRATO_Labels(BELRATO_LBs.ToArray)
-            If myfile <> "" Then Process.Start(myfile)
+            If myfile <> "" Then openLink(myfile)
             ' Stays disabled after one run to avoid reprinting.
             btnPrint.Enabled = False
         End If

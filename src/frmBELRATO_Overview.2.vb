@@ -1,7 +1,7 @@
 Partial Public Class frmBELRATO_Overview
     Inherits System.Windows.Forms.Form
 
-    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter moves focus like Tab without wrapping, and also visits controls whose TabStop
             ' is False.
@@ -11,7 +11,7 @@ Partial Public Class frmBELRATO_Overview
         End If
     End Sub
 
-    Private Sub frmBELRATO_Overview_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmBELRATO_Overview_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         If Dev Then BackColor = DevColor
 
         ' Setting Text may raise SelectedIndexChanged. The explicit call below still loads the

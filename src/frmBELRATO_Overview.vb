@@ -96,9 +96,8 @@ Partial Public Class frmBELRATO_Overview
     Dim day6 As String
     Dim day7 As String
     ''' <summary>
-    ''' Nothing in this file assigns loading, so it starts as False, the Boolean default, until
-    ''' other code sets it.
+    ''' True until Load has set up the inputs; the form's change events refresh nothing before.
     ''' </summary>
-    Dim loading As Boolean
+    Dim loading As Boolean = True
 
 End Class

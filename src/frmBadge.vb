@@ -28,7 +28,7 @@ Public Class frmBadge
         ' lblNumb is cleared while the placeholder is selected, so no badge is made then.
         If lblNumb.Text = "" Then Return
         Dim file = MakeBadge()
-        Process.Start(file)
+        openLink(file)
     End Sub
 
     Private Function MakeBadge() As String

@@ -90,7 +90,7 @@ Partial Public Class frmCarHybrid
         ' An empty path, from an unmatched sheet type, or a failed viewer launch is ignored. The
         ' path is still returned.
         Try
-            If show Then System.Diagnostics.Process.Start(file)
+            If show Then openLink(file)
         Catch ex As Exception
 
         End Try

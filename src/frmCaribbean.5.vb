@@ -473,7 +473,7 @@ Partial Public Class frmCaribbean
 
         ' An open failure, including an empty path, is ignored, and the path is still returned.
         Try
-            If show Then Process.Start(pdfFile)
+            If show Then openLink(pdfFile)
         Catch ex As Exception
 
         End Try

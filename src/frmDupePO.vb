@@ -59,7 +59,7 @@ Public Class frmDupePO
             End If
         Next
         strFiles &= ";;"
-        Process.Start(mPdfCreate.combinePdfs(strFiles, "", "Load Sheets(Ordered)"))
+        openLink(mPdfCreate.combinePdfs(strFiles, "", "Load Sheets(Ordered)"))
     End Sub
 
     Private Sub btnLoadThis_Click(sender As Object, e As EventArgs) Handles btnLoadThis.Click
@@ -94,7 +94,7 @@ Public Class frmDupePO
             End If
         Next
         strFiles &= ";;"
-        Process.Start(mPdfCreate.combinePdfs(strFiles, "", "Load Sheets(Possible Duplicates)"))
+        openLink(mPdfCreate.combinePdfs(strFiles, "", "Load Sheets(Possible Duplicates)"))
 
     End Sub
 

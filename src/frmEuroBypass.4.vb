@@ -490,7 +490,7 @@ Partial Public Class frmEuroBypass
             Filename = CreateQuoteSheet(SerialNum, tCust2.Text, tPO.Text, tBuilder.Text, m, PB1.Image, unitBOM, t, tCust1.Text, collectQuoteData(), collectQuotePrice(), additionalNotes & h)
         End If
         Try
-            If show Then Process.Start(Filename)
+            If show Then openLink(Filename)
         Catch ex As Exception
         End Try
         Return Filename

@@ -848,7 +848,7 @@ Partial Public Class frmEuroGlide
             Filename = CreateQuoteSheet(SerialNum, tCust2.Text, tPO.Text, tBuilder.Text, m, PB1.Image, unitBOM, t, tCust1.Text, collectQuoteData(), collectQuotePrice(), additionalNotes & h)
         End If
         Try
-            If show Then Process.Start(Filename)
+            If show Then openLink(Filename)
         Catch ex As Exception
         End Try
         Return Filename

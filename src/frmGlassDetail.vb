@@ -128,7 +128,8 @@ Public Class frmGlassDetail
         txtNote1.Text = glassItem(12)
         txtNote2.Text = glassItem(13)
         'Due Date is held for Detail 'glassItem(15)
-        dtDueDate.Text = glassItem(15)
+        ' Through Value: Mono's DateTimePicker.Text only takes text in its own custom format.
+        If glassItem(15) <> "" Then dtDueDate.Value = CDate(glassItem(15))
         txtQty.Text = glassItem(9)
         'Glass is held for Detail 'glassItem(16)
         cmbThick.Text = _Left(glassItem(16), 2)

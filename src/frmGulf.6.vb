@@ -119,7 +119,7 @@ Partial Public Class frmGulf
     End If
     ' A failure to open the viewer is ignored, so the caller still gets the file path.
     Try
-      If show Then Process.Start(filename)
+      If show Then openLink(filename)
     Catch ex As Exception
     End Try
     Return filename

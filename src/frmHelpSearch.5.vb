@@ -335,7 +335,7 @@ Partial Public Class frmHelpSearch
         videos = dbVideos(category)
         ' videos has five columns, and Length counts every cell, so the row count is Length / 5;
         ' for example, 12 rows give Length 60 and 60 / 5 = 12. Column 0 is the title, 1 the
-        ' description, 2 the file name added to videoUrl, 3 the sequence and 4 the text holding
+        ' file name added to videoUrl, 2 the description, 3 the sequence and 4 the text holding
         ' the category.
         For x As Integer = 0 To ((videos.Length / 5) - 1)
 
@@ -368,7 +368,7 @@ Partial Public Class frmHelpSearch
                 .BackColor = Color.White
                 .Tag = videos(x, 2)
                 .SubItems.Add(videos(x, 3)) 'Add sequence
-                .SubItems.Add(videos(x, 1)) 'Add description
+                .SubItems.Add(videos(x, 1)) 'Add file name
 
 
                 If videoTitle IsNot Nothing Then .SubItems.Add(videoTitle) 'Add title

@@ -465,7 +465,7 @@ Public Class frmLogisticsDB
 
     Private Sub btnView_Click(sender As Object, e As EventArgs) Handles btnView.Click
         ' The path is quoted so folders with spaces open correctly.
-        Process.Start("""" & txtFolder.Text & """")
+        openLink("""" & txtFolder.Text & """")
     End Sub
 
     Private Sub txtFolder_DoubleClick(sender As Object, e As EventArgs) Handles txtFolder.DoubleClick, lblFolder.DoubleClick
@@ -511,7 +511,7 @@ Public Class frmLogisticsDB
 
         collectOutputs()
 
-        Process.Start("""" & txtFolder.Text & """")
+        openLink("""" & txtFolder.Text & """")
     End Sub
 
     ''' <summary>

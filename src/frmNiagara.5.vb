@@ -189,7 +189,7 @@ Partial Public Class frmNiagara
         Try
             ' A failure to open the viewer is ignored, so the filename is still returned for
             ' attaching or mailing.
-            If show Then Process.Start(DocFilename)
+            If show Then openLink(DocFilename)
         Catch ex As Exception
         End Try
 

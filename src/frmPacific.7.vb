@@ -484,7 +484,7 @@ Partial Public Class frmPacific
 
         Try
             ' A failure to open the file is ignored, and the file name is still returned.
-            If show = True Then System.Diagnostics.Process.Start(Filename)
+            If show = True Then openLink(Filename)
         Catch ex As Exception
         End Try
 

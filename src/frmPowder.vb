@@ -646,7 +646,7 @@ Public Class frmPowder
                 pages = CreateProdSheet(id, asm, shipTo, cn, ph, custPO18, sod, locn, img, bom, rcpt, prodNote, address, pcColor, False, False)
         End Select
         ' Opens the generated file with its default shell handler.
-        Process.Start(pages)
+        openLink(pages)
         Return pages
     End Function
 

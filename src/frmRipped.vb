@@ -483,7 +483,7 @@ Public Class frmRipped
             file = CreateProdSheet(serialNo, prod, headerNote, tid, po, shipDate, shipType, ripDueDate, thumb, BOM, route, priorityNote, custLine, barcode, False, False)
         End If
         ' Opens the generated file with its associated application.
-        System.Diagnostics.Process.Start(file)
+        openLink(file)
         Return file
     End Function
 

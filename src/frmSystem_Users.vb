@@ -355,7 +355,7 @@ Public Class frmSystem_Users
     Private Sub btnBarcode_Click(sender As Object, e As EventArgs) Handles btnBadge.Click
         If Role_toUserRole(cmbUserRole.Text) = UserRole.Admin Or ckBELRATOAdmin.Checked Or ckBELRATOProd.Checked Or ckDeliver.Checked Then
             Dim fName As String = MakeBadge()
-            Process.Start(fName)
+            openLink(fName)
         Else
             MsgBox("Feature is for BELRATO Admin or Scanning")
         End If

@@ -205,7 +205,7 @@ Public Class frmTransLog
                 Dim geo As String() = Split(loc, ",")
                 If IsNumeric(geo(0)) And IsNumeric(geo(1)) Then
                     Dim url As String = "http://Google.com/maps?q=" & loc
-                    Process.Start(url)
+                    openLink(url)
                 End If
             End If
         End If

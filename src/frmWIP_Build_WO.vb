@@ -334,7 +334,7 @@ Public Class frmWIP_Build_WO
 
             Dim fileName As String = mPdfCreate.CreateWipWorkSheet(cmbLoc.Text, typPrefix, printItems)
             If fileName <> "" Then
-                System.Diagnostics.Process.Start(fileName)
+                openLink(fileName)
             Else
                 MsgBox("Nothing to print")
             End If
@@ -392,7 +392,7 @@ Public Class frmWIP_Build_WO
         End If
         ' Failures to open the file are ignored, including an empty file name.
         Try
-            Process.Start(fileName)
+            openLink(fileName)
         Catch ex As Exception
         End Try
         Return fileName

@@ -273,7 +273,7 @@ Public Class frmWIP_Create_WO
 
         ' Opens the PDF with the default viewer; failures are ignored.
         Try
-            Process.Start(pdfName)
+            openLink(pdfName)
         Catch ex As Exception
 
         End Try

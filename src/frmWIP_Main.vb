@@ -53,7 +53,7 @@ Public Class frmWIP_Main
     End Sub
     Private Sub AddTab(name As String)
         With myFrm
-            .MdiParent = Me
+            ' No MdiParent: Mono refuses a form with an MDI parent inside a tab page.
             .ControlBox = False
             ' A form must stop being top-level before it can be parented inside a tab page;
             ' setting Parent first would throw.

@@ -1,5 +1,5 @@
 Partial Public Module m3dPanel
-    Public Shower As tShower
+    Public Shower As New tShower
     Public Camera As New tCamera
 
     ''' <summary>

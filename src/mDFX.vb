@@ -44,7 +44,7 @@ Module mDFX
                 writer.WriteLine(line)
             Next
         End Using
-        If Show Then Process.Start(outputFile)
+        If Show Then openLink(outputFile)
     End Sub
 
     Private Function NextEntityHandle() As String

@@ -219,7 +219,7 @@ Partial Module mDataSQL
         Try
             ' The message appears only when Process.Start throws, for example when no program is
             ' associated with the file type.
-            If Open Then Process.Start(PathToNewLocation)
+            If Open Then openLink(PathToNewLocation)
         Catch ex As Exception
             MsgBox("Defaults not set yet!")
         End Try

@@ -203,7 +203,7 @@ Partial Module mDataSQL
         Using FS As New FileStream(PathToNewLocation, FileMode.Create, FileAccess.Write)
             FS.Write(Imagedata, 0, Imagedata.Length)
         End Using
-        If Open Then Process.Start(PathToNewLocation & ID & ".xml")
+        If Open Then openLink(PathToNewLocation & ID & ".xml")
     End Sub
 
 

@@ -236,7 +236,7 @@ Partial Module mDataSQL
         End Using
 
         ' This opens the written file with the program Windows associates with its extension.
-        If Show Then System.Diagnostics.Process.Start(newFullPath)
+        If Show Then openLink(newFullPath)
         Return newFullPath
     End Function
 

@@ -143,7 +143,7 @@ Partial Module mDataSQL
                     Leadtime = @Lead, priority = @Priority, addon = @Addon, project = @Project, internalNote = @Note,
                     soNumber = @SoNum, open2 = @Open2, glassprod = @GlassProd, branchdel = @BranchDel, rma = @Rma,
                     cpu = @Cpu, rmaNote = @RmaNote, CustAddrId = @AddrId, addressTxt = @Address, terms = @Terms,
-                    creditLimit = @Credit, shipFrom = @ShipFrom, order_by = @User, order_date = @Time,
+                    creditLimit = @Credit, shipFrom = @ShipFrom, temperAt = @TemperAt, order_by = @User, order_date = @Time,
                     statusBy = @User, statusDate = @Time WHERE id = @ID",
                    "@Status", CInt(ConfigStatus.Ordered), "@SoId", If(soId, ""), "@Tid", If(tid, ""), "@Ship", dbDate(shipDt),
                    "@Transfer", If(transfer, ""), "@BuildAt", If(buildAt, ""), "@TranDt", dbDate(transferDt),
@@ -152,7 +152,7 @@ Partial Module mDataSQL
                    "@Open2", _Left(If(open2, ""), 1), "@GlassProd", dbDate(glassProd), "@BranchDel", dbDate(branchDel),
                    "@Rma", If(rma, ""), "@Cpu", If(cpu, ""), "@RmaNote", If(rmaNote, ""), "@AddrId", If(custAddrId, ""),
                    "@Address", If(addressTxt, ""), "@Terms", If(terms, ""), "@Credit", If(creditLimit, ""),
-                   "@ShipFrom", _Left(If(tid, ""), 2), "@User", MyUser(1), "@Time", Now, "@ID", CLng(serial))
+                   "@ShipFrom", _Left(If(tid, ""), 2), "@TemperAt", temper_at(If(buildAt, "")), "@User", MyUser(1), "@Time", Now, "@ID", CLng(serial))
     End Sub
 
     Public Sub dbConfigDateChange(ByVal serial As String, ByVal tid As String, ByVal cpu As String, ByVal addressTxt As String,
@@ -1078,12 +1078,12 @@ Partial Module mDataSQL
     End Sub
 
     ''' <summary>
-    ''' Videos: title, description, file name, watch order and category, by category and watch
-    ''' order. A video's keywords hold "category index,watch order".
+    ''' Videos: title, file name, description, watch order and category (frmHelpSearch.vidCol), by
+    ''' category and watch order. A video's keywords hold "category index,watch order".
     ''' </summary>
     Public Function dbVideos(ByVal category As String) As String(,)
         Dim res(-1, -1) As String
-        Dim sql As String = "SELECT title, description, filename, keywords, category FROM tbl_help WHERE type = 'Video' "
+        Dim sql As String = "SELECT title, filename, description, keywords, category FROM tbl_help WHERE type = 'Video' "
         If category <> "" And category <> "All" Then
             ReadParams(sql & "AND category LIKE @Cat", res, "@Cat", "%" & category)
         Else

@@ -260,7 +260,13 @@ Public Module mGlobal
     Public Sub openLink(ByVal link As String)
         If link Is Nothing OrElse link.Trim = "" Then Exit Sub
         Try
-            Process.Start(link.Trim)
+            If Type.GetType("Mono.Runtime") Is Nothing Then
+                Process.Start(link.Trim)
+            Else
+                ' Mono's shell can't start a document: xdg-open does (the quotes around a path are the
+                ' Windows shell's).
+                Process.Start(New ProcessStartInfo("xdg-open", """" & link.Trim.Trim(""""c) & """") With {.UseShellExecute = False})
+            End If
         Catch ex As Exception
             MsgBox("Unable to open " & link & vbNewLine & ex.Message, MsgBoxStyle.Exclamation)
         End Try

@@ -90,7 +90,9 @@ Partial Module mPacificPartsCalculation
                               OrElse lite.panel.GetType Is GetType(cDrawTransom), dr.PanelWidth, dr.topWidth)
         Dim gls As New qeBOM($"TEMP-{gType}-{SerialNum}-{n}", Frac(w) & " x " & Frac(dr.PanelHeight) & " " & dr.GlassColor & " " & dr.GlassThick, discount, location, qty)
         Dim prc As Double
-        addBomItem(gls, mHeavyPartsCalculation.GlsPartNumber(dr.GlassColor, dr.GlassThick), dr.glassSqFoot, prc)
+        ' GlsPartNumber numbers heavy glass only; thinner lites get no glass line (their grid price carries them)
+        Dim glsPart As String = mHeavyPartsCalculation.GlsPartNumber(dr.GlassColor, dr.GlassThick)
+        If glsPart <> "" Then addBomItem(gls, glsPart, dr.glassSqFoot, prc)
         Dim t As String = IIf(dr.GlassThick = "3/8", "T38", "T12")
         addBomItem(gls, t & "EFP", dr.polishInch, prc)
         addBomItem(gls, t & "EM", dr.miterInch, prc)
