@@ -126,6 +126,8 @@ Partial Public Class frmNiagara
             dbConfigActive(SerialNum)
             customer = dbCustomer(MyOrder(4))
             NiagaraConfigOpen(fn)
+            ' The loaded panels are built into the model before the first Display reads it.
+            my3d()
 
             tCust1.Text = MyOrder(4)
             tLoc.Text = MyOrder(3)

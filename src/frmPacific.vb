@@ -41,6 +41,9 @@ Partial Public Class frmPacific
             End If
 
             ActivePanelDisplay()
+            ' The hinge row of the chosen model gives its colours and cutout.
+            lblHingeInfo.Text = lookupHingeInfo()
+            If hingeFab <> "" Then lblFab.Text = hingeFab
 
             ' my3d rebuilds the panels and runs liveFeedback.
             my3d()
@@ -66,6 +69,7 @@ Partial Public Class frmPacific
         ' Parts and prices are loaded once per open and released in FormClosing.
         NS_Parts = dbNS_Parts()
         custPrice = dbCustPrice()
+        hinges = dbHinges()
         loadDefaults()
     End Sub
 

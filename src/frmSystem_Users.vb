@@ -61,6 +61,13 @@ Public Class frmSystem_Users
         writeReg("QE_Hide_Disabled_User", CStr(ckHideDisabled.Checked))
 
     End Sub
+    ''' <summary>
+    ''' Closing validates the children; Mono would check hidden and disabled boxes too, so a
+    ''' closed user panel kept the form open.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return ValidateChildren(ValidationConstraints.Enabled Or ValidationConstraints.Visible)
+    End Function
     Private Sub tPO_MouseClick(sender As Object, e As EventArgs) Handles tSearch.DoubleClick, txtFullName.DoubleClick, _
                                  txtUserID.DoubleClick, txtEmail.DoubleClick, txtCustomer.DoubleClick, txtHolidays.DoubleClick
 

@@ -354,7 +354,8 @@ Partial Public Module m3dPanel
             xstart = ipanel.thispos.X + EuroGlideCenterHeaderStart()
             zstart = -sc(1)
             distance = EuroGlideCenterHeaderLength()
-            DrawEuroGlideHdr(ishower.block(createBlock(ishower)), xstart, ystart, zstart, distance, angle, LeftRight.pL, I)
+            Dim a As Integer = createBlock(ishower)
+            DrawEuroGlideHdr(ishower.block(a), xstart, ystart, zstart, distance, angle, LeftRight.pL, I)
 
         Next
 

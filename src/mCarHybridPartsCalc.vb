@@ -92,9 +92,9 @@ Module mCarHybridPartsCalc
 
         addChannel(prc)
         addClamps(prc)
-        addBomItem(Hardware, "HA-18SMTB-" & colorSuffixAtl(True), count18SM(True), prc)
-        addBomItem(Hardware, "HA-24SMTB-" & colorSuffixAtl(True), count24SM(True), prc)
-        addBomItem(Hardware, "HA-24BTBSW-" & colorSuffixAtl(True), count24BTB(True), prc)
+        addBomItem(Hardware, "HA-18SMTB" & colorSuffixAtl(True), count18SM(True), prc)
+        addBomItem(Hardware, "HA-24SMTB" & colorSuffixAtl(True), count24SM(True), prc)
+        addBomItem(Hardware, "HA-24BTBSW" & colorSuffixAtl(True), count24BTB(True), prc)
 
         addBomItem(Hardware, "M-A-BA", screws, prc)
         addBomItem(Hardware, "M-S-ES", screws, prc)

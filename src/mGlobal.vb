@@ -838,11 +838,11 @@ Public Module mGlobal
     ''' </summary>
     Public Function panelSequence() As String
         Dim seq As String = "-"
-        For p = 2 To 0 Step -1
+        For p = UBound(mPacific.LeftPanel) To 0 Step -1
             seq &= panelCode(mPacific.LeftPanel(p))
         Next
         seq &= IIf(m3dPanel.hasTransom, "DR+T-", "DR-")
-        For p = 0 To 2
+        For p = 0 To UBound(mPacific.RightPanel)
             seq &= panelCode(mPacific.RightPanel(p))
         Next
         Return seq

@@ -160,9 +160,9 @@ Module mHybridPartsCalc
         Dim q18SM As Integer = count18SM(True)
         Dim q24SM As Integer = count24SM(True)
         Dim q24BTB As Integer = count24BTB(True)
-        addBomItem(hw, "HA-18SMTB-" & colorSuffixAtl(True), q18SM, prc)
-        addBomItem(hw, "HA-24SMTB-" & colorSuffixAtl(True), q24SM, prc)
-        addBomItem(hw, "HA-24BTBSW-" & colorSuffixAtl(True), q24BTB, prc)
+        addBomItem(hw, "HA-18SMTB" & colorSuffixAtl(True), q18SM, prc)
+        addBomItem(hw, "HA-24SMTB" & colorSuffixAtl(True), q24SM, prc)
+        addBomItem(hw, "HA-24BTBSW" & colorSuffixAtl(True), q24BTB, prc)
 
         addBomItem(hw, "M-A-BA", screws, prc)
         addBomItem(hw, "M-S-ES", screws, prc)

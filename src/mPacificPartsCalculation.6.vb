@@ -41,7 +41,7 @@ Partial Module mPacificPartsCalculation
     Public Sub CalculatePacificParts()
         clearTmpVar()
         Dim discount As Single = 1
-        If customer IsNot Nothing Then discount = customer(mDataSQL.CustData.pacific)
+        If customer IsNot Nothing Then discount = customer(mDataSQL.CustData.heavy)
         unitBOM = New qeBOM("SHWD-" & SerialNum & mDataSQL.D(), unitDescription(), discount, "", UnitQty)
 
         If optGlazedKD = "Complete Unit" Or optGlazedKD = "Hardware Only" Then

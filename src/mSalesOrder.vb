@@ -521,8 +521,9 @@ Module mSalesOrder
             ' The callback accepts a server certificate only when there are no SSL policy errors.
             ' It replaces any callback set elsewhere in the process.
             ServicePointManager.ServerCertificateValidationCallback = Function(_sender As Object, certificate As X509Certificate, chain As X509Chain, policyErrors As SslPolicyErrors) policyErrors = SslPolicyErrors.None
-            ' Open configuration file
-            DataCollection = ConfigurationManager.AppSettings
+            ' Open configuration file. The settings read first are kept: under Mono the first web service
+            ' call hands the configuration system to System.Web, whose appSettings are then empty.
+            If DataCollection Is Nothing Then DataCollection = ConfigurationManager.AppSettings
             ' Create service
             myService = New DataCenterAwareNetSuiteService(DataCollection(nsServer & ".acct"))
             ' 120 minutes in milliseconds, which is 7,200,000.

@@ -119,7 +119,7 @@ Public Class Engine
         Using c = con.CreateCommand()
             c.Transaction = tx
             c.CommandText = sql
-            For Each name In Regex.Matches(sql, "@\w+").Select(Function(m) m.Value).Distinct()
+            For Each name In Regex.Matches(sql, "'(?:[^']|'')*'|@\w+").Select(Function(m) m.Value).Where(Function(v) v.StartsWith("@")).Distinct()   ' not inside a string
                 Dim p = params.FirstOrDefault(Function(x) x.Name.Equals(name, StringComparison.OrdinalIgnoreCase))
                 If p Is Nothing Then Throw New TdsError(137, String.Format("Must declare the scalar variable ""{0}"".", name))
                 c.Parameters.AddWithValue(name, If(p.Value, DBNull.Value))

@@ -1,0 +1,215 @@
+Imports QE_Creator.mGlobal
+Imports QE_Creator.mDataSQL
+
+''' <summary>B7-B11: Gulf, Niagara, Euro Glide, Euro Bypass and direct glass, opened from frmMain as the user opens them.</summary>
+Public Class BypassAndDirectTests
+
+    ''' <summary>A new customer of the administrator's branch, made through the program's own data function.</summary>
+    Private Shared Function NewCustomer() As String
+        Dim number As String = CStr(100000 + New Random().Next(800000))
+        Dim val(21) As String
+        For i = 0 To 21 : val(i) = "" : Next
+        val(0) = number : val(1) = Session.Unique("Cust") : val(2) = "Test Co" : val(3) = MyUser(UserData.Location)
+        val(8) = "1" : val(9) = "1" : val(10) = "1" : val(16) = "0" : val(20) = "0"
+        dbInsertCustomer(val)
+        Return number
+    End Function
+
+    ''' <summary>
+    ''' Opens a modal form through open (a menu item's click, openConfiguration ...) and runs script on it once its
+    ''' Shown has finished (no other modal window above it and ready says so), then closes it. Script runs from a
+    ''' timer of its own, so Dialogs still answers the windows it opens. Faults in script or the form come back here.
+    ''' </summary>
+    Private Shared Sub Drive(d As Dialogs, formType As Type, open As Action, ready As Func(Of Form, Boolean), script As Action(Of Form))
+        Dim failure As Exception = Nothing
+        Dim onThread As Threading.ThreadExceptionEventHandler = Sub(s, e) If failure Is Nothing Then failure = e.Exception
+        AddHandler Application.ThreadException, onThread
+        d.OnForm(formType) = Sub(f)
+                                 Dim t As New Timer With {.Interval = 100}
+                                 AddHandler t.Tick, Sub()
+                                                        If Application.OpenForms.Cast(Of Form).Any(Function(x) x IsNot f AndAlso x.Visible AndAlso x.Modal) Then Return
+                                                        If failure Is Nothing AndAlso Not ready(f) Then Return
+                                                        t.Stop()
+                                                        Try
+                                                            If failure Is Nothing Then script(f)
+                                                        Catch ex As Exception
+                                                            failure = ex
+                                                        End Try
+                                                        For Each x In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot f AndAlso o.Visible AndAlso o.Modal).ToList()
+                                                            x.Dispose()
+                                                        Next
+                                                        d.Reply = DialogResult.Yes
+                                                        For attempt = 1 To 2
+                                                            Try
+                                                                If f.Visible Then f.Close()
+                                                            Catch ex As Exception
+                                                                If failure Is Nothing Then failure = ex
+                                                            End Try
+                                                        Next
+                                                        If f.Visible Then f.Dispose()
+                                                    End Sub
+                                 t.Start()
+                             End Sub
+        Try
+            open()
+        Finally
+            RemoveHandler Application.ThreadException, onThread
+            d.OnForm.Remove(formType)
+        End Try
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Signs in, makes a customer, shows frmMain, and has the customer picker choose it and NORREVO's notice closed.</summary>
+    Private Shared Function OpenMain(d As Dialogs, ByRef cust As String) As frmMain
+        Session.SignInAdmin()
+        cust = NewCustomer()
+        Dim number As String = cust
+        Dim main As New frmMain()
+        main.Show()
+        d.OnForm(GetType(frmCustomer)) = Sub(f)
+                                             Dim c = DirectCast(f, frmCustomer)
+                                             c.cmbLoc.SelectedItem = "All"
+                                             c.txtSearch.Text = number
+                                             c.btnOK.PerformClick()
+                                         End Sub
+        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
+        Return main
+    End Function
+
+    ''' <summary>Puts the parts a unit needs into the parts list (at 10.00 each), as parts maintenance does.</summary>
+    Private Shared Sub AddParts(ParamArray ids() As String)
+        For Each id In ids
+            If dbGetPartinfo(id)(0) = "" Then dbAddPart(id, "Part " & id, "", "EA", 10, 0, "", "", "", 1, 1, "", 0, "", 0, "", 0)
+        Next
+    End Sub
+
+    ''' <summary>The part numbers of bom's lines that the parts list lacks.</summary>
+    Private Shared Function MissingParts(bom As qeBOM) As List(Of String)
+        Dim res As New List(Of String)
+        If bom Is Nothing Then Return res
+        For i = 0 To bom.ItemCount - 1
+            If bom(i).Desc = "***Part not found****" Then res.Add(bom(i).Part)
+            res.AddRange(MissingParts(bom(i)))
+        Next
+        Return res
+    End Function
+
+    Private Shared Sub CloseMain(main As frmMain)
+        main.Close()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub B7_GulfBypassIsConfiguredSavedReopenedAndChanged()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            AddParts("E-HEFS-132-S", "E-FBT-132-S", "E-FSWJ-156-S", "E-DTB-150-S", "M-A-BA", "M-S-ES", "M-FSBUMPER", "M-BTGC", "M-S-FDSS", "M-MTE-S",
+                     "M-S-TBS", "M-MPK-S", "M-S-TBWKS", "M-SUB4X4X76", "E-DGS-146-S", "V-316F-B", "M-CK", "M-S-FSCKS", "M-FRB", "M-FRBB", "M-ROLLER",
+                     "M-S-FRBS", "M-FBSB", "M-PW")
+            Dim serial As Long, help As String = "", price As String = "", emptyHelp As String = ""
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmGulf), Sub() main.mnuGulf.PerformClick(), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmGulf)
+                      serial = SerialNum
+                      g.tPO.Text = "PO-B7" : g.tBuilder.Text = "Lot 7"
+                      g.txtTotal.Text = "48" : g.txtDW.Text = "48" : g.txtDH.Text = "70"
+                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbDoor.SelectedIndex = 0
+                      help = g.txtHelp.Text
+                      price = g.lblPrice.Text
+                      g.btnSave.PerformClick()
+                  End Sub)
+            Assert.DoesNotContain("ERROR", help)
+            Assert.NotEqual("0", price)
+            Dim cfg = dbConfig(serial)
+            Assert.Equal("Gulf Series", cfg(ConfigData.Product))
+            Assert.Equal(cust, cfg(ConfigData.Customer))
+            Assert.Equal("PO-B7", cfg(ConfigData.POnumber))
+            Assert.NotEqual("", dbReadConfigBOM(serial))
+            ' Each bypass lite is half the 48 opening (24); framed glass is 1 1/2 narrower and 5 shorter than its panel.
+            Dim glass = dbGlsItems(CInt(serial))
+            Assert.Equal(2, glass.GetLength(0))
+            Assert.Equal({"22.5", "65"}, {glass(0, 10), glass(0, 11)})
+
+            Drive(d, GetType(frmGulf), Sub() openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmGulf)
+                      Assert.Equal("70", g.txtDH.Text)
+                      g.txtDH.Text = "0" ' an emptied DimensionBox reads 0 once left
+                      g.cmbColor.SelectedIndex = 1
+                      emptyHelp = g.txtHelp.Text
+                      g.btnSave.PerformClick()
+                      ' the help box shows the previous pass's parts check, so a second change (the glass) refreshes it
+                      g.txtDH.Text = "72"
+                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 4
+                      g.btnSave.PerformClick()
+                  End Sub)
+            Assert.Contains("! Door Height Required", emptyHelp)
+            Assert.Equal("67", dbGlsItems(CInt(serial))(0, 11))
+            Assert.Contains("Check the help box for identified issues", d.Messages)
+            CloseMain(main)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub B8_NiagaraIsConfiguredSavedReopenedAndChanged()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            AddParts("E-UCD38-S-144", "C-TGOF90-S", "M-A-BA", "M-S-ES", "M-SB-18", "M-SUB4X6X76", "TG38CLT", "TG38RAT", "T38EFP", "T38HS")
+            Dim serial As Long, help As String = "", price As String = "", emptyHelp As String = "", missing As List(Of String) = Nothing
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmNiagara), Sub() main.mnuNiagara.PerformClick(), Function(f) DirectCast(f, frmNiagara).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmNiagara)
+                      serial = SerialNum
+                      g.tPO.Text = "PO-B8" : g.tBuilder.Text = "Lot 8"
+                      g.txtDW.Text = "30" : g.txtDH.Text = "72" : g.txtUH.Text = "72"
+                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbOptionGL.SelectedIndex = 0
+                      d.OnForm(GetType(frmNiagaraAddPanel)) = Sub(p)
+                                                                  Dim a = DirectCast(p, frmNiagaraAddPanel)
+                                                                  a.cmbPanels.SelectedIndex = 0
+                                                                  a.txtPW.Text = "36"
+                                                                  a.btnSave.PerformClick()
+                                                              End Sub
+                      g.btnAddLeftPanel.PerformClick()
+                      g.cmbPanelInstallB.SelectedIndex = 0 : g.cmbPanelInstallW.SelectedIndex = 0
+                      help = g.txtHelp.Text
+                      missing = MissingParts(unitBOM)
+                      price = g.lblPrice.Text
+                      g.btnSave.PerformClick()
+                  End Sub)
+            Assert.Empty(missing)
+            Assert.DoesNotContain("ERROR", help)
+            Assert.NotEqual("0", price)
+            Dim cfg = dbConfig(serial)
+            Assert.Equal("Niagara", cfg(ConfigData.Product))
+            Assert.Equal(cust, cfg(ConfigData.Customer))
+            ' Face lite: 30 less the 3/8 end panel on one side and the 5/16 Hi channel at the wall; 72 less the 5/16 Hi channel at the base.
+            Dim glass = dbGlsItems(CInt(serial))
+            Assert.Equal(2, glass.GetLength(0))
+            Assert.Equal({"29.3125", "71.6875"}, {glass(0, 10), glass(0, 11)})
+
+            Drive(d, GetType(frmNiagara), Sub() openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmNiagara).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmNiagara)
+                      Assert.Equal("30", g.txtDW.Text)
+                      g.txtDW.Text = "0" ' an emptied DimensionBox reads 0 once left
+                      g.cmbColor.SelectedIndex = 1
+                      emptyHelp = g.txtHelp.Text
+                      g.btnSave.PerformClick()
+                      ' the help box shows the previous pass's parts check, so a second change (the glass) refreshes it
+                      g.txtDW.Text = "32"
+                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 2
+                      Assert.DoesNotContain("ERROR", g.txtHelp.Text)
+                      g.btnSave.PerformClick()
+                  End Sub)
+            Assert.Contains("! Width Required", emptyHelp)
+            Assert.Contains("Check the help box for identified issues", d.Messages)
+            Assert.Equal("31.3125", dbGlsItems(CInt(serial))(0, 10))
+            CloseMain(main)
+        End Using
+    End Sub
+
+End Class
