@@ -38,7 +38,7 @@ Module mEuroBypass
         Duet14
     End Enum
     ' ------------------------------------------------------------------------------------------------
-    Public euroBGlazedKD As String
+    Public euroBGlazedKD As String = "Complete Unit"
     Public euroBPOpt As euroBPOpts
     Public euroBGlassOpt As euroBGlassOpts
     Public euroBColorOpt As euroBColorOpts

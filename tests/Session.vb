@@ -6,6 +6,17 @@ Imports QE_Creator.mDataSQL
 Public Module Session
     Public Const AdminUser As String = "admin"
     Public Const AdminPassword As String = "QEadmin1"
+    Private Const NsUrlSetting As String = "QE_Creator_com_netsuite_webservices_NetSuiteService"
+
+    ''' <summary>What the program has before sign-in and the runner doesn't give: the PDF font resolver of its Startup,
+    ''' and the NetSuite address of its config file (Mono's settings provider reads the entry program's config, here
+    ''' the runner's).</summary>
+    Sub New()
+        If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfFontResolver()
+        Dim config As New Xml.XmlDocument()
+        config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+        QE_Creator.My.MySettings.Default(NsUrlSetting) = config.SelectSingleNode("//setting[@name='" & NsUrlSetting & "']/value").InnerText
+    End Sub
 
     Public Sub SignInAdmin()
         MyUser = dbValidLogin(AdminUser, AdminPassword)

@@ -128,6 +128,7 @@ SELECT serial, item_code, tran_type, build_at, ship_at, nsid, ns_name, time_stam
        location, bin, user_name, due, sqft,
        CASE WHEN tran_type IN ('A', 'W') THEN qty_done ELSE 0 END AS Built,
        CASE WHEN tran_type = 'T' THEN qty_done ELSE 0 END AS Transfered,
-       qty_done AS Received
+       (SELECT COALESCE(SUM(r.qty_done), 0) FROM tbl_trans_log AS r
+        WHERE r.serial = tbl_trans_log.serial AND r.item_code = tbl_trans_log.item_code AND r.tran_type = 'I') AS Received
 FROM tbl_trans_log
 GO
