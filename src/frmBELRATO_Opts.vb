@@ -62,7 +62,8 @@ Public Class frmBELRATO_Opts
         If cmbFacility.Text = "" Then Exit Sub
         ' If getBelratoOpts throws, the error is swallowed and belratoItems keeps the rows from the
         ' previous load.
-        Try : belratoItems = getBelratoOpts(cmbFacility.Text, dt1.Text, dt2.Text) : Catch ex As Exception : End Try
+        ' The dates go by Value: Mono shows no Text for a Custom format left without its pattern.
+        Try : belratoItems = getBelratoOpts(cmbFacility.Text, dt1.Value, dt2.Value) : Catch ex As Exception : End Try
 
         LV1.Items.Clear()
         lblCount.Text = "LOADING"

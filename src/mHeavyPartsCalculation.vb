@@ -301,7 +301,7 @@ Module mHeavyPartsCalculation
             ' is dropped by the zero-quantity rule in addBomItem. Otherwise polishInch is split
             ' between the two without changing the total: 180 polish with 40 hand polish bills 140
             ' EFP and 40 EHP.
-            Dim tmpHand As Double = IIf(mHeavy.UChanBtm, 0, dr.handPolInch)
+            Dim tmpHand As Double = IIf(mHeavy.UChanBtm, 0, dr.HandPolish)
             addBomItem(CustGLs(IndexTmp), tempstr & "EFP", dr.polishInch - tmpHand, tmpPr)    '  this is the weld of the lite to the channel edge that is separate from the hand polished edge of the lite
             addBomItem(CustGLs(IndexTmp), tempstr & "EM", dr.miterInch, tmpPr)
             addBomItem(CustGLs(IndexTmp), tempstr & "NH", dr.hingeCount, tmpPr)
@@ -324,7 +324,7 @@ Module mHeavyPartsCalculation
             tempstr = IIf(dr.GlassThick = "3/8", "T38", "T12")
             ' Same polish split as on the left side: EFP gets polishInch minus tmpHand, and EHP
             ' gets tmpHand.
-            Dim tmpHand As Double = IIf(mHeavy.UChanBtm, 0, dr.handPolInch)
+            Dim tmpHand As Double = IIf(mHeavy.UChanBtm, 0, dr.HandPolish)
             addBomItem(CustGLs(IndexTmp), tempstr & "EFP", dr.polishInch - tmpHand, tmpPr) '  this is the weld of the lite to the channel edge that is separate from the hand polished edge of the lite
             addBomItem(CustGLs(IndexTmp), tempstr & "EM", dr.miterInch, tmpPr)
             addBomItem(CustGLs(IndexTmp), tempstr & "NH", dr.hingeCount, tmpPr)

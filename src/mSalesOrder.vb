@@ -521,8 +521,8 @@ Module mSalesOrder
             ' The callback accepts a server certificate only when there are no SSL policy errors.
             ' It replaces any callback set elsewhere in the process.
             ServicePointManager.ServerCertificateValidationCallback = Function(_sender As Object, certificate As X509Certificate, chain As X509Chain, policyErrors As SslPolicyErrors) policyErrors = SslPolicyErrors.None
-            ' Open configuration file. The settings read first are kept: under Mono the first web service
-            ' call hands the configuration system to System.Web, whose appSettings are then empty.
+            ' Open configuration file. The settings read first are kept: under Mono, in an application domain
+            ' given its own config file (a test runner's), appSettings are empty after the first web service call.
             If DataCollection Is Nothing Then DataCollection = ConfigurationManager.AppSettings
             ' Create service
             myService = New DataCenterAwareNetSuiteService(DataCollection(nsServer & ".acct"))
