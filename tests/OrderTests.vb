@@ -1,0 +1,372 @@
+Imports QE_Creator.mGlobal
+Imports QE_Creator.mDataSQL
+Imports QE_Creator.com.netsuite.webservices
+
+''' <summary>C. Orders and NetSuite: a Gulf configuration saved through frmGulf, ordered and followed up.</summary>
+Public Class OrderTests
+    Private Const NsUrlSetting As String = "QE_Creator_com_netsuite_webservices_NetSuiteService"
+
+    ''' <summary>
+    ''' Mono's settings provider reads the entry program's config (here the xunit runner's), not this one, which is the
+    ''' program's App.config: the NetSuite address is taken from it, as the program itself gets it.
+    ''' </summary>
+    Public Sub New()
+        Dim config As New Xml.XmlDocument()
+        config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+        Global.QE_Creator.My.MySettings.Default(NsUrlSetting) = config.SelectSingleNode("//setting[@name='" & NsUrlSetting & "']/value").InnerText
+        ' What the program's Startup does before any PDF is made.
+        If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfFontResolver()
+    End Sub
+
+    ''' <summary>
+    ''' A customer in the NetSuite stand-in (added through the program's proxy) and its row in tbl_customers, whose
+    ''' number is the NetSuite internal id (frmSalesOrder sends thisCust(0) as the customer's RecordRef). Ids that
+    ''' CustomerCanSubmit refuses are passed over.
+    ''' </summary>
+    Private Shared Function NewCustomer() As String
+        mSalesOrder.OpenNS()
+        mSalesOrder.LoginNetSuite()
+        Dim days As New MultiSelectCustomFieldRef With {.scriptId = "custentitycustom_deliverydays_kg",
+            .value = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday"}.Select(Function(n) New ListOrRecordRef With {.name = n}).ToArray()}
+        Dim book As New CustomerAddressbook With {.defaultShipping = True, .defaultShippingSpecified = True, .internalId = "7",
+            .addressbookAddress = New Address With {.addr1 = "100 MAIN ST", .addr2 = "", .city = "SARASOTA", .state = "FL", .zip = "34236"}}
+        Dim id As String
+        Do
+            Dim c As New Customer With {.entityId = Session.Unique("Cust"), .isInactive = False, .isInactiveSpecified = True,
+                .creditHoldOverride = CustomerCreditHoldOverride._off, .creditHoldOverrideSpecified = True,
+                .creditLimit = 1000000, .creditLimitSpecified = True, .balance = 0, .balanceSpecified = True,
+                .customFieldList = {days}, .addressbookList = New CustomerAddressbookList With {.addressbook = {book}}}
+            Dim service As Object = mSalesOrder.myService
+            Dim r As WriteResponse = service.add(c)
+            Assert.True(r.status.isSuccess)
+            id = CType(r.baseRef, RecordRef).internalId
+        Loop While Not CustomerCanSubmit({id})
+        Dim v(21) As String
+        For i = 0 To 21 : v(i) = "" : Next
+        v(0) = id : v(1) = Session.Unique("Cust") : v(2) = "Test Co" : v(3) = MyUser(UserData.Location) : v(4) = "MTWRF"
+        v(8) = "1" : v(9) = "1" : v(10) = "1" : v(16) = "0" : v(20) = "0"
+        dbInsertCustomer(v)
+        dbInsertCustomerAddress({id, "7", "1", "100 MAIN ST", "", "", "SARASOTA", "FL", "34236"})
+        Return id
+    End Function
+
+    ''' <summary>
+    ''' Runs script on a modal form of formType once ready says so and no message box is above it, from a timer of its
+    ''' own (so Dialogs still answers what the script opens), then closes the form. Faults come back to the caller.
+    ''' </summary>
+    Private Shared Sub Drive(d As Dialogs, formType As Type, open As Action, ready As Func(Of Form, Boolean), script As Action(Of Form))
+        Dim failure As Exception = Nothing
+        Dim onThread As Threading.ThreadExceptionEventHandler = Sub(s, e) If failure Is Nothing Then failure = e.Exception
+        AddHandler Application.ThreadException, onThread
+        d.OnForm(formType) = Sub(f)
+                                 Dim t As New Timer With {.Interval = 100}
+                                 AddHandler t.Tick, Sub()
+                                                        If Application.OpenForms.Cast(Of Form).Any(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm") Then Return
+                                                        If failure Is Nothing AndAlso Not ready(f) Then Return
+                                                        t.Stop()
+                                                        Try
+                                                            If failure Is Nothing Then script(f)
+                                                        Catch ex As Exception
+                                                            failure = ex
+                                                        End Try
+                                                        If f.Visible Then f.Close()
+                                                    End Sub
+                                 t.Start()
+                             End Sub
+        Try
+            open()
+        Finally
+            RemoveHandler Application.ThreadException, onThread
+            d.OnForm.Remove(formType)
+        End Try
+        If failure IsNot Nothing Then Console.WriteLine(String.Join(vbLf, d.Messages))
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Signs in, shows frmMain and has the customer picker choose cust.</summary>
+    Private Shared Function OpenMain(d As Dialogs, cust As String) As frmMain
+        Dim main As New frmMain()
+        main.Show()
+        d.OnForm(GetType(frmCustomer)) = Sub(f)
+                                             Dim c = DirectCast(f, frmCustomer)
+                                             c.cmbLoc.SelectedItem = "All"
+                                             c.txtSearch.Text = cust
+                                             c.btnOK.PerformClick()
+                                         End Sub
+        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' A new Gulf configuration for cust, filled and saved through frmGulf's own Save; returns its serial. The parts
+    ''' its BOM names that the parts master lacks are added first through the program's dbAddPart, as F4 does.
+    ''' </summary>
+    Private Shared Function NewGulf(d As Dialogs, main As frmMain, po As String) As Long
+        Dim serial As Long, help As String = ""
+        For pass = 1 To 2
+            Dim missing As New List(Of String)
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmGulf), Sub() main.mnuGulf.PerformClick(), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmGulf)
+                      serial = SerialNum
+                      g.tPO.Text = po : g.tBuilder.Text = "Lot 7"
+                      g.txtTotal.Text = "48" : g.txtDW.Text = "48" : g.txtDH.Text = "70"
+                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbDoor.SelectedIndex = 0
+                      help = g.txtHelp.Text
+                      MissingParts(unitBOM, missing)
+                      If missing.Count = 0 Then g.btnSave.PerformClick()
+                  End Sub)
+            If missing.Count = 0 Then Exit For
+            For Each p In missing.Distinct()
+                dbAddPart(p, "Part " & p, "", "EA", 10, 9000 + dbNS_Parts().GetLength(0), DBNull.Value, DBNull.Value, "", 1, 1, "", 0, "", 0, DBNull.Value, DBNull.Value)
+            Next
+        Next
+        Assert.DoesNotContain("ERROR", help)
+        Assert.Equal(CStr(serial), dbConfig(serial)(ConfigData.ConfigID))
+        Return serial
+    End Function
+
+    Private Shared Sub MissingParts(bom As qeBOM, missing As List(Of String))
+        If bom Is Nothing Then Return
+        If bom.Desc = "***Part not found****" Then missing.Add(bom.Part)
+        For i = 0 To bom.ItemCount - 1
+            MissingParts(bom(i), missing)
+        Next
+    End Sub
+
+    ''' <summary>Opens the saved configuration in frmGulf and runs script on it.</summary>
+    Private Shared Sub OnGulf(d As Dialogs, serial As Long, script As Action(Of frmGulf))
+        Drive(d, GetType(frmGulf), Sub() openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
+              Sub(f) script(DirectCast(f, frmGulf)))
+    End Sub
+
+    ''' <summary>From frmGulf's Submit, fills frmSalesOrder and presses Import; returns the form's log text.</summary>
+    Private Shared Function SubmitOrder(d As Dialogs, g As frmGulf) As String
+        Dim log As String = ""
+        Drive(d, GetType(frmSalesOrder), Sub() g.mnuSubmit.PerformClick(), Function(f) DirectCast(f, frmSalesOrder).TextBox1.Text <> "",
+              Sub(f)
+                  Dim so = DirectCast(f, frmSalesOrder)
+                  so.cmbOrderType1.SelectedItem = "Standard Gulf Series"
+                  so.btnImport.PerformClick()
+                  log = so.TextBox1.Text
+              End Sub)
+        Return log
+    End Function
+
+    ''' <summary>Answers the InputBox the program opens next (a form of the Visual Basic runtime) with text.</summary>
+    Private Shared Sub AnswerInputBox(d As Dialogs, text As String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().FullName.StartsWith("Microsoft.VisualBasic"))
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               For Each c In AllControls(f).OfType(Of TextBox)()
+                                   c.Text = text
+                               Next
+                               AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>A mouse click on a label (OnClick raises its Click handlers).</summary>
+    Private Shared Sub ClickLabel(l As Label)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ''' <summary>A Gulf configuration of a new customer, ordered through frmGulf's Submit and frmSalesOrder.</summary>
+    Private Shared Function OrderedGulf(d As Dialogs, main As frmMain, cust As String) As Long
+        Dim serial = NewGulf(d, main, Session.Unique("PO"))
+        d.Reply = DialogResult.Yes
+        OnGulf(d, serial, Sub(g) SubmitOrder(d, g))
+        Assert.Equal(CStr(CInt(ConfigStatus.Ordered)), dbConfig(serial)(ConfigData.Status))
+        Return serial
+    End Function
+
+    Private Shared Function NsGet(type As RecordType, id As String) As ReadResponse
+        mSalesOrder.OpenNS()
+        mSalesOrder.LoginNetSuite()
+        Dim service As Object = mSalesOrder.myService
+        Return service.get(mSalesOrder.refRecord(id, type))
+    End Function
+
+    Private Shared Function Column(rows(,) As String, col As Integer) As List(Of String)
+        Return Enumerable.Range(0, rows.GetLength(0)).Select(Function(r) rows(r, col)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub C1_OrderIsValidatedAndAMissingItemRefused()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = NewGulf(d, main, Session.Unique("PO"))
+            SerialNum = serial
+            Dim colors As New ComboBox : colors.Items.AddRange({"Chrome", "Brushed Nickel"})
+            Dim glass As New ComboBox : glass.Items.AddRange({"Clear", "Rain"})
+            Dim doors As New ComboBox : doors.Items.AddRange({"Hinged", "Pivot"})
+            For Each withGlass In {False, True}
+                Dim v As New frmNewValidation With {.validCustomerNum = cust, .validCustomerName = dbCustomerName(cust),
+                    .validDW = 24, .validOW = 48, .validUH = 70, .validDH = 70, .validHWColor = "Chrome", .validGlassColor = "Clear",
+                    .validDoorType = "Hinged", .hardwareColors = colors.Items, .glassColors = glass.Items, .doorTypes = doors.Items}
+                v.Show()
+                v.txtDW.Text = "24" : v.txtTotal.Text = "48" : v.txtUH.Text = "70" : v.txtDH.Text = "70"
+                v.cmbColor.SelectedItem = "Chrome" : v.cmbOpt1.SelectedItem = "Hinged"
+                If withGlass Then v.cmbGlass.SelectedItem = "Clear"
+                v.btnSubmit.PerformClick()
+                Assert.False(v.Visible)
+                If Not withGlass Then Assert.False(ValidationStatus())
+            Next
+            Assert.Equal("Validation does not match original order. 1 incorrect fields." & vbCrLf & vbCrLf & "Please review and re-enter validation.", d.Messages(d.Messages.Count - 2))
+            Assert.Equal("Validation successful!", d.Messages.Last())
+            Assert.True(ValidationStatus())
+            Assert.Contains("Order Validation", Column(dbScans(serial), 1))
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub C2_SavedConfigurationBecomesNetSuiteSalesOrder()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = OrderedGulf(d, main, cust)
+            Dim cfg = dbConfig(serial)
+            Assert.Contains("Sales order import completed successfully !", d.Messages)
+            Dim so = NsGet(RecordType.salesOrder, cfg(ConfigData.soInternalId))
+            Assert.True(so.status.isSuccess)
+            Assert.Equal(cfg(ConfigData.soNumber), CType(so.record, SalesOrder).tranId)
+            Assert.Equal(cust, CType(so.record, SalesOrder).entity.internalId)
+            Dim log = dbTransactions(serial)
+            Dim kinds = Column(log, 2)
+            Assert.Equal(1, kinds.Where(Function(k) k = "S").Count())
+            Assert.Contains("A", kinds) : Assert.Contains("W", kinds) : Assert.Contains("T", kinds)
+            For r = 0 To log.GetUpperBound(0)
+                Dim type = If(log(r, 2) = "A", RecordType.assemblyItem, If(log(r, 2) = "W", RecordType.workOrder, If(log(r, 2) = "T", RecordType.transferOrder, RecordType.salesOrder)))
+                Assert.True(NsGet(type, log(r, 5)).status.isSuccess, log(r, 1))
+            Next
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub C4_CancelAfterOrderClosesNetSuiteTransactionsAndWritesTheNotice()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = OrderedGulf(d, main, cust)
+            Dim cfg = dbConfig(serial)
+            Dim log = dbTransactions(serial)
+            ' As frmGulf's Revise Date (Cancel) does for the open configuration.
+            SerialNum = serial : MyOrder = cfg
+            Dim cancel As New frmCancelAfterOrder With {.TID = MyOrder(14)}
+            Using cancel
+            Drive(d, GetType(frmCancelAfterOrder), Sub() cancel.ShowDialog(), Function(f) True,
+                  Sub(f)
+                      Assert.Equal(log.GetLength(0), cancel.LV1.Items.Count)
+                      cancel.txtReason.Text = "cancel: customer changed mind"
+                      d.Reply = DialogResult.Yes
+                      cancel.btnCancel.PerformClick()
+                  End Sub)
+            Assert.True(cancel.complete)
+            End Using
+            Assert.Equal(CStr(CInt(ConfigStatus.CancelledAfterOrder)), dbConfig(serial)(ConfigData.Status))
+            Dim so = CType(NsGet(RecordType.salesOrder, cfg(ConfigData.soInternalId)).record, SalesOrder)
+            Assert.True(so.itemList.item.All(Function(i) i.isClosed))
+            For r = 0 To log.GetUpperBound(0)
+                If log(r, 2) = "W" Then Assert.Equal(WorkOrderOrderStatus._cancelled, CType(NsGet(RecordType.workOrder, log(r, 5)).record, WorkOrder).orderStatus)
+            Next
+            Assert.Contains("Cancel After Order", Column(dbScans(serial), 3))
+            Dim outbox = IO.Path.Combine(IO.Path.GetTempPath(), "QE_Outbox")
+            Assert.NotEmpty(IO.Directory.GetDirectories(outbox, "*TID : " & cfg(ConfigData.trackingId) & " Canceled After Ordered"))
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub C5_ShipDateIsRevised()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = OrderedGulf(d, main, cust)
+            Dim newDate = CDate(dbConfig(serial)(ConfigData.shipDt)).AddDays(7)
+            ' As frmGulf's Revise Date (Yes) does for the open configuration.
+            SerialNum = serial : MyOrder = dbConfig(serial)
+            Using r As New frmReviseDate()
+                Drive(d, GetType(frmReviseDate), Sub() r.ShowDialog(), Function(f) True,
+                      Sub(f)
+                          r.dtETA.Value = newDate
+                          r.btnSave.PerformClick()
+                      End Sub)
+            End Using
+            Assert.Contains("Changes Complete", d.Messages)
+            Assert.Equal(newDate.Date, CDate(dbConfig(serial)(ConfigData.shipDt)).Date)
+            Assert.Contains("Due Date Change", Column(dbScans(serial), 1))
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub C6_TransactionsAssemblyStatusAndScanHistoryAreShown()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = OrderedGulf(d, main, cust)
+            Dim trans As New List(Of String), scans As New List(Of String), assemblies As Integer
+            OnGulf(d, serial, Sub(g)
+                                  Drive(d, GetType(frmAssemblyStatus), Sub() g.btnTransaction.PerformClick(), Function(f) True,
+                                        Sub(f)
+                                            Dim a = DirectCast(f, frmAssemblyStatus)
+                                            assemblies = a.LV1.Items.Count
+                                            Drive(d, GetType(frmTransLog), Sub() ClickLabel(a.rptTrnLog), Function(t) True,
+                                                  Sub(t) trans.AddRange(DirectCast(t, frmTransLog).lv1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text)))
+                                            Drive(d, GetType(frmScanLog), Sub() ClickLabel(a.rptScnLog), Function(t) True,
+                                                  Sub(t) scans.AddRange(DirectCast(t, frmScanLog).lv1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text)))
+                                        End Sub)
+                              End Sub)
+            Assert.Equal(Column(dbTransactions(serial), 2), trans)
+            Assert.True(assemblies > 0)
+            Assert.Equal(Column(dbScans(serial), 3), scans)
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub C7_StatusIsChangedByHandAndProofOfDeliveryShown()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = OrderedGulf(d, main, cust)
+            ' As frmMain's Status Change and Proof of Delivery do once askSerial has the serial.
+            SerialNum = CInt(serial) : MyOrder = dbConfig(serial)
+            Using change As New frmStatusChange()
+                Drive(d, GetType(frmStatusChange), Sub() change.ShowDialog(), Function(f) True, Sub(f) change.btnDeliver.PerformClick())
+            End Using
+            Dim cfg = dbConfig(serial)
+            Assert.Equal(CStr(CInt(ConfigStatus.Delivered)), cfg(ConfigData.Status))
+            Assert.NotEqual("", cfg(ConfigData.shipped))
+            Dim title As String = ""
+            Using pod As New frmPOD With {.serial = CStr(serial)}
+                Drive(d, GetType(frmPOD), Sub() pod.ShowDialog(), Function(f) True, Sub(f) title = f.Text)
+            End Using
+            Assert.EndsWith(" for " & serial, title)
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+End Class
