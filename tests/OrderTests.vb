@@ -91,6 +91,8 @@ Public Class OrderTests
                                              Dim c = DirectCast(f, frmCustomer)
                                              c.cmbLoc.SelectedItem = "All"
                                              c.txtSearch.Text = cust
+                                             ' The search also lists rows whose names hold the number.
+                                             For Each i As ListViewItem In c.LV1.Items : i.Selected = (i.Text = cust) : Next
                                              c.btnOK.PerformClick()
                                          End Sub
         d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()

@@ -82,6 +82,7 @@ Public Class ReportsAndAdminTests
     Private Shared Function PickCustomer(d As Dialogs, cust As String) As Action(Of Form)
         Return Sub(f)
                    Dim c = CType(f, frmCustomer)
+                   c.cmbLoc.SelectedItem = "All"
                    c.txtSearch.Text = cust
                    c.btnOK.PerformClick()
                End Sub
