@@ -88,7 +88,7 @@ Public Class frmBELRATO_Activity
         frmLoaded = False
 
         Dim x As String(,)
-        x = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Text, dtTo.Text)
+        x = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Value, dtTo.Value)
         If x Is Nothing Then Exit Sub
 
         Dim sCurr As String = cmbCreated.Text

@@ -67,7 +67,7 @@ Public Class frmBELRATO_Events
         ' with frmLoaded True, whatever it was on entry.
         frmLoaded = False
         Dim foo() As String
-        foo = belratoDistinctLogUsers(cmbFacility.Text, cmbEvent.Text, dtFrom.Text, dtTo.Text)
+        foo = belratoDistinctLogUsers(cmbFacility.Text, cmbEvent.Text, dtFrom.Value, dtTo.Value)
         If foo IsNot Nothing Then
             Dim sval As String = cmbCreated.Text
             cmbCreated.Items.Clear()
@@ -77,7 +77,7 @@ Public Class frmBELRATO_Events
             Next
             cmbCreated.Text = sval
         End If
-        foo = belratoDistinctLogRacks(cmbFacility.Text, cmbEvent.Text, dtFrom.Text, dtTo.Text)
+        foo = belratoDistinctLogRacks(cmbFacility.Text, cmbEvent.Text, dtFrom.Value, dtTo.Value)
         If foo IsNot Nothing Then
             Dim sval As String = cmbRack.Text
             cmbRack.Items.Clear()
@@ -88,7 +88,7 @@ Public Class frmBELRATO_Events
             Next
             cmbRack.Text = sval
         End If
-        foo = belratoDistinctGlass(cmbFacility.Text, cmbEvent.Text, dtFrom.Text, dtTo.Text)
+        foo = belratoDistinctGlass(cmbFacility.Text, cmbEvent.Text, dtFrom.Value, dtTo.Value)
         If foo IsNot Nothing Then
             Dim sval As String = cmbGlass.Text
             cmbGlass.Items.Clear()

@@ -58,7 +58,7 @@ Public Class frmBELRATO_Hourly
 
     Private Sub loadDropdowns()
         ' The same day is passed as both bounds, so the operator list covers the one chosen day.
-        Dim belratoItems(,) As String = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Text, dtFrom.Text)
+        Dim belratoItems(,) As String = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Value, dtFrom.Value)
         ' On Nothing the previous operator list stays as it was.
         If belratoItems Is Nothing Then
             Exit Sub

@@ -60,7 +60,7 @@ Public Class frmBELRATO_Norrevo
         If cmbFacility.Text = "" Then Exit Sub
 
         Try
-            belratoItems = belratoNorrevoOrders(cmbFacility.Text, dt1.Text, dt2.Text)
+            belratoItems = belratoNorrevoOrders(cmbFacility.Text, dt1.Value, dt2.Value)
         Catch ex As Exception
         End Try
 

@@ -82,7 +82,7 @@ Public Class frmBELRATO_Operator
 
         ' The operator list depends on facility and date range. If nothing comes back, the current
         ' list is kept as it is.
-        Dim usrs(,) As String = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Text, dtTo.Text)
+        Dim usrs(,) As String = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Value, dtTo.Value)
 
         If usrs Is Nothing Then Exit Sub
 

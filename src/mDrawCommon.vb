@@ -514,7 +514,8 @@ Public Module mDrawCommon
 
     ''' <summary>
     ''' The pictures of the different cutouts of a lite side by side, each with its detail name
-    ''' under it; a lite without cutouts gives a 1 x 1 white picture.
+    ''' under it in a 166 x 232 window, the strip that the glass sheet cuts them by; a lite without
+    ''' cutouts gives a 1 x 1 white picture.
     ''' </summary>
     Public Function CutoutDetailImagesHorizontal(ByVal cutouts() As Fabrication) As Image
         Dim details As New List(Of cutoutDetails)
@@ -528,15 +529,15 @@ Public Module mDrawCommon
             empty.SetPixel(0, 0, Color.White)
             Return empty
         End If
-        Dim bmp As New Bitmap(240 * details.Count, 210)
+        Dim bmp As New Bitmap(166 * details.Count, 232)
         Using grf As Graphics = Graphics.FromImage(bmp)
             grf.Clear(Color.White)
             For i As Integer = 0 To details.Count - 1
                 Dim vals As String = getCutoutDetails(details(i))
                 Using img As Image = FabCutout(vals, isStandardCutoutDetail(details(i), vals))
-                    grf.DrawImage(img, i * 240, 0)
+                    grf.DrawImage(img, i * 166, 40, 166, 131)
                 End Using
-                DrawTextCentered(grf, i * 240 + 120, 198, details(i).ToString, False, edgeFont, Brushes.Black)
+                DrawTextCentered(grf, i * 166 + 83, 190, details(i).ToString, False, edgeFont, Brushes.Black)
             Next
         End Using
         Return bmp

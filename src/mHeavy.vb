@@ -13,6 +13,23 @@ Partial Module mPacific
     ''' </summary>
     Public StockDoorPart As String = ""
     ''' <summary>
+    ''' The heavy glass configurator while it is open (set by frmHeavy). The save, open and hinge
+    ''' code of the series then reads and fills its controls; otherwise frmPacific's.
+    ''' </summary>
+    Public heavyForm As frmHeavy
+    Public ReadOnly Property cfgForm As Object
+        Get
+            If heavyForm IsNot Nothing Then Return heavyForm
+            Return frmPacific
+        End Get
+    End Property
+    ''' <summary>
+    ''' A control of that configurator by its name.
+    ''' </summary>
+    Public Function cfgCtl(name As String) As Object
+        Return cfgForm.Controls.Find(name, True)(0)
+    End Function
+    ''' <summary>
     ''' The panels stand in U-channel at the bottom, so no edge is hand polished there.
     ''' </summary>
     Public ReadOnly Property UChanBtm As Boolean

@@ -27,7 +27,7 @@ Partial Module mHeavyGlassCalculation
     End Sub
     Public Sub SetGlassObject(ByVal mp As mShowerUnit.glsLite, ByVal d As m3dPanel.PanelDims)
         Dim thisBrush As Brush = Brushes.White
-        mp.bmp = New Bitmap(400, 625, System.Drawing.Imaging.PixelFormat.Format16bppRgb555)
+        mp.bmp = New Bitmap(400, 625, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
         Dim grf As Graphics = Graphics.FromImage(mp.bmp)
         grf.FillRectangle(thisBrush, 0, 0, 400, 625)
         ' A piece that is not a door, transom, left or right panel leaves the bitmap blank, and

@@ -1505,16 +1505,16 @@ Public Module mPacific
         hingeHasAdj = False
         hingeHasAlt = False
         Try
-            With frmPacific
+            With cfgForm
                 For rw = 0 To UBound(hinges, 1)
-                    If hinges(rw, 2) = .cmbHingePivot.SelectedItem And
-                        hinges(rw, 3) = .cmbStdHeavy.SelectedItem Then
+                    If hinges(rw, 2) = cfgCtl("cmbHingePivot").SelectedItem And
+                        hinges(rw, 3) = cfgCtl("cmbStdHeavy").SelectedItem Then
                         ' readSeriesStyle fills part with the text before " / " in the model combo
                         ' and series with the text after it. Rows must match both, plus column 5
                         ' against the back plate.
                         readSeriesStyle(part, series)
                         If hinges(rw, 1) = part And hinges(rw, 4) = series And
-                                hinges(rw, 5) = .cmbBackPlate.SelectedItem Then
+                                hinges(rw, 5) = cfgCtl("cmbBackPlate").SelectedItem Then
                             ' sa grows with each match, but sa1, sa2, sa3 and IsAlt hold only
                             ' indexes 0 and 1. At most two rows may match. A third match raises
                             ' inside the Try, and the rows collected so far are kept.
@@ -1525,7 +1525,7 @@ Public Module mPacific
                             IsAlt(hngIdx) = hinges(rw, 10) <> ""
                             ' Column 8 holds the default fab and column 10 the alternate. IIf
                             ' evaluates both columns whatever ckAlt says.
-                            sa3(hngIdx) = IIf(.ckAlt.Checked = False, hinges(rw, 8), hinges(rw, 10))
+                            sa3(hngIdx) = IIf(cfgCtl("ckAlt").Checked = False, hinges(rw, 8), hinges(rw, 10))
                             sa(hngIdx) = hinges(rw, 0) & " - Default Cutout: " & hinges(rw, 7) & "(" & hinges(rw, 8) & ") " & vbNewLine & "Alternate Cutout: " & hinges(rw, 9) & "(" & hinges(rw, 10) & ") "
                         End If
                     End If
@@ -1554,7 +1554,7 @@ Public Module mPacific
             ' adj1 = 1 and adj2 = 0. This assumes exactly one of the two is an ADJ part.
             Dim adj1 As Integer = IIf(InStr(sa1(0), "ADJ") > 0, 0, 1)
             Dim adj2 As Integer = IIf(InStr(sa1(1), "ADJ") > 0, 0, 1)
-            If frmPacific.ckAdj.Checked Then
+            If cfgCtl("ckAdj").Checked Then
                 hingePart = sa1(adj1)
                 hingeColors = sa2(adj1)
                 hingeFab = sa3(adj1)
@@ -1572,7 +1572,7 @@ Public Module mPacific
         End If
     End Function
     Public Sub readSeriesStyle(ByRef series As String, ByRef style As String)
-        Dim wk As String = frmPacific.cmbHngPivModel.SelectedItem
+        Dim wk As String = cfgCtl("cmbHngPivModel").SelectedItem
         If wk Is Nothing Then Exit Sub
         ' InStr gives the position of the space before "/", so Left keeps the series plus one
         ' space, which Trim removes. Mid then skips the series and " /". Example: "AB / CD" gives
@@ -1912,13 +1912,13 @@ Public Module mPacific
         ' With the handle on the left, the hinge side is read from RightPanel(0), otherwise from
         ' LeftPanel(0). True when that panel exists and has no top-edge clamp. An empty clamp list
         ' also gives True.
-        If frmPacific.ckHandleLeft.Checked And Not RightPanel(0) Is Nothing Then
+        If cfgCtl("ckHandleLeft").Checked And Not RightPanel(0) Is Nothing Then
             For i = 0 To UBound(RightPanel(0).mClamps)
                 If RightPanel(0).mClamps(i).mHardwareLocation = mShowerUnit.PanelEdges.TopEdge Then
                     Return False
                 End If
             Next
-        ElseIf frmPacific.ckHandleLeft.Checked And RightPanel(0) Is Nothing Then
+        ElseIf cfgCtl("ckHandleLeft").Checked And RightPanel(0) Is Nothing Then
             Return False
         ElseIf Not LeftPanel(0) Is Nothing Then
             For i = 0 To UBound(LeftPanel(0).mClamps)

@@ -872,7 +872,7 @@ Module mPacificSaveLoad
     End Sub
 
     ''' <summary>
-    ''' Sets the hinge and pivot controls on frmPacific to match one defaultHinges value.
+    ''' Sets the hinge and pivot controls on the configurator (cfgForm) to match one defaultHinges value.
     ''' </summary>
     Public Sub SetForm_DefaultHinge(ByVal hng As defaultHinges)
 
@@ -884,191 +884,191 @@ Module mPacificSaveLoad
         ' LoadBackPlateOptions, back plate, then the adjustable flag. New branches should keep the
         ' model after loadHardwareOptions and the back plate after LoadBackPlateOptions.
         If hng = defaultHinges.hngHDSP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngHDSPA Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = True
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = True
 
         ElseIf hng = defaultHinges.hngHDFP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Full Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Full Plate"
+            cfgCtl("ckAdj").Checked = False
         ElseIf hng = defaultHinges.hngHDOP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Offset Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Offset Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngHDJM Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Jamb Mount"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Jamb Mount"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngHDMaxSP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Maxum / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = True
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Maxum / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = True
 
 
         ElseIf hng = defaultHinges.hngHDVnaFP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Vienna / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Full Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Vienna / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Full Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngBevHDHP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngBevHDHPA Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Lincoln / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = True
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Lincoln / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = True
 
         ElseIf hng = defaultHinges.hngSTFP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Washington / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Full Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Washington / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Full Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngSTSP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Washington / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Washington / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = False
         ElseIf hng = defaultHinges.hngSTSPA Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Washington / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Short Plate"
-            frmPacific.ckAdj.Checked = True
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Washington / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Short Plate"
+            cfgCtl("ckAdj").Checked = True
 
         ElseIf hng = defaultHinges.hngSTOP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Washington / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Offset Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Washington / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Offset Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngSTGenFP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Geneva / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Full Plate"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Geneva / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Full Plate"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngBevSTHP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Washington / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "H Back"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Washington / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "H Back"
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.hngBevSTOP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Washington / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "Offset Plate"
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Washington / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "Offset Plate"
 
         ElseIf hng = defaultHinges.hngSTPinHP Then
-            frmPacific.cmbHingePivot.Text = "Hinge"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
+            cfgCtl("cmbHingePivot").Text = "Hinge"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
 
-            frmPacific.cmbHngPivModel.Text = "Pinnacle / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.cmbBackPlate.Text = "H Back"
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHngPivModel").Text = "Pinnacle / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("cmbBackPlate").Text = "H Back"
+            cfgCtl("ckAdj").Checked = False
 
 
         ElseIf hng = defaultHinges.pivHD Then
             ' Pivot branches set no back plate, so the form keeps whatever LoadBackPlateOptions
             ' leaves selected.
-            frmPacific.cmbHingePivot.Text = "Pivot"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Roosevelt / Square"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Pivot"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Roosevelt / Square"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("ckAdj").Checked = False
         ElseIf hng = defaultHinges.pivBevHD Then
-            frmPacific.cmbHingePivot.Text = "Pivot"
-            frmPacific.cmbStdHeavy.Text = "Heavy Duty"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Roosevelt / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Pivot"
+            cfgCtl("cmbStdHeavy").Text = "Heavy Duty"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Roosevelt / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("ckAdj").Checked = False
 
 
         ElseIf hng = defaultHinges.pivBevST Then
-            frmPacific.cmbHingePivot.Text = "Pivot"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "Roosevelt / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Pivot"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "Roosevelt / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("ckAdj").Checked = False
 
         ElseIf hng = defaultHinges.pivBevSTEL Then
-            frmPacific.cmbHingePivot.Text = "Pivot"
-            frmPacific.cmbStdHeavy.Text = "Standard"
-            frmPacific.loadHardwareOptions()
-            frmPacific.cmbHngPivModel.Text = "EasyLock / Beveled"
-            frmPacific.LoadBackPlateOptions()
-            frmPacific.ckAdj.Checked = False
+            cfgCtl("cmbHingePivot").Text = "Pivot"
+            cfgCtl("cmbStdHeavy").Text = "Standard"
+            cfgForm.loadHardwareOptions()
+            cfgCtl("cmbHngPivModel").Text = "EasyLock / Beveled"
+            cfgForm.LoadBackPlateOptions()
+            cfgCtl("ckAdj").Checked = False
 
         End If
         ' The flag is cleared even when no branch matched.
@@ -1131,7 +1131,7 @@ Module mPacificSaveLoad
             SetForm_DefaultHinge(custDefaultPivot)
         End If
         ' This line can only check ckAlt. A False value leaves the box as it already was.
-        If custDefaultHDMM = True Then frmPacific.ckAlt.Checked = True
+        If custDefaultHDMM = True Then cfgCtl("ckAlt").Checked = True
 
         custDefaultMountOverride = readNode(myXml, "custDefaultMountOverride", "False")
 
@@ -1145,17 +1145,17 @@ Module mPacificSaveLoad
 
         ' optNORREVO must hold text convertible to Boolean, such as "True" or "False", for this
         ' assignment to succeed.
-        frmPacific.ckNORREVO.Checked = optNORREVO
+        cfgCtl("ckNORREVO").Checked = optNORREVO
         ' SelectedItem selects a value only when it is already one of the list items, so the saved
         ' text must match an item exactly.
-        frmPacific.cmbOptionTop.SelectedItem = optOptionTop
-        frmPacific.cmbOptionGL.SelectedItem = optOptionGL
+        cfgCtl("cmbOptionTop").SelectedItem = optOptionTop
+        cfgCtl("cmbOptionGL").SelectedItem = optOptionGL
 
-        frmPacific.cmbPanelInstallB.SelectedItem = optPanelInstallB
-        frmPacific.cmbPanelInstallW.SelectedItem = optPanelInstallW
+        cfgCtl("cmbPanelInstallB").SelectedItem = optPanelInstallB
+        cfgCtl("cmbPanelInstallW").SelectedItem = optPanelInstallW
         ' SelectedIndex must lie within the handle list. The default 0 needs at least one entry,
         ' and an index out of range throws ArgumentOutOfRangeException.
-        frmPacific.cmbHandle.SelectedIndex = optHandle
+        cfgCtl("cmbHandle").SelectedIndex = optHandle
 
 
         optCompressClip = readNode(myXml, "optCompressClip", "False")
@@ -1381,7 +1381,7 @@ Module mPacificSaveLoad
         varN = "txtMultiplier"
         ' Several values are taken straight from form controls rather than module variables, so
         ' the form must reflect the configuration when this runs.
-        varV = frmPacific.txtMultiplier.Text
+        varV = If(heavyForm Is Nothing, frmPacific.txtMultiplier.Text, "1")
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
@@ -1401,7 +1401,7 @@ Module mPacificSaveLoad
         ' The element named "project" holds ckFabDoor.Checked. HeavyConfigOpen reads it back under
         ' the same name, so the two must stay paired.
         varT = "project"
-        varV = frmPacific.ckFabDoor.Checked
+        varV = If(heavyForm Is Nothing, frmPacific.ckFabDoor.Checked, False)
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
@@ -1419,187 +1419,187 @@ Module mPacificSaveLoad
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "cmbOptionTop"
-        varV = frmPacific.cmbOptionTop.SelectedItem
+        varV = cfgCtl("cmbOptionTop").SelectedItem
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "cmbOptionGL"
-        varV = frmPacific.cmbOptionGL.SelectedItem
+        varV = cfgCtl("cmbOptionGL").SelectedItem
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "cmbHingePivot"
-        varV = frmPacific.cmbHingePivot.SelectedItem
+        varV = cfgCtl("cmbHingePivot").SelectedItem
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "cmbStdHeavy"
-        varV = frmPacific.cmbStdHeavy.SelectedItem
+        varV = cfgCtl("cmbStdHeavy").SelectedItem
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "cmbHngPivModel"
-        varV = frmPacific.cmbHngPivModel.SelectedItem
+        varV = cfgCtl("cmbHngPivModel").SelectedItem
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "cmbBackPlate"
-        varV = frmPacific.cmbBackPlate.SelectedItem
+        varV = cfgCtl("cmbBackPlate").SelectedItem
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "ckAdj"
-        varV = frmPacific.ckAdj.Checked
+        varV = cfgCtl("ckAdj").Checked
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "ckAlt"
-        varV = frmPacific.ckAlt.Checked
+        varV = cfgCtl("ckAlt").Checked
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "cmbPanelInstallB"
-        varV = frmPacific.cmbPanelInstallB.SelectedItem
+        varV = cfgCtl("cmbPanelInstallB").SelectedItem
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "cmbPanelInstallW"
-        varV = frmPacific.cmbPanelInstallW.SelectedItem
+        varV = cfgCtl("cmbPanelInstallW").SelectedItem
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "ckTwoPoints"
-        varV = frmPacific.ckTwoPoints.Checked
+        varV = If(heavyForm Is Nothing, frmPacific.ckTwoPoints.Checked, False)
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "txtDW"
-        varV = frmPacific.txtDW.Text
+        varV = cfgCtl("txtDW").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "txtTotal"
-        varV = frmPacific.txtTotal.Text
+        varV = cfgCtl("txtTotal").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "lblLev"
-        varV = frmPacific.lblLev.Text
+        varV = cfgCtl("lblLev").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "lblLevT"
-        varV = frmPacific.lblLevT.Text
+        varV = If(heavyForm Is Nothing, frmPacific.lblLevT.Text, "Level")
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "txtDH"
-        varV = frmPacific.txtDH.Text
+        varV = cfgCtl("txtDH").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "txtUH"
-        varV = frmPacific.txtUH.Text
+        varV = cfgCtl("txtUH").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "ck3Hinge"
-        varV = frmPacific.ck3Hinge.Checked
+        varV = cfgCtl("ck3Hinge").Checked
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "txt3rd"
-        varV = frmPacific.txt3rd.Text
+        varV = cfgCtl("txt3rd").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "cmbTransom"
-        varV = frmPacific.cmbTransom.SelectedItem
+        varV = cfgCtl("cmbTransom").SelectedItem
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "cmbHandle"
-        varV = frmPacific.cmbHandle.SelectedItem
+        varV = cfgCtl("cmbHandle").SelectedItem
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "ckHandleLeft"
-        varV = frmPacific.ckHandleLeft.Checked
+        varV = cfgCtl("ckHandleLeft").Checked
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "txtPS"
-        varV = frmPacific.txtPS.Text
+        varV = cfgCtl("txtPS").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "txtPE"
-        varV = frmPacific.txtPE.Text
+        varV = cfgCtl("txtPE").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "txtPB"
-        varV = frmPacific.txtPB.Text
+        varV = cfgCtl("txtPB").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "txtTB"
-        varV = frmPacific.txtTB.Text
+        varV = cfgCtl("txtTB").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "cmbHole"
-        varV = frmPacific.cmbHole.Text
+        varV = cfgCtl("cmbHole").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "lblRW"
-        varV = frmPacific.lblRW.Text
+        varV = cfgCtl("lblRW").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "lblLW"
-        varV = frmPacific.lblLW.Text
+        varV = cfgCtl("lblLW").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "lblPlumbDistL"
-        varV = frmPacific.lblPlumbDistL.Text
+        varV = cfgCtl("lblPlumbDistL").Text
         varN = ""
         addElement(xmlD, varX, varT, varV, varN)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
         varN = "lblPlumbDistR"
-        varV = frmPacific.lblPlumbDistR.Text
+        varV = cfgCtl("lblPlumbDistR").Text
         varT = ""
         addElement(xmlD, varX, varN, varV, varT)
 
@@ -2678,51 +2678,51 @@ Module mPacificSaveLoad
         HeavyReset()
         ' The message is suppressed and only hinge values are loaded. A customer without stored
         ' defaults therefore keeps the built-in hngHDSP and pivHD, and opening continues.
-        loadCustomerPacificDefaults(customer(0), frmPacific.btnDefault, True, True)
+        loadCustomerPacificDefaults(customer(0), If(heavyForm Is Nothing, frmPacific.btnDefault, New Button), True, True)
         modifiedDescription = readNode(myXml, "modifiedDescription", "")
         additionalNotes = readNode(myXml, "additionalNotes", "")
         CameraAngle = readNode(myXml, "CameraAngle", CameraAngle)
-        frmPacific.txtMultiplier.Text = readNode(myXml, "txtMultiplier", "1")
-        frmPacific.ckFabDoor.Checked = readNode(myXml, "project", "False")
+        If heavyForm Is Nothing Then frmPacific.txtMultiplier.Text = readNode(myXml, "txtMultiplier", "1")
+        If heavyForm Is Nothing Then frmPacific.ckFabDoor.Checked = readNode(myXml, "project", "False")
         UnitQty = readNode(myXml, "UnitQty", "1")
         optNORREVO = readNode(myXml, "optNORREVO", "False")
-        frmPacific.ckNORREVO.Checked = optNORREVO
+        cfgCtl("ckNORREVO").Checked = optNORREVO
         optHDColor = readNode(myXml, "optHDColor", "Silver")
-        frmPacific.cmbColor.SelectedItem = optHDColor
+        cfgCtl("cmbColor").SelectedItem = optHDColor
         optGLColor = readNode(myXml, "optGLColor", "Clear")
-        frmPacific.cmbGlass.SelectedItem = optGLColor
-        frmPacific.cmbOptionTop.SelectedItem = readNode(myXml, "cmbOptionTop", "")
-        frmPacific.cmbOptionGL.SelectedItem = readNode(myXml, "cmbOptionGL", "")
+        cfgCtl("cmbGlass").SelectedItem = optGLColor
+        cfgCtl("cmbOptionTop").SelectedItem = readNode(myXml, "cmbOptionTop", "")
+        cfgCtl("cmbOptionGL").SelectedItem = readNode(myXml, "cmbOptionGL", "")
         ' Hinge kind, duty, model and back plate are assigned in that order. Each value must
         ' already be an item in its list to be selected.
-        frmPacific.cmbHingePivot.SelectedItem = readNode(myXml, "cmbHingePivot", "Hinge")
-        frmPacific.cmbStdHeavy.SelectedItem = readNode(myXml, "cmbStdHeavy", "Standard")
-        frmPacific.cmbHngPivModel.SelectedItem = readNode(myXml, "cmbHngPivModel", "")
-        frmPacific.cmbBackPlate.SelectedItem = readNode(myXml, "cmbBackPlate", "")
-        frmPacific.ckAdj.Checked = readNode(myXml, "ckAdj", "False")
-        frmPacific.ckAlt.Checked = readNode(myXml, "ckAlt", "False")
-        frmPacific.cmbPanelInstallB.SelectedItem = readNode(myXml, "cmbPanelInstallB", "")
-        frmPacific.cmbPanelInstallW.SelectedItem = readNode(myXml, "cmbPanelInstallW", "")
-        frmPacific.txtDW.Text = readNode(myXml, "txtDW", "")
-        frmPacific.txtTotal.Text = readNode(myXml, "txtTotal", "")
-        frmPacific.lblLev.Text = readNode(myXml, "lblLev", "Level")
-        frmPacific.lblLevT.Text = readNode(myXml, "lblLevT", "Level")
-        frmPacific.txtDH.Text = readNode(myXml, "txtDH", "")
-        frmPacific.txtUH.Text = readNode(myXml, "txtUH", "")
-        frmPacific.ck3Hinge.Checked = readNode(myXml, "ck3Hinge", "False")
-        frmPacific.txt3rd.Text = readNode(myXml, "txt3rd", "0")
-        frmPacific.cmbTransom.SelectedItem = readNode(myXml, "cmbTransom", "")
-        frmPacific.cmbHandle.SelectedItem = readNode(myXml, "cmbHandle", "")
-        frmPacific.txtPS.Text = readNode(myXml, "txtPS", "")
-        frmPacific.txtPE.Text = readNode(myXml, "txtPE", "")
-        frmPacific.txtPB.Text = readNode(myXml, "txtPB", "")
-        frmPacific.txtTB.Text = readNode(myXml, "txtTB", "")
-        frmPacific.cmbHole.Text = readNode(myXml, "cmbHole", "7/16")
-        frmPacific.ckHandleLeft.Checked = readNode(myXml, "ckHandleLeft", "False")
-        frmPacific.lblLW.Text = readNode(myXml, "lblLW", "")
-        frmPacific.lblRW.Text = readNode(myXml, "lblRW", "")
-        frmPacific.lblPlumbDistL.Text = readNode(myXml, "lblPlumbDistL", 0)
-        frmPacific.lblPlumbDistR.Text = readNode(myXml, "lblPlumbDistR", 0)
+        cfgCtl("cmbHingePivot").SelectedItem = readNode(myXml, "cmbHingePivot", "Hinge")
+        cfgCtl("cmbStdHeavy").SelectedItem = readNode(myXml, "cmbStdHeavy", "Standard")
+        cfgCtl("cmbHngPivModel").SelectedItem = readNode(myXml, "cmbHngPivModel", "")
+        cfgCtl("cmbBackPlate").SelectedItem = readNode(myXml, "cmbBackPlate", "")
+        cfgCtl("ckAdj").Checked = readNode(myXml, "ckAdj", "False")
+        cfgCtl("ckAlt").Checked = readNode(myXml, "ckAlt", "False")
+        cfgCtl("cmbPanelInstallB").SelectedItem = readNode(myXml, "cmbPanelInstallB", "")
+        cfgCtl("cmbPanelInstallW").SelectedItem = readNode(myXml, "cmbPanelInstallW", "")
+        cfgCtl("txtDW").Text = readNode(myXml, "txtDW", "")
+        cfgCtl("txtTotal").Text = readNode(myXml, "txtTotal", "")
+        cfgCtl("lblLev").Text = readNode(myXml, "lblLev", "Level")
+        If heavyForm Is Nothing Then frmPacific.lblLevT.Text = readNode(myXml, "lblLevT", "Level")
+        cfgCtl("txtDH").Text = readNode(myXml, "txtDH", "")
+        cfgCtl("txtUH").Text = readNode(myXml, "txtUH", "")
+        cfgCtl("ck3Hinge").Checked = readNode(myXml, "ck3Hinge", "False")
+        cfgCtl("txt3rd").Text = readNode(myXml, "txt3rd", "0")
+        cfgCtl("cmbTransom").SelectedItem = readNode(myXml, "cmbTransom", "")
+        cfgCtl("cmbHandle").SelectedItem = readNode(myXml, "cmbHandle", "")
+        cfgCtl("txtPS").Text = readNode(myXml, "txtPS", "")
+        cfgCtl("txtPE").Text = readNode(myXml, "txtPE", "")
+        cfgCtl("txtPB").Text = readNode(myXml, "txtPB", "")
+        cfgCtl("txtTB").Text = readNode(myXml, "txtTB", "")
+        cfgCtl("cmbHole").Text = readNode(myXml, "cmbHole", "7/16")
+        cfgCtl("ckHandleLeft").Checked = readNode(myXml, "ckHandleLeft", "False")
+        cfgCtl("lblLW").Text = readNode(myXml, "lblLW", "")
+        cfgCtl("lblRW").Text = readNode(myXml, "lblRW", "")
+        cfgCtl("lblPlumbDistL").Text = readNode(myXml, "lblPlumbDistL", 0)
+        cfgCtl("lblPlumbDistR").Text = readNode(myXml, "lblPlumbDistR", 0)
         optDetentHinge = readNode(myXml, "optDetentHinge", "False")
         optCompressClip = readNode(myXml, "optCompressClip", "False")
         optExcludeHinge = readNode(myXml, "optExcludeHinge", "False")
@@ -2837,14 +2837,14 @@ Module mPacificSaveLoad
         ' below. ckTwoPoints is applied only after the panel arrays are filled.
         readPanelSections(myXml)
 
-        frmPacific.ckTwoPoints.Checked = readNode(myXml, "ckTwoPoints", "False")
+        If heavyForm Is Nothing Then frmPacific.ckTwoPoints.Checked = readNode(myXml, "ckTwoPoints", "False")
 
         Loading = False
 
-        frmPacific.setPanels()
+        cfgForm.setPanels()
 
-        frmPacific.Set_3D(CameraAngle)
-        frmPacific.Display()
+        cfgForm.Set_3D(CameraAngle)
+        cfgForm.Display()
     End Sub
 
     ''' <summary>

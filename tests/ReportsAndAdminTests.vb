@@ -332,6 +332,19 @@ Public Class ReportsAndAdminTests
             Assert.Equal("1", dbGetControlledAccess(id)(8))
             Assert.Contains("User Added", Mail(id))
 
+            ' The badge: refused to a CSR, a barcode PDF of the user's number for a scanning user.
+            u.tSearch.Text = id
+            u.lvUser.Items(0).Selected = True
+            Raise(u.lvUser, "OnDoubleClick")
+            u.btnBadge.PerformClick()
+            Assert.Equal("Feature is for BELRATO Admin or Scanning", d.Messages.Last())
+            u.cmbUserRole.Text = "PRINEMEX Production"
+            u.ckBELRATOProd.Checked = True
+            u.btnBadge.PerformClick()
+            Using pdf = PdfSharp.Pdf.IO.PdfReader.Open(tmpPath & $"BELRATO User{If(Dev, " DEV", "")} Badge(Test {id}).pdf", PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+                Assert.Equal({"Bar Code: QR" & pad(u.lvUser.Items(0).Text, 6), "288x144"}, {pdf.Info.Subject, $"{pdf.Pages(0).Width.Point}x{pdf.Pages(0).Height.Point}"})
+            End Using
+
             ' Change: the user opened from the list becomes a customer user of an account.
             Dim cust As String = NewCustomer()
             u.tSearch.Text = id
@@ -369,7 +382,8 @@ Public Class ReportsAndAdminTests
             u.btnDelete.PerformClick()
             Assert.False(dbNameUsed(id))
 
-            ' The bucket and stock-door buttons open their windows.
+            ' The bucket and stock-door buttons open their windows, which load without an error.
+            d.Messages.Clear()
             Dim opened As New List(Of String)
             For Each t In {GetType(frmBucketSales), GetType(frmBucketTempGP), GetType(frmBucketTempTD), GetType(frmStockDoor)}
                 d.OnForm(t) = Sub(f)
@@ -379,6 +393,7 @@ Public Class ReportsAndAdminTests
             Next
             u.btnBucketSV.PerformClick() : u.btnBucketGP.PerformClick() : u.btnBucketTD.PerformClick() : u.btnStockDoor.PerformClick()
             Assert.Equal({"frmBucketSales", "frmBucketTempGP", "frmBucketTempTD", "frmStockDoor"}, opened.ToArray())
+            Assert.Empty(d.Messages)
             u.Close()
         End Using
     End Sub
@@ -578,6 +593,10 @@ Public Class ReportsAndAdminTests
                                                          FillPart(pm, item)
                                                          pm.btnSave.PerformClick()
                                                          Assert.Contains(d.Messages, Function(m) m.StartsWith("Item ID already exists"))
+                                                         ' An empty entry gets its message.
+                                                         pm.btnReset.PerformClick()
+                                                         pm.btnSave.PerformClick()
+                                                         Assert.Equal("Item ID is required", d.Messages.Last())
                                                          d.Reply = DialogResult.Yes
                                                          ' Copy to a new item; Reset first, so that Save inserts the copy.
                                                          pm.btnReset.PerformClick()
@@ -619,6 +638,51 @@ Public Class ReportsAndAdminTests
             Rethrow(failures)
             CloseMain(main)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub F4_ImportCsvUpdatesAndAddsPartsAndReportsAnIncompleteLine()
+        Session.SignInAdmin()
+        Dim item As String = NewPart()
+        Dim file As String = tmpPath & Unique("Import") & ".csv"
+        Using d As New Dialogs()
+            d.Reply = DialogResult.No
+            ' The open-file dialog: the path typed into its file name box, then Open.
+            d.OnForm(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)) =
+                Sub(f)
+                    f.Controls.OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                    f.AcceptButton.PerformClick()
+                End Sub
+            Dim main = OpenMain()
+            Dim failures As New List(Of Exception)
+            InForm(Of frmPartsMaintenance)(d, failures, Sub(pm)
+                                                         pm.txtSearch.Text = item
+                                                         Dialogs.WaitFor(Function() pm.LV1.Items.Count = 1)
+                                                         ' The export, edited: a new price, a new part, a line without its description, an empty line.
+                                                         Dim lines = ReadCsv("Heavy Parts", Sub() pm.btnExport.PerformClick()).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                                                         Dim row = lines(1).Split(","c)
+                                                         row(4) = "12.5"
+                                                         Dim changedRow As String = String.Join(",", row)
+                                                         row(0) = item & "N"
+                                                         Dim newRow As String = String.Join(",", row)
+                                                         row(0) = item & "E" : row(1) = ""
+                                                         IO.File.WriteAllLines(file, {lines(0), changedRow, newRow, String.Join(",", row), New String(","c, 17)})
+                                                         pm.btnImport.PerformClick()
+                                                         pm.Close()
+                                                     End Sub)
+            main.mnuParts.PerformClick()
+            Rethrow(failures)
+            CloseMain(main)
+            Assert.Equal({"The following fields are missing from Line item 4: " & vbNewLine & vbNewLine & "Desc " & vbNewLine,
+                          String.Format("CSV Data Successfully imported to Heavy Parts Table.{0}{0}1 records updated{0}{0}1 records inserted{0}{0}1 Encountered Errors and could not be read", vbNewLine)},
+                         d.Messages.Skip(1).ToArray())
+        End Using
+        Assert.Equal(12.5, dbl(dbGetPartinfo(item)(4)))
+        Dim added() As String = dbGetPartinfo(item & "N")
+        Assert.Equal({item & "N", "Test part " & item, "12.5"}, {added(0), added(1), CStr(dbl(added(4)))})
+        Assert.Null(dbGetPartinfo(item & "E")(0))
+        Dim log = dbPartChangeReport("CSV Data imported to Heavy Parts Table")
+        Assert.Equal("1 records updated, 1 records inserted, 1 Encountered Errors and could not be read", log(log.GetUpperBound(0), 2))
     End Sub
 #End Region
 

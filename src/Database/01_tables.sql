@@ -270,8 +270,8 @@ CREATE TABLE tbl_BELRATO (
     miter float NULL,
     norrevo int NOT NULL DEFAULT 0,
     color varchar(50) NULL,
-    startedby varchar(50) NULL,
-    starteddate datetime NULL,
+    enteredby varchar(50) NULL,
+    entereddate datetime NULL,
     statusdate datetime NULL,
     lastevent varchar(50) NULL,
     lastuser varchar(50) NULL,
@@ -281,8 +281,8 @@ CREATE TABLE tbl_BELRATO (
     TID varchar(50) NULL,
     width float NULL,
     height float NULL,
-    enteredby varchar(50) NULL,
-    entereddate datetime NULL
+    startedby varchar(50) NULL,
+    starteddate datetime NULL
 )
 GO
 
