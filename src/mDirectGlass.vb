@@ -88,6 +88,28 @@ Module mDirectGlass
         cfg.thirdparty = readValue(root.SelectSingleNode("ThirdParty"), GetType(CSItem()))
         Return cfg
     End Function
+    ''' <summary>
+    ''' Opens the saved direct order SerialNum: each lite in turn in frmDirectGlassItem, then the
+    ''' order is saved again with its BOM, priced for its customer.
+    ''' </summary>
+    Public Sub DirectConfigEdit(ByVal File As String)
+        Dim cfg As tDirect = DirectConfigOpen(File)
+        If cfg Is Nothing Then Exit Sub
+        For i = 0 To cfg.panels.Length - 1
+            If cfg.panels(i) Is Nothing Then Continue For
+            Dim frm As New frmDirectGlassItem
+            frm.thisItem = cfg.panels(i)
+            frm.ShowDialog()
+            cfg.panels(i) = frm.thisItem
+            frm.Dispose()
+        Next
+        DirectConfigSave(File, cfg)
+        dbConfigUpdate(SerialNum, File)
+        Dim cust As String = dbConfig(SerialNum)(ConfigData.Customer)
+        If cust <> "" Then customer = dbCustomer(cust)
+        CalculateDirectGlassBOM(cfg)
+        SaveBOM(SerialNum, "Direct")
+    End Sub
     Private Sub addList(xml As XmlDocument, root As XmlNode, name As String, items As Array)
         Dim el As XmlElement = xml.CreateElement(name)
         root.AppendChild(el)

@@ -76,12 +76,14 @@ Public Module mGlobal
         End Get
     End Property
     ''' <summary>
-    ''' An ordered configuration stays open to an admin or CSR until production has started on it
-    ''' (ConfigData.built still blank).
+    ''' An ordered configuration stays open to an admin or CSR while NetSuite holds no sales order
+    ''' for it (ordered by hand) and production has not started on it. Once the sales order exists,
+    ''' the callers offer Revise Date / Cancel instead.
     ''' </summary>
     Public Function allowChangeAfterOrder() As Boolean
         If MyOrder Is Nothing OrElse MyOrder.Length <= ConfigData.built Then Return False
         If dbl(MyOrder(ConfigData.Status)) <> ConfigStatus.Ordered Then Return False
+        If Trim(MyOrder(ConfigData.soInternalId)) <> "" Then Return False
         Return (RoleIsAdmin() OrElse RoleIsCSR()) AndAlso Trim(MyOrder(ConfigData.built)) = ""
     End Function
 

@@ -1206,11 +1206,18 @@ Module mSalesOrder
             Case "Niagara" : frm = frmNiagara
             Case "EuroBypass" : frm = frmEuroBypass
             Case "EuroGlide" : frm = frmEuroGlide
+            Case "Direct Glass" : frm = Nothing
             Case Else
                 MsgBox(String.Format("{0} configurations have no configurator to open in", config(ConfigData.Product)), MsgBoxStyle.Exclamation)
                 Exit Sub
         End Select
         SerialNum = CLng(serial)
+        ' The saved file is fetched from the database, so a configuration saved on another computer opens too.
+        dbConfigRead(SerialNum, tmpPath & serial & ".xml")
+        If frm Is Nothing Then
+            DirectConfigEdit(tmpPath & serial & ".xml")
+            Exit Sub
+        End If
         frm.ShowDialog()
         frm.Dispose()
     End Sub

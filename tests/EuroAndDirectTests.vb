@@ -4,101 +4,6 @@ Imports QE_Creator.mDataSQL
 ''' <summary>B9-B11: Euro Glide, Euro Bypass and direct glass, opened from frmMain as the user opens them.</summary>
 Public Class EuroAndDirectTests
 
-    ''' <summary>A new customer of the administrator's branch, made through the program's own data function.</summary>
-    Private Shared Function NewCustomer() As String
-        Dim number As String = CStr(100000 + New Random().Next(800000))
-        Dim val(21) As String
-        For i = 0 To 21 : val(i) = "" : Next
-        val(0) = number : val(1) = Session.Unique("Cust") : val(2) = "Test Co" : val(3) = MyUser(UserData.Location)
-        val(8) = "1" : val(9) = "1" : val(10) = "1" : val(16) = "0" : val(20) = "0"
-        dbInsertCustomer(val)
-        Return number
-    End Function
-
-    ''' <summary>
-    ''' Opens a modal form through open and runs script on it once its Shown has finished (no other modal window above
-    ''' it and ready says so), then closes it. Script runs from a timer of its own, so Dialogs still answers the
-    ''' windows it opens. Faults in script or the form come back here.
-    ''' </summary>
-    Private Shared Sub Drive(d As Dialogs, formType As Type, open As Action, ready As Func(Of Form, Boolean), script As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Dim onThread As Threading.ThreadExceptionEventHandler = Sub(s, e) If failure Is Nothing Then failure = e.Exception
-        AddHandler Application.ThreadException, onThread
-        d.OnForm(formType) = Sub(f)
-                                 Dim t As New Timer With {.Interval = 100}
-                                 AddHandler t.Tick, Sub()
-                                                        If Application.OpenForms.Cast(Of Form).Any(Function(x) x IsNot f AndAlso x.Visible AndAlso x.Modal) Then Return
-                                                        If failure Is Nothing AndAlso Not ready(f) Then Return
-                                                        t.Stop()
-                                                        Try
-                                                            If failure Is Nothing Then script(f)
-                                                        Catch ex As Exception
-                                                            failure = ex
-                                                        End Try
-                                                        For Each x In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot f AndAlso o.Visible AndAlso o.Modal).ToList()
-                                                            x.Dispose()
-                                                        Next
-                                                        d.Reply = DialogResult.Yes
-                                                        For attempt = 1 To 2
-                                                            Try
-                                                                If f.Visible Then f.Close()
-                                                            Catch ex As Exception
-                                                                If failure Is Nothing Then failure = ex
-                                                            End Try
-                                                        Next
-                                                        If f.Visible Then f.Dispose()
-                                                    End Sub
-                                 t.Start()
-                             End Sub
-        Try
-            open()
-        Finally
-            RemoveHandler Application.ThreadException, onThread
-            d.OnForm.Remove(formType)
-        End Try
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
-    End Sub
-
-    ''' <summary>Signs in, makes a customer, shows frmMain, and has the customer picker choose it and NORREVO's notice closed.</summary>
-    Private Shared Function OpenMain(d As Dialogs, ByRef cust As String) As frmMain
-        Session.SignInAdmin()
-        cust = NewCustomer()
-        Dim number As String = cust
-        Dim main As New frmMain()
-        main.Show()
-        d.OnForm(GetType(frmCustomer)) = Sub(f)
-                                             Dim c = DirectCast(f, frmCustomer)
-                                             c.cmbLoc.SelectedItem = "All"
-                                             c.txtSearch.Text = number
-                                             c.btnOK.PerformClick()
-                                         End Sub
-        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
-        Return main
-    End Function
-
-    ''' <summary>Puts the parts a unit needs into the parts list (at 10.00 each), as parts maintenance does.</summary>
-    Private Shared Sub AddParts(ParamArray ids() As String)
-        For Each id In ids
-            If dbGetPartinfo(id)(0) = "" Then dbAddPart(id, "Part " & id, "", "EA", 10, 0, "", "", "", 1, 1, "", 0, "", 0, "", 0)
-        Next
-    End Sub
-
-    ''' <summary>The part numbers of bom's lines that the parts list lacks.</summary>
-    Private Shared Function MissingParts(bom As qeBOM) As List(Of String)
-        Dim res As New List(Of String)
-        If bom Is Nothing Then Return res
-        For i = 0 To bom.ItemCount - 1
-            If bom(i).Desc = "***Part not found****" Then res.Add(bom(i).Part)
-            res.AddRange(MissingParts(bom(i)))
-        Next
-        Return res
-    End Function
-
-    Private Shared Sub CloseMain(main As frmMain)
-        main.Close()
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub B9_EuroGlideIsConfiguredSavedReopenedAndChanged()
         Using d As New Dialogs()
@@ -212,7 +117,7 @@ Public Class EuroAndDirectTests
     End Sub
 
     <Fact>
-    Public Sub B11_DirectGlassLiteWithEuroHolesIsSavedAsDirectOrder()
+    Public Sub B11_DirectGlassLiteWithEuroHolesIsSavedReopenedAndChanged()
         Using d As New Dialogs()
             Dim cust As String = ""
             Dim main = OpenMain(d, cust)
@@ -239,6 +144,121 @@ Public Class EuroAndDirectTests
             Assert.NotEqual("", dbReadConfigBOM(serial))
             Dim lite = DirectConfigOpen(tmpPath & serial & ".xml").panels.Single()
             Assert.Equal({24.0F, 70.0F, 4.0F, 0.5F, 5.0F}, {CSng(lite.panel.PanelWidth), CSng(lite.panel.PanelHeight), lite.panel.mEuroHoles.mTopDist, lite.panel.mEuroHoles.mTopHole, lite.panel.mEuroHoles.mLeftEdge})
+
+            ' Opened again as frmSearch opens a serial (the file comes from the database), widened and saved.
+            Dim bom As String = dbReadConfigBOM(serial)
+            IO.File.Delete(tmpPath & serial & ".xml")
+            Drive(d, GetType(frmDirectGlassItem), Sub() openConfiguration(CStr(serial)), Function(f) True,
+                  Sub(f)
+                      Dim g = DirectCast(f, frmDirectGlassItem)
+                      Assert.Equal("24", g.txtWidth.Text)
+                      g.txtWidth.Text = "30"
+                      g.bSave.PerformClick()
+                  End Sub)
+            lite = DirectConfigOpen(tmpPath & serial & ".xml").panels.Single()
+            Assert.Equal({30.0F, 70.0F, 4.0F}, {CSng(lite.panel.PanelWidth), CSng(lite.panel.PanelHeight), lite.panel.mEuroHoles.mTopDist})
+            dbConfigRead(serial, tmpPath & serial & "db.xml")
+            Assert.Equal(30.0F, CSng(DirectConfigOpen(tmpPath & serial & "db.xml").panels.Single().panel.PanelWidth))
+            Assert.NotEqual(bom, dbReadConfigBOM(serial))
+            CloseMain(main)
+        End Using
+    End Sub
+
+    ''' <summary>Has each file dialog that the program opens take the next of paths, typed into its file name box, then Open or Save.</summary>
+    Private Shared Sub AnswerFileDialogs(d As Dialogs, paths As Queue(Of String))
+        d.OnForm(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)) =
+            Sub(f)
+                f.Controls.OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = paths.Dequeue()
+                f.AcceptButton.PerformClick()
+            End Sub
+    End Sub
+
+    <Fact>
+    Public Sub B18_EuroGlideAttachmentsAreAddedViewedAndDeleted()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            Dim files As New Queue(Of String)
+            For Each name In {"Plan", "Photo"}
+                files.Enqueue(tmpPath & Session.Unique(name) & ".txt")
+                IO.File.WriteAllText(files.Last(), "B18 " & name)
+            Next
+            Dim kept As String = IO.Path.GetFileName(files.First()), dropped As String = IO.Path.GetFileName(files.Last())
+            AnswerFileDialogs(d, files)
+            Dim serial As Long, listed As String() = Nothing, caption As String = "", fault As Exception = Nothing
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmEuroGlide), Sub() main.mnuEuroGlide.PerformClick(), Function(f) DirectCast(f, frmEuroGlide).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmEuroGlide)
+                      serial = SerialNum
+                      g.txtTotal.Text = "60" : g.txtDW.Text = "30" : g.txtDH.Text = "72"
+                      g.cmbDoor.SelectedIndex = 0 : g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0
+                      g.cmbPanelInstallB.SelectedIndex = 0 : g.cmbPanelInstallW.SelectedIndex = 0
+                      ' frmAttach is driven from a timer of its own, so Dialogs still answers its file dialogs.
+                      d.OnForm(GetType(frmAttach)) =
+                          Sub(a)
+                              Dim t As New Timer With {.Interval = 100}
+                              AddHandler t.Tick,
+                                  Sub()
+                                      t.Stop()
+                                      Try
+                                          Dim at = DirectCast(a, frmAttach)
+                                          at.btnAdd.PerformClick()
+                                          at.btnAdd.PerformClick()
+                                          listed = at.LV1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
+                                          at.LV1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = kept).Selected = True
+                                          at.mnuView.PerformClick()
+                                          at.LV1.SelectedItems.Clear()
+                                          at.LV1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = dropped).Selected = True
+                                          at.mnuDelete.PerformClick()
+                                      Catch ex As Exception
+                                          fault = ex
+                                      End Try
+                                      a.Close()
+                                  End Sub
+                              t.Start()
+                          End Sub
+                      g.mnuAttach.PerformClick()
+                      caption = g.mnuAttach.Text
+                  End Sub)
+            Assert.Null(fault)
+            Assert.Equal({kept, dropped}, listed.OrderBy(Function(n) n <> kept).ToArray())
+            Assert.Contains("Are you sure you want to delete this Attachment?", d.Messages)
+            Assert.Equal("Attachments(1)", caption)
+            Dim rows = dbAttachItems(serial)
+            Assert.Equal(1, rows.GetLength(0))
+            Assert.Equal(kept, rows(0, 1))
+            Assert.Equal("B18 Plan", IO.File.ReadAllText(tmpPath & serial & "_" & kept))
+            CloseMain(main)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub B22_EuroBypassIsExportedToAFileAndImportedBack()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            AddParts("TG38CLT", "T38EFP", "T38HS", "H-DUET-72-PS", "M-P-1/2X1/2-82")
+            Dim file As String = tmpPath & Session.Unique("Export") & ".xml"
+            AnswerFileDialogs(d, New Queue(Of String)({file, file}))
+            Dim height As String = "", color As Integer = -1
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmEuroBypass), Sub() main.mnuEuroBypass.PerformClick(), Function(f) DirectCast(f, frmEuroBypass).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmEuroBypass)
+                      g.tPO.Text = "PO-B22" : g.tBuilder.Text = "Lot 22"
+                      g.txtDW.Text = "60" : g.txtDH.Text = "72"
+                      g.cmbDoor.SelectedIndex = 0 : g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0
+                      g.mnuExport.PerformClick()
+                      Assert.True(IO.File.Exists(file))
+                      g.txtDH.Text = "76" : g.cmbColor.SelectedIndex = 1
+                      g.mnuImport.PerformClick()
+                      height = g.txtDH.Text : color = g.cmbColor.SelectedIndex
+                  End Sub)
+            Dim xml As New Xml.XmlDocument()
+            xml.Load(file)
+            Assert.Equal("EuroBypass", xml.DocumentElement.SelectSingleNode("Configuration").InnerText)
+            Assert.Equal({"72", "0"}, {height, CStr(color)})
             CloseMain(main)
         End Using
     End Sub

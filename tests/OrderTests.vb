@@ -87,6 +87,13 @@ Public Class OrderTests
     Private Shared Function OpenMain(d As Dialogs, cust As String) As frmMain
         Dim main As New frmMain()
         main.Show()
+        PickCustomer(d, cust)
+        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
+        Return main
+    End Function
+
+    ''' <summary>Has the customer picker choose cust.</summary>
+    Private Shared Sub PickCustomer(d As Dialogs, cust As String)
         d.OnForm(GetType(frmCustomer)) = Sub(f)
                                              Dim c = DirectCast(f, frmCustomer)
                                              c.cmbLoc.SelectedItem = "All"
@@ -95,9 +102,7 @@ Public Class OrderTests
                                              For Each i As ListViewItem In c.LV1.Items : i.Selected = (i.Text = cust) : Next
                                              c.btnOK.PerformClick()
                                          End Sub
-        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
-        Return main
-    End Function
+    End Sub
 
     ''' <summary>
     ''' A new Gulf configuration for cust, filled and saved through frmGulf's own Save; returns its serial. The parts
@@ -156,19 +161,15 @@ Public Class OrderTests
         Return log
     End Function
 
-    ''' <summary>Answers the InputBox the program opens next (a form of the Visual Basic runtime) with text.</summary>
+    ''' <summary>
+    ''' Answers the InputBoxes the program opens with text: under Mono the runtime builds one as a plain Form (a label,
+    ''' a TextBox, OK and Cancel), so Dialogs finds it by that exact type.
+    ''' </summary>
     Private Shared Sub AnswerInputBox(d As Dialogs, text As String)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().FullName.StartsWith("Microsoft.VisualBasic"))
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               For Each c In AllControls(f).OfType(Of TextBox)()
-                                   c.Text = text
-                               Next
-                               AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
-                           End Sub
-        t.Start()
+        d.OnForm(GetType(Form)) = Sub(f)
+                                      AllControls(f).OfType(Of TextBox)().Single().Text = text
+                                      AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                  End Sub
     End Sub
 
     ''' <summary>A mouse click on a label (OnClick raises its Click handlers).</summary>
@@ -232,6 +233,43 @@ Public Class OrderTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' frmOrderValidation reads the Pacific configuration that is open (nothing in the program opens it): shown over a
+    ''' new frmPacific, Submit with an item unchecked is refused with its message, then all four checked log the validation.
+    ''' </summary>
+    <Fact>
+    Public Sub C1_OrderValidationChecklistRefusesAnUncheckedItem()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial As Long, boxes As New List(Of CheckBox), stillOpen As Boolean
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmPacific), Sub() main.mnuPacific.PerformClick(), Function(f) DirectCast(f, frmPacific).tCust1.Text <> "",
+                  Sub(f)
+                      serial = SerialNum
+                      Using v As New frmOrderValidation()
+                          Drive(d, GetType(frmOrderValidation), Sub() v.ShowDialog(), Function(x) True,
+                                Sub(x)
+                                    boxes.AddRange({v.ckFab, v.ckUnit, v.ckHardware, v.ckNORREVO}.Where(Function(c) c.Enabled))
+                                    For Each c In boxes : c.Checked = c IsNot boxes.Last() : Next
+                                    v.btnSubmit.PerformClick()
+                                    stillOpen = v.Visible
+                                    boxes.Last().Checked = True
+                                    v.btnSubmit.PerformClick()
+                                End Sub)
+                      End Using
+                  End Sub)
+            Assert.NotEmpty(boxes)
+            Assert.True(stillOpen)
+            Assert.Contains("Please check all four boxes to submit validation", d.Messages)
+            ' The new configuration was closed unsaved, so the scan log alone holds the validation.
+            Assert.Contains("Validation confirmed", Column(dbScans(serial), 3))
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub C2_SavedConfigurationBecomesNetSuiteSalesOrder()
         Session.SignInAdmin()
@@ -259,6 +297,82 @@ Public Class OrderTests
     End Sub
 
     <Fact>
+    Public Sub C2_RepeatedPoIsQueriedAndNetSuiteRefusalShown()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim first = dbConfig(OrderedGulf(d, main, cust))
+            ' The same PO again for this customer: the duplicate warning, answered Cancel, stops the import.
+            Dim again = NewGulf(d, main, first(ConfigData.POnumber))
+            OnGulf(d, again, Sub(g) Drive(d, GetType(frmSalesOrder), Sub() g.mnuSubmit.PerformClick(), Function(f) DirectCast(f, frmSalesOrder).TextBox1.Text <> "",
+                                          Sub(f)
+                                              Dim so = DirectCast(f, frmSalesOrder)
+                                              so.cmbOrderType1.SelectedItem = "Standard Gulf Series"
+                                              d.Reply = DialogResult.Cancel
+                                              so.btnImport.PerformClick()
+                                          End Sub))
+            Dim warning = "A recent PO already exists for this customer on : " & vbCrLf & "Sales Order : " & first(ConfigData.soNumber) & vbCrLf
+            Assert.Contains(d.Messages, Function(m) m.StartsWith(warning))
+            Assert.NotEqual(CStr(CInt(ConfigStatus.Ordered)), dbConfig(again)(ConfigData.Status))
+            Assert.Empty(dbTransactions(again))
+            ' A customer that NetSuite does not hold: the form shows NetSuite's refusal.
+            Dim missing = CStr(900000000 + New Random().Next(99999999))
+            Dim v = Enumerable.Repeat("", 22).ToArray()
+            v(0) = missing : v(1) = Session.Unique("Cust") : v(2) = "Test Co" : v(3) = MyUser(UserData.Location) : v(4) = "MTWRF"
+            v(8) = "1" : v(9) = "1" : v(10) = "1" : v(16) = "0" : v(20) = "0"
+            dbInsertCustomer(v)
+            dbInsertCustomerAddress({missing, "7", "1", "100 MAIN ST", "", "", "SARASOTA", "FL", "34236"})
+            PickCustomer(d, missing)
+            d.Reply = DialogResult.Yes
+            Dim orphan = NewGulf(d, main, Session.Unique("PO"))
+            Dim shown As String = ""
+            OnGulf(d, orphan, Sub(g) Drive(d, GetType(frmSalesOrder), Sub() g.mnuSubmit.PerformClick(), Function(f) DirectCast(f, frmSalesOrder).TextBox1.Text <> "",
+                                           Sub(f) shown = DirectCast(f, frmSalesOrder).TextBox1.Text))
+            Assert.Contains("[Code=" & CInt(StatusDetailCodeType.RCRD_DSNT_EXIST) & "] That record does not exist.", shown)
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub C3_TwoConfigurationsGoOnOneSalesOrder()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer()
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim po = Session.Unique("PO")
+            Dim serials = {NewGulf(d, main, po), NewGulf(d, main, po)}
+            AnswerInputBox(d, serials(0) & ", " & serials(1))
+            d.Reply = DialogResult.OK
+            Drive(d, GetType(frmMultiConfigOrder), Sub() main.mnuMultiOrder.PerformClick(), Function(f) True,
+                  Sub(f)
+                      Dim m = DirectCast(f, frmMultiConfigOrder)
+                      Assert.Equal(2, m.LV1.Items.Count)
+                      Drive(d, GetType(frmMultiSalesOrder), Sub() m.btnSubmit.PerformClick(), Function(s) DirectCast(s, frmMultiSalesOrder).cmbShipTo.SelectedIndex = 0,
+                            Sub(s)
+                                Dim so = DirectCast(s, frmMultiSalesOrder)
+                                so.cmbOrderType1.SelectedItem = "Standard Gulf Series"
+                                so.btnImport.PerformClick()
+                            End Sub)
+                  End Sub)
+            Assert.Contains("Sales order import completed successfully !", d.Messages)
+            Dim cfg = serials.Select(Function(s) dbConfig(s)).ToArray()
+            Assert.All(cfg, Sub(c) Assert.Equal(CStr(CInt(ConfigStatus.Ordered)), c(ConfigData.Status)))
+            Assert.NotEqual("", cfg(0)(ConfigData.soInternalId))
+            Assert.Equal(cfg(0)(ConfigData.soInternalId), cfg(1)(ConfigData.soInternalId))
+            Dim order = CType(NsGet(RecordType.salesOrder, cfg(0)(ConfigData.soInternalId)).record, SalesOrder)
+            Assert.Equal(cfg(0)(ConfigData.soNumber), order.tranId)
+            For Each c In cfg
+                Dim assembly = Column(dbTransactions(c(ConfigData.ConfigID)), 5)
+                Assert.Contains(order.itemList.item, Function(i) assembly.Contains(i.item.internalId))
+            Next
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub C4_CancelAfterOrderClosesNetSuiteTransactionsAndWritesTheNotice()
         Session.SignInAdmin()
         Dim cust = NewCustomer()
@@ -267,19 +381,19 @@ Public Class OrderTests
             Dim serial = OrderedGulf(d, main, cust)
             Dim cfg = dbConfig(serial)
             Dim log = dbTransactions(serial)
-            ' As frmGulf's Revise Date (Cancel) does for the open configuration.
-            SerialNum = serial : MyOrder = cfg
-            Dim cancel As New frmCancelAfterOrder With {.TID = MyOrder(14)}
-            Using cancel
-            Drive(d, GetType(frmCancelAfterOrder), Sub() cancel.ShowDialog(), Function(f) True,
-                  Sub(f)
-                      Assert.Equal(log.GetLength(0), cancel.LV1.Items.Count)
-                      cancel.txtReason.Text = "cancel: customer changed mind"
-                      d.Reply = DialogResult.Yes
-                      cancel.btnCancel.PerformClick()
-                  End Sub)
-            Assert.True(cancel.complete)
-            End Using
+            ' The ordered configuration opened in frmGulf: Revise Date, answered Cancel, opens frmCancelAfterOrder.
+            Dim complete As Boolean
+            d.Reply = DialogResult.Cancel
+            OnGulf(d, serial, Sub(g) Drive(d, GetType(frmCancelAfterOrder), Sub() g.btnReviseDate.PerformClick(), Function(f) True,
+                                           Sub(f)
+                                               Dim cancel = DirectCast(f, frmCancelAfterOrder)
+                                               Assert.Equal(log.GetLength(0), cancel.LV1.Items.Count)
+                                               cancel.txtReason.Text = "cancel: customer changed mind"
+                                               d.Reply = DialogResult.Yes
+                                               cancel.btnCancel.PerformClick()
+                                               complete = cancel.complete
+                                           End Sub))
+            Assert.True(complete)
             Assert.Equal(CStr(CInt(ConfigStatus.CancelledAfterOrder)), dbConfig(serial)(ConfigData.Status))
             Dim so = CType(NsGet(RecordType.salesOrder, cfg(ConfigData.soInternalId)).record, SalesOrder)
             Assert.True(so.itemList.item.All(Function(i) i.isClosed))
@@ -302,15 +416,14 @@ Public Class OrderTests
             Dim main = OpenMain(d, cust)
             Dim serial = OrderedGulf(d, main, cust)
             Dim newDate = CDate(dbConfig(serial)(ConfigData.shipDt)).AddDays(7)
-            ' As frmGulf's Revise Date (Yes) does for the open configuration.
-            SerialNum = serial : MyOrder = dbConfig(serial)
-            Using r As New frmReviseDate()
-                Drive(d, GetType(frmReviseDate), Sub() r.ShowDialog(), Function(f) True,
-                      Sub(f)
-                          r.dtETA.Value = newDate
-                          r.btnSave.PerformClick()
-                      End Sub)
-            End Using
+            ' The ordered configuration opened in frmGulf offers the admin Revise Date; Yes opens frmReviseDate.
+            d.Reply = DialogResult.Yes
+            OnGulf(d, serial, Sub(g) Drive(d, GetType(frmReviseDate), Sub() g.btnReviseDate.PerformClick(), Function(f) True,
+                                           Sub(f)
+                                               Dim r = DirectCast(f, frmReviseDate)
+                                               r.dtETA.Value = newDate
+                                               r.btnSave.PerformClick()
+                                           End Sub))
             Assert.Contains("Changes Complete", d.Messages)
             Assert.Equal(newDate.Date, CDate(dbConfig(serial)(ConfigData.shipDt)).Date)
             Assert.Contains("Due Date Change", Column(dbScans(serial), 1))

@@ -139,7 +139,7 @@ CREATE TABLE tbl_config (
     ovRide varchar(50) NULL,
     prodDetail varchar(max) NULL,
     bomPrice float NULL,
-    userPrice float NULL,
+    userPrice float NOT NULL DEFAULT 0,
     priceReason varchar(100) NULL,
     cancelReason varchar(255) NULL,
     active varchar(50) NULL,
