@@ -422,8 +422,29 @@ Partial Public Class frmPacific
 
     Private Sub btnHingeSelection_Click(sender As Object, e As EventArgs) Handles btnHingeSelection.Click
         hingeSelectionAlt = False
+        btnHingeSelection.Tag = ""
         frmHingeSelection.ShowDialog()
         frmHingeSelection.Dispose()
+        ' A saved choice goes into the hinge controls, which the recalculation reads.
+        If btnHingeSelection.Tag = "True" Then
+            Dim pivot = DrType <> DrTypes.Hinge, std = HngType = HingeTypes.DeluxeHinge, adj = HngAdj
+            Dim model As String = HngModel.ToString & IIf(HngFace = HingeFaces.Beveled, " / Beveled", " / Square")
+            ' Full_P stands for Full Plate and H Back alike; the model's list holds one of them.
+            Dim back As String = "Full Plate"
+            If HngBack = HingeBacks.ShortP Then back = "Short Plate"
+            If HngBack = HingeBacks.Offset Then back = "Offset Plate"
+            If HngBack = HingeBacks.JambMt Then back = "Jamb Mount"
+            cmbHingePivot.Text = IIf(pivot, "Pivot", "Hinge")
+            loadingDefaultHinge = True
+            cmbStdHeavy.Text = IIf(std, "Standard", "Heavy Duty")
+            loadHardwareOptions()
+            cmbHngPivModel.Text = model
+            LoadBackPlateOptions()
+            If Not cmbBackPlate.Items.Contains(back) Then back = "H Back"
+            cmbBackPlate.Text = back
+            ckAdj.Checked = adj
+            loadingDefaultHinge = False
+        End If
         Display()
     End Sub
 

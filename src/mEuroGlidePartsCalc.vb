@@ -178,9 +178,9 @@ Module mEuroGlidePartsCalc
         If part <> "" Then addBomItem(Hardware, part & "-" & colorSuffix(), 1, prc)
         If opt = BP_Tbar.TB18wKN Or opt = BP_Tbar.TB24wKN Then addBomItem(Hardware, "HA-KCSM-" & colorSuffix(), 1, prc)
         ' Towel bars on the fixed, extra and side panels.
-        addBomItem(Hardware, "HA-18SMTB" & colorSuffix(), count18SM(False) + egTbars(18, False), prc)
-        addBomItem(Hardware, "HA-24SMTB" & colorSuffix(), count24SM(False) + egTbars(24, False), prc)
-        addBomItem(Hardware, "HA-24BTBSW" & colorSuffix(), count24BTB(False) + egTbars(24, True), prc)
+        addBomItem(Hardware, "HA-18SMTB-" & colorSuffix(), count18SM(False) + egTbars(18, False), prc)
+        addBomItem(Hardware, "HA-24SMTB-" & colorSuffix(), count24SM(False) + egTbars(24, False), prc)
+        addBomItem(Hardware, "HA-24BTBSW-" & colorSuffix(), count24BTB(False) + egTbars(24, True), prc)
     End Sub
     Private Function egTbars(span As Single, btb As Boolean) As Integer
         Dim n As Integer = 0

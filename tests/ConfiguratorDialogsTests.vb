@@ -1,140 +1,12 @@
 Imports QE_Creator.mGlobal
 Imports QE_Creator.mDataSQL
-Imports QE_Creator.com.netsuite.webservices
 
 ''' <summary>The configurators' dialogs frmSettings, frmOptions, frmEuroReturn, frmProjectDetail and frmProjectSelect, opened from their callers.</summary>
 Public Class ConfiguratorDialogsTests
-    Private Const NsUrlSetting As String = "QE_Creator_com_netsuite_webservices_NetSuiteService"
-
-    ''' <summary>The NetSuite address of the program's config file and the PDF font resolver, as the program's start gives them.</summary>
-    Public Sub New()
-        Dim config As New Xml.XmlDocument()
-        config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        Global.QE_Creator.My.MySettings.Default(NsUrlSetting) = config.SelectSingleNode("//setting[@name='" & NsUrlSetting & "']/value").InnerText
-        If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfFontResolver()
-    End Sub
-
-    ''' <summary>A customer of the admin's branch, in NetSuite (through the program's proxy) when ordered is set, whose number is then its internal id.</summary>
-    Private Shared Function NewCustomer(Optional ordered As Boolean = False) As String
-        Dim id As String = CStr(100000 + New Random().Next(800000))
-        If ordered Then
-            mSalesOrder.OpenNS()
-            mSalesOrder.LoginNetSuite()
-            Dim days As New MultiSelectCustomFieldRef With {.scriptId = "custentitycustom_deliverydays_kg",
-                .value = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday"}.Select(Function(n) New ListOrRecordRef With {.name = n}).ToArray()}
-            Dim book As New CustomerAddressbook With {.defaultShipping = True, .defaultShippingSpecified = True, .internalId = "7",
-                .addressbookAddress = New Address With {.addr1 = "100 MAIN ST", .addr2 = "", .city = "SARASOTA", .state = "FL", .zip = "34236"}}
-            Do
-                Dim c As New Customer With {.entityId = Session.Unique("Cust"), .isInactive = False, .isInactiveSpecified = True,
-                    .creditHoldOverride = CustomerCreditHoldOverride._off, .creditHoldOverrideSpecified = True,
-                    .creditLimit = 1000000, .creditLimitSpecified = True, .balance = 0, .balanceSpecified = True,
-                    .customFieldList = {days}, .addressbookList = New CustomerAddressbookList With {.addressbook = {book}}}
-                Dim service As Object = mSalesOrder.myService
-                Dim r As WriteResponse = service.add(c)
-                Assert.True(r.status.isSuccess)
-                id = CType(r.baseRef, RecordRef).internalId
-            Loop While Not CustomerCanSubmit({id})
-        End If
-        Dim v(21) As String
-        For i = 0 To 21 : v(i) = "" : Next
-        v(0) = id : v(1) = Session.Unique("Cust") : v(2) = "Test Co" : v(3) = MyUser(UserData.Location) : v(4) = "MTWRF"
-        v(8) = "1" : v(9) = "1" : v(10) = "1" : v(16) = "0" : v(20) = "0"
-        dbInsertCustomer(v)
-        If ordered Then dbInsertCustomerAddress({id, "7", "1", "100 MAIN ST", "", "", "SARASOTA", "FL", "34236"})
-        Return id
-    End Function
-
-    ''' <summary>Puts the parts a unit needs into the parts list (at 10.00 each), as parts maintenance does.</summary>
-    Private Shared Sub AddParts(ParamArray ids() As String)
-        For Each id In ids
-            If dbGetPartinfo(id)(0) = "" Then dbAddPart(id, "Part " & id, "", "EA", 10, 9000 + dbNS_Parts().GetLength(0), DBNull.Value, DBNull.Value, "", 1, 1, "", 0, "", 0, DBNull.Value, DBNull.Value)
-        Next
-    End Sub
-
-    ''' <summary>
-    ''' Opens a modal form through open and runs script on it once ready says so and no modal window is above it,
-    ''' from a timer of its own (so Dialogs still answers what the script opens), then closes it. Faults come back here.
-    ''' </summary>
-    Private Shared Sub Drive(d As Dialogs, formType As Type, open As Action, ready As Func(Of Form, Boolean), script As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Dim onThread As Threading.ThreadExceptionEventHandler = Sub(s, e) If failure Is Nothing Then failure = e.Exception
-        AddHandler Application.ThreadException, onThread
-        d.OnForm(formType) = Sub(f)
-                                 Dim under = Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot f AndAlso x.Visible).ToList()
-                                 Dim t As New Timer With {.Interval = 100}
-                                 AddHandler t.Tick, Sub()
-                                                        If Application.OpenForms.Cast(Of Form).Any(Function(x) x IsNot f AndAlso x.Visible AndAlso x.Modal AndAlso Not under.Contains(x)) Then Return
-                                                        If failure Is Nothing AndAlso Not ready(f) Then Return
-                                                        t.Stop()
-                                                        Try
-                                                            If failure Is Nothing Then script(f)
-                                                        Catch ex As Exception
-                                                            failure = ex
-                                                        End Try
-                                                        d.Reply = DialogResult.Yes
-                                                        If f.Visible Then f.Close()
-                                                        If f.Visible Then f.Dispose()
-                                                    End Sub
-                                 t.Start()
-                             End Sub
-        Try
-            open()
-        Finally
-            RemoveHandler Application.ThreadException, onThread
-            d.OnForm.Remove(formType)
-        End Try
-        If failure IsNot Nothing Then Console.WriteLine(String.Join(vbLf, d.Messages))
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
-    End Sub
-
-    ''' <summary>Signs in, shows frmMain and has the customer picker choose cust and NORREVO's notice closed.</summary>
-    Private Shared Function OpenMain(d As Dialogs, cust As String) As frmMain
-        Dim main As New frmMain()
-        main.Show()
-        d.OnForm(GetType(frmCustomer)) = Sub(f)
-                                             Dim c = DirectCast(f, frmCustomer)
-                                             c.cmbLoc.SelectedItem = "All"
-                                             c.txtSearch.Text = cust
-                                             For Each i As ListViewItem In c.LV1.Items : i.Selected = (i.Text = cust) : Next
-                                             c.btnOK.PerformClick()
-                                         End Sub
-        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
-        Return main
-    End Function
-
-    ''' <summary>Raises a control's protected On... event method, as a click or key would.</summary>
-    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
-        Dim m = GetType(Control).GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(x) x.Name = name AndAlso x.GetParameters().Length = 1)
-        m.Invoke(c, {e})
-    End Sub
-
-    ''' <summary>Types a value the way a user does: focus in, text, focus out.</summary>
-    Private Shared Sub Enter(box As Control, value As String)
-        Raise(box, "OnGotFocus", EventArgs.Empty)
-        box.Text = value
-        Raise(box, "OnLostFocus", EventArgs.Empty)
-        Raise(box, "OnLeave", EventArgs.Empty)
-    End Sub
-
-    Private Shared Sub CloseMain(main As frmMain)
-        main.Close()
-        Application.DoEvents()
-    End Sub
 
     <Fact>
     Public Sub B16_SettingsAndOptionsAreKeptWithThePacificConfiguration()
-        Session.SignInAdmin()
-        Dim cust = NewCustomer()
-        AddParts("E-UCD38-S-144", "E-HE-3/8-S", "E-HSI-S", "H-DWMB", "V-38-B", "HI-HDGTWSPS", "HA-8BTB-S", "M-P-38DS", "M-A-BA", "M-S-ES", "M-SB-18", "TG38CLT", "T38EFP", "T38NH", "T38HS", "T38OS")
-        ' The hinge catalogue has no maintenance form in the program: its row goes in as the catalogue load would.
-        Dim con As String = CStr(GetType(mDataSQL).GetMethod("sCon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing))
-        Using c As New SqlClient.SqlConnection(con)
-            c.Open()
-            Using cmd As New SqlClient.SqlCommand("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Short Plate', 'Standard', 'A', 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", c)
-                cmd.Parameters.AddWithValue("@p", "HI-HDLSQSP")
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Dim cust = PacificSetup()
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Try
@@ -250,41 +122,6 @@ Public Class ConfiguratorDialogsTests
         End Using
     End Sub
 
-    ''' <summary>A new Gulf configuration for cust, saved through frmGulf's own Save (the parts its BOM lacks added first); returns its serial.</summary>
-    Private Shared Function NewGulf(d As Dialogs, main As frmMain) As Long
-        Dim serial As Long
-        For pass = 1 To 2
-            Dim missing As New List(Of String)
-            d.Reply = DialogResult.Yes
-            Drive(d, GetType(frmGulf), Sub() main.mnuGulf.PerformClick(), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
-                  Sub(f)
-                      Dim g = DirectCast(f, frmGulf)
-                      serial = SerialNum
-                      g.tPO.Text = Session.Unique("PO") : g.tBuilder.Text = "Lot 21"
-                      g.txtTotal.Text = "48" : g.txtDW.Text = "48" : g.txtDH.Text = "70"
-                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbDoor.SelectedIndex = 0
-                      MissingParts(unitBOM, missing)
-                      If missing.Count = 0 Then g.btnSave.PerformClick()
-                  End Sub)
-            If missing.Count = 0 Then Exit For
-            AddParts(missing.Distinct().ToArray())
-        Next
-        Assert.Equal(CStr(serial), dbConfig(serial)(ConfigData.ConfigID))
-        Return serial
-    End Function
-
-    Private Shared Sub MissingParts(bom As qeBOM, missing As List(Of String))
-        If bom Is Nothing Then Return
-        If bom.Desc = "***Part not found****" Then missing.Add(bom.Part)
-        For i = 0 To bom.ItemCount - 1
-            MissingParts(bom(i), missing)
-        Next
-    End Sub
-
-    Private Shared Sub OnGulf(d As Dialogs, serial As Long, script As Action(Of frmGulf))
-        Drive(d, GetType(frmGulf), Sub() openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "", Sub(f) script(DirectCast(f, frmGulf)))
-    End Sub
-
     <Fact>
     Public Sub B21_ProjectQuoteIsSavedWithItsPriceAndC2_ItsUnitIsPickedForASalesOrder()
         Session.SignInAdmin()
@@ -294,7 +131,7 @@ Public Class ConfiguratorDialogsTests
             Dim main = OpenMain(d, cust)
             Try
                 ' B21: Mail Quote, "Is this a Project Quote" Yes, frmProjectDetail filled and saved.
-                Dim quoted = NewGulf(d, main)
+                Dim quoted = NewGulf(d, main, Session.Unique("PO"), "Lot 21")
                 Dim submitAfter As Boolean = True
                 d.OnForm(GetType(frmProjectDetail)) = Sub(f)
                                                           Dim pd = DirectCast(f, frmProjectDetail)
@@ -316,7 +153,7 @@ Public Class ConfiguratorDialogsTests
                 Assert.Equal(123.45, dbl(cfg(ConfigData.userPrice)), 2)
 
                 ' C2: another unit ordered with Project checked; frmProjectSelect gives it to the quoted unit.
-                Dim ordered = NewGulf(d, main)
+                Dim ordered = NewGulf(d, main, Session.Unique("PO"), "Lot 21")
                 Dim units As Integer = -1
                 d.OnForm(GetType(frmProjectSelect)) = Sub(f)
                                                           Dim ps = DirectCast(f, frmProjectSelect)

@@ -11,21 +11,6 @@ Public Class ConfiguratorTests
         "M-SB-18 M-SFLBSW M-SFLM1.5W M-SFLSP-S M-SUB4X4X76 M-SUB4X6X76 MH-CHW T12EFP T12HS T12NH T38EFP TG38CLT V-14-B V-H-14-B V-V-14-B " &
         "HA-18SMTBS HA-6BTB-S TG38CLLIT").Split(" "c)
 
-    Private Shared Function NewCustomer() As String
-        Dim v(21) As String
-        For i = 0 To 21 : v(i) = "" : Next
-        v(0) = CStr(New Random().Next(100000, 999999))
-        v(1) = Unique("Cust")
-        v(2) = "Test Co"
-        v(3) = MyUser(UserData.Location)
-        v(8) = "1" : v(9) = "1" : v(10) = "1"
-        dbInsertCustomer(v)
-        For Each p In Parts
-            If dbGetPartinfo(p)(0) Is Nothing Then dbAddPart(p, "Part " & p, "", "ea", 1, 0, Nothing, Nothing, "", 0, 0, "", 0, "", 0, 0, 0)
-        Next
-        Return v(0)
-    End Function
-
     ''' <summary>Runs act once f is the topmost window, outside the Dialogs timer, so that the dialogs act opens are
     ''' answered too.</summary>
     Private Shared Sub WhenReady(f As Form, act As Action)
@@ -38,11 +23,6 @@ Public Class ConfiguratorTests
         t.Start()
     End Sub
 
-    ''' <summary>A control or menu item of a form by its designer name.</summary>
-    Private Shared Function C(f As Form, name As String) As Object
-        Return f.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(f)
-    End Function
-
     Private Shared Sub Mouse(c As Control, b As MouseButtons)
         GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(b, 1, 1, 1, 0)})
     End Sub
@@ -53,12 +33,7 @@ Public Class ConfiguratorTests
     ''' <summary>Answers the customer pick, NORREVO, add panel, hardware and outage dialogs as a user would.</summary>
     Private Shared Sub AnswerDialogs(d As Dialogs, cust As String)
         d.Reply = DialogResult.Yes
-        d.OnForm(GetType(frmCustomer)) = Sub(f)
-                                             Dim c = CType(f, frmCustomer)
-                                             c.txtSearch.Text = cust
-                                             c.btnOK.PerformClick()
-                                         End Sub
-        d.OnForm(GetType(frmNORREVO)) = Sub(f) CType(f, frmNORREVO).btnNORREVOOk.PerformClick()
+        PickCustomer(d, cust)
         ' The total is door plus panel, so the dialog proposes the 24 inline width itself.
         d.OnForm(GetType(frmAtlAddPanel)) = Sub(f) WhenReady(f, Sub()
                                                                     Dim a = CType(f, frmAtlAddPanel)
@@ -138,6 +113,7 @@ Public Class ConfiguratorTests
                                                       fill As Action(Of Form), hardware As Boolean, glass As String) As String
         Session.SignInAdmin()
         Dim cust As String = NewCustomer()
+        AddParts(Parts)
         Dim serial As String = ""
         Using d As New Dialogs()
             AnswerDialogs(d, cust)
@@ -146,26 +122,26 @@ Public Class ConfiguratorTests
             Drive(d, t, Sub() menu(main).PerformClick(),
                   Sub(f)
                                             ' Empty required fields get the configurator's own messages.
-                      Assert.Contains("! Select Unit Color", CStr(C(f, "txtHelp").Text))
-                      Assert.Contains("! Door Width Required", CStr(C(f, "txtHelp").Text))
-                      Assert.Equal(cust, CStr(C(f, "tCust1").Text))
-                      C(f, "txtDH").Text = "72" : C(f, "txtDW").Text = "28" : C(f, "txtTotal").Text = "52"
-                      C(f, "tPO").Text = "PO1" : C(f, "tBuilder").Text = "Lot 1"
-                      C(f, "cmbColor").SelectedIndex = 0 : C(f, "cmbGlass").SelectedIndex = 0
+                      Assert.Contains("! Select Unit Color", CStr(Ctl(f, "txtHelp").Text))
+                      Assert.Contains("! Door Width Required", CStr(Ctl(f, "txtHelp").Text))
+                      Assert.Equal(cust, CStr(Ctl(f, "tCust1").Text))
+                      Ctl(f, "txtDH").Text = "72" : Ctl(f, "txtDW").Text = "28" : Ctl(f, "txtTotal").Text = "52"
+                      Ctl(f, "tPO").Text = "PO1" : Ctl(f, "tBuilder").Text = "Lot 1"
+                      Ctl(f, "cmbColor").SelectedIndex = 0 : Ctl(f, "cmbGlass").SelectedIndex = 0
                       fill(f)
-                      C(f, "btnAddRightPanel").PerformClick()
+                      Ctl(f, "btnAddRightPanel").PerformClick()
                       Assert.Equal(24.0F, QE_Creator.mPacific.RightPanel(0).pWidth)
                       If hardware Then
-                          Mouse(C(f, "lblR1"), MouseButtons.Right)
-                          C(f, "mnuAddHardware").PerformClick()
+                          Mouse(Ctl(f, "lblR1"), MouseButtons.Right)
+                          Ctl(f, "mnuAddHardware").PerformClick()
                           Assert.Equal("18 Single Sided", QE_Creator.mPacific.RightPanel(0).mTbars.mDesc)
                       End If
-                      Mouse(C(f, "lblLW"), MouseButtons.Right)
-                      Assert.Equal("In 1/4", CStr(C(f, "lblLW").Text))
-                      Assert.True(InStr(C(f, "txtHelp").Text, "ERROR") = 0, C(f, "txtHelp").Text & Missing(unitBOM))
-                      Assert.True(dbl(C(f, "lblPrice").Text) > 0, "price " & C(f, "lblPrice").Text)
-                      C(f, "btnSave").PerformClick()
-                      serial = C(f, "ssSerial").Text
+                      Mouse(Ctl(f, "lblLW"), MouseButtons.Right)
+                      Assert.Equal("In 1/4", CStr(Ctl(f, "lblLW").Text))
+                      Assert.True(InStr(Ctl(f, "txtHelp").Text, "ERROR") = 0, Ctl(f, "txtHelp").Text & Missing(unitBOM))
+                      Assert.True(dbl(Ctl(f, "lblPrice").Text) > 0, "price " & Ctl(f, "lblPrice").Text)
+                      Ctl(f, "btnSave").PerformClick()
+                      serial = Ctl(f, "ssSerial").Text
                   End Sub)
             Dim cfg = dbConfig(serial)
             Assert.Equal(product, cfg(ConfigData.Product))
@@ -177,12 +153,12 @@ Public Class ConfiguratorTests
 
             Drive(d, t, Sub() QE_Creator.mSalesOrder.openConfiguration(serial),
                   Sub(f)
-                                            Assert.Equal("In 1/4", CStr(C(f, "lblLW").Text))
+                                            Assert.Equal("In 1/4", CStr(Ctl(f, "lblLW").Text))
                       Assert.Equal(24.0F, QE_Creator.mPacific.RightPanel(0).pWidth)
-                      Assert.Equal("Clear", CStr(C(f, "cmbGlass").Text))
-                      C(f, "cmbGlass").SelectedItem = "Low Iron"
-                      Assert.True(InStr(C(f, "txtHelp").Text, "ERROR") = 0, C(f, "txtHelp").Text & Missing(unitBOM))
-                      C(f, "btnSave").PerformClick()
+                      Assert.Equal("Clear", CStr(Ctl(f, "cmbGlass").Text))
+                      Ctl(f, "cmbGlass").SelectedItem = "Low Iron"
+                      Assert.True(InStr(Ctl(f, "txtHelp").Text, "ERROR") = 0, Ctl(f, "txtHelp").Text & Missing(unitBOM))
+                      Ctl(f, "btnSave").PerformClick()
                   End Sub)
             Assert.Equal("Low Iron", dbConfig(serial)(ConfigData.glass))
             Assert.Equal(glass, GlassSizes(serial))
@@ -198,32 +174,32 @@ Public Class ConfiguratorTests
     <Fact>
     Public Sub B3_AtlanticIsConfiguredSavedReopenedAndChanged()
         ConfigureSaveReopenChange(GetType(frmAtlantic), Function(m) m.mnuAtlantic, "Atlantic Series",
-                                  Sub(f) C(f, "cmbDoor").SelectedIndex = 2, False, "22.75x70.75 25x68.75")
+                                  Sub(f) Ctl(f, "cmbDoor").SelectedIndex = 2, False, "22.75x70.75 25x68.75")
     End Sub
 
     <Fact>
     Public Sub B4_AtlHybridIsConfiguredSavedReopenedAndChanged()
         ConfigureSaveReopenChange(GetType(frmHybrid), Function(m) m.mnuHybrid, "Atl-Hybrid Series",
                                   Sub(f)
-                                      C(f, "txtUH").Text = "72" : C(f, "txtPB").Text = "36"
-                                      C(f, "cmbCurb").SelectedIndex = 0 : C(f, "cmbOptionTop").SelectedIndex = 2
-                                      C(f, "cmbPanelInstallB").SelectedIndex = 0 : C(f, "cmbPanelInstallW").SelectedIndex = 0
+                                      Ctl(f, "txtUH").Text = "72" : Ctl(f, "txtPB").Text = "36"
+                                      Ctl(f, "cmbCurb").SelectedIndex = 0 : Ctl(f, "cmbOptionTop").SelectedIndex = 2
+                                      Ctl(f, "cmbPanelInstallB").SelectedIndex = 0 : Ctl(f, "cmbPanelInstallW").SelectedIndex = 0
                                   End Sub, True, "23.6875x71 24.75x68.75")
     End Sub
 
     <Fact>
     Public Sub B5_CaribbeanIsConfiguredSavedReopenedAndChanged()
         ConfigureSaveReopenChange(GetType(frmCaribbean), Function(m) m.mnuCaribbean, "Caribbean Series",
-                                  Sub(f) C(f, "cmbDoor").SelectedIndex = 0, True, "22.1875x70.75 28x68.75")
+                                  Sub(f) Ctl(f, "cmbDoor").SelectedIndex = 0, True, "22.1875x70.75 28x68.75")
     End Sub
 
     <Fact>
     Public Sub B6_CarHybridIsConfiguredSavedReopenedAndChanged()
         ConfigureSaveReopenChange(GetType(frmCarHybrid), Function(m) m.mnuCarHybrid, "Car-Hybrid Series",
                                   Sub(f)
-                                      C(f, "txtUH").Text = "72" : C(f, "txtPB").Text = "36"
-                                      C(f, "cmbDoor").SelectedIndex = 0 : C(f, "cmbCurb").SelectedIndex = 0 : C(f, "cmbOptionTop").SelectedIndex = 2
-                                      C(f, "cmbPanelInstallB").SelectedIndex = 0 : C(f, "cmbPanelInstallW").SelectedIndex = 0
+                                      Ctl(f, "txtUH").Text = "72" : Ctl(f, "txtPB").Text = "36"
+                                      Ctl(f, "cmbDoor").SelectedIndex = 0 : Ctl(f, "cmbCurb").SelectedIndex = 0 : Ctl(f, "cmbOptionTop").SelectedIndex = 2
+                                      Ctl(f, "cmbPanelInstallB").SelectedIndex = 0 : Ctl(f, "cmbPanelInstallW").SelectedIndex = 0
                                   End Sub, True, "22.375x71 28x68.75")
     End Sub
 

@@ -4,149 +4,6 @@ Imports QE_Creator.com.netsuite.webservices
 
 ''' <summary>C. Orders and NetSuite: a Gulf configuration saved through frmGulf, ordered and followed up.</summary>
 Public Class OrderTests
-    Private Const NsUrlSetting As String = "QE_Creator_com_netsuite_webservices_NetSuiteService"
-
-    ''' <summary>
-    ''' Mono's settings provider reads the entry program's config (here the xunit runner's), not this one, which is the
-    ''' program's App.config: the NetSuite address is taken from it, as the program itself gets it.
-    ''' </summary>
-    Public Sub New()
-        Dim config As New Xml.XmlDocument()
-        config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        Global.QE_Creator.My.MySettings.Default(NsUrlSetting) = config.SelectSingleNode("//setting[@name='" & NsUrlSetting & "']/value").InnerText
-        ' What the program's Startup does before any PDF is made.
-        If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfFontResolver()
-    End Sub
-
-    ''' <summary>
-    ''' A customer in the NetSuite stand-in (added through the program's proxy) and its row in tbl_customers, whose
-    ''' number is the NetSuite internal id (frmSalesOrder sends thisCust(0) as the customer's RecordRef). Ids that
-    ''' CustomerCanSubmit refuses are passed over.
-    ''' </summary>
-    Private Shared Function NewCustomer() As String
-        mSalesOrder.OpenNS()
-        mSalesOrder.LoginNetSuite()
-        Dim days As New MultiSelectCustomFieldRef With {.scriptId = "custentitycustom_deliverydays_kg",
-            .value = {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday"}.Select(Function(n) New ListOrRecordRef With {.name = n}).ToArray()}
-        Dim book As New CustomerAddressbook With {.defaultShipping = True, .defaultShippingSpecified = True, .internalId = "7",
-            .addressbookAddress = New Address With {.addr1 = "100 MAIN ST", .addr2 = "", .city = "SARASOTA", .state = "FL", .zip = "34236"}}
-        Dim id As String
-        Do
-            Dim c As New Customer With {.entityId = Session.Unique("Cust"), .isInactive = False, .isInactiveSpecified = True,
-                .creditHoldOverride = CustomerCreditHoldOverride._off, .creditHoldOverrideSpecified = True,
-                .creditLimit = 1000000, .creditLimitSpecified = True, .balance = 0, .balanceSpecified = True,
-                .customFieldList = {days}, .addressbookList = New CustomerAddressbookList With {.addressbook = {book}}}
-            Dim service As Object = mSalesOrder.myService
-            Dim r As WriteResponse = service.add(c)
-            Assert.True(r.status.isSuccess)
-            id = CType(r.baseRef, RecordRef).internalId
-        Loop While Not CustomerCanSubmit({id})
-        Dim v(21) As String
-        For i = 0 To 21 : v(i) = "" : Next
-        v(0) = id : v(1) = Session.Unique("Cust") : v(2) = "Test Co" : v(3) = MyUser(UserData.Location) : v(4) = "MTWRF"
-        v(8) = "1" : v(9) = "1" : v(10) = "1" : v(16) = "0" : v(20) = "0"
-        dbInsertCustomer(v)
-        dbInsertCustomerAddress({id, "7", "1", "100 MAIN ST", "", "", "SARASOTA", "FL", "34236"})
-        Return id
-    End Function
-
-    ''' <summary>
-    ''' Runs script on a modal form of formType once ready says so and no message box is above it, from a timer of its
-    ''' own (so Dialogs still answers what the script opens), then closes the form. Faults come back to the caller.
-    ''' </summary>
-    Private Shared Sub Drive(d As Dialogs, formType As Type, open As Action, ready As Func(Of Form, Boolean), script As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Dim onThread As Threading.ThreadExceptionEventHandler = Sub(s, e) If failure Is Nothing Then failure = e.Exception
-        AddHandler Application.ThreadException, onThread
-        d.OnForm(formType) = Sub(f)
-                                 Dim t As New Timer With {.Interval = 100}
-                                 AddHandler t.Tick, Sub()
-                                                        If Application.OpenForms.Cast(Of Form).Any(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm") Then Return
-                                                        If failure Is Nothing AndAlso Not ready(f) Then Return
-                                                        t.Stop()
-                                                        Try
-                                                            If failure Is Nothing Then script(f)
-                                                        Catch ex As Exception
-                                                            failure = ex
-                                                        End Try
-                                                        If f.Visible Then f.Close()
-                                                    End Sub
-                                 t.Start()
-                             End Sub
-        Try
-            open()
-        Finally
-            RemoveHandler Application.ThreadException, onThread
-            d.OnForm.Remove(formType)
-        End Try
-        If failure IsNot Nothing Then Console.WriteLine(String.Join(vbLf, d.Messages))
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
-    End Sub
-
-    ''' <summary>Signs in, shows frmMain and has the customer picker choose cust.</summary>
-    Private Shared Function OpenMain(d As Dialogs, cust As String) As frmMain
-        Dim main As New frmMain()
-        main.Show()
-        PickCustomer(d, cust)
-        d.OnForm(GetType(frmNORREVO)) = Sub(f) DirectCast(f, frmNORREVO).btnNORREVOOk.PerformClick()
-        Return main
-    End Function
-
-    ''' <summary>Has the customer picker choose cust.</summary>
-    Private Shared Sub PickCustomer(d As Dialogs, cust As String)
-        d.OnForm(GetType(frmCustomer)) = Sub(f)
-                                             Dim c = DirectCast(f, frmCustomer)
-                                             c.cmbLoc.SelectedItem = "All"
-                                             c.txtSearch.Text = cust
-                                             ' The search also lists rows whose names hold the number.
-                                             For Each i As ListViewItem In c.LV1.Items : i.Selected = (i.Text = cust) : Next
-                                             c.btnOK.PerformClick()
-                                         End Sub
-    End Sub
-
-    ''' <summary>
-    ''' A new Gulf configuration for cust, filled and saved through frmGulf's own Save; returns its serial. The parts
-    ''' its BOM names that the parts master lacks are added first through the program's dbAddPart, as F4 does.
-    ''' </summary>
-    Private Shared Function NewGulf(d As Dialogs, main As frmMain, po As String) As Long
-        Dim serial As Long, help As String = ""
-        For pass = 1 To 2
-            Dim missing As New List(Of String)
-            d.Reply = DialogResult.Yes
-            Drive(d, GetType(frmGulf), Sub() main.mnuGulf.PerformClick(), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
-                  Sub(f)
-                      Dim g = DirectCast(f, frmGulf)
-                      serial = SerialNum
-                      g.tPO.Text = po : g.tBuilder.Text = "Lot 7"
-                      g.txtTotal.Text = "48" : g.txtDW.Text = "48" : g.txtDH.Text = "70"
-                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbDoor.SelectedIndex = 0
-                      help = g.txtHelp.Text
-                      MissingParts(unitBOM, missing)
-                      If missing.Count = 0 Then g.btnSave.PerformClick()
-                  End Sub)
-            If missing.Count = 0 Then Exit For
-            For Each p In missing.Distinct()
-                dbAddPart(p, "Part " & p, "", "EA", 10, 9000 + dbNS_Parts().GetLength(0), DBNull.Value, DBNull.Value, "", 1, 1, "", 0, "", 0, DBNull.Value, DBNull.Value)
-            Next
-        Next
-        Assert.DoesNotContain("ERROR", help)
-        Assert.Equal(CStr(serial), dbConfig(serial)(ConfigData.ConfigID))
-        Return serial
-    End Function
-
-    Private Shared Sub MissingParts(bom As qeBOM, missing As List(Of String))
-        If bom Is Nothing Then Return
-        If bom.Desc = "***Part not found****" Then missing.Add(bom.Part)
-        For i = 0 To bom.ItemCount - 1
-            MissingParts(bom(i), missing)
-        Next
-    End Sub
-
-    ''' <summary>Opens the saved configuration in frmGulf and runs script on it.</summary>
-    Private Shared Sub OnGulf(d As Dialogs, serial As Long, script As Action(Of frmGulf))
-        Drive(d, GetType(frmGulf), Sub() openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
-              Sub(f) script(DirectCast(f, frmGulf)))
-    End Sub
 
     ''' <summary>From frmGulf's Submit, fills frmSalesOrder and presses Import; returns the form's log text.</summary>
     Private Shared Function SubmitOrder(d As Dialogs, g As frmGulf) As String
@@ -204,7 +61,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C1_OrderIsValidatedAndAMissingItemRefused()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial = NewGulf(d, main, Session.Unique("PO"))
@@ -240,7 +97,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C1_OrderValidationChecklistRefusesAnUncheckedItem()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial As Long, boxes As New List(Of CheckBox), stillOpen As Boolean
@@ -273,7 +130,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C2_SavedConfigurationBecomesNetSuiteSalesOrder()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial = OrderedGulf(d, main, cust)
@@ -299,7 +156,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C2_RepeatedPoIsQueriedAndNetSuiteRefusalShown()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim first = dbConfig(OrderedGulf(d, main, cust))
@@ -338,7 +195,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C3_TwoConfigurationsGoOnOneSalesOrder()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim po = Session.Unique("PO")
@@ -375,7 +232,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C4_CancelAfterOrderClosesNetSuiteTransactionsAndWritesTheNotice()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial = OrderedGulf(d, main, cust)
@@ -411,7 +268,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C5_ShipDateIsRevised()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial = OrderedGulf(d, main, cust)
@@ -435,7 +292,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C6_TransactionsAssemblyStatusAndScanHistoryAreShown()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial = OrderedGulf(d, main, cust)
@@ -462,7 +319,7 @@ Public Class OrderTests
     <Fact>
     Public Sub C7_StatusIsChangedByHandAndProofOfDeliveryShown()
         Session.SignInAdmin()
-        Dim cust = NewCustomer()
+        Dim cust = NewCustomer(True)
         Using d As New Dialogs()
             Dim main = OpenMain(d, cust)
             Dim serial = OrderedGulf(d, main, cust)

@@ -415,7 +415,8 @@ CREATE TABLE tbl_hinges (
     PN varchar(50) NULL,
     MB varchar(50) NULL,
     BB varchar(50) NULL,
-    SB varchar(50) NULL
+    SB varchar(50) NULL,
+    MG varchar(50) NULL
 )
 GO
 
