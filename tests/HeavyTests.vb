@@ -10,6 +10,12 @@ Public Class HeavyTests
         DriveAlone(Of frmHeavy)(Sub() main.mnuHeavy.PerformClick(), Function(h) h.tCust1.Text <> "", work)
     End Sub
 
+    ''' <summary>Width and height of each saved glass lite, door first.</summary>
+    Private Shared Function GlassSizes(serial As Long) As Double()
+        Dim g = dbGlsItems(serial)
+        Return Enumerable.Range(0, g.GetLength(0)).SelectMany(Function(r) {dbl(g(r, 10)), dbl(g(r, 11))}).ToArray()
+    End Function
+
     <Fact>
     Public Sub B2_HeavyGlassIsConfiguredSavedPrintedReopenedAndChanged()
         Dim cust As String = PacificSetup()
@@ -45,9 +51,11 @@ Public Class HeavyTests
                 Dim saved = dbConfig(serial)
                 Assert.Equal("Pacific Series", saved(ConfigData.Product))
                 Assert.Equal(cust, saved(4))
-                Assert.Equal(2, dbGlsItems(serial).GetLength(0))
                 Assert.NotNull(loadBOM(serial))
-                Dim doorWidth As Double = dbl(dbGlsItems(serial)(0, 10))
+                ' Door 28 x 72: a full height inline panel takes the door's width deduction, so the glass is 28 wide;
+                ' 72 - (3/8 bottom + 1/16 sweep + 1 1/2 header) = 70 1/16. Right inline panel 60 - 28 = 32 x 72:
+                ' 32 - 5/16 hi channel wall - (3/16 short plate + 3/16 strike) = 31 5/16; 72 - 5/16 hi channel - 11/16 header = 71.
+                Assert.Equal({28, 70.0625, 31.3125, 71}, GlassSizes(serial))
                 ' Opened again as openConfiguration opens a configurator, changed and saved.
                 DriveAlone(Of frmHeavy)(Sub()
                           SerialNum = serial
@@ -63,7 +71,8 @@ Public Class HeavyTests
                         Assert.Equal("", h.txtHelp.Text)
                         h.btnSave.PerformClick()
                     End Sub)
-                Assert.Equal(doorWidth + 2, dbl(dbGlsItems(serial)(0, 10)))
+                ' The door is 30 wide now (62 - 30 = 32 leaves the panel as it was): 30 x 70 1/16 and 31 5/16 x 71.
+                Assert.Equal({30, 70.0625, 31.3125, 71}, GlassSizes(serial))
             Finally
                 CloseMain(main)
             End Try

@@ -292,6 +292,8 @@ Public Class ReportsAndAdminTests
             Dim listed As List(Of String) = Nothing, csv As String = Nothing
             Dim failures As New List(Of Exception)
             InForm(Of frmMyPrintLog)(d, failures, Sub(pl)
+                                                   ' The list starts at the time the form opened: the user picks an earlier day.
+                                                   pl.dt1.Value = Today.AddDays(-1)
                                                    listed = Rows(pl.LV)
                                                    csv = ReadCsv("MyPrintLog", Sub() pl.btnExpBom.PerformClick())
                                                    pl.Close()
