@@ -47,7 +47,6 @@ Public Class HardwareTests
                           End With
                           g.btnSave.PerformClick()
                       End Sub)
-                Console.WriteLine("B14 gulf towel bar " & tb & " " & String.Join("|", d.Messages))
                 Assert.StartsWith("18 Single Sided;18;", tb)
                 Assert.Contains("Save Changes", d.Messages)
                 Drive(d, GetType(frmGulf), Sub() mSalesOrder.openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
@@ -107,7 +106,6 @@ Public Class HardwareTests
                           after = Qty(unitBOM, "HA-18SMTB-S")
                           g.btnSave.PerformClick()
                       End Sub)
-                Console.WriteLine("B14 euro towel bar " & tb & " " & before & "->" & after & " " & String.Join("|", d.Messages))
                 Assert.Equal("18 Single Sided;18;7;36;0.4375", tb)
                 Assert.Equal(before + 1, after)
                 Drive(d, GetType(frmEuroGlide), Sub() mSalesOrder.openConfiguration(CStr(serial)), Function(f) DirectCast(f, frmEuroGlide).tCust1.Text <> "",
@@ -152,14 +150,13 @@ Public Class HardwareTests
             main.Show()
             Try
                 PickCustomer(d, cust)
-                Dim types As String = "", info As String = "", shown As String = "", bom As New List(Of String)
+                Dim info As String = "", shown As String = "", bom As New List(Of String)
                 DriveAlone(Of frmPacific)(Sub() main.mnuPacific.PerformClick(), Function(p) p.tCust1.Text <> "",
                     Sub(p)
                         BuildUnit(d, p)
                         Drive(d, GetType(frmHingeSelection), Sub() p.btnHingeSelection.PerformClick(), Function(a) True,
                               Sub(a)
                                   Dim h = DirectCast(a, frmHingeSelection)
-                                  types = String.Join(",", h.cmbType.Items.Cast(Of String))
                                   h.cmbType.SelectedItem = "Heavy Duty GTW"
                                   h.cmbHinge.SelectedItem = "Lincoln | Square | Full Plate"
                                   info = h.lblHingePart.Text & ";" & h.lblMaxWidth.Text & ";" & h.lblMaxWeight.Text & ";" & h.lblCutoutInfo.Text & ";" & h.txtHelp.Text
@@ -169,7 +166,6 @@ Public Class HardwareTests
                         bom = Parts(unitBOM)
                         d.Reply = DialogResult.Yes
                     End Sub)
-                Console.WriteLine("B14 hinge " & types & " | " & info & " | " & shown & " | " & String.Join(",", bom) & " | " & String.Join("|", d.Messages))
                 Assert.Equal("Hinge Part - HI-HDLSQFP-S;Max Width - 36;Max Weight(Per Hinge) - 60 lbs.;Cutout Code: A;", info)
                 Assert.Equal("Heavy Duty;Lincoln / Square;Full Plate", shown)
                 Assert.Contains(bom, Function(x) x.StartsWith("HI-HDGTWFP"))

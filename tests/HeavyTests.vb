@@ -28,7 +28,6 @@ Public Class HeavyTests
                     Sub(h)
                         Assert.Equal(cust, h.tCust1.Text)
                         BuildUnit(d, h)
-                        Console.WriteLine("B2 help=" & h.txtHelp.Text & " price=" & h.lblPrice.Text & " hinge=" & h.lblHingeInfo.Text)
                         Assert.Equal("Full Panel - Inline", h.lblR1.Text)
                         Assert.Equal("", h.txtHelp.Text)
                         Assert.True(dbl(h.lblPrice.Text) > 0, h.lblPrice.Text)
