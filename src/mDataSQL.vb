@@ -9,10 +9,10 @@ Partial Module mDataSQL
     Public DevColor As Color = Color.PeachPuff
     Private serverIP As String = System.Configuration.ConfigurationManager.AppSettings("sqlServer")
 
-    Private Function sCon() As String
+    Private Function sCon(Optional ByVal database As String = Nothing) As String
         Dim myTimeOut As String = "Connection Timeout = 80;"
         Dim CS = String.Format("server={0}\QE_CREATOR, 1433; {1} ", serverIP, myTimeOut)
-        If Dev Then CS = String.Format("server={0}\QE_CREATOR_DEV, 48030; {1} ", serverIP, myTimeOut)
+        If If(database Is Nothing, Dev, database = "Development") Then CS = String.Format("server={0}\QE_CREATOR_DEV, 48030; {1} ", serverIP, myTimeOut)
         Dim CE = "uid=qe_creator_user; pwd=YOUR_PASSWORD; database=qe_creator"
         Return String.Format("{0}{1}", CS, CE)
     End Function
@@ -39,7 +39,7 @@ Partial Module mDataSQL
         'Try Connection
 
         Try
-            Using Con As SqlConnection = New SqlConnection(sCon())
+            Using Con As SqlConnection = New SqlConnection(sCon(database))
                 Con.Open()
                 MessageBox.Show((database & ", DB Connection established"), database)
             End Using
