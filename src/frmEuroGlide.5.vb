@@ -777,7 +777,7 @@ Partial Public Class frmEuroGlide
     End Function
 
     Private Function collectQuotePrice() As String
-        Dim X As Single = PanelCount() * getItemPrice("T-NORREVO-CUBE")
+        Dim X As Single = CustGLs.Length * getItemPrice("T-NORREVO-CUBE")
         If RoleIsCustomerList() Or RoleIsCustomerNet() Then
             If IsNumeric(lblPrice.Text) And IsNumeric(txtMultiplier.Text) Then
                 Return norrevoDifference(dbl(lblPrice.Text) * dbl(txtMultiplier.Text), X, dbl(txtMultiplier.Text))

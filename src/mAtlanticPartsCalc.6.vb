@@ -170,7 +170,7 @@ Partial Module mAtlanticPartsCalc
         If optGlazedKD = "Panel Glass Only" Then desc = "Atlantic Panel Glass Only "
         Dim colors As String = optHDColor & "/" & optGLColor & IIf(optNORREVO, " NORREVO", "")
         If optGlazedKD = "KD Door KD Panel" Or optGlazedKD = "Setup Only" Then colors = optHDColor
-        Return desc & " :  " & panelSequence() & "   HT-" & Frac(unitHeight) & " " & colors
+        Return desc & " :  " & panelSequence() & "   HT-" & Frac(doorHeight) & " " & colors
     End Function
     Private Function atlDoorName() As String
         If AtlDoorOpt = AtlDoorOpts.Framed Then Return "Framed"

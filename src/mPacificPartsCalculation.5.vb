@@ -53,7 +53,7 @@ Partial Module mPacificPartsCalculation
             If custPrice(c, 0) <> customer(0) Then Continue For
             Dim list As Double = Math.Round(dbl(custPrice(c, 2)) / multiplier, 4)
             Dim i As Integer = partRow(custPrice(c, 1))
-            If i >= 0 Then mPacific.NS_Parts(i, 4) = list
+            If i >= 0 Then mPacific.NS_Parts(i, 4) = CStr(list)
             If mHybrid.GridPrices IsNot Nothing Then
                 For g As Integer = 0 To UBound(mHybrid.GridPrices, 1)
                     If mHybrid.GridPrices(g, 0) = custPrice(c, 1) Then mHybrid.GridPrices(g, 2) = CStr(list)

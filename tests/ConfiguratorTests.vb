@@ -173,8 +173,10 @@ Public Class ConfiguratorTests
     ''' wall and door side: 22 3/4; 72 - 5/8 curb - 5/8 header = 70 3/4.</summary>
     <Fact>
     Public Sub B3_AtlanticIsConfiguredSavedReopenedAndChanged()
-        ConfigureSaveReopenChange(GetType(frmAtlantic), Function(m) m.mnuAtlantic, "Atlantic Series",
+        Dim serial As String = ConfigureSaveReopenChange(GetType(frmAtlantic), Function(m) m.mnuAtlantic, "Atlantic Series",
                                   Sub(f) Ctl(f, "cmbDoor").SelectedIndex = 2, False, "22.75x70.75 25x68.75")
+        ' The unit's description gives its own 72 height.
+        Assert.Contains("HT-72 ", dbReadConfigBOM(CLng(serial)))
     End Sub
 
     <Fact>
