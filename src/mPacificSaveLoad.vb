@@ -1348,6 +1348,13 @@ Module mPacificSaveLoad
         addElement(xmlD, varX, varN, varV, varT)
 
         varX = xmlD.SelectSingleNode("//HeavyConfig")
+        ' frmHeavy saves under the same product, so the file tells openConfiguration which form it is for.
+        varN = "HeavyGlass"
+        varV = heavyForm IsNot Nothing
+        varT = ""
+        addElement(xmlD, varX, varN, varV, varT)
+
+        varX = xmlD.SelectSingleNode("//HeavyConfig")
         varT = "Creator"
         varV = myUser(1)
         varN = ""
@@ -2624,6 +2631,15 @@ Module mPacificSaveLoad
         myConfig.LoadXml(xmlD.OuterXml)
         myConfig.Save(File)
     End Sub
+
+    ''' <summary>
+    ''' Whether frmHeavy wrote the file (its HeavyGlass element); a file without one is a Pacific one.
+    ''' </summary>
+    Public Function HeavyConfigIsHeavy(ByVal file As String) As Boolean
+        Dim config As New XmlDocument
+        config.Load(file)
+        Return readNode(config, "HeavyGlass", "False")
+    End Function
 
     ''' <summary>
     ''' Same folder and cancel handling as saveHeavy: an empty FileName opens nothing.

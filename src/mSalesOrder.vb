@@ -1195,9 +1195,11 @@ Module mSalesOrder
             MsgBox(String.Format("Configuration {0} not found", serial), MsgBoxStyle.Exclamation)
             Exit Sub
         End If
+        ' The saved file is fetched from the database, so a configuration saved on another computer opens too.
+        dbConfigRead(CLng(serial), tmpPath & serial & ".xml")
         Dim frm As Form
         Select Case config(ConfigData.Product)
-            Case "Pacific Series" : frm = frmPacific
+            Case "Pacific Series" : If HeavyConfigIsHeavy(tmpPath & serial & ".xml") Then frm = frmHeavy Else frm = frmPacific
             Case "Atlantic Series" : frm = frmAtlantic
             Case "Atl-Hybrid Series" : frm = frmHybrid
             Case "Caribbean Series" : frm = frmCaribbean
@@ -1212,8 +1214,6 @@ Module mSalesOrder
                 Exit Sub
         End Select
         SerialNum = CLng(serial)
-        ' The saved file is fetched from the database, so a configuration saved on another computer opens too.
-        dbConfigRead(SerialNum, tmpPath & serial & ".xml")
         If frm Is Nothing Then
             DirectConfigEdit(tmpPath & serial & ".xml")
             Exit Sub

@@ -19,7 +19,7 @@ Public Class HeavyTests
     <Fact>
     Public Sub B2_HeavyGlassIsConfiguredSavedPrintedReopenedAndChanged()
         Dim cust As String = PacificSetup()
-        Dim serial As Long
+        Dim serial As Long, price As String = ""
         Using d As New Dialogs()
             Dim main As New frmMain()
             main.Show()
@@ -34,6 +34,7 @@ Public Class HeavyTests
                         d.Reply = DialogResult.Yes
                         h.btnSave.PerformClick()
                         serial = SerialNum
+                        price = h.lblPrice.Text
                         For Each b In {h.btnLoad, h.btnProd, h.btnGlass, h.btnLabel}
                             b.PerformClick()
                         Next
@@ -55,13 +56,13 @@ Public Class HeavyTests
                 ' 72 - (3/8 bottom + 1/16 sweep + 1 1/2 header) = 70 1/16. Right inline panel 60 - 28 = 32 x 72:
                 ' 32 - 5/16 hi channel wall - (3/16 short plate + 3/16 strike) = 31 5/16; 72 - 5/16 hi channel - 11/16 header = 71.
                 Assert.Equal({28, 70.0625, 31.3125, 71}, GlassSizes(serial))
-                ' Opened again as openConfiguration opens a configurator, changed and saved.
-                DriveAlone(Of frmHeavy)(Sub()
-                          SerialNum = serial
-                          QE_Creator.My.MyProject.Forms.frmHeavy.ShowDialog()
-                          QE_Creator.My.MyProject.Forms.frmHeavy.Dispose()
-                      End Sub, Function(h) h.tCust1.Text <> "",
+                ' Opened again as Orders > Search opens it (openConfiguration): in frmHeavy at its saved price, not in frmPacific
+                ' (closed unseen should it open); changed and saved.
+                d.OnForm(GetType(frmPacific)) = Sub(f) f.Dispose()
+                Dim reopened As String = ""
+                DriveAlone(Of frmHeavy)(Sub() openConfiguration(CStr(serial)), Function(h) h.tCust1.Text <> "",
                     Sub(h)
+                        reopened = h.lblPrice.Text
                         Assert.Equal(CStr(serial), h.ssSerial.Text)
                         Assert.Equal("Full Panel - Inline", h.lblR1.Text)
                         Assert.Equal("28", h.txtDW.Text)
@@ -70,6 +71,7 @@ Public Class HeavyTests
                         Assert.Equal("", h.txtHelp.Text)
                         h.btnSave.PerformClick()
                     End Sub)
+                Assert.Equal(price, reopened)
                 ' The door is 30 wide now (62 - 30 = 32 leaves the panel as it was): 30 x 70 1/16 and 31 5/16 x 71.
                 Assert.Equal({30, 70.0625, 31.3125, 71}, GlassSizes(serial))
             Finally
