@@ -198,7 +198,7 @@ Module Configure
             End If
         Next
         ' The hinge catalogue has no maintenance form in the program: its row goes in as the catalogue load would.
-        Dim con As String = CStr(GetType(mDataSQL).GetMethod("sCon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing))
+        Dim con As String = CStr(GetType(mDataSQL).GetMethod("sCon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Type.Missing}))
         Using c As New SqlClient.SqlConnection(con)
             c.Open()
             Using cmd As New SqlClient.SqlCommand("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Short Plate', 'Standard', 'A', 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", c)
