@@ -128,6 +128,7 @@ Partial Public Class frmHeavy
                 frmNORREVO.Dispose()
             End If
         End If
+        If customer IsNot Nothing Then AdjustCustomerPricesToList(customer(10))
         ssSerial.Text = SerialNum
         btnSave.Enabled = OK_toMaintain
         mnuAttach.Text = "Attachments(" & dbAttachCount(SerialNum) & ")"

@@ -103,4 +103,27 @@ Public Class HeavyTests
         End Using
     End Sub
 
+    ''' <summary>A customer's own price of the hinge prices a heavy unit too: two hinges at 60 for their list 55 give 10 more.</summary>
+    <Fact>
+    Public Sub B2_CustomerPriceOfAPartPricesTheUnit()
+        Dim cust As String = PacificSetup()
+        Dim prices As New List(Of Double)
+        Using d As New Dialogs()
+            Dim main As New frmMain()
+            main.Show()
+            Try
+                For Each price In {"", "60"}
+                    If price <> "" Then dbAddCustomerPrice(cust, "HI-HDGTWSPS", price)
+                    NewHeavy(d, main, cust,
+                        Sub(h)
+                            BuildUnit(d, h)
+                            prices.Add(dbl(h.lblPrice.Text))
+                        End Sub)
+                Next
+                Assert.Equal(prices(0) + 10, prices(1), 2)
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
 End Class
