@@ -844,7 +844,7 @@ Partial Module mDataSQL
     End Function
 
     ' Rows in tbl_trans_log order with the last column replaced by a date (the due date for open
-    ' work, the build time for built work).
+    ' work, the build date for built work).
     Private Const WipColumns As String = "serial, item_code, tran_type, build_at, ship_at, nsid, ns_name, time_stamp, qty, item_type,
                                           qty_done, location, bin, user_name, due, "
 
@@ -860,7 +860,7 @@ Partial Module mDataSQL
     ''' </summary>
     Public Function dbGetWIP_Built(ByVal loc As String) As String(,)
         Dim res(-1, -1) As String
-        ReadParams("SELECT " & WipColumns & "time_stamp FROM tbl_trans_log
+        ReadParams("SELECT " & WipColumns & "CAST(time_stamp AS DATE) FROM tbl_trans_log
                     WHERE tran_type = 'B' AND build_at = @Loc AND time_stamp >= @Since ORDER BY time_stamp", res,
                    "@Loc", If(loc, ""), "@Since", Today.AddDays(-1))
         Return res

@@ -415,6 +415,22 @@ Public Module mGlobal
         Public NetPrice As Double
         Public GlassLite As mShowerUnit.glsLite
         Private children As New List(Of qeBOM)
+        Private mSqFt, mWeight As Single
+        ''' <summary>
+        ''' Square feet and weight of the assembly's glass lite: its panel's, or those the stored BOM kept.
+        ''' </summary>
+        Public ReadOnly Property LiteSqFt As Single
+            Get
+                If GlassLite IsNot Nothing AndAlso GlassLite.panel IsNot Nothing Then Return CSng(GlassLite.panel.glassSqFoot)
+                Return mSqFt
+            End Get
+        End Property
+        Public ReadOnly Property LiteWeight As Single
+            Get
+                If GlassLite IsNot Nothing AndAlso GlassLite.panel IsNot Nothing Then Return CSng(GlassLite.panel.glassWeight)
+                Return mWeight
+            End Get
+        End Property
 
         Public Sub New()
         End Sub
@@ -526,6 +542,7 @@ Public Module mGlobal
                 New XAttribute("qty", Qty), New XAttribute("uom", Uom), New XAttribute("instruction", instruction),
                 New XAttribute("section", section), New XAttribute("internalId", InternalId),
                 New XAttribute("group", GroupCode), New XAttribute("list", ListPrice), New XAttribute("net", NetPrice))
+            If LiteSqFt <> 0 Then x.Add(New XAttribute("sqft", LiteSqFt), New XAttribute("weight", LiteWeight))
             For Each c In children
                 x.Add(c.ToXml)
             Next
@@ -539,6 +556,8 @@ Public Module mGlobal
             b.InternalId = If(x.@internalId, "")
             b.ListPrice = dbl(x.@list)
             b.NetPrice = dbl(x.@net)
+            b.mSqFt = dbl(x.@sqft)
+            b.mWeight = dbl(x.@weight)
             For Each c In x.Elements("bom")
                 b.children.Add(FromXml(c))
             Next
@@ -645,10 +664,9 @@ Public Module mGlobal
     ''' </summary>
     Public Function BomWeight(ByVal bom As qeBOM) As Single
         If bom Is Nothing Then Return 0
-        Dim w As Single = 0
-        If bom.GlassLite IsNot Nothing AndAlso bom.GlassLite.panel IsNot Nothing Then w += CSng(bom.GlassLite.panel.glassWeight)
+        Dim w As Single = bom.LiteWeight
         For i = 0 To bom.BomItemCount - 1
-            If bom(i).GlassLite IsNot Nothing AndAlso bom(i).GlassLite.panel IsNot Nothing Then w += CSng(bom(i).GlassLite.panel.glassWeight) * bom(i).Qty
+            w += bom(i).LiteWeight * bom(i).Qty
         Next
         Return CSng(Math.Round(w * bom.Qty, 2))
     End Function
@@ -657,10 +675,10 @@ Public Module mGlobal
     ''' </summary>
     Public Function itemSqFt(ByVal bom As qeBOM, ByVal part As String) As Single
         If bom Is Nothing Then Return 0
-        If bom.Name = part AndAlso bom.GlassLite IsNot Nothing AndAlso bom.GlassLite.panel IsNot Nothing Then Return CSng(bom.GlassLite.panel.glassSqFoot)
+        If bom.Name = part AndAlso bom.LiteSqFt <> 0 Then Return bom.LiteSqFt
         For i = 0 To bom.BomItemCount - 1
-            If bom(i).Name = part AndAlso bom(i).GlassLite IsNot Nothing AndAlso bom(i).GlassLite.panel IsNot Nothing Then
-                Return CSng(bom(i).GlassLite.panel.glassSqFoot * bom(i).Qty)
+            If bom(i).Name = part AndAlso bom(i).LiteSqFt <> 0 Then
+                Return bom(i).LiteSqFt * bom(i).Qty
             End If
         Next
         Return 0

@@ -25,12 +25,17 @@ Public Class ProductionTests
         unitBOM = bom
         SaveBOM(serial, "Pacific")
         SaveImage(serial, New Drawing.Bitmap(40, 40))
+        Order(serial, buildAt, shipDt)
+        Return CStr(serial)
+    End Function
+
+    ''' <summary>Orders a saved configuration (dbConfigOrdered) and routes it (dbConfigDateChange).</summary>
+    Private Shared Sub Order(serial As Long, buildAt As String, shipDt As Date)
         Dim tid As String = buildAt & Session.Unique("T").Substring(0, 6)
         dbConfigOrdered(serial, "77", tid, shipDt.ToShortDateString, "N", buildAt, shipDt.AddDays(-3).ToShortDateString, "", "", "5", 0, 0, "0", "", "SO" & serial,
                         "", "", "", "0", "", "", "", "", "Net 30", "")
         dbConfigDateChange(serial, tid, "", "", shipDt.ToShortDateString, shipDt.AddDays(-3).ToShortDateString, "", "", "", "RT-A", "3")
-        Return CStr(serial)
-    End Function
+    End Sub
 
     ''' <summary>A unit with a set-up kit (one part ripped) and a powder coat assembly.</summary>
     Private Shared Function KitBom(part As String) As qeBOM
@@ -180,6 +185,38 @@ Public Class ProductionTests
             Assert.Contains("Select at least one document format", d.Messages)
             f.Close()
             f.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub E1_LoadSheetFromTheDashboardWeighsTheConfiguredGlass()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main As frmMain = OpenMain(d, cust)
+            Dim serial As Long = NewGulf(d, main, Session.Unique("PO"))
+            Order(serial, "01", Today.AddDays(3))
+            Dim folder As String = IO.Path.Combine(tmpPath, Session.Unique("out"))
+            IO.Directory.CreateDirectory(folder)
+            writeReg("QE_OUTPUT1_FOLDER", folder)
+            writeReg("QE_OUTPUT1_MERGE", False)
+            d.Reply = DialogResult.No
+            Dim f As frmLogisticsDB = QE_Creator.My.MyProject.Forms.frmLogisticsDB
+            f.Show()
+            f.txtOpen.Text = CStr(serial)
+            f.rdSerial.Checked = True
+            f.btnOpen.PerformClick()
+            Dim lbs As String = f.LV1.Items(0).SubItems(frmLogisticsDB.Col.lbs).Text
+            Assert.NotEqual("0", lbs)
+            f.ckLoad.Checked = True : f.ckSetup.Checked = False : f.ckSetupLbl.Checked = False
+            f.ckDoor.Checked = False : f.ckDoorLbl.Checked = False
+            f.btnCreate.PerformClick()
+            f.Close()
+            f.Dispose()
+            CloseMain(main)
+            Using pdf = PdfSharp.Pdf.IO.PdfReader.Open(IO.Directory.GetFiles(folder, "*Load Sheet.pdf").Single(), PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+                Dim content As Byte() = pdf.Pages(0).Contents.CreateSingleContent().Stream.UnfilteredValue
+                Assert.Contains($"(Weight: {lbs} lbs)", Text.Encoding.ASCII.GetString(content))
+            End Using
         End Using
     End Sub
 
@@ -391,11 +428,12 @@ Public Class ProductionTests
     End Sub
 
     <Fact>
-    Public Sub E7_WipHubOpensEachTabAndTheOverviewReportsPipeline()
+    Public Sub E7_WipHubOpensEachTabAndTheOverviewReportsPipelineAndTodaysBuilds()
         Session.SignInAdmin()
         writeReg("QEC_WIP_Loc", "01-Sarasota")
         Dim item As String = Session.Unique("WA-")
         dblogTransaction("500", item, "W", "01", "01", Session.Unique("9"), "WO1", "4", "W", 0, 0, Today.ToShortDateString, "")
+        dblogTransaction(500, item, "B", "01", "01", Session.Unique("9"), "WO1", "4", "W", 0, "3", "", "")
         Using d As New Dialogs()
             Dim f As frmWIP_Main = QE_Creator.My.MyProject.Forms.frmWIP_Main
             f.Show()
@@ -409,6 +447,7 @@ Public Class ProductionTests
             Raise(ov.rptWPL, "OnClick", EventArgs.Empty)
             Dim rpt As frmReport = Application.OpenForms.OfType(Of frmReport)().Last()
             Assert.Contains(item, Rows(rpt.rptData, 1))
+            Assert.True(CSng(ov.wAbt.Text) >= 3, "built today: " & ov.wAbt.Text)
             CloseReports()
             f.Close()
             f.Dispose()
