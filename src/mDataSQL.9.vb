@@ -856,13 +856,13 @@ Partial Module mDataSQL
     End Function
 
     ''' <summary>
-    ''' Work built at loc since yesterday (builds logged with tran_type B).
+    ''' Work built at loc since yesterday, on a Monday since Friday (builds logged with tran_type B).
     ''' </summary>
     Public Function dbGetWIP_Built(ByVal loc As String) As String(,)
         Dim res(-1, -1) As String
         ReadParams("SELECT " & WipColumns & "CAST(time_stamp AS DATE) FROM tbl_trans_log
                     WHERE tran_type = 'B' AND build_at = @Loc AND time_stamp >= @Since ORDER BY time_stamp", res,
-                   "@Loc", If(loc, ""), "@Since", Today.AddDays(-1))
+                   "@Loc", If(loc, ""), "@Since", Today.AddDays(If(Today.DayOfWeek = DayOfWeek.Monday, -3, -1)))
         Return res
     End Function
 
