@@ -47,6 +47,14 @@ Module Configure
     ''' timer of its own, so Dialogs still answers the windows it opens, and may Drive a form of its own. Faults in
     ''' script or the form come back here.
     ''' </summary>
+    ''' <summary>
+    ''' Code of the form is still on the stack: the timers tick inside the loop of each dialog that its Shown opens, so
+    ''' a dialog closed there is not yet the end of Shown.
+    ''' </summary>
+    Private Function Running(f As Form) As Boolean
+        Return New StackTrace().GetFrames().Any(Function(fr) fr.GetMethod()?.DeclaringType Is f.GetType())
+    End Function
+
     Friend Sub Drive(d As Dialogs, formType As Type, open As Action, ready As Func(Of Form, Boolean), script As Action(Of Form))
         Dim failure As Exception = Nothing
         Dim onThread As Threading.ThreadExceptionEventHandler = Sub(s, e) If failure Is Nothing Then failure = e.Exception
@@ -56,7 +64,7 @@ Module Configure
                                  Dim above = Function() Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot f AndAlso x.Visible AndAlso x.Modal AndAlso Not under.Contains(x)).ToList()
                                  Dim t As New Timer With {.Interval = 100}
                                  AddHandler t.Tick, Sub()
-                                                        If above().Any() Then Return
+                                                        If above().Any() OrElse Running(f) Then Return
                                                         If failure Is Nothing AndAlso Not ready(f) Then Return
                                                         t.Stop()
                                                         Try
@@ -100,7 +108,7 @@ Module Configure
         Dim calm As Integer
         AddHandler poll.Tick, Sub()
                                   Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                  If f Is Nothing OrElse Not f.Visible OrElse Application.OpenForms.Count > 2 OrElse Not ready(f) Then
+                                  If f Is Nothing OrElse Not f.Visible OrElse Application.OpenForms.Count > 2 OrElse Running(f) OrElse Not ready(f) Then
                                       calm = 0
                                       Return
                                   End If
