@@ -660,7 +660,8 @@ Public Module mGlobal
         Return CSng(Math.Round(t * 13.08, 2))
     End Function
     ''' <summary>
-    ''' Shipping weight of a BOM: the weight of its glass lites, times Qty.
+    ''' Shipping weight of one of what a BOM describes (a unit, an assembly): the weight of its glass lites. Callers
+    ''' keep the quantity beside it.
     ''' </summary>
     Public Function BomWeight(ByVal bom As qeBOM) As Single
         If bom Is Nothing Then Return 0
@@ -668,7 +669,7 @@ Public Module mGlobal
         For i = 0 To bom.BomItemCount - 1
             w += bom(i).LiteWeight * bom(i).Qty
         Next
-        Return CSng(Math.Round(w * bom.Qty, 2))
+        Return CSng(Math.Round(w, 2))
     End Function
     ''' <summary>
     ''' Square feet of glass for a part: the assembly's own lite, or the lite of the child of that name.
