@@ -633,9 +633,9 @@ Public Class cDrawRightNch
     Dim dxfR(3) As PointF   'Radius corner
     Private Sub DxfPanelPoints()
         clearAxis()
-        Erase dxfC
-        Erase dxfH
-        Erase dxfO
+        dxfC = {}
+        dxfH = {}
+        dxfO = {}
         'http://www.daniweb.com/software-development/vbnet/threads/419587/algorithm-find-two-points-that-form-a-line-segment-that-is-perpendicular-to-a-given-line-segment#
         Dim pt(4) As PointF
         Dim blck As PointF
