@@ -194,6 +194,21 @@ Module Configure
         {"HA-8BTB-S", 35}, {"M-P-38DS", 6}, {"M-A-BA", 0.25}, {"M-S-ES", 0.1}, {"M-SB-18", 0.5},
         {"TG38CLT", 8}, {"T38EFP", 0.05}, {"T38NH", 4}, {"T38HS", 6}, {"T38OS", 10}}
 
+    ''' <summary>
+    ''' The hinge catalogue has no maintenance form in the program: a row goes in as the catalogue load would, by insert
+    ''' (with @p for the prefix) on the program's own connection.
+    ''' </summary>
+    Friend Sub AddHinge(insert As String, prefix As String)
+        Dim con As String = CStr(GetType(mDataSQL).GetMethod("sCon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Type.Missing}))
+        Using c As New SqlClient.SqlConnection(con)
+            c.Open()
+            Using cmd As New SqlClient.SqlCommand(insert, c)
+                cmd.Parameters.AddWithValue("@p", prefix)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Signs in; puts in the Pacific parts at their prices (dbAddPart / dbUpdatePart) and the hinge row the unit takes; returns a new customer with an e-mail address.</summary>
     Friend Function PacificSetup() As String
         Session.SignInAdmin()
@@ -205,15 +220,7 @@ Module Configure
                 dbUpdatePart(kv.Key, kv.Key, kv.Key & " part", "", "EA", kv.Value, 0, "", "", "", 0, 1, "", 0, "", 0, 0, 0)
             End If
         Next
-        ' The hinge catalogue has no maintenance form in the program: its row goes in as the catalogue load would.
-        Dim con As String = CStr(GetType(mDataSQL).GetMethod("sCon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Type.Missing}))
-        Using c As New SqlClient.SqlConnection(con)
-            c.Open()
-            Using cmd As New SqlClient.SqlCommand("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Short Plate', 'Standard', 'A', 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", c)
-                cmd.Parameters.AddWithValue("@p", "HI-HDLSQSP")
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        AddHinge("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Short Plate', 'Standard', 'A', 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", "HI-HDLSQSP")
         Return NewCustomer(email:="buyer@example.com")
     End Function
 

@@ -136,14 +136,7 @@ Public Class HardwareTests
     Public Sub B14_HingeSelectionSetsThePacificDoorHinge()
         Dim cust As String = PacificSetup()
         ' The Full Plate row of the hinge catalogue beside the Short Plate one that PacificSetup puts in.
-        Dim con As String = CStr(GetType(mDataSQL).GetMethod("sCon", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Type.Missing}))
-        Using c As New SqlClient.SqlConnection(con)
-            c.Open()
-            Using cmd As New SqlClient.SqlCommand("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, weight, width, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Full Plate', 'Standard', 'A', 120, 36, 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", c)
-                cmd.Parameters.AddWithValue("@p", "HI-HDLSQFP")
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        AddHinge("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, weight, width, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Full Plate', 'Standard', 'A', 120, 36, 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", "HI-HDLSQFP")
         AddParts("HI-HDLSQFP-S")
         Using d As New Dialogs()
             Dim main As New frmMain()
