@@ -168,10 +168,48 @@ Partial Public Class frmHeavy
             dbConfigUpdate(SerialNum, fn)
         End If
         dbConfigUpdateCustomer(SerialNum, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
+        updateUnitDetails()
         SaveBOM(SerialNum, "Pacific")
         SaveGlass(SerialNum, True)
         SaveImage(SerialNum, PB1.Image)
         MyOrder = dbConfig(SerialNum)
+    End Sub
+
+    ''' <summary>
+    ''' The unit's details, derived as frmPacific's save derives them. This form has no fab door or two point box.
+    ''' </summary>
+    Private Sub updateUnitDetails()
+        Dim color As String = cmbColor.Text
+        Dim glass As String = cmbGlass.Text
+        Dim NORREVO As String = IIf(ckNORREVO.Checked, "1", "0")
+        Dim stock As String = IIf(lblIsStock.Text = "Stock Door", "1", "0")
+        Dim hingeOpt As String = "H3", jamb As String = ""
+        Dim heavy As String = "", unit As String = "", fab As String = ""
+        Dim Thick As String = "0", Thick2 As String = "0", Count As String = "0"
+        If PowderCoat(color) And InStr(color, "PC") = 0 Then color = "PC_" & color
+        If HngType = HingeTypes.HeavyDutyHinge And optOptionGL = "1/2 Unit" Then hingeOpt = "H2"
+        If HngType = HingeTypes.DeluxeHinge Then hingeOpt = IIf(optOptionGL = "1/2 Unit", "S2", "S3")
+        If optGlazedKD = "Glass Only" Then color = ""
+        If optGlazedKD = "Hardware Only" Then glass = "KD"
+        If Not noDoor Then jamb = IIf(HingeLocation() = iLoc.iRight, "Hinge Right", "Hinge Left")
+        If hasCustomGlass(unitBOM) Then
+            heavy = "H"
+            unit = IIf(optGlazedKD = "Complete Unit", "U", "G")
+            fab = "N"
+            Dim thickQty As Single = 0, thick2Qty As Single = 0
+            For i As Integer = 0 To unitBOM.BomItemCount - 1
+                If _Left(unitBOM(i).Name, 4) = "TEMP" Then
+                    For k As Integer = 0 To unitBOM(i).ItemCount - 1
+                        Dim part As String = unitBOM(i)(k).Part
+                        If InStr(part, "TG-38") > 0 Or InStr(part, "TG-12") > 0 Then thickQty += unitBOM(i)(k).Qty
+                        If InStr(part, "TG-14") > 0 Or InStr(part, "TG-316") > 0 Then thick2Qty += unitBOM(i)(k).Qty
+                        If InStr(part, "EFP") > 0 Or InStr(part, "EM") > 0 Or InStr(part, "NH") > 0 Or InStr(part, "NF") > 0 Or InStr(part, "HS") > 0 Or InStr(part, "HC") > 0 Or InStr(part, "EHP") > 0 Or InStr(part, "NC") > 0 Or InStr(part, "RADIUS") > 0 Then fab = "F"
+                    Next
+                End If
+            Next
+            Thick = CStr(thickQty) : Thick2 = CStr(thick2Qty) : Count = PanelCount().ToString
+        End If
+        dbConfigUpdateDetails(SerialNum, color, glass, txtUH.Text, NORREVO, stock, "0", heavy, unit, fab, Thick, Thick2, Count, hingeOpt, jamb, "0", "0", CStr(unitBOM.Qty), BomWeight(unitBOM), "", prodDetail())
     End Sub
 
     ''' <summary>

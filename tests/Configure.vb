@@ -283,6 +283,14 @@ Module Configure
         Return res
     End Function
 
+    ''' <summary>Orders a saved configuration (dbConfigOrdered) and routes it (dbConfigDateChange).</summary>
+    Friend Sub Order(serial As Long, buildAt As String, shipDt As Date)
+        Dim tid As String = buildAt & Session.Unique("T").Substring(0, 6)
+        dbConfigOrdered(serial, "77", tid, shipDt.ToShortDateString, "N", buildAt, shipDt.AddDays(-3).ToShortDateString, "", "", "5", 0, 0, "0", "", "SO" & serial,
+                        "", "", "", "0", "", "", "", "", "Net 30", "")
+        dbConfigDateChange(serial, tid, "", "", shipDt.ToShortDateString, shipDt.AddDays(-3).ToShortDateString, "", "", "", "RT-A", "3")
+    End Sub
+
     Friend Sub CloseMain(main As frmMain)
         main.Close()
         Application.DoEvents()

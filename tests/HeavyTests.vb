@@ -126,4 +126,43 @@ Public Class HeavyTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>A saved heavy unit keeps its quantity and weight: ordered, the Logistics dashboard lists it for its ship date with that weight.</summary>
+    <Fact>
+    Public Sub B2_OrderedHeavyUnitListsOnTheLogisticsDashboardWithItsWeight()
+        Dim cust As String = PacificSetup()
+        Dim serial As Long, weight As String = ""
+        Dim ship As Date = Today.AddDays(11)
+        Using d As New Dialogs()
+            Dim main As New frmMain()
+            main.Show()
+            Try
+                NewHeavy(d, main, cust,
+                    Sub(h)
+                        BuildUnit(d, h)
+                        d.Reply = DialogResult.Yes
+                        h.btnSave.PerformClick()
+                        serial = SerialNum
+                        weight = BomWeight(unitBOM)
+                    End Sub)
+                Assert.True(dbl(weight) > 0, weight)
+                Order(serial, "01", ship)
+                writeReg("QE_OUTPUT1_FOLDER", tmpPath)
+                Dim f As frmLogisticsDB = QE_Creator.My.MyProject.Forms.frmLogisticsDB
+                f.Show()
+                f.cmbBorS.Text = "Ship From"
+                f.cmbLoc.Text = "01"
+                f.txtOpen.Text = ""
+                f.dtETA.Value = ship
+                GetType(DateTimePicker).GetMethod("OnCloseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dtETA, {EventArgs.Empty})
+                Dim row As ListViewItem = f.LV1.Items.Cast(Of ListViewItem)().Single(Function(r) r.Text = CStr(serial))
+                Assert.Equal("1", row.SubItems(frmLogisticsDB.Col.qty).Text)
+                Assert.Equal(CStr(Math.Round(dbl(weight), 2)), row.SubItems(frmLogisticsDB.Col.lbs).Text)
+                f.Close()
+                f.Dispose()
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
 End Class

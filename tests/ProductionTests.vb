@@ -29,14 +29,6 @@ Public Class ProductionTests
         Return CStr(serial)
     End Function
 
-    ''' <summary>Orders a saved configuration (dbConfigOrdered) and routes it (dbConfigDateChange).</summary>
-    Private Shared Sub Order(serial As Long, buildAt As String, shipDt As Date)
-        Dim tid As String = buildAt & Session.Unique("T").Substring(0, 6)
-        dbConfigOrdered(serial, "77", tid, shipDt.ToShortDateString, "N", buildAt, shipDt.AddDays(-3).ToShortDateString, "", "", "5", 0, 0, "0", "", "SO" & serial,
-                        "", "", "", "0", "", "", "", "", "Net 30", "")
-        dbConfigDateChange(serial, tid, "", "", shipDt.ToShortDateString, shipDt.AddDays(-3).ToShortDateString, "", "", "", "RT-A", "3")
-    End Sub
-
     ''' <summary>A unit with a set-up kit (one part ripped) and a powder coat assembly.</summary>
     Private Shared Function KitBom(part As String) As qeBOM
         Dim unit As New qeBOM("Pacific", "Pacific unit", 1, "", 2)
