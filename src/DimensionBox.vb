@@ -40,8 +40,10 @@ Partial Class DimensionBox
       Else
          MsgBox("Entry Not Accepted", MsgBoxStyle.Critical, "Error")
          Me.Text = "0"
-         Me.Focus()
-         Me.SelectAll()
+         Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(Sub()
+                                                                  Me.Focus()
+                                                                  Me.SelectAll()
+                                                              End Sub))
       End If
    End Sub
 
@@ -79,7 +81,11 @@ Partial Class DimensionBox
                ' ignores the space.
                FractionNumerator = CInt(Mid(mbox, FractionSpace, InchesPos - FractionSpace))
                FractionDenominator = CInt(Mid(mbox, InchesPos + 1))
-               FractionResult = CSng(InchNumerator + FractionNumerator / FractionDenominator)
+               If mbox.StartsWith("-") Then
+                  FractionResult = CSng(InchNumerator - FractionNumerator / FractionDenominator)
+               Else
+                  FractionResult = CSng(InchNumerator + FractionNumerator / FractionDenominator)
+               End If
                mbox = CStr(FractionResult)
             Else
                FractionNumerator = CInt(_Left(mbox, InchesPos - 1))
