@@ -14,7 +14,9 @@ Public Class ImageTip
     ''' corner.
     ''' </summary>
     Private Sub ImageTip_Draw(sender As Object, e As DrawToolTipEventArgs) Handles MyClass.Draw
-        e.Graphics.DrawImage(My.Resources.ResourceManager.GetObject(e.ToolTipText), 0, 0)
+        Using imgTip As Image = My.Resources.ResourceManager.GetObject(e.ToolTipText)
+            e.Graphics.DrawImage(imgTip, 0, 0)
+        End Using
 
     End Sub
 
@@ -29,6 +31,7 @@ Public Class ImageTip
             img = My.Resources.ResourceManager.GetObject(strImage)
             If Not img Is Nothing Then
                 e.ToolTipSize = New Size(img.Width, img.Height)
+                img.Dispose()
             Else
                 e.Cancel = True
             End If
