@@ -6,7 +6,7 @@ Public NotInheritable Class PasswordHasher
     Private Const KeySize As Integer = 32
 
     Function Hash(ByVal password As String) As String
-        Using algorithm As Object = New Rfc2898DeriveBytes(password, SaltSize, Iterations)
+        Using algorithm As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(password, SaltSize, Iterations)
             Dim key As String = Convert.ToBase64String(algorithm.GetBytes(KeySize))
             Dim salt As String = Convert.ToBase64String(algorithm.Salt)
             ' Stored as "iterations.salt.key"; 16 salt bytes give 24 Base64 characters and 32
@@ -27,7 +27,7 @@ Public NotInheritable Class PasswordHasher
             Dim salt As Byte() = Convert.FromBase64String(parts(1))
             Dim key As Byte() = Convert.FromBase64String(parts(2))
 
-            Using algorithm As Object = New Rfc2898DeriveBytes(password, salt, iterationCount)
+            Using algorithm As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(password, salt, iterationCount)
                 Dim keyToCheck As Byte() = algorithm.GetBytes(KeySize)
                 Dim verified As Boolean = keyToCheck.SequenceEqual(key)
                 Return verified
