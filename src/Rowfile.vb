@@ -918,7 +918,7 @@ Public Class RowFile
                 sts = sts.AppendLine("W1 " & _RIGHT.ToString)
                 sts = sts.AppendLine("W2 " & _TOP.ToString)
                 sts = sts.AppendLine("W3 " & _S1.ToString)
-                sts = sts.AppendLine("H1 " & _S1.ToString)
+                sts = sts.AppendLine("H1 " & _S2.ToString)
                 sts = sts.AppendLine($"{Newshapecode}" & " -1 " & EL.ToString & " -1 " & EL.ToString)
             Case "137"
                 _BASE = _BASE + (EW)
