@@ -128,9 +128,9 @@ Public Class cDrawBypassDoor
         ElseIf GlassColor = "Pattern 62" Then
             If PanelWidth = 28 AndAlso PanelHeight = 71 Then StockDoorPart = "G-532OB28X71" : correctSize = True
         End If
-        ' FabStockDoor may already be True from isStockDoor, which DrawPanel calls first. In that
-        ' case the lookup is skipped.
-        If Not FabStockDoor Then FabStockDoor = checkDB_IfFabbed(StockDoorPart, branch)
+        ' FabStockDoor may already be True from isStockDoor, which DrawPanel calls first. The
+        ' lookup runs again here, so that value is replaced.
+        FabStockDoor = checkDB_IfFabbed(StockDoorPart, branch)
         ' A stock size that is fabbed or norrevo keeps 3/16 and loses its first five characters, so
         ' "G-532CL28X50" becomes "CL28X50". A stock size that is neither drops to 5/32.
         If correctSize And (FabStockDoor Or norrevo) Then
@@ -161,7 +161,7 @@ Public Class cDrawBypassDoor
         If PanelWidth = 30 AndAlso PanelHeight = 68.375 Then StockDoorPart = "G-14CL30X6838" : correctSize = True
         If PanelWidth = 30 AndAlso PanelHeight = 73.375 Then StockDoorPart = "G-14CL30X7338" : correctSize = True
         If PanelWidth = 30 AndAlso PanelHeight = 77.375 Then StockDoorPart = "G-14CL30X7738" : correctSize = True
-        If Not FabStockDoor Then FabStockDoor = checkDB_IfFabbed(StockDoorPart, branch)
+        FabStockDoor = checkDB_IfFabbed(StockDoorPart, branch)
         ' Mid from position 5 drops "G-14", so "G-14CL30X6138" becomes "CL30X6138".
         If correctSize And (FabStockDoor Or norrevo) Then StockDoorPart = Mid(StockDoorPart, 5)
         Return correctSize
@@ -186,7 +186,7 @@ Public Class cDrawBypassDoor
         If PanelWidth = 30 AndAlso PanelHeight = 73.375 Then StockDoorPart = "G-38CL30X7338" : correctSize = True
         If PanelWidth = 30 AndAlso PanelHeight = 77.375 Then StockDoorPart = "G-38CL30X7738" : correctSize = True
         If PanelWidth = 30 AndAlso PanelHeight = 81.375 Then StockDoorPart = "G-38CL30X8138" : correctSize = True
-        If Not FabStockDoor Then FabStockDoor = checkDB_IfFabbed(StockDoorPart, branch)
+        FabStockDoor = checkDB_IfFabbed(StockDoorPart, branch)
         ' Mid from position 5 drops "G-38", so "G-38CL30X6138" becomes "CL30X6138".
         If correctSize And (FabStockDoor Or norrevo) Then StockDoorPart = Mid(StockDoorPart, 5)
         Return correctSize
@@ -217,7 +217,7 @@ Public Class cDrawBypassDoor
             ' Both sides are rounded with RoundUpEven before dividing by 144, then the area is
             ' floored at 3 sq ft. If the rounded sides are 28 and 72, the area is 28 * 72 / 144 =
             ' 14.
-            glassSqFt = CType(RoundUpEven(topWidth()) * RoundUpEven(PanelHeight) / 144, Single)
+            glassSqFt = CType(RoundUpEven(maxWidth()) * RoundUpEven(maxHeight()) / 144, Single)
             If glassSqFt < 3 Then glassSqFt = 3
             Return Math.Round(glassSqFt, 2)
         End Get
@@ -765,8 +765,8 @@ Public Class cDrawBypassDoor
         ' whatever the last draw left behind.
         DxfPanelPoints()
         ' Clamps alone do not need a DXF. The file is written only when there are hinge or other
-        ' (hole) entries.
-        If dxfO.Length = 0 And dxfH.Length = 0 Then
+        ' (hole) entries, or a radius.
+        If dxfO.Length = 0 And dxfH.Length = 0 And Radius = 0 Then
             File &= "_Not_Needed.txt"
             Using sw As New IO.StreamWriter(File)
                 sw.WriteLine("This panel has no fabricaton.")
