@@ -162,6 +162,7 @@ Public Class cDrawHingeDoor
             grf.DrawLine(blackPen, frm(3), frm(4))
 
         End If
+        blackPen.Dispose()
 
     End Sub
 
@@ -309,6 +310,7 @@ Public Class cDrawHingeDoor
 
             End If
         End If
+        blackPen.Dispose()
 
     End Sub
 
@@ -392,6 +394,7 @@ Public Class cDrawHingeDoor
             DrawTextCentered(grf, 370, 325, r, False, myFont, red)
             DrawTextCentered(grf, 200, 580, b, False, myFont, red)
             DrawTextCentered(grf, 30, 325, l, False, myFont, red)
+            myFont.Dispose()
         End If
 
     End Sub
@@ -1115,9 +1118,9 @@ Public Class cDrawHingeDoor
     ReadOnly Property glassSqFoot() As Single
         Get
 
-            ' Area is the rounded top width times the rounded left height over 144 square inches;
-            ' rounded values of 30 and 72 give 15. It uses topWidth, not maxWidth.
-            glassSqFt = ((RoundUpEven(topWidth()) * RoundUpEven(PanelHeight)) / 144)
+            ' Area is the rounded longer width times the rounded longer height over 144 square
+            ' inches; rounded values of 30 and 72 give 15.
+            glassSqFt = ((RoundUpEven(maxWidth()) * RoundUpEven(maxHeight())) / 144)
             ' Panels under 3 sq ft count as 3, which also sets the floor for glassWeight and for
             ' the oversize test.
             If glassSqFt < 3 Then glassSqFt = 3
@@ -1784,7 +1787,7 @@ Public Class cDrawHingeDoor
             ' from the last drawing.
             DxfPanelPoints()
 
-            If dxfO.Length > 0 Or dxfH.Length > 0 Then
+            If dxfO.Length > 0 Or dxfH.Length > 0 Or Radius > 0 Then
                 'dxf path is the basic part file name
                 StartDXF(File)
                 AddDXF_Entity(DXF_Panel(dxfp))
