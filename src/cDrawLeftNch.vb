@@ -79,6 +79,7 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
             grf.DrawLine(wh, frm(5), frm(6))
 
         End If
+        wh.Dispose()
     End Sub
 
     ''' <summary>
@@ -146,6 +147,7 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
 
             DrawTextRight(grf, New Point(300 - rd / 8, 100 + rd / 8), "R" & Radius, True, Nothing)
         End If
+        bl.Dispose()
     End Sub
     Private Sub drawMiterVert(ByRef grf As Graphics)
         DrawTextRightVertical(grf, det(6), det(1), LongMiterDesc(MiterR))
@@ -205,8 +207,8 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
         vertHeight = side + IIf(LevelBtm < 0, -floW, floW)
     End Function
     Public Sub drawDimensions(ByRef grf As Graphics)
-        len(1) = New Point(100 + xShift(1), 60)
-        len(2) = New Point(300 + xShift(2), 60)
+        len(1) = New Point(100 + xShift(2), 60)
+        len(2) = New Point(300 + xShift(1), 60)
         len(3) = New Point(20, 100)
         len(4) = New Point(20, 350)
         len(5) = New Point(20, 350)
@@ -231,6 +233,7 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
             DrawTextCentered(grf, 370, 325, axisR, False, FontAxis, red)
             DrawTextCentered(grf, 200, 580, axisB, False, FontAxis, red)
             DrawTextCentered(grf, 30, 325, axisL, False, FontAxis, red)
+            FontAxis.Dispose()
         End If
     End Sub
 #End Region
@@ -303,6 +306,8 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
             If MiterL > 0 Then grf.DrawLine(wh, pt1, pt2)
             If MiterL < 0 Then grf.DrawLine(gray, pt1, pt2)
         End If
+        gray.Dispose()
+        wh.Dispose()
     End Sub
 
 #Region "Hinges"
@@ -391,7 +396,7 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
         End Get
     End Property
     ''' <summary>
-    ''' Billable area is the bounding rectangle of topWidth by PanelHeight, each rounded with
+    ''' Billable area is the bounding rectangle of maxWidth by maxHeight, each rounded with
     ''' RoundUpEven. The notch is not subtracted, and anything under 3 sq ft is charged as 3.
     ''' Rounded sides of 36 and 72 give 2592 / 144 = 18, while 10 and 20 give 1.39, raised to 3. The
     ''' result is also stored in glassSqFt.
@@ -399,8 +404,8 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
     Public ReadOnly Property glassSqFoot() As Single
         Get
             Dim PWidth, PHeight As Integer
-            PWidth = RoundUpEven(topWidth)
-            PHeight = RoundUpEven(PanelHeight)
+            PWidth = RoundUpEven(maxWidth)
+            PHeight = RoundUpEven(maxHeight)
             glassSqFt = ((PWidth * PHeight) / 144)
             If glassSqFt < 3 Then glassSqFt = 3
 
@@ -539,7 +544,8 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
                 t = RoundUpEven(PanelHeight) + RoundUpEven(LeftHeight)
             End If
 
-            t = t - miterInch()
+            If MiterL <> 0 And (EdgeWork = mShowerUnit.edgeWork.Polished Or EdgeWork = mShowerUnit.edgeWork.Polish_LV Or EdgeWork = mShowerUnit.edgeWork.Polish_2V) Then t = t - RoundUpEven(LeftHeight)
+            If MiterR <> 0 And (EdgeWork = mShowerUnit.edgeWork.Polished Or EdgeWork = mShowerUnit.edgeWork.Polish_RV Or EdgeWork = mShowerUnit.edgeWork.Polish_2V) Then t = t - RoundUpEven(PanelHeight)
             t = t - HandPolish()
             ' With Radius 4, HandPolish removes 6 and this adds back 6.28. The Integer assignment
             ' then rounds, so the net change is 0.
@@ -726,7 +732,7 @@ Public Class cDrawLeftNch : Inherits cDrawLeftPnl
         Dim vTL, int As PointF
         tL = New PointF(0, 0)
         bL1 = New PointF(-PanelWidth, -LevelBtm)
-        tL1 = New PointF(-topWidth, PanelHeight - LevelTop)
+        tL1 = New PointF(PlumbR - topWidth, PanelHeight - LevelTop)
 
         vTL = New PointF(-PanelWidth - PlumbRise1 - Seat1, +Rise1 - LevelBtm - LevelSeat1)
 
