@@ -82,6 +82,7 @@ Public Class cDrawLeftPnl
             grf.DrawLine(basic, frm(2), frm(3))
             grf.DrawLine(basic, frm(3), frm(4))
         End If
+        basic.Dispose()
     End Sub
 
     ''' <summary>
@@ -214,6 +215,7 @@ Public Class cDrawLeftPnl
             Dim xylab As New Point(300 - rdiam / 8, 100 + rdiam / 8)
             mDrawCommon.DrawTextRight(grf, xylab, "R" & Radius, True)
         End If
+        detail.Dispose()
 
     End Sub
 
@@ -271,8 +273,8 @@ Public Class cDrawLeftPnl
             mDrawCommon.addLineWithArrowsAndLabel(grf, rtt(2), rtt(3), TaperHR, frm(1))
         End If
 
-        len(1) = New Point(100 + xShift(1), 60)
-        len(2) = New Point(300 + xShift(2), 60)
+        len(1) = New Point(100 + xShift(2), 60)
+        len(2) = New Point(300 + xShift(1), 60)
         len(3) = New Point(20, 100)
         len(4) = New Point(20, 550)
         len(5) = New Point(100, 600)
@@ -288,11 +290,12 @@ Public Class cDrawLeftPnl
         ' The axis letters come from DxfPanelPoints and mark which edges are X and Y in the
         ' cutting file.
         If inhouse Then
-            Dim axisfont As New Font("Arial", 12, FontStyle.Bold)
-            mDrawCommon.DrawTextCentered(grf, 200, 65, axisT, False, axisfont, red)
-            mDrawCommon.DrawTextCentered(grf, 370, 325, axisR, False, axisfont, red)
-            mDrawCommon.DrawTextCentered(grf, 200, 580, axisB, False, axisfont, red)
-            mDrawCommon.DrawTextCentered(grf, 30, 325, axisL, False, axisfont, red)
+            Using axisfont As New Font("Arial", 12, FontStyle.Bold)
+                mDrawCommon.DrawTextCentered(grf, 200, 65, axisT, False, axisfont, red)
+                mDrawCommon.DrawTextCentered(grf, 370, 325, axisR, False, axisfont, red)
+                mDrawCommon.DrawTextCentered(grf, 200, 580, axisB, False, axisfont, red)
+                mDrawCommon.DrawTextCentered(grf, 30, 325, axisL, False, axisfont, red)
+            End Using
         End If
 
     End Sub
@@ -373,6 +376,8 @@ Public Class cDrawLeftPnl
             If MiterL > 0 Then grf.DrawLine(MiterHiddenLine, p1, p2)
             If MiterL < 0 Then grf.DrawLine(MiterLine, p1, p2)
         End If
+        MiterLine.Dispose()
+        MiterHiddenLine.Dispose()
 
     End Sub
 
@@ -444,7 +449,7 @@ Public Class cDrawLeftPnl
             ' Square inches over 144 give square feet. Example: rounded sizes of 24 and 12 give
             ' 288 / 144 = 2, which is raised to the 3 sq ft minimum. The minimum carries into
             ' glassWeight and oversize.
-            glassSqFt = RoundUpEven(topWidth) * RoundUpEven(PanelHeight) / 144
+            glassSqFt = RoundUpEven(maxWidth) * RoundUpEven(maxHeight) / 144
             If glassSqFt < 3 Then glassSqFt = 3
             Return Math.Round(glassSqFt, 2)
         End Get
@@ -456,8 +461,8 @@ Public Class cDrawLeftPnl
             ' Any nonzero miter adds an edge length here, while miterCount counts only positive
             ' miters.
             Dim mlen As Integer
-            If MiterL <> 0 Then mlen += RoundUpEven(PanelHeight)
-            If MiterR <> 0 Then mlen += RoundUpEven(LeftHeight)
+            If MiterL <> 0 Then mlen += RoundUpEven(LeftHeight)
+            If MiterR <> 0 Then mlen += RoundUpEven(PanelHeight)
             Return mlen
         End Get
     End Property
@@ -579,6 +584,16 @@ Public Class cDrawLeftPnl
             ' Mitered edges are taken out of the polish length, and so are hand-polished taper and
             ' radius edges. The quarter arc (pi x R / 2, about 6.28 for R 4) is then added back.
             ' inch is an Integer, so each added fraction is rounded on assignment.
+            If EdgeWork = mShowerUnit.edgeWork.Polish_T Then Return RoundUpEven(inch)
+            If EdgeWork = mShowerUnit.edgeWork.Polish_RV Then
+                If MiterR <> 0 Then inch -= RoundUpEven(PanelHeight)
+                If TaperTR <> "" Then inch -= RoundUpEven(PanelHeight)
+                Return RoundUpEven(inch)
+            ElseIf EdgeWork = mShowerUnit.edgeWork.Polish_LV Then
+                If MiterL <> 0 Then inch -= RoundUpEven(LeftHeight)
+                If TaperTL <> "" Then inch -= RoundUpEven(LeftHeight)
+                Return RoundUpEven(inch)
+            End If
             inch -= miterInch
             inch -= HandPolish
             inch += Math.PI * Radius * 0.5
@@ -601,8 +616,8 @@ Public Class cDrawLeftPnl
         Get
             If EdgeWork = mShowerUnit.edgeWork.Swiped Then Return 0
             Dim edge As Integer
-            ' Each tapered side counts a full PanelHeight, whatever TaperHL or TaperHR is.
-            If TaperTL <> "" Then edge += RoundUpEven(PanelHeight)
+            ' Each tapered side counts the full height of its own edge, whatever TaperHL or TaperHR is.
+            If TaperTL <> "" Then edge += RoundUpEven(LeftHeight)
             If TaperTR <> "" Then edge += RoundUpEven(PanelHeight)
             ' A quarter circle of the corner radius; assigning it to the Integer rounds it.
             If Radius > 0 Then edge += Math.PI * Radius * 0.5
