@@ -149,9 +149,9 @@ Public Class cDrawPivotDoor
     End Property
     Public ReadOnly Property glassSqFoot As Single
         Get
-            ' Area is taken from topWidth and PanelHeight after RoundUpEven, with a 3 sq ft
+            ' Area is taken from maxWidth and maxHeight after RoundUpEven, with a 3 sq ft
             ' minimum. For example, 28 x 72 gives 2016 / 144 = 14.
-            glassSqFt = (RoundUpEven(topWidth()) * RoundUpEven(PanelHeight)) / 144
+            glassSqFt = (RoundUpEven(maxWidth) * RoundUpEven(maxHeight)) / 144
             If glassSqFt < 3 Then glassSqFt = 3
             glassSqFoot = Math.Round(glassSqFt, 2)
         End Get
@@ -343,6 +343,7 @@ Public Class cDrawPivotDoor
         ' Both lists are emptied so repeated calls do not pile up duplicate fabrication points.
         ReDim dxfH(-1) 'clear out hinges
         ReDim dxfO(-1) 'clear out holes,etc.
+        clearAxis()
         'define outline of panel
         dxfp(1) = New PointF(0, 0)
         ' Corner 1 is the bottom-left at the origin, 2 is top-left offset by PlumbL, 3 is
