@@ -99,6 +99,7 @@ Public Class cDrawRightDbl
             grf.DrawLine(pn, frm(6), frm(7))
             grf.DrawLine(pn, frm(7), frm(8))
         End If
+        pn.Dispose()
     End Sub
 
     ''' <summary>
@@ -201,6 +202,7 @@ Public Class cDrawRightDbl
             grf.DrawArc(pn, 100.0!, 100.0!, rd, rd, 180, 90)
             DrawTextLeft(grf, New Point(100 + (rd / 8), 100 + (rd / 8)), "R" & Radius, True, Nothing)
         End If
+        pn.Dispose()
     End Sub
 
     Private Sub drawMiterVert(ByRef grf As Graphics)
@@ -300,6 +302,7 @@ Public Class cDrawRightDbl
             DrawTextCentered(grf, 370, 325, axisR, False, f, red)
             DrawTextCentered(grf, 200, 580, axisB, False, f, red)
             DrawTextCentered(grf, 30, 325, axisL, False, f, red)
+            f.Dispose()
         End If
 
     End Sub
@@ -364,6 +367,8 @@ Public Class cDrawRightDbl
             If MiterR > 0 Then grf.DrawLine(pDash, a, b)
             If MiterR < 0 Then grf.DrawLine(pNorm, a, b)
         End If
+        pNorm.Dispose()
+        pDash.Dispose()
     End Sub
     Private Sub drawPanelHinges(ByRef grf As Graphics)
         Dim mid As Point = midPt(det(1), det(8))
@@ -448,9 +453,10 @@ Public Class cDrawRightDbl
 
     Public ReadOnly Property glassSqFoot As Single
         Get
-            ' A bounding rectangle of top width by height, with the notches not taken out. 40 by
-            ' 72 is 2880 square inches, 20 sq ft before rounding; anything under 3 is raised to 3.
-            glassSqFt = RoundUpEven(topWidth) * RoundUpEven(PanelHeight) / 144
+            ' A bounding rectangle of the longer width by the longer height, with the notches not
+            ' taken out. 40 by 72 is 2880 square inches, 20 sq ft before rounding; anything under 3
+            ' is raised to 3.
+            glassSqFt = RoundUpEven(maxWidth) * RoundUpEven(maxHeight) / 144
             If glassSqFt < 3 Then glassSqFt = 3
             Return Math.Round(glassSqFt, 2)
         End Get
@@ -592,7 +598,8 @@ Public Class cDrawRightDbl
                     pln = RoundUpEven(PanelHeight) + RoundUpEven(rightHeight)
                 End If
                 ' Mitred edges are not polished, so their length comes off.
-                pln = pln - miterInch
+                If MiterL <> 0 And (EdgeWork = mShowerUnit.edgeWork.Polished Or EdgeWork = mShowerUnit.edgeWork.Polish_LV Or EdgeWork = mShowerUnit.edgeWork.Polish_2V) Then pln = pln - RoundUpEven(PanelHeight)
+                If MiterR <> 0 And (EdgeWork = mShowerUnit.edgeWork.Polished Or EdgeWork = mShowerUnit.edgeWork.Polish_RV Or EdgeWork = mShowerUnit.edgeWork.Polish_2V) Then pln = pln - RoundUpEven(rightHeight)
                 ' HandPolish comes off and the exact quarter circumference goes back on, so a
                 ' radius leaves the total nearly unchanged. Radius 4 gives HandPolish 6; adding
                 ' 6.28 and rounding with CInt returns the starting value.
@@ -791,7 +798,7 @@ Public Class cDrawRightDbl
         dxfO = {}
         Dim p1 As PointF = New PointF(0, 0)                         'left
         Dim p2 As PointF = New PointF(PanelWidth, -LevelBtm)        'bottom
-        Dim p3 As PointF = New PointF(topWidth, PanelHeight - LevelTop)        'top
+        Dim p3 As PointF = New PointF(topWidth - PlumbL, PanelHeight - LevelTop)        'top
         Dim p4 As PointF = New PointF(PanelWidth + PlumbRise1 + Seat1 + PlumbRise2 + Seat2, Rise1 + Rise2 - LevelBtm - LevelSeat1 - LevelSeat2)        'right bottom
         ' p1-p2 is the bottom edge and p3-p4 the right edge. Their intersection is the corner the
         ' notches cut away, the fourth point of the un-notched outline.
