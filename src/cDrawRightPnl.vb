@@ -153,6 +153,7 @@ Public Class cDrawRightPnl
             grf.DrawLine(blackDotDash, frm(2), frm(3))          'bottom
             grf.DrawLine(blackDotDash, frm(3), frm(4))          'lower right
         End If
+        blackDotDash.Dispose()
 
 
     End Sub
@@ -281,6 +282,7 @@ Public Class cDrawRightPnl
             grf.DrawArc(blackLine, 100, 100, d, d, 180, 90)
             DrawTextLeft(grf, New System.Drawing.Point(100 + d / 8, 100 + d / 8), "R" & Radius, True, Nothing)
         End If
+        blackLine.Dispose()
     End Sub
 
     'draw miters vertical
@@ -372,6 +374,7 @@ Public Class cDrawRightPnl
             DrawTextCentered(grf, 370, 325, axisR, False, redBold, red)
             DrawTextCentered(grf, 200, 580, axisB, False, redBold, red)
             DrawTextCentered(grf, 30, 325, axisL, False, redBold, red)
+            redBold.Dispose()
         End If
 
     End Sub
@@ -456,6 +459,8 @@ Public Class cDrawRightPnl
             If MiterR > 0 Then grf.DrawLine(blackDash, sPoint, ePoint)
             If MiterR < 0 Then grf.DrawLine(blackSolidGT, sPoint, ePoint)
         End If
+        blackSolidGT.Dispose()
+        blackDash.Dispose()
     End Sub
 
     'draw any clamps
@@ -682,10 +687,10 @@ Public Class cDrawRightPnl
     ''' <remarks></remarks>
     Public Overridable ReadOnly Property glassSqFoot() As Single
         Get
-            ' Uses topWidth, not the longer width. Example: sides of 36 and 72 after RoundUpEven
+            ' Uses the longer width and the longer height. Example: sides of 36 and 72 after RoundUpEven
             ' give 2592 / 144 = 18 sq ft. Sides of 12 and 24 give 2, which is charged as 3. Also
             ' stores the result in glassSqFt.
-            glassSqFt = (RoundUpEven(topWidth) * RoundUpEven(PanelHeight)) / 144
+            glassSqFt = (RoundUpEven(maxWidth) * RoundUpEven(maxHeight)) / 144
             If glassSqFt < 3 Then glassSqFt = 3		'minimum 3 sq foot charge each sheet
             Return Math.Round(glassSqFt, 2)
         End Get
@@ -837,6 +842,16 @@ Public Class cDrawRightPnl
             ' the radius quarter arc, which is added back below, so in effect only the taper edges
             ' are removed. Example: R 4 adds π × 4 × 0.5 ≈ 6.3 in. total is Integer, so that sum
             ' is rounded when stored.
+            If EdgeWork = edgeWork.Polish_T Then Return RoundUpEven(total)
+            If EdgeWork = edgeWork.Polish_RV Then
+                If MiterR <> 0 Then total -= RoundUpEven(rightHeight)
+                If TaperTR <> "" Then total -= RoundUpEven(rightHeight)
+                Return RoundUpEven(total)
+            ElseIf EdgeWork = edgeWork.Polish_LV Then
+                If MiterL <> 0 Then total -= RoundUpEven(PanelHeight)
+                If TaperTL <> "" Then total -= RoundUpEven(PanelHeight)
+                Return RoundUpEven(total)
+            End If
             total = total - miterInch()  'reduce miters
             total = total - HandPolish()
 
@@ -870,10 +885,10 @@ Public Class cDrawRightPnl
             If EdgeWork = edgeWork.Swiped Then
                 Return 0
             Else
-                ' Each taper adds the full PanelHeight, the right one included. A radius adds its
+                ' Each taper adds the height of its own edge. A radius adds its
                 ' quarter arc, π × R / 2.
                 If TaperTL <> "" Then total += RoundUpEven(PanelHeight)
-                If TaperTR <> "" Then total += RoundUpEven(PanelHeight)
+                If TaperTR <> "" Then total += RoundUpEven(rightHeight)
                 If Radius > 0 Then total = total + Math.PI * Radius * 0.5
 
                 Return RoundUpEven(total)
