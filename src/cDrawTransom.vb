@@ -57,6 +57,7 @@ Public Class cDrawTransom
         Dim pen1 As New Pen(Color.Black, 1)
         pen1.DashStyle = Drawing2D.DashStyle.DashDot
         grf.DrawPolygon(pen1, frm)
+        pen1.Dispose()
     End Sub
 
     ''' <summary>
@@ -125,6 +126,7 @@ Public Class cDrawTransom
         Dim pen1 As New Pen(Color.Black, 2)
         pen1.DashStyle = Drawing2D.DashStyle.Solid
         grf.DrawPolygon(pen1, det)
+        pen1.Dispose()
     End Sub
 
     ''' <summary>
@@ -168,6 +170,7 @@ Public Class cDrawTransom
             DrawTextCentered(grf, 370, 175, axisR, False, small, red)
             DrawTextCentered(grf, 200, 270, axisB, False, small, red)
             DrawTextCentered(grf, 30, 175, axisL, False, small, red)
+            small.Dispose()
         End If
     End Sub
 
@@ -297,7 +300,7 @@ Public Class cDrawTransom
         Get
             ' Sets the glassSqFt field as a side effect. Example: 24 by 36 after rounding gives
             ' 864 / 144 = 6.
-            glassSqFt = (RoundUpEven(topWidth) * RoundUpEven(PanelHeight)) / 144
+            glassSqFt = (RoundUpEven(maxWidth) * RoundUpEven(maxHeight)) / 144
             ' Area is never reported below 3 square feet, and glassWeight and oversize inherit
             ' this floor.
             If glassSqFt < 3 Then glassSqFt = 3
@@ -513,6 +516,7 @@ Public Class cDrawTransom
         clearAxis()
         dxfC = {}
         dxfO = {}
+        dxfH = {}
 
         axisB = "X"
         axisL = "Y"
