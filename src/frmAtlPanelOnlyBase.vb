@@ -8,6 +8,7 @@ Public Class frmAtlPanelOnlyBase
     ''' and do nothing.
     ''' </summary>
     Private Sub ck1_CheckedChanged(sender As Object, e As EventArgs) Handles ck1.CheckedChanged, PictureBox1.Click
+        If sender Is PictureBox1 Then ck1.Checked = True
         If ck1.Checked = True Then
             ck2.Checked = False
             ck3.Checked = False
@@ -16,6 +17,7 @@ Public Class frmAtlPanelOnlyBase
     End Sub
 
     Private Sub ck2_CheckedChanged(sender As Object, e As EventArgs) Handles ck2.CheckedChanged, PictureBox2.Click
+        If sender Is PictureBox2 Then ck2.Checked = True
         If ck2.Checked = True Then
             ck1.Checked = False
             ck3.Checked = False
@@ -24,6 +26,7 @@ Public Class frmAtlPanelOnlyBase
     End Sub
 
     Private Sub ck3_CheckedChanged(sender As Object, e As EventArgs) Handles ck3.CheckedChanged, PictureBox3.Click
+        If sender Is PictureBox3 Then ck3.Checked = True
         If ck3.Checked = True Then
             ck1.Checked = False
             ck2.Checked = False
