@@ -109,15 +109,11 @@ Partial Public Class frmAtlantic
             If (dbl(txtDW.Text) - AtlDoorAdjAngWall()) > 36 And AtlDoorOpt = AtlDoorOpts.Framed Then
                 sError &= "! Framed Door 36 Max Width" & vbNewLine
                 txtDW.ForeColor = Color.Red
-            Else
-                txtDW.ForeColor = Color.Black
             End If
 
             If (dbl(txtDW.Text) - AtlDoorAdjAngWall()) > 36 And Not AtlDoorOpt = AtlDoorOpts.Framed Then
                 sError &= "! Semi-FL Door 36 Max Width" & vbNewLine
                 txtDW.ForeColor = Color.Red
-            Else
-                txtDW.ForeColor = Color.Black
             End If
             'find max height
             Dim maxHgt As Single = Me.getMaxHeight()
@@ -125,8 +121,6 @@ Partial Public Class frmAtlantic
             If dbl(txtDH.Text) > maxHgt Then
                 sError &= "! " & cmbDoor.Text & " " & maxHgt & " Max Height" & vbNewLine
                 txtDH.ForeColor = Color.Red
-            Else
-                txtDH.ForeColor = Color.Black
             End If
 
 
@@ -188,7 +182,7 @@ Partial Public Class frmAtlantic
                 With LeftPanel(i)
                     If .pName = "Full Panel - Inline" Then
                         If .pWidth >= 2.5 And .pWidth < 3 Then
-                            If LeftPanel(i + 1) IsNot Nothing Then
+                            If i < UBound(LeftPanel) AndAlso LeftPanel(i + 1) IsNot Nothing Then
                                 If LeftPanel(i + 1).pName = "Full Panel - Return" Or LeftPanel(i + 1).pName = "Notch Panel - Return" Or LeftPanel(i + 1).pName = "Double Notch - Return" Then
                                     If ckButtGlaze.Checked = False Then
                                         sWarning &= "! It is recommended to use Aquarium Corners or to use filler metal for panels under 3""." & vbNewLine
@@ -204,7 +198,7 @@ Partial Public Class frmAtlantic
                     ' Half panels are measured by pSeat1 instead of pWidth.
                     If .pName = "Half Panel - Inline" Then
                         If .pSeat1 >= 2.5 And .pSeat1 < 3 Then
-                            If LeftPanel(i + 1) IsNot Nothing Then
+                            If i < UBound(LeftPanel) AndAlso LeftPanel(i + 1) IsNot Nothing Then
                                 If LeftPanel(i + 1).pName = "Half Panel - Return" Then
                                     If ckButtGlaze.Checked = False Then
                                         sWarning &= "! It is recommended to use Aquarium Corners or to use filler metal for panels under 3""." & vbNewLine
@@ -226,7 +220,7 @@ Partial Public Class frmAtlantic
                 With RightPanel(i)
                     If .pName = "Full Panel - Inline" Then
                         If .pWidth >= 2.5 And .pWidth < 3 Then
-                            If RightPanel(i + 1) IsNot Nothing Then
+                            If i < UBound(RightPanel) AndAlso RightPanel(i + 1) IsNot Nothing Then
                                 If RightPanel(i + 1).pName = "Full Panel - Return" Or RightPanel(i + 1).pName = "Notch Panel - Return" Or RightPanel(i + 1).pName = "Double Notch - Return" Then
                                     If ckButtGlaze.Checked = False Then
                                         sWarning &= "! It is recommended to use Aquarium Corners or to use filler metal for panels under 3""." & vbNewLine
@@ -241,7 +235,7 @@ Partial Public Class frmAtlantic
                     End If
                     If .pName = "Half Panel - Inline" Then
                         If .pSeat1 >= 2.5 And .pSeat1 < 3 Then
-                            If RightPanel(i + 1) IsNot Nothing Then
+                            If i < UBound(RightPanel) AndAlso RightPanel(i + 1) IsNot Nothing Then
                                 If RightPanel(i + 1).pName = "Half Panel - Return" Then
                                     If ckButtGlaze.Checked = False Then
                                         sWarning &= "! It is recommended to use Aquarium Corners or to use filler metal for panels under 3""." & vbNewLine
@@ -334,33 +328,33 @@ Partial Public Class frmAtlantic
                 sError &= "! Ripped Jamb outage not part of Villages agreement." & vbNewLine
             End If
             'Check for 29" width 
-            If txtDW.Text < 28 Or txtDW.Text > 30 Then
-                sError &= "! Door width is outside of the 29"" Villages agreement"
+            If dbl(txtDW.Text) < 28 Or dbl(txtDW.Text) > 30 Then
+                sError &= "! Door width is outside of the 29"" Villages agreement" & vbNewLine
             End If
-            If Not txtDW.Text = 29 And Not txtTotal.Text = txtDW.Text Then
-                sError &= "! Door width for full height inline should be 29"" per Villages agreement"
+            If Not dbl(txtDW.Text) = 29 And Not txtTotal.Text = txtDW.Text Then
+                sError &= "! Door width for full height inline should be 29"" per Villages agreement" & vbNewLine
             End If
             'Ensure that the Villages do not use a Glazed Door KD Panel or KD Door KD Panel build option
             If optGlazedKD = "Glazed Door KD Panel" Or optGlazedKD = "KD Door KD Panel" Then
-                sError &= "! " & optGlazedKD & " build option not allowed for Villages"
+                sError &= "! " & optGlazedKD & " build option not allowed for Villages" & vbNewLine
             End If
         End If
 
         'Check that none of the out of plumb walls are angled
         If (lblLW.Text <> "Plumb" And Not AtlAngleWallL = AtlAngleWallOpts.noAngle) Or (lblRW.Text <> "Plumb" And Not AtlAngleWallR = AtlAngleWallOpts.noAngle) Then
-            sError &= "Out of Plumb and H-Post Angled Wall options cannot be use together"
+            sError &= "Out of Plumb and H-Post Angled Wall options cannot be use together" & vbNewLine
         End If
         'Check that an Angled Wall - Return is not used with Out of Plumb options 
         For i As Integer = 0 To UBound(LeftPanel)
             If LeftPanel(i) IsNot Nothing Then
                 If LeftPanel(i).lastPanelLeft And LeftPanel(i).pName = "Angled Wall - Return" And (lblLW.Text <> "Plumb" Or Not AtlAngleWallL = AtlAngleWallOpts.noAngle) Then
-                    sError &= "Angled Wall - Return cannot be used with Out of Plumb options"
+                    sError &= "Angled Wall - Return cannot be used with Out of Plumb options" & vbNewLine
                     cmbAWL.SelectedIndex = 0
                 End If
             End If
             If RightPanel(i) IsNot Nothing Then
                 If RightPanel(i).lastPanelRight And RightPanel(i).pName = "Angled Wall - Return" And (lblRW.Text <> "Plumb" Or Not AtlAngleWallR = AtlAngleWallOpts.noAngle) Then
-                    sError &= "Angled Wall - Return cannot be used with Out of Plumb options"
+                    sError &= "Angled Wall - Return cannot be used with Out of Plumb options" & vbNewLine
                     cmbAWR.SelectedIndex = 0
                 End If
             End If
@@ -370,11 +364,11 @@ Partial Public Class frmAtlantic
         ' The limit applies in both directions, so an outage of -1.25 fails. It is checked only
         ' where the door meets the wall directly, that is, when the side has no panel.
         If Not noDoor And LeftPanel(0) Is Nothing And Math.Abs(dblVOutage(lblLW.Text)) > 1 Then
-            sError &= "Ripped Jamb outage cannot exceed 1"""
+            sError &= "Ripped Jamb outage cannot exceed 1""" & vbNewLine
 
         End If
         If Not noDoor And RightPanel(0) Is Nothing And Math.Abs(dblVOutage(lblRW.Text)) > 1 Then
-            sError &= "Ripped Jamb outage cannot exceed 1"""
+            sError &= "Ripped Jamb outage cannot exceed 1""" & vbNewLine
         End If
 
         sError += validatePanelHeights(txtDH.Text, lblLev.Text, "Level")
