@@ -51,7 +51,7 @@ Public Class frmAtlanticOptions
         Dim QtyUnits As Double = Math.Abs(dbl(sender.text))
         ' A value that parses to 0, including an unparsable one, is rejected, and focus stays in
         ' the box.
-        If QtyUnits <= 0 Or QtyUnits > qtyLimit Then
+        If QtyUnits < 1 Or QtyUnits > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
@@ -73,7 +73,7 @@ Public Class frmAtlanticOptions
             ckTrapped.Enabled = True
             cmbTrappedDed.Enabled = True
             ckBeautyBar.Enabled = True
-            ckBeautyBar2.Enabled = True
+            ckBeautyBar2.Enabled = ckBeautyBar.Checked
             txtBB.Enabled = True
             txtBB.Text = 0
 
@@ -122,7 +122,7 @@ Public Class frmAtlanticOptions
         Else
             cmbTrappedDed.SelectedIndex = 0
             ckBeautyBar.Enabled = True
-            ckBeautyBar2.Enabled = True
+            ckBeautyBar2.Enabled = ckBeautyBar.Checked
             txtBB.Enabled = True
             txtBB.Text = 0
         End If
@@ -140,8 +140,8 @@ Public Class frmAtlanticOptions
         Else
             ckBeautyBar2.Checked = False
             ckBeautyBar2.Enabled = False
-            ckTrapped.Enabled = True
-            cmbTrappedDed.Enabled = True
+            ckTrapped.Enabled = ckNoDoor.Checked
+            cmbTrappedDed.Enabled = ckNoDoor.Checked
             txtBB.Enabled = True
             txtBB.Text = 0
         End If
@@ -155,7 +155,7 @@ Public Class frmAtlanticOptions
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        UnitQty = tQty.Text
+        UnitQty = CInt(Math.Abs(dbl(tQty.Text)))
         optGlazedKD = cmbOptionKD.SelectedItem
         noDoor = ckNoDoor.Checked
         trapped = ckTrapped.Checked
