@@ -80,6 +80,7 @@ Public Class frmBELRATO_Activity
             loadDropdowns()
             cmbCreated.Text = "All"
         Catch ex As Exception
+            cmbCreated.Text = "All"
         End Try
         frmLoaded = True
     End Sub
@@ -89,7 +90,10 @@ Public Class frmBELRATO_Activity
 
         Dim x As String(,)
         x = belratoLoadDistinctActivityUsers(cmbFacility.Text, dtFrom.Value, dtTo.Value)
-        If x Is Nothing Then Exit Sub
+        If x Is Nothing Then
+            frmLoaded = True
+            Exit Sub
+        End If
 
         Dim sCurr As String = cmbCreated.Text
         cmbCreated.Items.Clear()
