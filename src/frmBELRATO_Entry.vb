@@ -73,6 +73,7 @@ Public Class frmBELRATO_Entry
             lastCol = CInt(readReg("BELRATO_LASTCOL_ENTRY", CStr(0)))
             asc = CInt(readReg("BELRATO_ASC_ENTRY", CStr(1)))
         Catch er As Exception
+            MsgBox(er.Message)
         End Try
         setLV_row_Height(LV1, 25)
     End Sub
@@ -117,6 +118,7 @@ Public Class frmBELRATO_Entry
         writeReg("QE_OUTPUT2_LOCT", Me.cmbFacility.Text)
         writeReg("BELRATO_TODAY", CStr(ckToday.Checked))
         writeReg("BELRATO_STATUS", cmbStatus.Text)
+        writeReg("BELRATO_PRINTED", cmbP1.Text)
         writeReg("BELRATO_LASTCOL_ENTRY", CStr(lastCol))
         writeReg("BELRATO_ASC_ENTRY", CStr(asc))
     End Sub
@@ -217,7 +219,8 @@ Public Class frmBELRATO_Entry
                 belratoItems = belratoGetOpenGlass(cmbFacility.Text)
             End If
         Catch er As Exception
-
+            MsgBox(er.Message)
+            Exit Sub
         End Try
     
         LV1.Items.Clear()
