@@ -161,6 +161,11 @@ Public Class frmBELRATO_Events
             Dim dt1 As String = dtFrom.Value, dt2 As String = dtTo.Value, selEvent As String = cmbEvent.Text
             belratoItems = belratoLoadEvents(cmbFacility.Text, selEvent, dt1, dt2)
         Catch ex As Exception
+            LV1.Items.Clear()
+            LoadList.Clear()
+            lblT.Text = 0
+            lblCount.Text = ""
+            Exit Sub
         End Try
 
         LV1.Items.Clear()
