@@ -49,9 +49,10 @@ Public Class frmBELRATO_Hourly
                 ' Runs before "All" is set, because loadDropdowns puts back whatever text the box
                 ' held before it rebuilt the list.
                 loadDropdowns()
-                cmbCreated.Text = "All"
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
+            cmbCreated.Text = "All"
         End With
         frmLoaded = True
     End Sub
