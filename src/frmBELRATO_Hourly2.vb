@@ -116,7 +116,7 @@ Public Class frmBELRATO_Hourly2
                 If qArray.Length > 0 Then
                     Me.LoadList.Add(New ListViewItem(""))
                     For qArrayCol As Integer = 0 To UBound(qArray)
-                        Dim sameHour As Integer = CInt(spHour = CDbl(qArray(qArrayCol, 0)))
+                        Dim sameHour As Integer = If(qArrayCol = 0, 0, CInt(spHour = CDbl(qArray(qArrayCol, 0))))
                         Dim lastHour As Integer = 0
                         If qArrayCol + 1 <= UBound(qArray) Then
                             ' CInt(True) is -1, so nonzero means the next row starts a new hour;
@@ -234,9 +234,11 @@ Public Class frmBELRATO_Hourly2
 
     End Sub
     Private Function AmPm(ByVal hr As Integer) As String
-        ' Only hours above 12 become PM: 12 shows "12 AM", 13 shows "1 PM".
-        If hr > 12 Then Return String.Format("{0} PM", hr - 12)
-        Return String.Format("{0} AM", hr)
+        ' Hours 12 to 23 are PM: 0 and 24 show "12 AM", 12 shows "12 PM", 13 shows "1 PM".
+        Dim h As Integer = hr Mod 24
+        Dim h12 As Integer = If(h Mod 12 = 0, 12, h Mod 12)
+        If h >= 12 Then Return String.Format("{0} PM", h12)
+        Return String.Format("{0} AM", h12)
     End Function
     Private Sub LV1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LV1.MouseDown
         If e.Button = MouseButtons.Right Then
