@@ -184,6 +184,8 @@ Public Class frmBELRATO_Items
                 Panel1.Enabled = False
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         LV1.Items.Clear()
@@ -428,11 +430,13 @@ Public Class frmBELRATO_Items
         End If
     End Sub
     Private Sub mnuEdit_Click(sender As Object, e As EventArgs) Handles mnuEdit.Click
+        If LV1.SelectedItems.Count = 0 Then Exit Sub
         frmGlassDetail.thisItem = LV1.SelectedItems(0).Tag
         frmGlassDetail.ShowDialog()
         frmGlassDetail.Dispose()
     End Sub
     Private Sub mnuDetails_Click(sender As Object, e As EventArgs) Handles mnuDetails.Click
+        If LV1.SelectedItems.Count = 0 Then Exit Sub
         frmGlassDetail.thisItem = LV1.SelectedItems(0).Tag
         frmGlassDetail.viewOnly = True
         frmGlassDetail.ShowDialog()
