@@ -159,6 +159,9 @@ Public Class frmBELRATO_Main
         End If
 
         g.DrawString(tabTxt, tabFont, tabTxtBrush, tabBgr, tabSty)
+        tabTxtBrush.Dispose()
+        tabSty.Dispose()
+        If tabFont IsNot CType(sender, TabControl).Font Then tabFont.Dispose()
     End Sub
 
 End Class
