@@ -120,7 +120,7 @@ Public Class frmBELRATO_Operator
         writeReg("QE_OUTPUT2_LOCT", cmbFacility.Text)
     End Sub
 
-    Private Sub cmbStatus_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCreated.SelectedIndexChanged, dtFrom.ValueChanged, cmbEvent.SelectedIndexChanged, r1.CheckedChanged, r2.CheckedChanged
+    Private Sub cmbStatus_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCreated.SelectedIndexChanged, dtFrom.ValueChanged, dtTo.ValueChanged, cmbEvent.SelectedIndexChanged, r1.CheckedChanged, r2.CheckedChanged
         If frmLoaded Then
             btnSubmit.BackColor = Color.Lime
         End If
