@@ -29,7 +29,7 @@ Partial Public Class frmBELRATO_Overview
             t12_0.Text += add12(glass, __wJet)
             ' The Tag keeps the running denominator so the Text can be rebuilt as "open/total".
             ' For example, open lites of 3, 2 and 1 with Tag 10 show "6/10".
-            tDU_0.Tag += __wJet
+            tDU_0.Tag += __count
             ' Rebuilds from the three thickness boxes, so they must be updated before this line.
             tDU_0.Text = String.Format("{0}/{1}", dbl(t14_0.Text) + dbl(t38_0.Text) + dbl(t12_0.Text), tDU_0.Tag)
             tCU_0.Tag += __wJet
