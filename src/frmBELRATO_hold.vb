@@ -85,9 +85,16 @@ Public Class frmBELRATO_hold
         If frmLoaded = False Then Exit Sub
         If cmbFacility.Text = "" Then Exit Sub
         Try
-            ' If this throws, the previous array stays in place and is listed again.
+            ' If this throws, the list is emptied and nothing is listed.
             belratoItems = belratoGetHoldGlass(cmbFacility.Text)
-        Catch : End Try
+        Catch
+            belratoItems = Nothing
+            LoadList.Clear()
+            LV1.Items.Clear()
+            lblT.Text = 0
+            lblCount.Text = "ERROR"
+            Exit Sub
+        End Try
         LV1.Items.Clear()
         lblCount.Text = "LOADING"
         ' Lets "LOADING" paint before the loop runs.
