@@ -9,9 +9,9 @@ Public Class frmBadge
     Private Sub loadusers()
         ' Columns of names: 0 badge number, 1 operator name, 2 admin flag (1 means admin).
         names = belratoBELRATOOperators(cmbFacility.Text)
+        cmbOperator.Items.Clear()
         If IsNothing(names) Then Return
 
-        cmbOperator.Items.Clear()
         cmbOperator.Items.Add("Select Operator")
         Dim max = UBound(names, 1)
         For n = 0 To max
@@ -26,7 +26,7 @@ Public Class frmBadge
 
     Private Sub btnBarcode_Click(sender As Object, e As EventArgs) Handles btnBadge.Click
         ' lblNumb is cleared while the placeholder is selected, so no badge is made then.
-        If lblNumb.Text = "" Then Return
+        If cmbOperator.SelectedIndex < 1 OrElse lblNumb.Text = "" Then Return
         Dim file = MakeBadge()
         openLink(file)
     End Sub
