@@ -185,6 +185,7 @@ Public Class frmBucketBuild
         dtVL1Add.Value = dt1.Value
         cmbLV1Add.SelectedIndex = -1 ' reset
         cmbLV1Add.Text = cmbLoc.Text
+        If cmbLV1Add.SelectedIndex = -1 Then btnSaveAdd.Enabled = False
     End Sub
 
     Private Sub dtVL1Add_CloseUp(sender As Object, e As EventArgs) Handles dtVL1Add.CloseUp
@@ -208,7 +209,9 @@ Public Class frmBucketBuild
         Dim check = dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) 'value of existing bucket
         Const notOK As String = ""
         ' Save stays disabled until the date and location pair has no existing bucket.
-        If check <> notOK Then
+        If cmbLV1Add.SelectedIndex = -1 Then
+            btnSaveAdd.Enabled = False
+        ElseIf check <> notOK Then
             MsgBox("Bucket already exists")
             btnSaveAdd.Enabled = False
         Else
