@@ -173,6 +173,7 @@ Public Class frmBucketTempGP
         pnlLV1Add.Visible = True
 
         dtVL1Add.Value = dt1.Value
+        btnSaveAdd.Enabled = False
         cmbLV1Add.SelectedIndex = -1
         ' In a drop-down list, setting Text selects the matching item and raises
         ' SelectedIndexChanged, which fills the default and validates. "All" matches no item.
@@ -204,6 +205,12 @@ Public Class frmBucketTempGP
     Private Sub ValidateNewBucket()
         ' Bucket Already Exists?
         ' Procedure when Date or Location changes
+
+        ' Save stays off until a location is selected.
+        If cmbLV1Add.SelectedIndex < 0 Then
+            btnSaveAdd.Enabled = False
+            Return
+        End If
 
         ' Get String Value from table
         Dim tmp As String = dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text)
