@@ -138,6 +138,7 @@ Public Class frmBucketTempTD
         ' selected.
         cmbLV1Add.SelectedIndex = -1
         cmbLV1Add.Text = Me.cmbLoc.Text
+        If cmbLV1Add.SelectedIndex = -1 Then btnSaveAdd.Enabled = False
     End Sub
     Private Sub dtVL1Add_CloseUp(sender As Object, e As EventArgs) Handles dtVL1Add.CloseUp
         ValidateNewBucket()
@@ -155,7 +156,9 @@ Public Class frmBucketTempTD
         ' An empty result means no bucket exists for that date and location. Save stays disabled
         ' otherwise, so a duplicate cannot be added.
         Dim sqft As String = dbBucketValue(CStr(dtVL1Add.Value), cmbLV1Add.Text)
-        If sqft <> "" Then
+        If cmbLV1Add.SelectedIndex = -1 Then
+            btnSaveAdd.Enabled = False
+        ElseIf sqft <> "" Then
             MsgBox("Bucket already exists")
             btnSaveAdd.Enabled = False
         Else
