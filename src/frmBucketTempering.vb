@@ -149,11 +149,11 @@ Public Class frmBucketTempering
         Dim sLoc As String = _Right(lv1.Items(e.Item.Index).SubItems(1).Text, 2)
         Dim sDate As String = lv1.Items(e.Item.Index).SubItems(0).Text
         Dim sDetail As String = ""
-        Dim iTotal As Integer
+        Dim iTotal As Double
         Dim htValues(,) As String = dbBucket_HT_Values(sDate, sLoc)
         For i = 0 To UBound(htValues)
             sDetail += String.Format("{0} - {1} - Actual SqFt: {2}{3}", htValues(i, 0), htValues(i, 1), htValues(i, 3), vbCrLf)
-            ' iTotal is an Integer, so the running total is rounded to a whole SqFt on each
+            ' iTotal is a Double, so the running total keeps fractional SqFt on each
             ' addition.
             iTotal += CDbl(htValues(i, 3))
         Next
@@ -203,6 +203,7 @@ Public Class frmBucketTempering
         ' matches no item and leaves nothing selected.
         cmbLV1Add.SelectedIndex = -1
         cmbLV1Add.Text = cmbLoc.Text
+        If cmbLV1Add.SelectedIndex = -1 Then btnSaveAdd.Enabled = False
     End Sub
     Private Sub dtVL1Add_CloseUp(sender As Object, e As EventArgs) Handles dtVL1Add.CloseUp
         ValidateNewBucket()
@@ -218,7 +219,9 @@ Public Class frmBucketTempering
     End Sub
     Private Sub ValidateNewBucket()
         ' An empty result means no bucket exists for that date and location, so Save is allowed.
-        If dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) <> "" Then
+        If cmbLV1Add.SelectedIndex = -1 Then
+            btnSaveAdd.Enabled = False
+        ElseIf dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) <> "" Then
             MsgBox("Bucket already exists")
             btnSaveAdd.Enabled = False
         Else
