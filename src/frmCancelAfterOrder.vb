@@ -99,6 +99,7 @@ Public Class frmCancelAfterOrder
                 ' rows still to be visited. With 3 rows, i runs -2, -1, 0, giving indices 2, 1, 0.
                 For i = 0 - (LV1.Items.Count - 1) To 0
                     'i is negative, work backwards
+                    If LV1.Items(0 - i).ToolTipText <> serial Then Continue For
                     If InStr(locationIDs, LV1.Items(0 - i).SubItems(1).Text) = 0 Then
                         ' Each location is followed by a comma, e.g. "01,06,". Split then leaves
                         ' an empty last element, which toAddress and ccAddress skip by stopping at
