@@ -12,12 +12,14 @@ Public Class frmCarAddPanel
     Public saved As Boolean
     Dim oldPH2 As Single
     Dim oldAng As Integer
+    Dim hoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+    Dim plainFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
 
     ''' <summary>
-    ''' Runs on both key down and key up. Enter moves focus like Tab and is not passed on to the
+    ''' Runs on key down. Enter moves focus like Tab and is not passed on to the
     ''' control.
     ''' </summary>
-    Private Sub frmaAdPanel_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frmaAdPanel_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
             liveFeedback()
@@ -25,6 +27,10 @@ Public Class frmCarAddPanel
         Else
             liveFeedback()
         End If
+    End Sub
+
+    Private Sub frmaAdPanel_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        liveFeedback()
     End Sub
 
     Private Sub frmAddPanel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -407,6 +413,7 @@ Public Class frmCarAddPanel
         If cmbPanels.SelectedIndex = -1 Then
             thisPanel = Nothing
         Else
+            If thisPanel Is Nothing Then thisPanel = New PanelDims()
 
             ' Only the fields of the chosen type are written. The rest keep whatever thisPanel
             ' already held, which in edit mode are the old values.
@@ -556,11 +563,11 @@ Public Class frmCarAddPanel
         lblSplit.Enabled = False
     End Sub
     Private Sub lblSplit_MouseHover(sender As Object, e As EventArgs) Handles lblSplit.MouseEnter, lblPlm2.MouseEnter, lblPlm1.MouseEnter, lblLev.MouseEnter, lblLev3.MouseEnter, lblLev2.MouseEnter
-        Dim afont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+        Dim afont As Font = hoverFont
         sender.Font = afont
     End Sub
     Private Sub lblSplit_MouseLeave(sender As Object, e As EventArgs) Handles lblSplit.MouseLeave, lblPlm2.MouseLeave, lblPlm1.MouseLeave, lblLev.MouseLeave, lblLev3.MouseLeave, lblLev2.MouseLeave, lblLev2.MouseLeave
-        Dim afont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        Dim afont As Font = plainFont
         sender.Font = afont
     End Sub
 
