@@ -30,7 +30,7 @@ Public Class frmCarHybOptions
         ' Abs lets an entry of -3 pass as 3.
         Dim q As Double = (Math.Abs(dbl(sender.text)))
 
-        If q <= 0 Or q > qtyLimit Then
+        If q < 1 Or q > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
@@ -58,7 +58,7 @@ Public Class frmCarHybOptions
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        mPacific.UnitQty = tQty.Text
+        mPacific.UnitQty = CInt(Math.Abs(dbl(tQty.Text)))
         mPacific.optCompressClip = ckCompressClips.Checked
         mPacific.optGlazedKD = cmbOptionKD.SelectedItem
         mPacific.HeaderFab = cmbHdrFab.SelectedIndex
