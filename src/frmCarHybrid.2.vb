@@ -2,6 +2,8 @@ Partial Public Class frmCarHybrid
     Inherits System.Windows.Forms.Form
 
     Dim PanelDelete As Label
+    Dim lblHoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+    Dim lblPlainFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
 
 
     ''' <summary>
@@ -79,13 +81,13 @@ Partial Public Class frmCarHybrid
     End Sub
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblL1.MouseEnter, lblL2.MouseEnter, lblL3.MouseEnter, _
         lblLev.MouseEnter, lblLW.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter, lblRW.MouseEnter
-        Dim hvrFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+        Dim hvrFont As Font = lblHoverFont
         sender.Font = hvrFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblL1.MouseLeave, lblL2.MouseLeave, lblL3.MouseLeave, _
         lblLev.MouseLeave, lblLW.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave, lblRW.MouseLeave
-        Dim hvrFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        Dim hvrFont As Font = lblPlainFont
         sender.Font = hvrFont
     End Sub
 
