@@ -5,6 +5,7 @@ Partial Public Class frmCarHybrid
 
     Public OK_toMaintain As Boolean ' Prevent Hardware changes when loading file
     Dim unit As String
+    Dim revertingHandle As Boolean
 
     Private Sub TextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPS.LostFocus, txtPE.LostFocus, txtTB.LostFocus, txtPB.LostFocus,
         txtDH.LostFocus, txtUH.LostFocus, txtDW.LostFocus, txtTotal.LostFocus, tPO.Leave, tBuilder.Leave, txtMultiplier.TextChanged
@@ -31,7 +32,7 @@ Partial Public Class frmCarHybrid
     Private Sub CheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckFabDoor.CheckedChanged, ckNORREVO.CheckedChanged, ckTwoPoints.CheckedChanged, ck3Hinge.CheckedChanged,
         ckHandleLeft.CheckedChanged
         If sender.name = "ckNORREVO" Then optNORREVO = sender.checked
-        If sender.name = "ckHandleLeft" Then
+        If sender.name = "ckHandleLeft" And Not revertingHandle Then
             ' Confirming clears every panel on the other side. Declining reverts the check box,
             ' which raises this event again.
             If ckHandleLeft.Checked = True And RightPanel(0) IsNot Nothing Then
@@ -40,7 +41,9 @@ Partial Public Class frmCarHybrid
                         RightPanel(i) = Nothing
                     Next i
                 Else
+                    revertingHandle = True
                     ckHandleLeft.Checked = False
+                    revertingHandle = False
                 End If
             ElseIf ckHandleLeft.Checked = False And LeftPanel(0) IsNot Nothing Then
                 If MsgBox("Are you sure you want change handle location?" & vbCrLf & "This will delete any panels on the hinge side of the unit!", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -48,7 +51,9 @@ Partial Public Class frmCarHybrid
                         LeftPanel(i) = Nothing
                     Next i
                 Else
+                    revertingHandle = True
                     ckHandleLeft.Checked = True
+                    revertingHandle = False
                 End If
             End If
         End If
@@ -98,7 +103,7 @@ Partial Public Class frmCarHybrid
     Private Sub cmbStock_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStock.DropDown
         Dim deductDoor As Single
         deductDoor = 0
-        If txtUH.Text > txtDH.Text Then
+        If dbl(txtUH.Text) > dbl(txtDH.Text) Then
             deductDoor = mCarHybridGlassCalc.doorHeightDeduct(1, 2)
         Else
             deductDoor = mCarHybridGlassCalc.doorHeightDeduct(1, 1)
@@ -138,7 +143,7 @@ Partial Public Class frmCarHybrid
         If cmbStock.SelectedIndex >= 0 Then
             Dim dw As String = readWidth()
             Dim dh As String = readHeight()
-            If txtDH.Text = txtUH.Text Then
+            If dbl(txtDH.Text) = dbl(txtUH.Text) Then
                 ' Capture the old unit height before overwriting it, so AdjustPanelHeights gets
                 ' the difference.
                 oldHeight = txtUH.Text
@@ -148,14 +153,14 @@ Partial Public Class frmCarHybrid
 
                 AdjustPanelHeights((dbl(txtUH.Text) - oldHeight))
 
-            ElseIf txtDH.Text < txtUH.Text And txtUH.Text <= dh Then
+            ElseIf dbl(txtDH.Text) < dbl(txtUH.Text) And dbl(txtUH.Text) <= dbl(dh) Then
                 oldHeight = txtUH.Text
                 txtDW.Text = dw
                 txtDH.Text = dh
                 txtUH.Text = dh
 
                 AdjustPanelHeights((dbl(txtUH.Text) - oldHeight))
-            ElseIf txtDH.Text < txtUH.Text And txtUH.Text > dh Then
+            ElseIf dbl(txtDH.Text) < dbl(txtUH.Text) And dbl(txtUH.Text) > dbl(dh) Then
                 txtDW.Text = dw
                 txtDH.Text = dh
             End If
