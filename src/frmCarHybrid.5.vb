@@ -103,8 +103,8 @@ Partial Public Class frmCarHybrid
     End Sub
     Private Sub createNew()
         ' The confirmation is asked only when the help box holds no error. With an error showing,
-        ' the copy goes ahead without asking.
-        If Not hasErrors() AndAlso MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = vbNo Then Exit Sub
+        ' no copy is made.
+        If hasErrors() OrElse MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = vbNo Then Exit Sub
 
         ' The old serial is made inactive and its attachments copied before SerialNum is switched,
         ' because both calls need the old number.
@@ -418,8 +418,13 @@ Partial Public Class frmCarHybrid
             Call dbConfigInsert(newSerial, saveAsFile, "Direct Glass", SerialNum)
             Call dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
 
-            ' This refreshes the details of the source serial, not of the new one.
-            updateUnitDetails()
+            Dim srcSerial As Long = SerialNum
+            SerialNum = newSerial
+            Try
+                updateUnitDetails()
+            Finally
+                SerialNum = srcSerial
+            End Try
 
 
             CalculateDirectGlassBOM(UItems)
@@ -533,7 +538,7 @@ Partial Public Class frmCarHybrid
                 Dim p As Single = dbl(lblPrice.Text) * dbl(txtMultiplier.Text)
                 Return norrevoDifference(p, panelcost, dbl(txtMultiplier.Text))
             Else
-                Dim p As Single = CSng(lblPrice.Text)
+                Dim p As Single = dbl(lblPrice.Text)
                 Return norrevoDifference(p, panelcost, 1)
             End If
         ElseIf RoleIsCustomerNet() Then
