@@ -204,8 +204,13 @@ Partial Public Class frmCaribbean
 
             dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
 
-            ' These details are written under the original serial, not the new one.
-            updateUnitDetails()
+            Dim srcSerial As Long = SerialNum
+            SerialNum = newSerial
+            Try
+                updateUnitDetails()
+            Finally
+                SerialNum = srcSerial
+            End Try
 
             '----------- create the Direct Glass BOM
             CalculateDirectGlassBOM(iconfig)
@@ -331,7 +336,11 @@ Partial Public Class frmCaribbean
                 netPrice = dbl(lblPrice.Text) * dbl(txtMultiplier.Text)
                 Return norrevoDifference(netPrice, norrevoPrice, dbl(txtMultiplier.Text))
             Else
-                netPrice = CSng(lblPrice.Text)
+                If IsNumeric(lblPrice.Text) Then
+                    netPrice = CSng(lblPrice.Text)
+                Else
+                    netPrice = unitBOM.BomNetPrice
+                End If
                 Return norrevoDifference(netPrice, norrevoPrice, 1)
             End If
         ElseIf RoleIsCustomerNet() Then
