@@ -41,6 +41,7 @@ Partial Class frmCaribbeanOptions
         '
         'btnCancel
         '
+        Me.btnCancel.CausesValidation = False
         Me.btnCancel.Location = New System.Drawing.Point(601, 272)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(77, 29)
