@@ -154,6 +154,7 @@ Public Class frmContracts
         tCust.Text = customer(1)
         tCust.Tag = customer(0)
         customer = Nothing
+        validateOverlap()
     End Sub
     Private Sub LV1_DoubleClick(sender As Object, e As EventArgs) Handles LV1.DoubleClick
         viewItem()
@@ -397,6 +398,12 @@ Public Class frmContracts
                 If (tPlus.Tag <> tPlus.Text) Or (tMinus.Tag <> tMinus.Text) Then logScan("170", String.Format("Customer {0}", tCust.Tag), String.Format("Contract {0} Range Changed {1}", pnl.Tag, before_afterRange))
                 If txtRip.Tag <> txtRip.Text Then logScan("170", String.Format("Customer {0}", tCust.Tag), String.Format("Contract {0} RIP Charge Changed {1}", pnl.Tag, UpchargeChange(txtRip)))
                 If txtOos.Tag <> txtOos.Text Then logScan("170", String.Format("Customer {0}", tCust.Tag), String.Format("Contract {0} OOS Charge Changed {1}", pnl.Tag, UpchargeChange(txtOos)))
+                tPrice.Tag = tPrice.Text
+                ckInactive.Tag = ckInactive.Checked
+                tPlus.Tag = tPlus.Text
+                tMinus.Tag = tMinus.Text
+                txtRip.Tag = txtRip.Text
+                txtOos.Tag = txtOos.Text
             End If
             ' Stays disabled until a field change re-runs validateOverlap, or Copy or Add is used.
             btnSave.Enabled = False
