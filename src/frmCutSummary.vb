@@ -114,6 +114,8 @@ Public Class frmCutSummary
             Dim Colors As String = ckcmbColr.Text
             configs = dbConfigCutSummary(cmbLoc.Text, sdt, Products, Colors)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Cut Summary")
+            Exit Sub
         End Try
         LV1.Items.Clear()
         lblCount.Text = "LOADING"
