@@ -41,12 +41,14 @@ Public Class frmDirectDefaults
         If MsgBox("Are you sure you want to reset customer defaults to factory settings ?", vbYesNo, "Factory Reset") = vbYes Then
             dbDeleteCustomerDefault(CustomerNumber, "Direct")
 
+            loadDirectDefaults(tempFile)
             Kill(tempFile)
             Me.Close()
         End If
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        loadDirectDefaults(tempFile)
         Kill(tempFile)
         Me.Close()
     End Sub
