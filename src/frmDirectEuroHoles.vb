@@ -61,6 +61,7 @@ Public Class frmDirectEuroHoles
             Me.tip.SetToolTip(txtLtD, "")
             Me.tip.SetToolTip(txtRtD, "")
             Me.tip.SetToolTip(txtBtmH, "")
+            Me.tip.SetToolTip(txtTopH, "")
 
             ' The tooltips are cleared first, so a hint is removed once its source field goes back
             ' to "0".
@@ -78,7 +79,7 @@ Public Class frmDirectEuroHoles
         End If
     End Sub
     Private Sub txtTopD_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles txtLtD.DoubleClick, _
-   txtRtD.DoubleClick, txtBtmH.DoubleClick
+   txtRtD.DoubleClick, txtBtmH.DoubleClick, txtTopH.DoubleClick
         If thisType = myType.FourHole Then
             If sender.Name = "txtLtD" Then txtLtD.Text = txtRtD.Text
             If sender.Name = "txtRtD" Then txtRtD.Text = txtLtD.Text
