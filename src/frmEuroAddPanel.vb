@@ -11,10 +11,13 @@ Public Class frmEuroAddPanel
     Private oldAng As Integer
 
     ''' <summary>
-    ''' This runs on both KeyDown and KeyUp, so feedback refreshes on every keystroke. Return moves
-    ''' to the next control and is suppressed so it does not reach the text box.
+    ''' Feedback refreshes here on KeyUp and below on KeyDown, so it follows every keystroke. Return
+    ''' moves to the next control on KeyDown only and is suppressed so it does not reach the text box.
     ''' </summary>
-    Private Sub frmaAdPanel_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frmaAdPanel_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        liveFeedback()
+    End Sub
+    Private Sub frmaAdPanel_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Return Then
             SelectNextControl(ActiveControl, True, True, True, False)
             liveFeedback()
@@ -235,7 +238,11 @@ Public Class frmEuroAddPanel
 
                 txtPH.Text = egExtra.pHeight2
             Else
-                txtPH.Text = DoorPanel.pHeight
+                If thisLocation = iLoc.iLeft Then
+                    txtPH.Text = DoorPanel.pHeight
+                Else
+                    txtPH.Text = DoorPanel.pHeight2
+                End If
             End If
         End If
         adjustPanelHeight2()
