@@ -92,7 +92,7 @@ Partial Public Class frmEuroBypass
         If dbl(txtDW.Text) > 72 Then
             err += "! Door 72 Max Width" & vbCrLf
             txtDW.ForeColor = Color.Red
-        Else
+        ElseIf noDoor = True Or dbl(txtDW.Text) <> 0 Then
             txtDW.ForeColor = Color.Black
         End If
 
@@ -101,7 +101,7 @@ Partial Public Class frmEuroBypass
         If dbl(txtDH.Text) > maxHgt Then
             err += "! " & cmbDoor.Text & " " & maxHgt & " Max Height" & vbCrLf
             txtDH.ForeColor = Color.Red
-        Else
+        ElseIf dbl(txtDH.Text) <> 0 Then
             txtDH.ForeColor = Color.Black
         End If
 
