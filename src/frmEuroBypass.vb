@@ -16,6 +16,8 @@ Partial Public Class frmEuroBypass
     Friend WithEvents ssRole As ToolStripStatusLabel
     Friend WithEvents ssEmail As ToolStripStatusLabel
     Friend WithEvents ssLocation As ToolStripStatusLabel
+    Private ReadOnly hintFontOn As Font = New System.Drawing.Font("Microsoft Sans Serif", 8, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline)
+    Private ReadOnly hintFontOff As Font = New System.Drawing.Font("Microsoft Sans Serif", 8, System.Drawing.FontStyle.Regular)
 
     Public Sub Display()
 
@@ -34,12 +36,12 @@ Partial Public Class frmEuroBypass
             optHDColor = cmbColor.SelectedItem
             optGLColor = cmbGlass.SelectedItem
 
-            ckSweep.Visible = euroBPOpt = euroBPOpts.Duo
-
             euroDuoSweep = ckSweep.Checked
             euroBColorOpt = cmbColor.SelectedIndex
             euroBGlassOpt = cmbGlass.SelectedIndex
             euroBPOpt = cmbDoor.SelectedIndex
+
+            ckSweep.Visible = euroBPOpt = euroBPOpts.Duo
             euroBTBL = cmbBarL.SelectedIndex
             euroBTBR = cmbBarR.SelectedIndex
 
@@ -422,13 +424,11 @@ Partial Public Class frmEuroBypass
         Call openLink(filePath)
     End Sub
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblRW.MouseEnter, lblLW.MouseEnter, lblR3.MouseEnter, lblR2.MouseEnter, lblR1.MouseEnter, lblL3.MouseEnter, lblL2.MouseEnter, lblL1.MouseEnter, lblLev.MouseEnter
-        Dim hintFont As Font = New System.Drawing.Font("Microsoft Sans Serif", 8, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline)
-        sender.Font = hintFont
+        sender.Font = hintFontOn
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblRW.MouseLeave, lblLW.MouseLeave, lblR3.MouseLeave, lblR2.MouseLeave, lblR1.MouseLeave, lblL3.MouseLeave, lblL2.MouseLeave, lblL1.MouseLeave, lblLev.MouseLeave
-        Dim hintFont As Font = New System.Drawing.Font("Microsoft Sans Serif", 8, System.Drawing.FontStyle.Regular)
-        sender.Font = hintFont
+        sender.Font = hintFontOff
     End Sub
     Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs) Handles lblRW.MouseDown, lblLW.MouseDown
         Dim gd As String
