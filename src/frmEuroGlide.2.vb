@@ -99,7 +99,7 @@ Partial Public Class frmEuroGlide
         Dim maxheight As Single = getMaxHeight()
         ' The maximum height is 95 for every door type, and the message adds the door text only
         ' for display.
-        If dbl(txtDH.Text) > maxheight Then errors += "! " & cmbDoor.Text & " " & maxheight & " Max Height" & vbNewLine : txtDH.ForeColor = Color.Red Else txtDH.ForeColor = Color.Black
+        If dbl(txtDH.Text) > maxheight Then errors += "! " & cmbDoor.Text & " " & maxheight & " Max Height" & vbNewLine : txtDH.ForeColor = Color.Red
 
         ' The fixed panel must be at least 80% of the door width. Example: a 30" door needs a
         ' fixed panel of at least 24". A fixed width of 0 always warns when a door width is
@@ -185,7 +185,7 @@ Partial Public Class frmEuroGlide
             If eg90Count > 0 Then warning += "! 90 Deg Adapter Clamps Not available in this color" & vbNewLine
         End If
 
-        If DoorPanel IsNot Nothing Then errors += TowelBarValidation(DoorPanel)
+        If DoorPanel IsNot Nothing AndAlso (DoorPanel.glassLite Is Nothing OrElse DoorPanel.glassLite.panel Is Nothing) Then errors += TowelBarValidation(DoorPanel)
 
         ' A beveled hinge face raises the offset GTW warnings only when at least one GTW clamp is
         ' counted at the wall.
@@ -215,9 +215,9 @@ Partial Public Class frmEuroGlide
                         If countclamp(LeftPanel(0), iLoc.iLeft) < 2 Then
                             If EuroCount(LeftPanel(0)) = 0 Then
                                 If LeftPanel(1) IsNot Nothing Then
-                                    errors += "! Add 2 GTG clamps to narrow inline or increase panel width"
+                                    errors += "! Add 2 GTG clamps to narrow inline or increase panel width" & vbNewLine
                                 Else
-                                    If atWall = PanelStyles.none Or Not applyFace Then errors += "! Add 2 GTW clamps to narrow inline or increase panel width"
+                                    If atWall = PanelStyles.none Or Not applyFace Then errors += "! Add 2 GTW clamps to narrow inline or increase panel width" & vbNewLine
                                 End If
                             End If
                         End If
@@ -229,9 +229,9 @@ Partial Public Class frmEuroGlide
                         If countclamp(RightPanel(0), iLoc.iRight) < 2 Then
                             If EuroCount(RightPanel(0)) = 0 Then
                                 If RightPanel(1) IsNot Nothing Then
-                                    errors += "! Add 2 GTG clamps to narrow inline or increase panel width"
+                                    errors += "! Add 2 GTG clamps to narrow inline or increase panel width" & vbNewLine
                                 Else
-                                    If atWall = PanelStyles.none Or Not applyFace Then errors += "! Add 2 GTW clamps to narrow inline or increase panel width"
+                                    If atWall = PanelStyles.none Or Not applyFace Then errors += "! Add 2 GTW clamps to narrow inline or increase panel width" & vbNewLine
                                 End If
                             End If
 
