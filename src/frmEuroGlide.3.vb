@@ -137,7 +137,7 @@ Partial Public Class frmEuroGlide
 
         SetEuroGlideGlassObject(DoorPanel)
         ' Returns early for egExtra when it is Nothing, because a zero extra width clears it.
-        setClampsAndGlass(egFixed)
+        If dbl(Me.txtFixed.Text) <> 0 Then setClampsAndGlass(egFixed)
         setClampsAndGlass(egExtra)
 
         ' This assumes LeftPanel and RightPanel have the same upper bound. Nothing entries are
