@@ -16,6 +16,7 @@ Public Class frmEuroOptions
     Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tQty.Text = UnitQty
         cmbOptionKD.SelectedItem = optGlazedKD
+        btnCancel.CausesValidation = False
     End Sub
 
     Private Sub tQty_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
@@ -29,7 +30,7 @@ Public Class frmEuroOptions
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        UnitQty = tQty.Text
+        UnitQty = Math.Abs(dbl(tQty.Text))
         optGlazedKD = cmbOptionKD.SelectedItem
         Me.Close()
     End Sub
@@ -38,6 +39,7 @@ Public Class frmEuroOptions
     ''' Closing here leaves UnitQty and optGlazedKD unchanged.
     ''' </summary>
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        Me.AutoValidate = AutoValidate.Disable
         Me.Close()
     End Sub
 End Class
