@@ -138,7 +138,7 @@ Public Class frmFabrication
                       txtHoleSpan.Validating,
                       txtHoleDiameter.Validating
         If cmbType.Text = "Hinges" Then
-            If startVal <> dbl(sender.text) Then
+            If startVal <> CSng(dbl(sender.text)) Then
                 ' diff is old minus new, so subtracting it moves the paired field by the same
                 ' amount: hole depth 0.5 to 0.625 gives diff -0.125, and cutout depth 0.75 becomes
                 ' 0.875.
@@ -168,7 +168,7 @@ Public Class frmFabrication
 
             End If
         ElseIf cmbType.Text = "Clamps" Then
-            If startVal <> dbl(sender.text) Then
+            If startVal <> CSng(dbl(sender.text)) Then
                 Dim diff As Single = startVal - dbl(sender.text)
                 Dim sel As cutoutDetails = CutoutDetail_fromString(cmbClamp.Text)
 
