@@ -104,6 +104,7 @@ Public Class frmGlassDetail
     Private Sub loadGlass()
         reset_form()
         collectGlass()
+        If GlassIDs.Count = 0 Then Exit Sub
         GlassID = GlassIDs(0)
         glassItem = belratoGetGlassItem(GlassID)
         ' Items with a status above 3, or opened with viewOnly, can be viewed but not saved.
@@ -1306,7 +1307,7 @@ Public Class frmGlassDetail
         ListIndex = -1
         ' Navigation runs only when the loaded item had status 0. Otherwise ListIndex stays -1 and
         ' the caller closes the form.
-        If status <> 0 Then Exit Sub
+        If status <> 0 OrElse reviewList Is Nothing Then Exit Sub
         While ListIndex = -1
             If idx < reviewList.Count - 1 Then
                 idx += 1
@@ -1358,7 +1359,7 @@ Public Class frmGlassDetail
         Dim idx As Integer = ListIndex
         ListIndex = -1
         ' Same rules as getNextIndex, searching toward the start of the list.
-        If status <> 0 Then Exit Sub
+        If status <> 0 OrElse reviewList Is Nothing Then Exit Sub
         While ListIndex = -1
             If idx > 0 Then
                 idx -= 1
