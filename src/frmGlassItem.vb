@@ -3,6 +3,7 @@ Public Class frmGlassItem
 #Region "Form Variables"
 
     Private isLoading As Boolean = True
+    Private hardwareEdited As Boolean = False
 
 #End Region
 
@@ -50,6 +51,7 @@ Public Class frmGlassItem
         txtPS.SelectedItem = "0"
         txtTB.SelectedItem = "0"
         txtHole.SelectedIndex = 0
+        hardwareEdited = False
 
     End Sub
 
@@ -124,7 +126,7 @@ Public Class frmGlassItem
             ElseIf sender.name = "txtPS" Or sender.name = "txtPE" Or sender.name = "txtPB" Or sender.name = "txtTB" Or sender.name = "txtHole" Then
                 ' A hand edit to any hardware field turns the handle choice into "Manually Defined
                 ' Options". The handler has no branch for that index, so the typed values stay.
-                cmbHandle.SelectedIndex = 9
+                If hardwareEdited Then cmbHandle.SelectedIndex = 9
             End If
 
         Catch ex As Exception
@@ -133,6 +135,10 @@ Public Class frmGlassItem
             e.Cancel = True
 
         End Try
+    End Sub
+
+    Private Sub hardware_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPS.TextChanged, txtPE.TextChanged, txtPB.TextChanged, txtTB.TextChanged, txtHole.TextChanged
+        hardwareEdited = True
     End Sub
 
 #End Region
@@ -208,6 +214,7 @@ Public Class frmGlassItem
 
 
         End Select
+        hardwareEdited = False
 
     End Sub
 
