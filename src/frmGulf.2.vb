@@ -273,7 +273,7 @@ Partial Class frmGulf
         If dbl(txtDW.Text) > 72 Then
             pt2 &= "! Door 72 Max Width" & vbCrLf
             txtDW.ForeColor = Color.Red
-        Else
+        ElseIf noDoor Or dbl(txtDW.Text) <> 0 Then
             txtDW.ForeColor = Color.Black
         End If
 
@@ -281,7 +281,7 @@ Partial Class frmGulf
         If dbl(txtDH.Text) > maxHeight Then
             pt2 &= "! " & cmbDoor.Text & " " & maxHeight & " Max Height" & vbCrLf
             txtDH.ForeColor = Color.Red
-        Else
+        ElseIf dbl(txtDH.Text) <> 0 Then
             txtDH.ForeColor = Color.Black
         End If
 
