@@ -155,8 +155,7 @@ Partial Public Class frmGulf
         tCust2.Text = dbCustomerName(tCust1.Text)
     End Sub
     Private Sub createNew()
-        ' With errors present, no confirmation is asked and the copy still proceeds.
-        If hasErrors() = False AndAlso MsgBox("Are you sure you want to create a new configuraton like this one ?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
+        If hasErrors() OrElse MsgBox("Are you sure you want to create a new configuraton like this one ?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
         ' Attachments are copied before SerialNum is replaced, because the copy reads from the old
         ' serial.
         dbConfigInactive(SerialNum)
@@ -435,7 +434,13 @@ Partial Public Class frmGulf
             DirectConfigSave(xmlfile, dg)
             dbConfigInsert(newSer, xmlfile, "Direct Glass", CStr(SerialNum))
             dbConfigUpdateCustomer(newSer, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            updateUnitDetails()
+            Dim srcSer As Long = SerialNum
+            SerialNum = newSer
+            Try
+                updateUnitDetails()
+            Finally
+                SerialNum = srcSer
+            End Try
             ' The BOM is computed from the direct-glass data and saved under the new serial.
             CalculateDirectGlassBOM(dg)
             SaveBOM(CStr(newSer), "Direct")
