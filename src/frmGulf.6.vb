@@ -10,7 +10,7 @@ Partial Public Class frmGulf
         thisprice = dbl(lblPrice.Text) * dbl(txtMultiplier.Text)
         Return norrevoDifference(thisprice, Motorized, dbl(txtMultiplier.Text))
       Else
-        thisprice = lblPrice.Text
+        thisprice = dbl(lblPrice.Text)
         ' Passing 1 uses the full add-on amount and still adds the star. Passing 0 instead would
         ' use the BOM discount.
         Return norrevoDifference(thisprice, Motorized, 1)
