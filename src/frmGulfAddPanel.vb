@@ -12,10 +12,21 @@ Public Class frmGulfAddPanel
     Public editMode, saved As Boolean
     Private oldPH2 As Single
     Private oldAng As Integer
+    Private hoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+    Private plainFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
     ''  copied from new eic dlg
-    Private Sub frmaAdPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
-        ' Both KeyDown and KeyUp land here, so feedback is refreshed twice per key. Enter moves to
-        ' the next control and is suppressed.
+    Private Sub frmaAdPanel_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+        liveFeedback()
+    End Sub
+
+    Private Sub frmGulfAddPanel_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        hoverFont.Dispose()
+        plainFont.Dispose()
+    End Sub
+
+    Private Sub frmaAdPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        ' KeyDown and KeyUp both refresh feedback, so it is refreshed twice per key. Enter moves to
+        ' the next control on KeyDown only and is suppressed.
         If e.KeyCode = Keys.Enter Then
             SelectNextControl(ActiveControl, True, True, True, False)
             liveFeedback()
@@ -714,13 +725,13 @@ Public Class frmGulfAddPanel
 
     Private Sub lblSplit_MouseHover(sender As Object, e As EventArgs) Handles lblSplit.MouseEnter, lblPlm2.MouseEnter, lblPlm1.MouseEnter, lblLev3.MouseEnter, lblLev2.MouseEnter, lblLev.MouseEnter
         Dim newFont As Font
-        newFont = New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+        newFont = hoverFont
         sender.Font = newFont
     End Sub
 
     Private Sub lblSplit_MouseLeave(sender As Object, e As EventArgs) Handles lblSplit.MouseLeave, lblPlm2.MouseLeave, lblPlm1.MouseLeave, lblLev3.MouseLeave, lblLev2.MouseLeave, lblLev2.MouseLeave, lblLev.MouseLeave
         Dim newFont As Font
-        newFont = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        newFont = plainFont
         sender.Font = newFont
     End Sub
 
@@ -741,7 +752,7 @@ Public Class frmGulfAddPanel
             err &= "! Enter 2nd Buttress Width." & vbCrLf
         ElseIf Not IsNumeric(txtBH2.Text) Then
             err &= "! Enter 2nd Buttress Height." & vbCrLf
-        ElseIf Not IsNumeric(txtAngle.Text) Then
+        ElseIf Not isInline() And Not IsNumeric(txtAngle.Text) Then
             err &= "! Enter Adjustable Angle Dimension." & vbCrLf
         Else
             ' These comparisons convert the text to a number, which the chain above has already
