@@ -22,18 +22,18 @@ Public Class frmGulfOptions
     End Sub
 
     ''' <summary>
-    ''' Math.Abs makes a negative entry count as its positive size. Zero or anything above qtyLimit
-    ''' cancels, which keeps focus in the box.
+    ''' Math.Abs makes a negative entry count as its positive size. Anything below 1 or above
+    ''' qtyLimit cancels, which keeps focus in the box.
     ''' </summary>
     Private Sub tQty_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
         Dim qty As Double = Math.Abs(dbl(sender.text))
-        If qty <= 0 Or qty > qtyLimit Then
+        If qty < 1 Or qty > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        UnitQty = tQty.Text
+        UnitQty = Math.Abs(dbl(tQty.Text))
         ' The choice is stored as its text, while HeaderFab stores an index.
         gulGlazedKD = cmbOptionKD.SelectedItem
         HeaderFab = cmbHdrFab.SelectedIndex
