@@ -31,7 +31,7 @@ Partial Public Class frmHelpSearch
         Dim firstWkDay As DayOfWeek = CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
         ' DayOfWeek values run Sunday = 0 to Saturday = 6. With Sunday as the first day and today
         ' a Wednesday, toDay is 3 - 0 = 3, so startDt goes back three days.
-        Dim toDay As Integer = CInt(Date.Today.DayOfWeek - firstWkDay)
+        Dim toDay As Integer = (CInt(Date.Today.DayOfWeek) - CInt(firstWkDay) + 7) Mod 7
         Dim firstDayOfWeek As Date = Date.Today.AddDays(-toDay)
 
         startDt.Value = firstDayOfWeek
@@ -82,17 +82,19 @@ Partial Public Class frmHelpSearch
 
     Private Sub mnuOpenExternally_click(sender As Object, e As EventArgs) Handles mnuOpenExternally.Click
         ' The link is videoUrl followed by the file name from column 2 of the clicked row.
+        If hit Is Nothing OrElse hit.Item Is Nothing Then Exit Sub
         Dim fn As String = String.Format("{0}{1}", videoUrl, hit.Item.SubItems(2).Text)
         openLink(fn)
         ' The log keeps the category with the video name unless the list shows all categories.
         If cmbVideoCategories.Text = "All" Then
-            logScan("600", $"Help Video opened Externally", LV2.SelectedItems(0).Text)
+            logScan("600", $"Help Video opened Externally", hit.Item.Text)
         Else
-            logScan("600", $"Help Video opened Externally", $"{cmbVideoCategories.Text} | {LV2.SelectedItems(0).Text}")
+            logScan("600", $"Help Video opened Externally", $"{cmbVideoCategories.Text} | {hit.Item.Text}")
         End If
     End Sub
 
     Private Sub mnumnuEditItem(sender As Object, e As EventArgs) Handles mnuEditItem.Click
+        If hit Is Nothing OrElse hit.Item Is Nothing Then Exit Sub
         Me.Size = maintSize
 
         Dim fileArgs() As String = dbgetHelpFile(hit.Item.Text)
@@ -154,7 +156,7 @@ Partial Public Class frmHelpSearch
     End Sub
 
     Private Sub MnuDeleteLink_Click(sender As Object, e As EventArgs) Handles MnuDeleteLink.Click
-
+        If hit Is Nothing OrElse hit.Item Is Nothing Then Exit Sub
         Dim fileArgs() As String = dbgetHelpFile(hit.Item.Text)
         Dim msg As String = $"This will Delete the link for ""{fileArgs(3)}"""
         ' Cancel leaves before anything is deleted. After a delete, loadFiles redraws the list.
