@@ -32,8 +32,8 @@ Partial Public Class frmHelpSearch
             cmbCategory.SelectedIndex = 0
             cmbFileType.Tag = "Docs"
         End If
-        ' This runs on every call, including calls where neither branch rebuilt the list.
-        If mDataSql.Programmer Then
+        ' This runs on every call, but adds the entries only when the list does not already hold them.
+        If mDataSql.Programmer AndAlso Not cmbCategory.Items.Contains("QEP") Then
             cmbCategory.Items.Add("")
             cmbCategory.Items.Add("QEP")
         End If
@@ -304,10 +304,12 @@ Partial Public Class frmHelpSearch
             Dim textProduct As String = cmbProduct.Text
 
             Try
-                ' If the search throws, files keeps its previous contents.
                 files = dbHelpSearch(txtSearch.Text, cmbFileType.Text, cmbCategory.Text, textProduct)
             Catch ex As Exception
-
+                MsgBox("Search failed: " & ex.Message)
+                LoadList.Clear()
+                fillListView(LoadList)
+                Exit Sub
             End Try
         End If
 
@@ -446,7 +448,7 @@ Partial Public Class frmHelpSearch
         txtTitle.Tag = ""
         txtDesc.Tag = ""
         txtKeywords.Tag = ""
-        cmbSetCategory.Tag = Nothing
+        cmbSetCategory.Tag = -1
         numWatchOrder.Tag = Nothing
         ckAtl.Tag = "False"
         ckPacific.Tag = "False"
