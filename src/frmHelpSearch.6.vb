@@ -9,9 +9,9 @@ Partial Public Class frmHelpSearch
 
         If VideoPlayer.playState = WMPLib.WMPPlayState.wmppsMediaEnded Then
 
-            logPercentage() 'Log video % integrity 
             'update the combobox if needed so we can know what category we are auto playing.
             If cmbVideoCategories.SelectedIndex <> VideoPlayer.Tag Then cmbVideoCategories.SelectedIndex = VideoPlayer.Tag
+            logPercentage() 'Log video % integrity 
             'grab the next Video index
             Dim NextVidIndex As String = determineNextVideo() 'get next index
             lblAutoPlayCategory.Visible = True
@@ -410,8 +410,8 @@ Partial Public Class frmHelpSearch
             For r As Integer = 0 To UBound(watchdata)
                 Dim rowSplit() As String = Split(watchdata(r), " - ") 'getting the title from the string.
                 If rowSplit.Length > 1 Then 'split contains the title & Leaves off 100% watched if attached
-                    ' Like treats *, ?, # and [ in a title as pattern characters.
-                    If rowSplit(0) Like videotitles(row) Then
+                    ' The title must match exactly.
+                    If rowSplit(0) = videotitles(row) Then
                         ' "100% Watched" is 12 characters, the tail of a full-view entry.
                         If _Right(watchdata(r), 12) = "100% Watched" Then
                             exactPercentage += 1
@@ -456,12 +456,12 @@ Partial Public Class frmHelpSearch
         End If
     End Sub
     Private Sub lblShowReport_MouseEnter(sender As Object, e As EventArgs) Handles lblShowReport.MouseEnter
-        Dim nFont As New Font("Microsoft Sans Serif", 8.25, FontStyle.Underline)
+        Static nFont As New Font("Microsoft Sans Serif", 8.25, FontStyle.Underline)
         sender.Font = nFont
     End Sub
 
     Private Sub lblShowReport_Mouseleave(sender As Object, e As EventArgs) Handles lblShowReport.MouseLeave
-        Dim nFont As New Font("Microsoft Sans Serif", 8.25, FontStyle.Regular)
+        Static nFont As New Font("Microsoft Sans Serif", 8.25, FontStyle.Regular)
         sender.Font = nFont
     End Sub
 #End Region
