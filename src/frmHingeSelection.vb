@@ -224,10 +224,10 @@ Public Class frmHingeSelection
         Else : mPacific.HngFace = mShowerUnit.HingeFaces.Beveled
         End If
         'adjustable option
-        If ckAdj.Checked = True Then mPacific.HngAdj = True
+        mPacific.HngAdj = ckAdj.Checked
 
         'alternate cutout
-        If ckAlt.Checked = True Then frmPacific.hingeSelectionAlt = True
+        frmPacific.hingeSelectionAlt = ckAlt.Checked
 
         'vertical GTW mount
         If ckVertGTW.Checked Then
@@ -1148,7 +1148,7 @@ Public Class frmHingeSelection
                         End If
                     Else
                         ' Index 2 exists only when the Signature item was added for a programmer.
-                        cmbHinge.SelectedIndex = clsShared.HDPivot.Signature
+                        If cmbHinge.Items.Count > clsShared.HDPivot.Signature Then cmbHinge.SelectedIndex = clsShared.HDPivot.Signature
                     End If
                 Else
                     If (mPacific.HngFace = mShowerUnit.HingeFaces.Squared) Then
