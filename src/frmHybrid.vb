@@ -24,6 +24,8 @@ Partial Public Class frmHybrid
     Friend WithEvents ssRole As ToolStripStatusLabel
     Friend WithEvents ssEmail As ToolStripStatusLabel
     Friend WithEvents ssLocation As ToolStripStatusLabel
+    Private Shared ReadOnly hoverFont As Font = New Font("Microsoft Sans Serif", 8, FontStyle.Underline Or FontStyle.Bold)
+    Private Shared ReadOnly plainFont As Font = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
 
     ''' <summary>
     ''' Display does nothing until Shown sets frmLoaded, and nothing while Loading is set. It copies
@@ -482,14 +484,14 @@ Partial Public Class frmHybrid
     Private Sub labels_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles lblL1.MouseEnter,
     lblL2.MouseEnter, lblL3.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter,
     lblLW.MouseEnter, lblRW.MouseEnter, lblLev.MouseEnter
-        Dim mFont As Font = New Font("Microsoft Sans Serif", 8, FontStyle.Underline Or FontStyle.Bold)
+        Dim mFont As Font = hoverFont
         sender.Font = mFont
     End Sub
 
     Private Sub labels_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles lblL1.MouseLeave,
     lblL2.MouseLeave, lblL3.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave,
     lblLW.MouseLeave, lblRW.MouseLeave, lblLev.MouseLeave
-        Dim mFont As Font = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        Dim mFont As Font = plainFont
         sender.Font = mFont
     End Sub
 
