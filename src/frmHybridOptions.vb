@@ -35,9 +35,9 @@ Public Class frmHybridOptions
 
     Private Sub tQty_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
         Dim q As Double
-        ' The sign is dropped first, so only zero or values above qtyLimit are rejected.
+        ' The sign is dropped first, so -3 is checked as 3; values below 1 or above qtyLimit are rejected.
         q = Math.Abs(dbl(sender.text))
-        If q <= 0 Or q > qtyLimit Then
+        If q < 1 Or q > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
@@ -66,7 +66,7 @@ Public Class frmHybridOptions
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        UnitQty = CInt(tQty.Text)
+        UnitQty = CInt(Math.Abs(dbl(tQty.Text)))
         optCompressClip = ckCompressClips.Checked
         optGlazedKD = cmbOptionKD.SelectedItem
         HeaderFab = cmbHdrFab.SelectedIndex
