@@ -149,12 +149,15 @@ Public Class frmLogin
         frmLostPassword.Dispose()
     End Sub
 
+    Private ReadOnly hoverFont As New System.Drawing.Font("Verdana", 9, FontStyle.Bold Or FontStyle.Underline)
+    Private ReadOnly normalFont As New System.Drawing.Font("Verdana", 9, FontStyle.Regular)
+
     Private Sub lost_MouseHover(sender As Object, e As EventArgs) Handles lblForgot1.MouseEnter, lblForgot2.MouseEnter
-        Dim f As New System.Drawing.Font("Verdana", 9, FontStyle.Bold Or FontStyle.Underline)
+        Dim f As System.Drawing.Font = hoverFont
         sender.Font = f
     End Sub
     Private Sub lost_MouseLeave(sender As Object, e As EventArgs) Handles lblForgot1.MouseLeave, lblForgot2.MouseLeave
-        Dim f As New System.Drawing.Font("Verdana", 9, FontStyle.Regular)
+        Dim f As System.Drawing.Font = normalFont
         sender.Font = f
     End Sub
 
