@@ -142,7 +142,7 @@ Public Class frmLogisticsDB
     ''' on an actual change.
     ''' </summary>
     Private Sub ckLoad2_CheckedChanged(sender As Object, e As EventArgs) Handles ckLoad2.CheckedChanged
-        ckLoad.Checked = ckLoad2.Checked
+        If ckLoad2.Checked Then ckLoad.Checked = True
     End Sub
 
     ''' <summary>
@@ -239,6 +239,8 @@ Public Class frmLogisticsDB
                                             swhere, date_, cmbRoute.Text, _Left(cmbTran.Text, 1), cmbProd.Text)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Attention")
+            ReDim configs(-1, 20)
         End Try
 
         LV1.Items.Clear()
@@ -703,6 +705,7 @@ Public Class frmLogisticsDB
             _file = CreateUnitLabels(_sn, _modelNum, soNum, transferId, route, _shipDate, _orderNote, wt, ori_image,
              COLOR_BOM, productName, project, False, True)
         End If
+        If ori_image IsNot Nothing Then ori_image.Dispose()
         Return _file
 
     End Function
@@ -740,14 +743,13 @@ Public Class frmLogisticsDB
         Dim rptName As String = "Logistics Report"
         Dim h As String = ""
         Dim data(LoadList.Count - 1, LV1.Columns.Count - 1) As String
+        For colIdx = 0 To LV1.Columns.Count - 1
+            If colIdx > 0 Then h &= ","
+            ' Header text includes any sort marker on the sorted column.
+            h &= "$" & LV1.Columns(colIdx).Text
+        Next
         For row = 0 To LoadList.Count - 1
             For colIdx = 0 To LV1.Columns.Count - 1
-                If row = 0 Then
-                    If colIdx > 0 Then h &= ","
-                    ' Header text includes any sort marker on the sorted column. With no rows, the
-                    ' header stays empty.
-                    h &= "$" & LV1.Columns(colIdx).Text
-                End If
                 If colIdx = 0 Then
                     data(row, colIdx) = LoadList(row).Text
                 End If
@@ -794,7 +796,7 @@ Public Class frmLogisticsDB
 
     ''' <summary>
     ''' Produces one output row per setup BOM item whose instruction contains "Rip". Configurations
-    ''' without such items add no rows. If any BOM fails to load, the whole result is Nothing.
+    ''' without such items add no rows. Configurations whose BOM does not load also add no rows.
     ''' </summary>
     Private Function RippedBOMData(configs(,) As String) As String(,)
         Dim biggest As List(Of mData) = New List(Of mData)
@@ -812,7 +814,7 @@ Public Class frmLogisticsDB
             bomArray.RMA = If(CDbl(configs(idx1, 51)) = 1, "Y", "")
 
             Dim qeBOM As qeBOM = loadBOM(configs(idx1, 0))
-            If qeBOM Is Nothing Then Return Nothing
+            If qeBOM Is Nothing Then Continue For
 
             For idx2 = 0 To qeBOM.BomItemCount - 1
                 If isSetup(qeBOM(idx2).Name) Then
