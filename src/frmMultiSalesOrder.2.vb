@@ -68,7 +68,8 @@ Partial Public Class frmMultiSalesOrder
                 Next
             Next
         Catch ex As Exception
-
+            TextBox1.Text &= vbCrLf & "Adding TOs stopped: " & ex.Message
+            dbLogError(serials(0), "Create TO", String.Format("{0}", ex.Message))
         End Try
 
     End Sub
@@ -282,7 +283,7 @@ Partial Public Class frmMultiSalesOrder
             ' list records
             Dim searchItems() As Record = response.recordList
             ' Every record overwrites searchID and searchTY, so the last matching record wins.
-            For i As Integer = 0 To UBound(searchItems)
+            For i As Integer = 0 To If(searchItems Is Nothing, -1, UBound(searchItems))
                 ' Get all assembly items out
                 If searchItems(i).GetType Is GetType(AssemblyItem) Then
                     Dim assembly As AssemblyItem = CType(searchItems(i), AssemblyItem)
