@@ -192,8 +192,8 @@ Partial Public Class frmMultiSalesOrder
 
     ''' <summary>
     ''' Writes the local order records for every serial. An exception part way through logs the
-    ''' error and returns before createdThis is set and before btnImport is disabled, so the import
-    ''' button stays enabled.
+    ''' error and returns early, but still sets createdThis and disables btnImport because the
+    ''' sales order already exists.
     ''' </summary>
     Private Sub SO_Complete()
         ssSO.Text = "Complete"
@@ -233,6 +233,8 @@ Partial Public Class frmMultiSalesOrder
             Next
         Catch ex As Exception
             dbLogError(serials(0), "qec.So_Complete", ex.Message)
+            createdThis = True
+            btnImport.Enabled = False
             Exit Sub
         End Try
         processProjectResults(ProjectResults, ProjectName, txtCustomer.Text)
