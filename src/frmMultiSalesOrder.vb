@@ -20,6 +20,7 @@ Partial Public Class frmMultiSalesOrder
     Private totalVal As Double
     Private totalSqT As Double
     Private totalSqH As Double
+    Private stepFailed As Boolean
 
     Friend WithEvents pnlTemper As System.Windows.Forms.Panel
     Friend WithEvents dtGlassProd As System.Windows.Forms.DateTimePicker
@@ -262,6 +263,7 @@ Partial Public Class frmMultiSalesOrder
         Else
             If isDeliveryDay(dtETA.Text, txtDeliveryDays.Text) = False Then
                 MsgBox("Estimated Delivery date is Not on a day delivered to Customer", MsgBoxStyle.Critical, "Invalid Date")
+                Exit Sub
             Else
                 If isWeekend(dtETA.Text) Or isHoliday(dtETA.Text) Then
                     MsgBox("Estimated Delivery date is a weekend or holiday", MsgBoxStyle.Critical, "Invalid Date")
@@ -328,9 +330,11 @@ Partial Public Class frmMultiSalesOrder
 
             Me.Refresh()
             ' Assemblies are built first so BOM items carry internal ids before the sales order is
-            ' pushed. Each step catches its own exceptions, so a failure does not stop the next
-            ' one. Per-item results show in list column 8.
+            ' pushed. Each step catches its own exceptions, and a failure stops the steps after
+            ' it. Per-item results show in list column 8.
+            stepFailed = False
             BuildNewAssemblies()
+            If stepFailed Then Exit Sub
 
             BtnSO()
 
@@ -338,8 +342,12 @@ Partial Public Class frmMultiSalesOrder
             If createdThis Then
                 btnWOs()
                 btnTOs()
-                ssSO.Text = "Complete"
-                MsgBox("Sales order import completed successfully !", MsgBoxStyle.Information, "Complete")
+                If stepFailed Then
+                    MsgBox("Some work orders could not be created. See the error log.", MsgBoxStyle.Critical, "Work Orders")
+                Else
+                    ssSO.Text = "Complete"
+                    MsgBox("Sales order import completed successfully !", MsgBoxStyle.Information, "Complete")
+                End If
             End If
             Me.Refresh()
             tStop()
@@ -449,6 +457,9 @@ Partial Public Class frmMultiSalesOrder
             Next
             Cursor.Current = Cursors.Default
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            stepFailed = True
+            MsgBox("Adding assemblies failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
         tStop()
     End Sub
@@ -536,6 +547,7 @@ Partial Public Class frmMultiSalesOrder
                 thisBOM = cloneBom
             End If
         Catch ex As Exception
+            Throw
         End Try
         tStop()
     End Sub
@@ -549,6 +561,9 @@ Partial Public Class frmMultiSalesOrder
 
             Cursor.Current = Cursors.Default
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            createdThis = False
+            MsgBox("Adding sales order failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
         tStop()
     End Sub
@@ -578,7 +593,12 @@ Partial Public Class frmMultiSalesOrder
                     ' SetWoVals fills thisLoc and thisDue. An empty location logs the row as
                     ' skipped instead of creating a work order.
                     If thisLoc <> "" Then
-                        CreateWorkOrder(res(K, 5), res(K, 1), res(K, 8), thisLoc, thisDue, res(K, 15), serials(N))
+                        Try
+                            CreateWorkOrder(res(K, 5), res(K, 1), res(K, 8), thisLoc, thisDue, res(K, 15), serials(N))
+                        Catch ex As Exception
+                            stepFailed = True
+                            dbLogError(serials(N), "Failed WO", String.Format("nsid:{0} Item:{1} Error:{2}", res(K, 5), res(K, 1), ex.Message))
+                        End Try
                     Else
                         dbLogError(serials(N), "Skipped WO", String.Format("nsid:{0} Item:{1} qty:{2} Loc:{3} Due:{4} SqFt:{5}", res(K, 5), res(K, 1), res(K, 8), thisLoc, thisDue, res(K, 15)))
                     End If
