@@ -96,13 +96,12 @@ Public Class frmMyPrintLog
         Dim FileName As String = "MyPrintLog"
         Dim Headers As String = ""
         Dim output(LoadList.Count - 1, LV.Columns.Count - 1) As String
+        For colIdx As Integer = 0 To LV.Columns.Count - 1
+            If colIdx > 0 Then Headers += ","
+            Headers += LV.Columns(colIdx).Text
+        Next
         For rowIdx As Integer = 0 To LoadList.Count - 1
             For colIdx As Integer = 0 To LV.Columns.Count - 1
-                If rowIdx = 0 Then
-                    If colIdx > 0 Then Headers += ","
-                    Headers += LV.Columns(colIdx).Text
-                End If
-
                 If colIdx = 0 Then
                     output(rowIdx, colIdx) = LoadList(rowIdx).Text
                 End If
