@@ -54,12 +54,12 @@ Partial Public Class frmNiagara
         Else
             txtUH.ForeColor = Color.Black
         End If
-        ' A unit height below the panel height is rejected, and this check also sets the final
-        ' colour of txtUH.
+        ' A unit height below the panel height is rejected; an empty one keeps the red of the
+        ' check above.
         If dbl(txtUH.Text) < dbl(txtDH.Text) Then
             errorMsg += "! Unit Height cannot be less than Panel Height" & vbCrLf
             txtUH.ForeColor = Color.Red
-        Else
+        ElseIf dbl(txtUH.Text) <> 0 Then
             txtUH.ForeColor = Color.Black
         End If
 
@@ -129,7 +129,7 @@ Partial Public Class frmNiagara
         If Not glassOnly() And translateHdColor(optHDColor) = m3dPanel.pHdColor.BB Then
             ' This alert is raised for Brushed Bronze even when there are no panels, because it
             ' sits outside the hasPanels check.
-            alertMsg += "If the CRL Brushed Bronze color is needed, convert to Direct Glass & order as 3rd party hardware"
+            alertMsg += "If the CRL Brushed Bronze color is needed, convert to Direct Glass & order as 3rd party hardware" & vbCrLf
             If hasPanels() Then
                 If atBtm = PanelStyles.Low Then errorMsg_C += "! Low Channel Not available in this color" & vbCrLf
                 If atWall = PanelStyles.Low Then errorMsg_C += "! Low Channel Not available in this color" & vbCrLf
