@@ -68,7 +68,7 @@ Partial Public Class frmNiagara
                 price = (dbl(lblPrice.Text) * dbl(txtMultiplier.Text))
                 Return norrevoDifference(price, DFIamount, dbl(txtMultiplier.Text))
             Else
-                price = CSng(lblPrice.Text)
+                If IsNumeric(lblPrice.Text) Then price = CSng(lblPrice.Text) Else price = CSng(unitBOM.BomNetPrice)
                 Return norrevoDifference(price, DFIamount, 1)
             End If
         Else
