@@ -407,13 +407,16 @@ Partial Public Class frmNiagara
         Dim link As String = url & "Documents/Door_Opening.png"
         openLink(link)
     End Sub
+    Private ReadOnly labelHoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular Or FontStyle.Underline Or FontStyle.Bold)
+    Private ReadOnly labelLeaveFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter
-        Dim newFont = New Font("Microsoft Sans Serif", 8, FontStyle.Regular Or FontStyle.Underline Or FontStyle.Bold)
+        Dim newFont = labelHoverFont
         sender.Font = newFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave
-        Dim newFont = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        Dim newFont = labelLeaveFont
         sender.Font = newFont
     End Sub
 
