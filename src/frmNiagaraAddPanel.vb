@@ -17,12 +17,13 @@ Public Class frmNiagaraAddPanel
 
     Private oldPH2 As Single
     Private oldAng As Integer
+    Private ReadOnly hoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+    Private ReadOnly plainFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
 
 
     ' Keyboard navigation
-    Private Sub frmaAdPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown,
-                                                                            Me.KeyUp
-        ' Both KeyDown and KeyUp land here, so feedback refreshes twice per key. Enter moves to
+    Private Sub frmaAdPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        ' KeyUp also refreshes feedback below, so feedback refreshes twice per key. Enter moves to
         ' the next control and is suppressed so it is not typed into the box.
         If e.KeyCode = Keys.Enter Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
@@ -31,6 +32,10 @@ Public Class frmNiagaraAddPanel
         Else
             liveFeedback()
         End If
+    End Sub
+
+    Private Sub frmaAdPanel_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+        liveFeedback()
     End Sub
 
     Private Sub frmAddPanel_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -258,12 +263,12 @@ Public Class frmNiagaraAddPanel
     End Sub
 
     Private Sub lblSplit_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter, lblLevT.MouseEnter
-        Dim newFont = New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+        Dim newFont = hoverFont
         sender.Font = newFont
     End Sub
 
     Private Sub lblSplit_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave, lblLevT.MouseLeave
-        Dim newFont = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        Dim newFont = plainFont
         sender.Font = newFont
     End Sub
 
