@@ -22,7 +22,7 @@ Public Class frmNiagaraOptions
 
     Private Sub tQty_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
         Dim qty As Double = Math.Abs(dbl(sender.text))
-        ' The absolute value is checked, so a negative entry passes; setting Cancel keeps focus in
+        ' A negative entry counts as its size, as Save stores it; setting Cancel keeps focus in
         ' the box.
         If qty <= 0 Or qty > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
@@ -31,7 +31,7 @@ Public Class frmNiagaraOptions
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        UnitQty = tQty.Text
+        UnitQty = Math.Abs(dbl(tQty.Text))
         optGlazedKD = cmbOptionKD.SelectedItem
         optCompressClip = ckCompressClips.Checked
         ChannelFab = cmbChanFab.SelectedIndex
