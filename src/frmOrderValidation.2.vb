@@ -117,7 +117,7 @@ Partial Public Class frmOrderValidation
                 If ishower.Leftofdoor(i).PlumbLS <> "" And ishower.Leftofdoor(i).PlumbLS IsNot Nothing Then
                     Dim Item As New ListViewItem(String.Format("Left Panel({0}) Specialty cut(L)", panelLoc))
                     With Item
-                        .SubItems.Add(ishower.Leftofdoor(i).PlumbLW)
+                        .SubItems.Add(String.Format("{0} \\ {1}", ishower.Leftofdoor(i).PlumbLS, ishower.Leftofdoor(i).PlumbLW))
                     End With
                     LVFab.Items.Add(Item)
                 End If
@@ -197,11 +197,11 @@ Partial Public Class frmOrderValidation
                 If ishower.rightofdoor(i).PlumbLS <> "" And ishower.rightofdoor(i).PlumbLS IsNot Nothing Then
                     Dim Item As New ListViewItem(String.Format("Right Panel({0}) Specialty cut(L)", panelLoc))
                     With Item
-                        .SubItems.Add(ishower.rightofdoor(i).PlumbLW)
+                        .SubItems.Add(String.Format("{0} \\ {1}", ishower.rightofdoor(i).PlumbLS, ishower.rightofdoor(i).PlumbLW))
                     End With
                     LVFab.Items.Add(Item)
                 End If
-                If ishower.rightofdoor(i).PlumbRD <> "0" Then
+                If ishower.rightofdoor(i).PlumbRD <> "0" And ishower.rightofdoor(i).PlumbRD IsNot Nothing Then
                     Dim Item As New ListViewItem(String.Format("Right Panel({0}) Specialty cut distance(R)", panelLoc))
                     With Item
                         .SubItems.Add(ishower.rightofdoor(i).PlumbRD)
