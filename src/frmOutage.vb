@@ -39,6 +39,8 @@ Public Class frmOutage
             End With
         End If
 
+        cmbOutageVal.Items.Clear()
+
         With cmbOutageVal.Items
             ' Amounts run 0 to 24 sixteenths (24 * 0.0625 = 1.5 inch), skipping 1/16; index 0 is
             ' the zero amount.
@@ -86,13 +88,14 @@ Public Class frmOutage
 
     Private Sub lblReset_Click(sender As Object, e As EventArgs) Handles lblReset.Click
         If HV = "V" Then
-            ' Choosing Plumb or Level zeroes the amount through SelectedIndexChanged, so the OK
+            ' Plumb or Level carries no amount, so the amount is zeroed below; the OK
             ' checks pass and the form closes.
             cmbOutage.Text = "Plumb"
         Else
             cmbOutage.Text = "Level"
 
         End If
+        cmbOutageVal.SelectedIndex = 0
         btnOK_Click(sender, e)
     End Sub
 End Class
