@@ -134,7 +134,7 @@ Partial Public Class frmPacific
                     ' If the 3rd hinge text cannot be read as a number, no warning tooltip is
                     ' shown.
                     Try
-                        Dim mid As Single = txt3rd.Text
+                        Dim mid As Single = middle
                         Dim closer As Single
                         If location = iLoc.iLeft Then closer = p.NextRiseLeft Else closer = p.NextRiseRight
                         Dim diff As Single = Math.Abs(closer - mid)
