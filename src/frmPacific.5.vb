@@ -405,7 +405,7 @@ Partial Public Class frmPacific
 
     Private Sub cmbStock_DropDown(sender As Object, e As EventArgs) Handles cmbStock.DropDown
         Dim iInch As Single 'inches of extra material
-        If txtUH.Text > txtDH.Text Then
+        If dbl(txtUH.Text) > dbl(txtDH.Text) Then
             ' These dummy heights stand in for down and up height, as centerHandle passes them.
             ' (1, 2) gets the deduction for a door whose up height is above its down height, and
             ' (1, 1) the one for equal heights.
@@ -488,14 +488,14 @@ Partial Public Class frmPacific
                 ' the difference. Going from 72 to 75.5 moves them +3.5.
                 AdjustPanelHeights(CSng(dbl(txtUH.Text) - CDbl(oldHeight)))
 
-            ElseIf txtDH.Text < txtUH.Text And txtUH.Text <= sH Then
+            ElseIf dbl(txtDH.Text) < dbl(txtUH.Text) And dbl(txtUH.Text) <= dbl(sH) Then
                 oldHeight = txtUH.Text
                 txtDW.Text = sW
                 txtDH.Text = sH
                 txtUH.Text = sH
                 AdjustPanelHeights(CSng(dbl(txtUH.Text) - CDbl(oldHeight)))
 
-            ElseIf txtDH.Text < txtUH.Text And txtUH.Text > sH Then
+            ElseIf dbl(txtDH.Text) < dbl(txtUH.Text) And dbl(txtUH.Text) > dbl(sH) Then
                 txtDW.Text = sW
                 txtDH.Text = sH
 
