@@ -373,7 +373,7 @@ Partial Public Class frmPacific
     End Sub
 
     Private Sub createNew()
-        If Not hasErrors() AndAlso MsgBox("Are you sure you want to create a new configuraton like this one?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
+        If hasErrors() OrElse MsgBox("Are you sure you want to create a new configuraton like this one?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
         'make the existing one inactive
         dbConfigInactive(SerialNum)
         'get new serial number - does not save it - 
