@@ -291,6 +291,7 @@ Partial Public Class frmPacific
         Catch ex As Exception
 
         End Try
+        If cutType < 0 Then cutType = 0
         If cuts(cutType) = "SquarePivot" Then cutText = "Square Pivot Cutout"
         If cuts(cutType) = "SquareHinge" Then cutText = "Square Cutout"
         If cuts(cutType) = "MickeyMouse" Then cutText = "Mickey Mouse Cutout"
