@@ -31,6 +31,7 @@ Public Class frmPartsMaintenance
     End Sub
     Private Sub LV1_doubleClick(sender As Object, e As EventArgs) Handles LV1.DoubleClick
         selectedPart = dbGetPartinfo(LV1.SelectedItems(0).Text)
+        copied = ""
         populatePart()
     End Sub
 
@@ -154,7 +155,7 @@ Public Class frmPartsMaintenance
         If filePath <> "" Then
 
 
-            Dim MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(filePath)
+            Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(filePath)
             MyReader.Delimiters = New String() {","}
             MyReader.TextFieldType = FileIO.FieldType.Delimited
             ' The first line is read raw as the header and used only to count columns. Only files
@@ -197,9 +198,9 @@ Public Class frmPartsMaintenance
                         originalID = currentRow(0)
                     End If
 
-                    ' Only these nine fields are required. Flag, type, UOM values and UOM3 may be
-                    ' blank.
-                    If itemID <> "" And desc <> "" And oldDesc <> "" And UOM <> "" And price <> "" And internalID <> "" And WEIGHT <> "" And wip <> "" And excavateCost <> "" Then
+                    ' Only these eight fields are required. Flag, type, UOM values, UOM3 and cost
+                    ' may be blank; a non-programmer's export carries a blank cost.
+                    If itemID <> "" And desc <> "" And oldDesc <> "" And UOM <> "" And price <> "" And internalID <> "" And WEIGHT <> "" And wip <> "" Then
 
 
                         ' A blank category or colour is stored as a database null rather than 0.
@@ -225,6 +226,7 @@ Public Class frmPartsMaintenance
                         ' example "12.5" gives 12 and "12.6" gives 13.
                         Dim internalIDint As Single = CInt(internalID)
                         Dim weightdbl As Double = WEIGHT
+                        If uomVal <> "" Then weightVal = uomVal
                         If uom2val <> "" Then uom2valint = uom2val
                         If uom3val <> "" Then uom3valint = uom3val
 
@@ -233,6 +235,8 @@ Public Class frmPartsMaintenance
                         ' ID. A renamed part therefore still updates instead of being inserted
                         ' twice.
                         If doesItemIDExist(0) Is Nothing And originalID <> "" Then doesItemIDExist = dbGetPartinfo(originalID) 'Check by originalID if provided
+                        ' A blank cost keeps the stored cost of an existing part.
+                        If excavateCost = "" Then excavateCost = doesItemIDExist(16)
 
                         If Not doesItemIDExist(0) Is Nothing Then
                             'Update part
@@ -268,10 +272,9 @@ Public Class frmPartsMaintenance
                         If internalID = "" Then missingValues.Add("internal ID")
                         If WEIGHT = "" Then missingValues.Add("Weight")
                         If wip = "" Then missingValues.Add("WIP")
-                        If excavateCost = "" Then missingValues.Add("Cost")
-                        ' A row with all nine required fields blank is treated as an empty line
+                        ' A row with all eight required fields blank is treated as an empty line
                         ' and skipped silently.
-                        If missingValues.Count = 9 Then GoTo Finished
+                        If missingValues.Count = 8 Then GoTo Finished
                         errorMsg = String.Format("The following fields are missing from Line item {0}: {1}{2}", itemsInserted + itemsUpdated + lineErrors + 2, vbNewLine, vbNewLine)
                         For i = 0 To missingValues.Count - 1
                             errorMsg &= String.Format("{0} {1}", missingValues(i), vbNewLine)
@@ -282,6 +285,7 @@ Public Class frmPartsMaintenance
 Finished:
                 End While
             End If
+            End Using
             ' The summary is logged only when something was written. The message box always
             ' appears, even when the header was rejected.
             If itemsUpdated > 0 Or itemsInserted > 0 Then
@@ -332,6 +336,7 @@ Finished:
             Dim exvateCost As Double = txtCost.Text
             Dim internalIDint As Single = CInt(txtInternalID.Text)
             Dim weightdbl As Single = txtWeight.Text
+            If txtUOMVal.Text <> "" Then weightVal = txtUOMVal.Text
             If txtUOM2Val.Text <> "" Then uom2valint = CInt(txtUOM2Val.Text)
             If txtUOM3Val.Text <> "" Then uom3valint = CInt(txtUOM3Val.Text)
             If changed() Then
@@ -497,7 +502,7 @@ Finished:
             If cmbUOM.Tag <> cmbUOM.Text Then logScan("200", txtItemID.Text, String.Format("UOM changed from {0} to {1}", cmbUOM.Tag, cmbUOM.Text))
 
             If cmbCategory.Tag <> cmbCategory.SelectedIndex Then logScan("200", txtItemID.Text, String.Format("Group Code changed from {0} to {1}", cmbCategory.Tag, cmbCategory.SelectedIndex))
-            If cmbColor.Tag <> cmbColor.SelectedIndex Then logScan("200", txtItemID.Text, String.Format("Color Code changed from {0} to {1}", cmbColor.Tag, cmbColor.SelectedIndex + 1))
+            If cmbColor.Tag <> cmbColor.SelectedIndex Then logScan("200", txtItemID.Text, String.Format("Color Code changed from {0} to {1}", cmbColor.Tag, cmbColor.SelectedIndex))
 
         End If
     End Sub
@@ -532,9 +537,9 @@ Finished:
                 lvItm.SubItems.Add(parts(i, 13))
                 lvItm.SubItems.Add(parts(i, 14))
                 lvItm.SubItems.Add(parts(i, 15))
-                ' The cost subitem is added only for programmers. Without it, the repeated item ID
-                ' below takes column 16 and column 17 stays absent.
-                If Programmer() Then lvItm.SubItems.Add(parts(i, 16))
+                ' The cost value is shown only to programmers. Other users get a blank cost
+                ' subitem, so the repeated item ID below stays in column 17.
+                If Programmer() Then lvItm.SubItems.Add(parts(i, 16)) Else lvItm.SubItems.Add("")
                 ' The item ID is repeated as the original ID so an exported file can carry both
                 ' old and new IDs.
                 lvItm.SubItems.Add(parts(i, 0))
