@@ -243,13 +243,12 @@ Public Class frmPowder
             Dim j As Integer = 0
             For h As Integer = 1 To n - 1
                 If asc = 1 Then
-                    ' This compares text, not values. "12/30/24" sorts after "01/05/25" because
-                    ' the month comes first, and qty "10" sorts before "9".
-                    If ((LoadList(h).SubItems(column).Text).CompareTo(LoadList(j).SubItems(column).Text) < 0) Then
+                    ' Date and qty columns compare by value; other columns compare as text.
+                    If compareCells(column, LoadList(h).SubItems(column).Text, LoadList(j).SubItems(column).Text) < 0 Then
                         j = h
                     End If
                 Else
-                    If ((LoadList(h).SubItems(column).Text).CompareTo(LoadList(j).SubItems(column).Text) > 0) Then
+                    If compareCells(column, LoadList(h).SubItems(column).Text, LoadList(j).SubItems(column).Text) > 0 Then
                         j = h
                     End If
 
@@ -272,6 +271,18 @@ Public Class frmPowder
         lastCol = column
 
     End Sub
+
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column = col.orderDt Or column = col.shipDt Or column = col.deliverDt Or column = col.returnDt
+        If column <> col.qty AndAlso Not isDate Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 
     Private Sub LV1_DoubleClick(sender As Object, e As EventArgs) Handles LV1.DoubleClick
         If LV1.SelectedItems.Count > 0 Then
