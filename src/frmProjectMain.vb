@@ -116,6 +116,9 @@ Public Class frmProjectMain
                 projects = mDataSQL.dbProjectById(txtID.Text)
             End If
         Catch ex As Exception
+            MsgBox("Projects could not be loaded: " & ex.Message, MsgBoxStyle.Exclamation)
+            LoadList.Clear()
+            Exit Sub
 
         End Try
 
