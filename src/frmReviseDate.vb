@@ -38,7 +38,7 @@ Public Class frmReviseDate
             Dim lines() As String = Split(billTo, ";;")
             Dim num As Integer = UBound(lines)
             For n As Integer = 0 To num
-                txtShipTo.AppendText(lines(n) + vbCrLf)
+                txtShipTo.AppendText(lines(n) + If(n < num, vbCrLf, ""))
             Next
         Else
             Dim ca() As String = (dbCustAddress(lName, company))
