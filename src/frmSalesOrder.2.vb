@@ -150,6 +150,8 @@ Partial Public Class frmSalesOrder
                 checkBuckets()
             End If
         Catch ex As Exception
+            btnImport.Enabled = False
+            MessageBox.Show(ex.Message, "Cannot calcualate ETA")
         End Try
     End Sub
 
