@@ -402,8 +402,9 @@ Partial Public Class frmSalesOrder
 
 
     ''' <summary>
-    ''' Records the completed order locally. Any failure in the database steps logs and returns
-    ''' before the project results, the first-order email and the button changes.
+    ''' Records the completed order locally. Any failure in the database steps logs, marks the
+    ''' order as imported, hides the import and approve buttons and returns before the project
+    ''' results and the first-order email.
     ''' </summary>
     Private Sub SO_Complete()
         ssSO.Text = "Complete"
@@ -440,6 +441,9 @@ Partial Public Class frmSalesOrder
             End If
         Catch ex As Exception
             dbLogError(thisSerial, "qec.So_Complete", ex.Message)
+            createdThis = True
+            btnImport.Visible = False
+            btnApprove.Visible = False
             Exit Sub
         End Try
         processProjectResults(ProjectResults, ProjectName, txtCustomer.Text)
@@ -449,7 +453,7 @@ Partial Public Class frmSalesOrder
             Dim configs() As String = {thisSerial}
             NewCustomerFirstOrder_Email(configs)
         End If
-        ' The import and approve buttons are hidden only after every step above has run.
+        ' On success the import and approve buttons are hidden after every step above has run.
         createdThis = True
         btnImport.Visible = False
         btnApprove.Visible = False
