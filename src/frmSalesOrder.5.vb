@@ -162,14 +162,17 @@ Partial Public Class frmSalesOrder
 
     Private Sub btnCustomer_Click(sender As Object, e As EventArgs) Handles btnCustomer.Click
         tStart()
-        ' Exceptions are swallowed so tStop still runs.
+        ' Exceptions are caught, logged and shown so tStop still runs.
         Try
             Cursor.Current = Cursors.WaitCursor
             TextBox1.Text = "Getting Customer"
             GetCustomer(txtCustomer.Text)
             Cursor.Current = Cursors.Default
         Catch ex As Exception
-
+            closeStatus()
+            Cursor.Current = Cursors.Default
+            TextBox1.Text = "Error getting customer" & vbNewLine & ex.Message
+            dbLogError(thisSerial, "Get Customer", ex.Message)
         End Try
         tStop()
     End Sub
