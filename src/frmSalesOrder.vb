@@ -154,7 +154,9 @@ Partial Public Class frmSalesOrder
                     cmbShipTo.Enabled = True
                 End If
                 cmbShipTo.SelectedIndex = 0
-                If thisCust(15) = "Customer Pick Up" And Not InStr(thisCust(2), "WARRANTY") Then cmbAltShip.Text = "Customer Pick Up"
+                ' Delivery days are reapplied from the customer record reloaded above.
+                txtDeliveryDays.Text = thisCust(4)
+                If thisCust(15) = "Customer Pick Up" And InStr(thisCust(2), "WARRANTY") = 0 Then cmbAltShip.Text = "Customer Pick Up"
 
                 ' Warranty customers ship by USPS to a typed address; the address list is locked.
                 If InStr(thisCust(2), "WARRANTY") <> 0 Then
@@ -166,8 +168,6 @@ Partial Public Class frmSalesOrder
 
                 runETA()
                 Me.Refresh()
-                ' Delivery days are reapplied from the customer record reloaded above.
-                txtDeliveryDays.Text = thisCust(4)
             End If
         Else
             ' In customer mode, internal fields and panels are hidden and the form ends 60 pixels
