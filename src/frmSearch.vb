@@ -217,20 +217,21 @@ Public Class frmSearch
 
       lblNotice.Text = dbReadControlField("Notice").Replace("||", vbNewLine)
 
-      ' A failed search keeps the previous configs; only a result still Nothing ends the load.
+      ' A failed search shows its error and ends the load; a result still Nothing also ends it.
       Try
          configs = dbConfigSearch(tCust.Tag, tSearch.Text, cmbLoc.Text, cmbProd.Text, Status_toStatus(cmbStat.Text))
       Catch ex As Exception
+         MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+         Exit Sub
       End Try
 
       If configs Is Nothing Then Exit Sub
 
-      ' UBound gives the last row index, one less than the row count: 501 rows give 500 and skip
-      ' the prompt.
+      ' UBound gives the last row index, one less than the row count, so the count is size + 1.
       Dim size As Integer = UBound(configs)
       Dim itmlist As New List(Of ListViewItem)
-      If size > 500 Then
-         Dim mb As MsgBoxResult = MsgBox($"This query contains {size} records{vbNewLine}Do You want to load these results?", MsgBoxStyle.YesNo, "Large Query")
+      If size + 1 > 500 Then
+         Dim mb As MsgBoxResult = MsgBox($"This query contains {size + 1} records{vbNewLine}Do You want to load these results?", MsgBoxStyle.YesNo, "Large Query")
          If mb = MsgBoxResult.No Then Exit Sub
       End If
 
@@ -364,7 +365,7 @@ Public Class frmSearch
    End Sub
    Private hit As ListViewHitTestInfo
    Private lastCol As Integer = 0
-   Private asc As Integer = 1
+   Private asc As Integer = -1
 
    Private Sub listView1_ColumnClick(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles LV1.ColumnClick
       Call sortColumn(e.Column, True)
