@@ -97,7 +97,9 @@ Public Class frmSystem_Users
         Try
             user = dbUsers()
         Catch ex As Exception
-
+            MsgBox("Unable to load users: " & ex.Message)
+            UserList.Clear() : lvUser.Items.Clear()
+            Exit Sub
         End Try
         UserList.Clear()
         For i = 0 To UBound(user, 1)
@@ -477,6 +479,7 @@ Public Class frmSystem_Users
                 '   add to database
                 '
                 newPassword = dbAddUser(txtUserID.Text, txtFullName.Text, Role_toUserRole(cmbUserRole.Text), _Left(cmbLocation.Text, 2), txtEmail.Text, txtCustomer.Text)
+                newPasswordUser = txtUserID.Text
                 ' The new user's numeric ID is read back into txtUserID.Tag before informNewUser
                 ' runs, since that may attach a badge built from the ID.
                 Dim user() As String = dbValidUserID(txtUserID.Text)
@@ -524,6 +527,10 @@ Public Class frmSystem_Users
     ''' it.
     ''' </summary>
     Private newPassword As String
+    ''' <summary>
+    ''' Login ID of the user that newPassword was set for.
+    ''' </summary>
+    Private newPasswordUser As String
     Private Function QE_InstallLink() As String
         Return "<p>Link to <a href=""http://setup.example/setup.exe"">" &
                 "Install PRINEMEX Creator</a><br>" &
@@ -547,11 +554,11 @@ Public Class frmSystem_Users
         msg &= "LoginID: " & System.Net.WebUtility.HtmlEncode(txtUserID.Text) & "<br>"
         msg &= "Assigned role: " & cmbUserRole.Text & "<br>"
         msg += "Assigned branch: " & cmbLocation.SelectedItem & "<br>"
-        If txtCustomer.Text = "" Then
-            msg &= "Access to all customers "
+        If RoleIsDisabled(cmbUserRole.Text) Then
+            msg &= "All Access Disabled "
         Else
-            If RoleIsDisabled(cmbUserRole.Text) Then
-                msg &= "All Access Disabled "
+            If txtCustomer.Text = "" Then
+                msg &= "Access to all customers "
             Else
                 msg &= "Access to customer account: " + System.Net.WebUtility.HtmlEncode(dbCustomerName(txtCustomer.Text))
             End If
@@ -573,11 +580,11 @@ Public Class frmSystem_Users
         msg &= "LoginID: " & System.Net.WebUtility.HtmlEncode(txtUserID.Text) & "<br>"
         msg &= "Password: " & System.Net.WebUtility.HtmlEncode(newPassword) & "<br>"
         msg &= "Assigned role: " & cmbUserRole.Text & "<br>"
-        If txtCustomer.Text = "" Then
-            msg &= "Access to all customers <br>"
+        If RoleIsDisabled(cmbUserRole.Text) Then
+            msg &= "Access to customer account: " & "None <br>"
         Else
-            If RoleIsDisabled(cmbUserRole.Text) Then
-                msg &= "Access to customer account: " & "None <br>"
+            If txtCustomer.Text = "" Then
+                msg &= "Access to all customers <br>"
             Else
                 msg &= "Access to customer account: " + System.Net.WebUtility.HtmlEncode(dbCustomerName(txtCustomer.Text)) & "<br>"
             End If
@@ -595,7 +602,10 @@ Public Class frmSystem_Users
 
     Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
         If MsgBox("Reset Password?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            newPassword = InputBox("Set users password", "Password Reset", RandomPassword)
+            Dim enteredPassword As String = InputBox("Set users password", "Password Reset", RandomPassword)
+            If enteredPassword = "" Then Exit Sub
+            newPassword = enteredPassword
+            newPasswordUser = txtUserID.Text
             dbUpdateUserPasshash(txtUserID.Text, newPassword)
             If MsgBox("Notify User?", MsgBoxStyle.YesNo, "Send Notification") = MsgBoxResult.Yes Then informPasswordReset()
             ' Allows one reset per opened user, and fillForm enables the button again.
@@ -616,7 +626,7 @@ Public Class frmSystem_Users
     ''' resends this mail.
     ''' </summary>
     Private Sub userID_Label_DoubleClick(sender As Object, e As EventArgs) Handles lblUserID.DoubleClick, txtUserID.DoubleClick
-        If txtUserID.Text <> "" Then informNewUser()
+        If txtUserID.Text <> "" AndAlso Not txtUserID.Enabled AndAlso txtUserID.Text = newPasswordUser Then informNewUser()
     End Sub
 
     Private Function AccessDetail() As String
