@@ -163,9 +163,8 @@ Public Class frmTransLog
 
         Dim Records As New List(Of ListViewItem)
         For Each li In LoadList
-            ' This is a substring match, so choosing an item also shows any item whose text
-            ' contains it.
-            If li.SubItems(idx).Text.Contains(Value.Trim) Then Records.Add(li)
+            ' This is an exact match, so choosing an item shows only rows for that item.
+            If li.SubItems(idx).Text.Trim = Value.Trim Then Records.Add(li)
         Next
         LoadList = Records
     End Sub
