@@ -56,6 +56,7 @@ Public Class frmWIP_Build_WO
             loadData()
         Else
             applyFilter(txtFilter.Text)
+            colorformat()
             Panel1.Visible = False
         End If
     End Sub
@@ -151,10 +152,9 @@ Public Class frmWIP_Build_WO
         Return If(CDate(mItem.SubItems(col.due).Text) < Today, -1, 0)
     End Function
     Private Sub setLV_row_Height(ByRef lv As ListView, ht As Integer)
-        Using imgList As New ImageList
-            imgList.ImageSize = New Size(1, ht)
-            lv.SmallImageList = imgList
-        End Using
+        Dim imgList As New ImageList
+        imgList.ImageSize = New Size(1, ht)
+        lv.SmallImageList = imgList
     End Sub
 
     ''' <summary>
@@ -272,7 +272,7 @@ Public Class frmWIP_Build_WO
                         ' Close quantity is the original quantity plus the extra. For example, 10
                         ' + 3 = 13.
                         Dim additionalWo = voriginalQty + vAdditional
-                        dblogTransaction(500, itmName, "B", loc, loc, bdid, woId, voriginalQty, "W", 0, vBuildQty, "", "")
+                        dblogTransaction(500, itmName, "B", loc, loc, bdid, woId, voriginalQty, "W", 0, vAdditional, "", "")
                         dbCloseTransaction(woId, additionalWo)
                         dbUpdateTransaction(woNsId, "", vAdditional, String.Format("Was:{0}", voriginalQty))
                     End If
@@ -439,7 +439,9 @@ Public Class frmWIP_Build_WO
     Private Sub mnuCopyCell_Click(sender As Object, e As EventArgs) Handles mnuCopyCell.Click
         If hit.SubItem Is Nothing Then Exit Sub
 
-        Clipboard.SetText(String.Format("{0}", hit.SubItem.Text.Trim))
+        Dim cellText As String = String.Format("{0}", hit.SubItem.Text.Trim)
+        If cellText = "" Then Exit Sub
+        Clipboard.SetText(cellText)
     End Sub
 
 End Class
