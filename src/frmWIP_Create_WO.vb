@@ -94,8 +94,8 @@ Public Class frmWIP_Create_WO
                 Else
                     LV.SubItems.Add("")
                 End If
-                ' loadData splits this on commas and reads id, part, description in this order.
-                LV.Tag = String.Format("{0},{1},{2}", AssyBal(row, lvl, 0), AssyBal(row, lvl, 1), AssyBal(row, lvl, 2))
+                ' loadData reads id, part, description from this array in this order.
+                LV.Tag = New String() {AssyBal(row, lvl, 0), AssyBal(row, lvl, 1), AssyBal(row, lvl, 2)}
                 ' The location column keeps only the first two characters, for example "01" from
                 ' "01-Sarasota".
                 LV.SubItems.Add(_Left(AssyBal(row, lvl, 3), 2))
@@ -112,6 +112,7 @@ Public Class frmWIP_Create_WO
     End Sub
     Private Sub txtFilter_TextChanged(sender As Object, e As EventArgs) Handles txtFilter.TextChanged
         applyFilter(txtFilter.Text)
+        colorformat()
         pnlCreate.Visible = False
     End Sub
     ''' <summary>
@@ -162,10 +163,9 @@ Public Class frmWIP_Create_WO
     ''' A 1-pixel-wide image list sets the row height.
     ''' </summary>
     Private Sub setLV_row_Height(ByRef lv As ListView, ByVal ht As Integer)
-        Using img As New ImageList
-            img.ImageSize = New Drawing.Size(1, ht)
-            lv.SmallImageList = img
-        End Using
+        Dim img As New ImageList
+        img.ImageSize = New Drawing.Size(1, ht)
+        lv.SmallImageList = img
     End Sub
 
     Private Sub LV2_MouseDown(sender As Object, e As MouseEventArgs) Handles lv1.MouseDown
@@ -192,7 +192,7 @@ Public Class frmWIP_Create_WO
         ' A click away from any item leaves SubItem Nothing.
         If hit.SubItem Is Nothing Then Exit Sub
 
-        Dim mData() As String = Split(hit.Item.Tag, ",")
+        Dim mData() As String = CType(hit.Item.Tag, String())
         'load headers
         lblNSID.Text = mData(0)
         lblPart.Text = mData(1)
@@ -296,6 +296,7 @@ Public Class frmWIP_Create_WO
 
     Private Sub mnuCopyCell_Click(sender As Object, e As EventArgs) Handles mnuCopyCell.Click
         If hit.SubItem Is Nothing Then Exit Sub
+        If hit.SubItem.Text.Trim = "" Then Exit Sub
         Clipboard.SetText(String.Format("{0}", hit.SubItem.Text.Trim))
     End Sub
 
