@@ -128,6 +128,9 @@ Public Class frmWIP_Main
 
         'the following line will print the text in your tab
         g.DrawString(_TabPage.Text, font, brush, _TabHeader, format)
+        brush.Dispose()
+        format.Dispose()
+        If font IsNot _TabControl.Font Then font.Dispose()
 
     End Sub
 
