@@ -65,8 +65,7 @@ Public Class frmWIP_Transfer
                     myLV1.SubItems.Add("")
                 End If
                 ' The Tag keeps id, part and description on every row, so any row can be opened.
-                ' Split on commas, the description keeps only its text before the first comma.
-                myLV1.Tag = String.Format("{0},{1},{2}", AssyBal(R, m, 0), AssyBal(R, m, 1), AssyBal(R, m, 2))
+                myLV1.Tag = New String() {AssyBal(R, m, 0), AssyBal(R, m, 1), AssyBal(R, m, 2)}
                 myLV1.SubItems.Add(_Left(AssyBal(R, m, 3), 2))
                 myLV1.SubItems.Add(AssyBal(R, m, 4))
                 myLV1.SubItems.Add(AssyBal(R, m, 5))
@@ -95,11 +94,10 @@ Public Class frmWIP_Transfer
     End Sub
 
     Private Sub setLV_row_Height(ByRef lv As ListView, ByVal ht As Integer)
-        Using myImageList As New ImageList()
-            ' Row height comes from the image height, e.g. 25 px, at 1 px wide.
-            myImageList.ImageSize = New Size(1, ht)
-            lv.SmallImageList = myImageList
-        End Using
+        Dim myImageList As New ImageList()
+        ' Row height comes from the image height, e.g. 25 px, at 1 px wide.
+        myImageList.ImageSize = New Size(1, ht)
+        lv.SmallImageList = myImageList
     End Sub
     Private Sub LV2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lv1.MouseDown
         If e.Button = MouseButtons.Right Then
@@ -120,7 +118,7 @@ Public Class frmWIP_Transfer
     Private Sub loadData()
         ' SubItem is Nothing when the click misses every cell.
         If hit.SubItem Is Nothing Then Exit Sub
-        Dim ee As String() = Split(hit.Item.Tag, ",")
+        Dim ee As String() = CType(hit.Item.Tag, String())
         lblNSID.Text = ee(0) 'ns.itemid
         lblPart.Text = ee(1) 'ns.item
         'everything else
@@ -184,6 +182,9 @@ Public Class frmWIP_Transfer
         If dbl(txtQty.Text) <= 0 Then _
             MsgBox("Enter Quantity Greater than Zero") : Return
 
+        If dbl(txtQty.Text) <> Math.Truncate(dbl(txtQty.Text)) Then _
+            MsgBox("Enter a Whole Quantity") : Return
+
         If dbl(txtQty.Text) > dbl(lblOH.Text) Then _
             MsgBox("Enter Quantity Less than On-Hand") : Return
 
@@ -221,6 +222,7 @@ Public Class frmWIP_Transfer
     End Sub
     Private Sub mnuCopyCell_Click(sender As Object, e As EventArgs) Handles mnuCopyCell.Click
         If hit.SubItem Is Nothing Then Exit Sub
+        If hit.SubItem.Text.Trim = "" Then Exit Sub
         Clipboard.SetText(String.Format("{0}", hit.SubItem.Text.Trim))
     End Sub
 End Class
