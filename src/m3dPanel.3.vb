@@ -389,10 +389,10 @@ Partial Public Module m3dPanel
                     ' keep Z 0.
                     Dim DIA = tbar.mHoleSize * 15
                     Dim DIAH As Single = DIA * 0.707
-                    ' Centre of the hole: panel right edge, less TFedge and DIA, plus WJ. Example:
-                    ' edge 1000, TFedge 100, WJ 20, DIA 15 puts the centre at 905. The other two
-                    ' branches subtract WJ instead.
-                    nx1 -= TFedge - WJ + DIA
+                    ' Centre of the hole: panel right edge, less TFedge, WJ and DIA. Example:
+                    ' edge 1000, TFedge 100, WJ 20, DIA 15 puts the centre at 865. The other two
+                    ' branches subtract WJ as well.
+                    nx1 -= TFedge + WJ + DIA
                     .X(0) = nx1 + 0
                     .Y(0) = ny1 - DIA
                     .X(1) = nx1 + DIAH
