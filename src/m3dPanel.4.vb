@@ -356,7 +356,6 @@ nextHardware:
         With ipanel
             For i As Integer = 0 To UBound(.mHinges)
                 offset = .mHinges(i).mHingeOffset * mScale
-                offset = 2.5 * 16
                 For index = 0 To 1
                     Dim a As Integer = createBlock(ishower)
                     If .mHinges(i).mOffsetFrom = PanelEdges.TopEdge Then
@@ -364,7 +363,7 @@ nextHardware:
                         ' 3 units below thispos.
                         Y2 = .thispos.Y + sc(.pHeight) + 3 - pivH
                         If .pType = panelTypes.Door1 Then setPivotPoints(ishower.block(a), .thispos.X - sc(.pWidth) + offset, Y2, .tAngle, LeftRight.pL, index)
-                        If .pType = panelTypes.Door2 Then setPivotPoints(ishower.block(a), .thispos.X + sc(.pWidth) + offset, Y2, .tAngle, LeftRight.pr, index)
+                        If .pType = panelTypes.Door2 Then setPivotPoints(ishower.block(a), .thispos.X + sc(.pWidth) - offset, Y2, .tAngle, LeftRight.pr, index)
                         ' Either the hinge edge or the panel location is enough to place this
                         ' pivot. Door1 panels skip this left-side placement and Door2 panels skip
                         ' the right-side one below.
