@@ -174,11 +174,11 @@ Partial Public Module m3dPanel
 
         block.X(2) = xstart - (angleX(wd, angle) * UD) + IIf(Math.Abs(angle) = 90, xt, 0)
         block.Y(2) = ystart - yt
-        block.Z(2) = angleZ(yt, angle) + xt
+        block.Z(2) = angleZ(wd, angle) + xt
 
         block.X(3) = xstart - (angleX(wd, angle) * UD) + IIf(Math.Abs(angle) = 90, xt, 0)
         block.Y(3) = ystart
-        block.Z(3) = angleZ(yt, angle) + xt
+        block.Z(3) = angleZ(wd, angle) + xt
     End Sub
     ''' <summary>
     ''' w is negated for pL and then multiplied by LR again in X.
