@@ -20,9 +20,10 @@ Partial Public Module m3dPanel
     Public Function getCameraAngle() As String
         Dim mValue As String = ""
         With Camera
-            ' The values are joined with the current culture's number format, so with a comma
-            ' decimal separator the commas no longer split cleanly into six values.
-            mValue = .X & "," & .Y & "," & .Z & "," & .rx & "," & .ry & "," & .rz
+            ' The values are joined with the invariant number format, so the commas always split
+            ' cleanly into six values.
+            Dim inv As System.Globalization.CultureInfo = System.Globalization.CultureInfo.InvariantCulture
+            mValue = Convert.ToString(.X, inv) & "," & Convert.ToString(.Y, inv) & "," & Convert.ToString(.Z, inv) & "," & Convert.ToString(.rx, inv) & "," & Convert.ToString(.ry, inv) & "," & Convert.ToString(.rz, inv)
         End With
 
         Return mValue
