@@ -28,7 +28,7 @@ Module mAtlanticGlassCalc
 
     Sub SetAtlanticGlassObject(mp As glsLite, d As PanelDims)
         mp.bmp = My.Resources.QEwatermark
-        Dim grf As Graphics = Graphics.FromImage(mp.bmp)
+        Using grf As Graphics = Graphics.FromImage(mp.bmp)
         ' The door check comes before location, so a door panel is drawn as a door whatever its
         ' location. A non-door panel that is neither left nor right gets the bitmap but no panel.
         If isDoorPanel(d.pType) Then
@@ -38,6 +38,7 @@ Module mAtlanticGlassCalc
         ElseIf d.pLocation = iLoc.iRight Then
             SetRightObject(grf, mp, d)
         End If
+        End Using
     End Sub
 
     '=================================
