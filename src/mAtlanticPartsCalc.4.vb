@@ -41,13 +41,13 @@ Partial Module mAtlanticPartsCalc
                     Dim comments As String = " **Rip For " & Frac(Math.Abs(dblVOutage(DoorPanel.plumbRW))) & """ R wall outage" & FullRipInstruction(DoorPanel.plumbRW)
                     addBOMitem(Hardware, E_CHP() + colorSuffixAtl(False), toFT2(fullJambHeightDeduct(DoorPanel.pHeight2)), 0, comments, text, True, "", "")
                 ElseIf AtlAngleWallR = AtlAngleWallOpts.custRip Then
-                    Dim text As String = "- " & Frac(fullJambHeightDeduct(DoorPanel.pHeight))
-                    addBOMitem(Hardware, E_CHP() & colorSuffixAtl(False), toFT2(fullJambHeightDeduct(DoorPanel.pHeight)), 0, "", text, True, "", "")
+                    Dim text As String = "- " & Frac(fullJambHeightDeduct(DoorPanel.pHeight2))
+                    addBOMitem(Hardware, E_CHP() & colorSuffixAtl(False), toFT2(fullJambHeightDeduct(DoorPanel.pHeight2)), 0, "", text, True, "", "")
                 ElseIf AtlAngleWallR = AtlAngleWallOpts.rip45 Or AtlAngleWallR = AtlAngleWallOpts.rip22 Then
-                    Dim text As String = "- " & Frac(fullJambHeightDeduct(DoorPanel.pHeight))
+                    Dim text As String = "- " & Frac(fullJambHeightDeduct(DoorPanel.pHeight2))
                     hasRip = True
                     Dim comments As String = " **Rip " & HPost_Miter(AtlAngleWallR) & " R Angle Wall"
-                    addBOMitem(Hardware, E_CHP() & colorSuffixAtl(False), toFT2(fullJambHeightDeduct(DoorPanel.pHeight)), 0, comments, text, True, "", "")
+                    addBOMitem(Hardware, E_CHP() & colorSuffixAtl(False), toFT2(fullJambHeightDeduct(DoorPanel.pHeight2)), 0, comments, text, True, "", "")
                 Else
                     _W_Jamb.Add(itm(fullJambHeightDeduct(DoorPanel.pHeight2), "", "", ""))
                 End If
