@@ -22,8 +22,7 @@ Partial Module mAtlanticPartsCalc
         Dim m As cutInfo
         Dim p = UBound(LeftPanel)
         For i As Integer = 0 To p
-            ' None stops only the left run. The right run below is still processed.
-            If AtlBaseOptL = AtlBaseOpts.None Then Exit For
+            ' None cuts no threshold on the left run, but its setting blocks are still counted.
             If LeftPanel(i) Is Nothing Then Continue For
             Dim l = LeftPanel(i)
 
@@ -33,7 +32,9 @@ Partial Module mAtlanticPartsCalc
             If l.pName = "Angled Wall - Return" Then Continue For
 
 
-            If isFullheightPanel(l.pType) And AtlCurbOpt Then
+            If AtlBaseOptL = AtlBaseOpts.None Then
+                ' No threshold for this side; setting blocks are counted after this block.
+            ElseIf isFullheightPanel(l.pType) And AtlCurbOpt Then
 
                 Dim x As Double = l.pWidth
                 ' When trapped is set, the deduction is one less than Decm(trappedDed).
@@ -84,14 +85,15 @@ Partial Module mAtlanticPartsCalc
 
         p = UBound(RightPanel)
         For i As Integer = 0 To p
-            ' Return, not Exit For, so a None right side ends the whole routine.
-            If AtlBaseOptR = AtlBaseOpts.None Then Return
+            ' None cuts no threshold on the right run, but its setting blocks are still counted.
             If RightPanel(i) Is Nothing Then Continue For
             Dim r = RightPanel(i)
 
             If r.pName = "Angled Wall - Return" Then Continue For
 
-            If isFullheightPanel(r.pType) And AtlCurbOpt Then
+            If AtlBaseOptR = AtlBaseOpts.None Then
+                ' No threshold for this side; setting blocks are counted after this block.
+            ElseIf isFullheightPanel(r.pType) And AtlCurbOpt Then
 
                 Dim x As Double = r.pWidth
                 If trapped Then x -= Decm(trappedDed) - 1
