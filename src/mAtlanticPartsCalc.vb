@@ -190,7 +190,7 @@ Partial Module mAtlanticPartsCalc
                         addBomItem(Hardware, "M-P-14SJPAN", 1, GridPriceTotal, "", "- " & Frac(jambHeight + SillGap) & " w/bulb seals", True)
                         addBomItem(Hardware, "M-SFLBSW", 2, GridPriceTotal, "", "- insert in Poly Strike", True)
                         addBomItem(Hardware, "E-SFS-132-" & colorSuffixAtl(), toFT2(doorWidth), GridPriceTotal, "", "- " & Frac(doorWidth) & " w/1.5"" mag & bulb seal", True)
-                        addBomItem(Hardware, "M-SFLBS", 1, GridPriceTotal, "- insert in steam snap fill", "", True)
+                        addBomItem(Hardware, "M-SFLBS", 1, GridPriceTotal, "", "- insert in steam snap fill", True)
                         addBomItem(Hardware, "M-SFLM1.5", 1, GridPriceTotal, "", "- insert in steam snap fill", True)
                     End If
                     ' This seal is priced at a fixed 0.3 whatever the width. Only the label
