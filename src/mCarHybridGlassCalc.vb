@@ -33,7 +33,7 @@ Partial Module mCarHybridGlassCalc
    ''' </summary>
    Public Sub SetCarHybridGlassObject(ByVal mp As mShowerUnit.glsLite, ByVal d As m3dPanel.PanelDims)
       mp.bmp = My.Resources.QEwatermark
-      Dim grf As Graphics = Graphics.FromImage(mp.bmp)
+      Using grf As Graphics = Graphics.FromImage(mp.bmp)
       If m3dPanel.isDoorPanel(d.pType) Then
          SetCarHybridDoorObject(grf, mp, d)
       ElseIf d.pLocation = m3dPanel.iLoc.iLeft Then
@@ -41,6 +41,7 @@ Partial Module mCarHybridGlassCalc
       ElseIf d.pLocation = m3dPanel.iLoc.iRight Then
          SetRightObject(grf, mp, d)
       End If
+      End Using
    End Sub
    ''' <summary>
    ''' Hinge data comes first. Without hinges a door hinges on the edge opposite its handle. Any
