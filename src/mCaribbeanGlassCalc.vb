@@ -46,6 +46,7 @@ Partial Module mCaribbeanGlassCalc
         ElseIf d.pLocation = m3dPanel.iLoc.iRight Then
             SetRightObject(grf, mp, d)
         End If
+        grf.Dispose()
 
     End Sub
     ''' <summary>
