@@ -58,7 +58,7 @@ Module mDFX
     Public Function DXF_Panel(points() As PointF) As String
 
         Dim result As String = ""
-        Dim cnt As Integer = points.Length
+        Dim cnt As Integer = UBound(points)
         result += "  0|LWPOLYLINE|"
         result += "  5|" & NextEntityHandle() & "|"
         result += "330|58|"
@@ -200,7 +200,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|  5|"
+        result += " 90|  7|"
         result += " 70|  0|"
         result += " 43|0.0|"
         result += " 10|" & Pt.X + lgVal & "| 20|" & Pt.Y & "|"
@@ -232,7 +232,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|  5|"
+        result += " 90|  7|"
         result += " 70|  0|"
         result += " 43|0.0|"
 
@@ -514,7 +514,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|     7|"
+        result += " 90|     8|"
         result += " 70|     0|"
         result += " 43|0.0|"
 
@@ -557,7 +557,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|     7|"
+        result += " 90|     8|"
         result += " 70|     0|"
         result += " 43|0.0|"
 
@@ -909,7 +909,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|     8|"
+        result += " 90|     6|"
         result += " 70|     0|"
         result += " 43|0.0|"
         result += " 10|" & cnt.X + cutSpan + leadin & "| 20|" & cnt.Y - leadin & "|"
@@ -948,7 +948,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|     8|"
+        result += " 90|     6|"
         result += " 70|     0|"
         result += " 43|0.0|"
         result += " 10|" & cnt.X + cutSpan + leadin & "| 20|" & cnt.Y + leadin & "|"
@@ -987,7 +987,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|     8|"
+        result += " 90|     6|"
         result += " 70|     0|"
         result += " 43|0.0|"
         result += " 10|" & cnt.X - leadin & "| 20|" & cnt.Y + cutSpan + leadin & "|"
@@ -1026,7 +1026,7 @@ Module mDFX
         result += "100|AcDbEntity|"
         result += "  8|Fabrication|"
         result += "100|AcDbPolyline|"
-        result += " 90|     8|"
+        result += " 90|     6|"
         result += " 70|     0|"
         result += " 43|0.0|"
         result += " 10|" & cnt.X + leadin & "| 20|" & cnt.Y + cutSpan + leadin & "|"
