@@ -199,12 +199,15 @@ Partial Module mDataSQL
                             reader.Read()
                             ' Calling GetBytes with a Nothing buffer returns the field length; for
                             ' example, 2048 gives an array indexed 0 to 2047. If there is no row
-                            ' or the column is NULL, the exception is swallowed, fileData stays
-                            ' empty and an empty file is still written below.
+                            ' or the column is NULL, the notice is shown when opening was asked
+                            ' for; otherwise an empty file still replaces any file at the path.
                             fileData = New Byte(CInt(reader.GetBytes(0, 0, Nothing, 0, Integer.MaxValue) - 1)) {}
                             reader.GetBytes(0, 0, fileData, 0, fileData.Length)
                         Catch ex As Exception
-
+                            If Open Then
+                                MsgBox("Defaults not set yet!")
+                                Exit Sub
+                            End If
                         End Try
                     Else
                         Exit Sub
@@ -217,7 +220,7 @@ Partial Module mDataSQL
             fs.Write(fileData, 0, fileData.Length)
         End Using
         Try
-            ' The message appears only when Process.Start throws, for example when no program is
+            ' Here the message appears when Process.Start throws, for example when no program is
             ' associated with the file type.
             If Open Then openLink(PathToNewLocation)
         Catch ex As Exception
