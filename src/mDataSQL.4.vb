@@ -208,8 +208,7 @@ Partial Module mDataSQL
                 cmd.Parameters.AddWithValue("@Name", Name)
 
                 Using reader As SqlDataReader = cmd.ExecuteReader
-                    If Not reader Is Nothing Then
-                        reader.Read()
+                    If reader.Read() AndAlso Not reader.IsDBNull(0) Then
                         ' GetBytes with a Nothing buffer returns the field's total length, so the
                         ' array is sized from it before the second call copies the data. A
                         ' 2048-byte file gives an array indexed 0 to 2047.
@@ -387,12 +386,14 @@ Partial Module mDataSQL
                 bmp = New Bitmap(glassLite.bmp)
                 bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
                 data = ms.ToArray()
+                bmp.Dispose()
             End Using
 
             Using ms As New MemoryStream()
                 bmp = New Bitmap(CutoutDetailImagesHorizontal(glassLite.panel.cutouts))
                 bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
                 dataCut = ms.ToArray()
+                bmp.Dispose()
             End Using
 
             ' BuildDXF must write the file at dxfName before it is read back below. Reordering
@@ -480,7 +481,9 @@ Partial Module mDataSQL
             End Using
 
             Using ms As New MemoryStream(data)
-                Return Bitmap.FromStream(ms)
+                Using img As Image = Bitmap.FromStream(ms)
+                    Return New Bitmap(img)
+                End Using
             End Using
 
         Catch ex As Exception
@@ -518,7 +521,9 @@ Partial Module mDataSQL
             End Using
 
             Using ms As New MemoryStream(data)
-                Return Bitmap.FromStream(ms)
+                Using img As Image = Bitmap.FromStream(ms)
+                    Return New Bitmap(img)
+                End Using
             End Using
 
         Catch ex As Exception
@@ -550,8 +555,7 @@ Partial Module mDataSQL
                 cmd.Parameters.AddWithValue("@Name", Name)
 
                 Using reader As SqlDataReader = cmd.ExecuteReader
-                    If Not reader Is Nothing Then
-                        reader.Read()
+                    If reader.Read() Then
                         bytes = New Byte(reader.GetBytes(0, 0, Nothing, 0, Integer.MaxValue) - 1) {}
                         reader.GetBytes(0, 0, bytes, 0, bytes.Length)
                     Else
