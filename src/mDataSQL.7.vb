@@ -240,8 +240,7 @@ Partial Module mDataSQL
                 cmd.Parameters.AddWithValue("@serial", serial)
 
                 Using rs As SqlDataReader = cmd.ExecuteReader()
-                    If rs IsNot Nothing Then
-                        rs.Read()
+                    If rs IsNot Nothing AndAlso rs.Read() Then
                         res = CLng(rs(0))
                     Else
                         res = 0
