@@ -97,6 +97,7 @@ Partial Module mDataSQL
                             Adp.Fill(dt)
                             LoadArray_R(dt, mArray)
                         Catch ex As Exception
+                            MessageBox.Show(ex.Message)
                         End Try
                     End Using
                 End Using
@@ -188,6 +189,7 @@ Partial Module mDataSQL
                     Con.Open()
                     sqlCmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End Using
         End Using
@@ -381,6 +383,7 @@ Partial Module mDataSQL
         If email = "" Then Return ""
         mQuery = String.Format("SELECT user_name, q2_val FROM tbl_users WHERE lower(email) = '{0}' ", Replace(email.ToLower, "'", "''"))
         ReadQuery_R(mQuery, res)
+        If res Is Nothing OrElse res.Length < 2 OrElse res(1) Is Nothing Then Return ""
         If res(1).ToLower = q2v.ToLower Then
             Return res(0)
         Else
@@ -394,6 +397,7 @@ Partial Module mDataSQL
         If user = "" Then Return False
         mQuery = String.Format("SELECT user_name, q1_val FROM tbl_users WHERE lower(user_name) = '{0}' ", Replace(user.ToLower, "'", "''"))
         ReadQuery(mQuery, res)
+        If res Is Nothing OrElse res.GetLength(0) = 0 OrElse res.GetLength(1) < 2 Then Return False
         If res(0, 1).ToLower = q1v.ToLower Then
             Return True
         Else
