@@ -125,12 +125,12 @@ Module mEuroBypassPartsCalc
                 If Shower.Door(0).pHeight > 72 Then ljamp = "; 0  Polycarbonate L Jambs : EXCLUDE, longer length supplied below"
                 itmDesc = itmDesc & ljamp
                 Dim tbar = "; 2  24"" Single Mount Towel Bar - HA-24SMTB"
-                ' The kit holds two 24" bars. If the sides differ and one side is 24", the kit
+                ' The kit holds two 24" bars. If only one side is 24", the kit
                 ' drops to one. If neither side is 24", it drops to zero. If both sides are 24",
                 ' it keeps two.
-                If euroBTBL <> euroBTBR And (euroBTBL = BP_Tbar.TB24 Or euroBTBL = BP_Tbar.TB24wKN) Then
+                If euroBTBL <> euroBTBR And (euroBTBL = BP_Tbar.TB24 Or euroBTBL = BP_Tbar.TB24wKN) And euroBTBR <> BP_Tbar.TB24 And euroBTBR <> BP_Tbar.TB24wKN Then
                     tbar = "; 1  24"" Single Mount Towel Bar - HA-24SMTB : EXCLUDE 1 TB, option supplied below"
-                ElseIf euroBTBL <> euroBTBR And (euroBTBR = BP_Tbar.TB24 Or euroBTBR = BP_Tbar.TB24wKN) Then
+                ElseIf euroBTBL <> euroBTBR And (euroBTBR = BP_Tbar.TB24 Or euroBTBR = BP_Tbar.TB24wKN) And euroBTBL <> BP_Tbar.TB24 And euroBTBL <> BP_Tbar.TB24wKN Then
                     tbar = "; 1  24"" Single Mount Towel Bar - HA-24SMTB : EXCLUDE 1 TB, option supplied below"
                 ElseIf euroBTBL <> BP_Tbar.TB24 And euroBTBL <> BP_Tbar.TB24wKN And (euroBTBR <> BP_Tbar.TB24 And euroBTBR <> BP_Tbar.TB24wKN) Then
                     tbar = "; 0  24"" Single Mount Towel Bar : EXCLUDE, option supplied below"
