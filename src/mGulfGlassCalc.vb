@@ -29,7 +29,7 @@ Module mGulfGlassCalc
     End Sub
     Public Sub SetGulfGlassObject(ByVal mp As glsLite, d As PanelDims)
         mp.bmp = My.Resources.QEwatermark
-        Dim grf As Drawing.Graphics = Drawing.Graphics.FromImage(mp.bmp)
+        Using grf As Drawing.Graphics = Drawing.Graphics.FromImage(mp.bmp)
         ' Doors are routed first because a door's location is a door value (see HingeLocation
         ' below), not iLeft or iRight. A panel at any other location gets the watermark image but
         ' no panel object.
@@ -42,6 +42,7 @@ Module mGulfGlassCalc
         ElseIf d.pLocation = m3dPanel.iLoc.iRight Then
             SetRightObject(grf, mp, d)
         End If
+        End Using
     End Sub
 
     Public Sub SetGulfDoorObject(grf As Drawing.Graphics, mp As glsLite, d As PanelDims)
