@@ -724,7 +724,8 @@ Module mGulfPartsCalc
                             For STP = 1 To .pStep
                                 j = buttJambHeightDeduct(.pHeight)
                                 If GulDoorOpt = GulDoorOpts.Framed Then
-                                    _BP_Jamb.Add(itm(j))
+                                    addBomItem(Hardware, "E-FSWJ-156-" & colorSuffixGul _
+                                        , toFT2(j), 0, , "- " & Frac(j) & " ")
                                 Else
                                     _IL_Post.Add(itm(j))
                                     instruction = "Use to join 90 Post and one IL Post to form extra step over"
@@ -944,7 +945,7 @@ Module mGulfPartsCalc
                             settingBlock_18 += 2
                             bThold.cutLen += 0.875 'setting angle cut
                             bThold.cutMiterR = "45V"
-                            addVerticalBead(.pSeat2)
+                            addVerticalBead(.pSeat2, 1)
                             _B_Thold.Add(bThold)
 
                         Else
@@ -1013,7 +1014,7 @@ Module mGulfPartsCalc
                             'setting angle cut for inner point of panel
                             bThold.cutLen += 0.875
                             bThold.cutMiterL = "45V"
-                            addVerticalBead(.pSeat2)
+                            addVerticalBead(.pSeat2, 1)
                             _B_Thold.Add(bThold)
 
                         Else
@@ -1611,7 +1612,7 @@ Module mGulfPartsCalc
         If w <= 48 Then wast = "48"
         If w <= 42 Then wast = "42"
         If w <= 38 Then wast = "38"
-        If w <= 30 Then wast = "32"
+        If w <= 32 Then wast = "32"
         If w <= 24 Then wast = "24"
         If w <= 18 Then wast = "18"
         If w <= 12 Then wast = "12"
@@ -1747,7 +1748,7 @@ Module mGulfPartsCalc
         If opt = BP_Tbar.Mitered_6 Then tb = "HA-6MRPBTB"
         If opt = BP_Tbar.Traditional_6 Then tb = "HA-6TPBTB"
 
-        tb = tb & "-" & colorSuffixGul(True)
+        tb = tb & colorSuffixGul(True)
         Return tb
     End Function
 
