@@ -28,7 +28,7 @@ Partial Module mHeavyGlassCalculation
     Public Sub SetGlassObject(ByVal mp As mShowerUnit.glsLite, ByVal d As m3dPanel.PanelDims)
         Dim thisBrush As Brush = Brushes.White
         mp.bmp = New Bitmap(400, 625, System.Drawing.Imaging.PixelFormat.Format32bppRgb)
-        Dim grf As Graphics = Graphics.FromImage(mp.bmp)
+        Using grf As Graphics = Graphics.FromImage(mp.bmp)
         grf.FillRectangle(thisBrush, 0, 0, 400, 625)
         ' A piece that is not a door, transom, left or right panel leaves the bitmap blank, and
         ' mp.panel is not set.
@@ -44,6 +44,7 @@ Partial Module mHeavyGlassCalculation
                 SetRightObject(grf, mp, d)
             End If
         End If
+        End Using
 
     End Sub
     ''' <summary>
