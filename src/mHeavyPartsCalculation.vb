@@ -776,7 +776,7 @@ Module mHeavyPartsCalculation
         Next
         ' For example, with bottom and wall both Hi, 60 inches of bottom plus 70 of wall become
         ' one 130 inch line (10.83). The bottom cuts come first in the instructions.
-        If Wall > 0 AndAlso mHeavy.atWall = mHeavy.atBtm Then
+        If Wall > 0 AndAlso mHeavy.atWall = mHeavy.atBtm AndAlso mHeavy.ChannelFab <> mHeavy.chanFab.StockLength Then
             Wall = Bottm + Wall
             WallInst = BtmInst & ";" & WallInst
         End If
@@ -800,7 +800,7 @@ Module mHeavyPartsCalculation
         Next
         ' Same merge rule as for the wall: if the top style matches the wall style, the wall
         ' length and its instructions are included in the top line.
-        If Top > 0 AndAlso mHeavy.atTop = mHeavy.atWall Then
+        If Top > 0 AndAlso mHeavy.atTop = mHeavy.atWall AndAlso mHeavy.ChannelFab <> mHeavy.chanFab.StockLength Then
             Top = Wall + Top
             TopInst = WallInst & ";" & TopInst
         End If
@@ -838,7 +838,7 @@ Module mHeavyPartsCalculation
             WallInst = WallInst & " - " & mShowerUnit.Frac(channelRW(p).cutLen) & " ( " & miterInstruction(channelRW(p).cutMiterL) & " left - " & miterInstruction(channelRW(p).cutMiterR) & " right " & IIf(mHeavy.atTop = m3dPanel.PanelStyles.Header, "- notch top 5/8 for Header)", ")")
             If p < UBound(channelRW, 1) Then WallInst = WallInst & ";"
         Next
-        If Wall > 0 And mHeavy.atWall = mHeavy.atBtm Then
+        If Wall > 0 And mHeavy.atWall = mHeavy.atBtm AndAlso mHeavy.ChannelFab <> mHeavy.chanFab.StockLength Then
             Wall = Bottm + Wall
             WallInst = BtmInst & ";" & WallInst
         End If
@@ -858,7 +858,7 @@ Module mHeavyPartsCalculation
             TopInst = TopInst & " - " & mShowerUnit.Frac(channelRT(p * -1).cutLen) & " ( " & miterInstruction(channelRT(p * -1).cutMiterL) & " left - " & miterInstruction(channelRT(p * -1).cutMiterR) & " right )"
             If p < 0 Then TopInst = TopInst & ";"
         Next
-        If Top > 0 And mHeavy.atTop = mHeavy.atWall Then
+        If Top > 0 And mHeavy.atTop = mHeavy.atWall AndAlso mHeavy.ChannelFab <> mHeavy.chanFab.StockLength Then
             Top = Wall + Top
             TopInst = WallInst & ";" & TopInst
         End If
@@ -1555,14 +1555,14 @@ Module mHeavyPartsCalculation
             If p.pSeat2 > 0 Then screws = screws + 2
             If p.pRise2 > 0 Then screws = screws + 2
         End If
-        ' Setting blocks are counted whatever the bottom style: 2 per width or seat, plus extra
-        ' for long spans. A seat2 over 24 adds 2 where the others add 1.
+        ' Setting blocks are counted whatever the bottom style: 2 per width or seat, plus 1 for
+        ' each span over 24.
         If p.pWidth > 0 Then settingBlock = settingBlock + 2
         If p.pSeat1 > 0 Then settingBlock = settingBlock + 2
         If p.pSeat2 > 0 Then settingBlock = settingBlock + 2
         If p.pWidth > 24 Then settingBlock = settingBlock + 1
         If p.pSeat1 > 24 Then settingBlock = settingBlock + 1
-        If p.pSeat2 > 24 Then settingBlock = settingBlock + 2
+        If p.pSeat2 > 24 Then settingBlock = settingBlock + 1
 
         ' Top channel takes 2 screws, and 3 when the top width is over 30.
         If mHeavy.atTop = m3dPanel.PanelStyles.Hi Or mHeavy.atTop = m3dPanel.PanelStyles.Low Then
