@@ -73,22 +73,20 @@ Module mNetSuite
 
 #Region " Delete Trn "
     Public Function DeleteTransaction(ByVal serial As String, ByVal NSID As String, ByVal TransType As String, ByVal Note As String, AssyNm As String) As Boolean
-        ' Transfer, work and sales orders are closed or cancelled, not deleted. When that succeeds
-        ' the method returns here; when it returns False, control falls through to the delete
-        ' below.
+        ' Transfer, work and sales orders are closed or cancelled, not deleted. The method returns
+        ' the result of that cancel here.
         If TransType = "T" Then
-            If cancelTransferOrder(serial, NSID, Note, AssyNm) Then Return True
+            Return cancelTransferOrder(serial, NSID, Note, AssyNm)
         ElseIf TransType = "W" Then
-            If cancelWorkOrder(serial, NSID, Note, AssyNm) Then Return True
+            Return cancelWorkOrder(serial, NSID, Note, AssyNm)
         ElseIf TransType = "S" Then
-            If cancelSalesOrder(serial, NSID, Note, AssyNm) Then Return True
+            Return cancelSalesOrder(serial, NSID, Note, AssyNm)
         ElseIf TransType = "A" Then
             ' "A" returns True without any call to NetSuite.
             Return True
         End If
 
-        ' Every code except B and I, including T, W and S after a failed cancel, is deleted as an
-        ' item fulfillment.
+        ' Every remaining code except B and I is deleted as an item fulfillment.
         Dim RecType As com.netsuite.webservices.RecordType = com.netsuite.webservices.RecordType.itemFulfillment
         If TransType = "B" Then RecType = com.netsuite.webservices.RecordType.assemblyBuild
         If TransType = "I" Then RecType = com.netsuite.webservices.RecordType.itemReceipt
@@ -511,17 +509,23 @@ Module mNetSuite
 
     ''' <summary>
     ''' Creates one work order for each assembly transaction row of the serial, using columns 5
-    ''' (nsid), 1 (name), 8 (qty) and 15 (sqft). Any exception ends the loop, and the remaining rows
-    ''' get no work order.
+    ''' (nsid), 1 (name), 8 (qty) and 15 (sqft). An exception on one row is logged and shown, and
+    ''' the loop goes on to the next row.
     ''' </summary>
     Public Sub CreateWorkOrder(ByVal serial As String, ByVal forLoc As String, ByVal toLoc As String, start As String, due As String)
         Try
             Dim assys As String(,) = mDataSQL.dbGetAssemblyTransactions(serial)
             For i As Integer = 0 To UBound(assys)
-                CreateWorkOrder(serial, assys(i, 5), assys(i, 1), assys(i, 8), forLoc, toLoc, start, due, assys(i, 15))
+                Try
+                    CreateWorkOrder(serial, assys(i, 5), assys(i, 1), assys(i, 8), forLoc, toLoc, start, due, assys(i, 15))
+                Catch ex As Exception
+                    mDataSQL.dbLogError(serial, "Create WO", String.Format("{0} {1}", assys(i, 1), ex.Message))
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                End Try
             Next
         Catch ex As Exception
-
+            mDataSQL.dbLogError(serial, "Create WO", ex.Message)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -618,15 +622,22 @@ Module mNetSuite
 
     ''' <summary>
     ''' Creates one transfer order for each assembly transaction row, using the same columns as
-    ''' CreateWorkOrder. Any exception ends the loop.
+    ''' CreateWorkOrder. An exception on one row is logged and shown, and the loop goes on.
     ''' </summary>
     Public Sub CreateTransfer(ByVal serial As String, ByVal forLoc As String, ByVal toLoc As String, due As String)
         Try
             Dim assys As String(,) = mDataSQL.dbGetAssemblyTransactions(serial)
             For i As Integer = 0 To UBound(assys)
-                CreateTransfer(serial, assys(i, 5), assys(i, 1), assys(i, 8), forLoc, toLoc, due, assys(i, 15))
+                Try
+                    CreateTransfer(serial, assys(i, 5), assys(i, 1), assys(i, 8), forLoc, toLoc, due, assys(i, 15))
+                Catch ex As Exception
+                    mDataSQL.dbLogError(serial, "Create TO", String.Format("{0} {1}", assys(i, 1), ex.Message))
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                End Try
             Next
         Catch ex As Exception
+            mDataSQL.dbLogError(serial, "Create TO", ex.Message)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
