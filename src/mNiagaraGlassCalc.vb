@@ -23,6 +23,7 @@ Partial Module mNiagaraGlassCalc
         ElseIf d.pLocation = m3dPanel.iLoc.iRight Then
             SetRightObject(g, mp, d)
         End If
+        g.Dispose()
     End Sub
     Public Sub SetFacePanelObject(ByVal grf As Graphics, ByVal mp As mShowerUnit.glsLite, ByVal d As m3dPanel.PanelDims)
         Dim panel As New cDrawRightPnl
