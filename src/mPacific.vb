@@ -555,8 +555,8 @@ Public Module mPacific
             End If
             For i = 0 To m3dPanel.Shower.pDims.Length - 1
                 ' Each Fixed or Extra panel adds its width less 2. Example: door 30 and a Fixed
-                ' panel of 24 give 30 + 22 = 52. An empty pDims slot raises, and the function
-                ' returns 0.
+                ' panel of 24 give 30 + 22 = 52. An empty pDims slot is skipped.
+                If m3dPanel.Shower.pDims(i) Is Nothing Then Continue For
                 If m3dPanel.Shower.pDims(i).pName = "Fixed" Then width = width + m3dPanel.Shower.pDims(i).pWidth - 2
                 If m3dPanel.Shower.pDims(i).pName = "Extra" Then width = width + m3dPanel.Shower.pDims(i).pWidth - 2
             Next
@@ -2027,7 +2027,7 @@ Public Module mPacific
                 ' Hardware closer than 1.5 to its reference edge is reported. Example: an offset
                 ' of 1.25 is flagged.
                 Dim minEdge As Single = 1.5
-                If set1(f).mHardwareOffset < minEdge Or set1(f).mHardwareOffset - minEdge > lastEdge Then
+                If set1(f).mHardwareOffset < minEdge Or set1(f).mHardwareOffset + minEdge > lastEdge Then
                     e = e & String.Format("! Clamps position too close to edge : {0}({1}) {2}", panelN, i + 1, vbNewLine)
                 End If
             End If
