@@ -88,6 +88,7 @@ Module mPacificGlassCalculation
             SetRightObject(grf, mp, d)
         End If
 
+        grf.Dispose()
     End Sub
     ''' <summary>
     ''' With no hinges, a door takes the edge opposite its handle. A non-door, or a door whose
@@ -971,9 +972,9 @@ Module mPacificGlassCalculation
         If index < UBound(mPacific.RightPanel) And dedOutside Then
 
             ' Corner - Inside Panel Left
-            If rMiter = 0 AndAlso rAngle = 90 AndAlso lCorner = corner.butt Then miterRight -= Overlap(isHalf) * 2
+            If lMiter = 0 AndAlso rAngle = 90 AndAlso lCorner = corner.butt Then miterLeft -= Overlap(isHalf) * 2
             ' Corner - Panel Right to Inside Panel Left
-            If lMiter = 0 AndAlso lAngle = 90 AndAlso rCorner = corner.butt Then miterLeft -= Overlap(isHalf) * 2
+            If rMiter = 0 AndAlso lAngle = 90 AndAlso rCorner = corner.butt Then miterRight -= Overlap(isHalf) * 2
 
         ElseIf index = 2 And dedOutside Then
             ' Corner - Outside Panel
