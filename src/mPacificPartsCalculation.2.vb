@@ -268,7 +268,7 @@ Partial Module mPacificPartsCalculation
                             channelRT(iRT).cutLen += panelTopWidth(RightPanel(p + 1))
                             If nextPanelIsReturn(RightPanel(p + 1)) Then
                                 channelRT(iRT).cutLen += channelMiterAdderH(RightPanel(p + 1), False, True)
-                                channelRT(iRT).cutMiterL = channelMiterCutH(RightPanel(p + 2))
+                                channelRT(iRT).cutMiterR = channelMiterCutH(RightPanel(p + 2))
                             End If
                         End If
                         ' Only a flat first right panel takes a door deduction on its top piece.
@@ -288,7 +288,7 @@ Partial Module mPacificPartsCalculation
                         channelRT(iRT).cutMiterL = channelMiterCutH(RightPanel(p)) 'get pw 60r1
                         If RightPanel(p).lastPanelRight Or p = 2 Then '69r1
                             channelRT(iRT).cutMiterR = 0
-                        Else
+                        ElseIf Not (nextPanelIsFullHeightInline(RightPanel(p)) AndAlso nextPanelIsReturn(RightPanel(p + 1))) Then
                             channelRT(iRT).cutMiterR = channelMiterCutH(RightPanel(p + 1)) '69r1
                         End If
                         If ChannelFab = chanFab.Plus4SqCut Then uChannelPlus4(channelRT(iRT))
