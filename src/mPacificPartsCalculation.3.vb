@@ -238,7 +238,7 @@ Partial Module mPacificPartsCalculation
 
                         ' Here the 2 allowance is added only when the neighbour sharing this piece
                         ' is the outermost panel.
-                        If nextPanelIsInline(LeftPanel(0 - j)) Or nextPanelIsReturn(LeftPanel(0 - j)) Then
+                        If nextPanelIsInline(LeftPanel(0 - j)) Then
                             If LeftPanel(0 - j + 1).lastPanelLeft Then
                                 If HeaderFab = hdrFab.Plus2Mitered Then
                                     thold(redimCount).cutLen += 2
@@ -369,7 +369,7 @@ Partial Module mPacificPartsCalculation
                             thold(redimCount).cutMiterR = tholdMiterCut(RightPanel(j + 1))
                         End If
 
-                        If nextPanelIsInline(RightPanel(j)) Or nextPanelIsReturn(RightPanel(j)) Then
+                        If nextPanelIsInline(RightPanel(j)) Then
                             If RightPanel(j + 1).lastPanelRight Then
                                 If HeaderFab = hdrFab.Plus2Mitered Then
                                     thold(redimCount).cutLen += 2
