@@ -83,7 +83,7 @@ Partial Module mPacificPartsCalculation
         End If
 
         If p.pSeat2 > 24 Then
-            settingBlock += 2
+            settingBlock += 1
         End If
 
         If atTop = m3dPanel.PanelStyles.Hi Or atTop = m3dPanel.PanelStyles.Low Then
