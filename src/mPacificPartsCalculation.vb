@@ -272,7 +272,7 @@ Partial Module mPacificPartsCalculation
                         channelLT(t).cutMiterR = channelMiterCutH(LeftPanel(i))
                         If LeftPanel(i).lastPanelLeft Or i = 2 Then
                             channelLT(t).cutMiterL = 0
-                        Else
+                        ElseIf Not (nextPanelIsFullHeightInline(LeftPanel(i)) AndAlso nextPanelIsReturn(LeftPanel(i + 1))) Then
                             channelLT(t).cutMiterL = channelMiterCutH(LeftPanel(i + 1))
                         End If
                         If ChannelFab = chanFab.Plus4SqCut Then uChannelPlus4(channelLT(t))
