@@ -381,7 +381,7 @@ Module mSalesOrder
         Dim ad = dbCustDefaultAddress(c.nsid)
         ' The street line is compared upper-cased, so the stored copy is expected to be upper
         ' case.
-        If ad(3) <> c.shipTo.addr1.ToUpper Or ad(1) <> c.shipTo.nsID Then
+        If c.shipTo.addr1 IsNot Nothing AndAlso (ad(3) <> c.shipTo.addr1.ToUpper Or ad(1) <> c.shipTo.nsID) Then
             dbUpdateCustomerDefaultAddress(c.nsid, c.shipTo)
         End If
         ' replace blank multipliers with price level
@@ -400,8 +400,10 @@ Module mSalesOrder
         'If credit hold remains "on", follow orig actions on credit hold
         If Not c.inactive AndAlso c.hold <> "_on" AndAlso c.parent <> "" Then
             Dim p As NsCust = GetParent(c.parent)
-            If dbl(p.CRlimit) = 0 And p.hold = "_auto" Then c.hold = "_off"
-            If p.hold = "_on" Then c.hold = "_on"
+            If p IsNot Nothing Then
+                If dbl(p.CRlimit) = 0 And p.hold = "_auto" Then c.hold = "_off"
+                If p.hold = "_on" Then c.hold = "_on"
+            End If
         End If
 
         ' Later checks overwrite msg, so a credit-hold message replaces the inactive message, and
@@ -595,10 +597,11 @@ Module mSalesOrder
     End Function
     ' you can increase token size to 32 bytes to make is more secure
     Private Function ComputeNonce() As String
-        Dim rng As New RNGCryptoServiceProvider()
         ' 20 bytes should be enough
         Dim tokenBuffer As Byte() = New [Byte](19) {}
-        rng.GetBytes(tokenBuffer)
+        Using rng As New RNGCryptoServiceProvider()
+            rng.GetBytes(tokenBuffer)
+        End Using
         ' Only the first 4 of the 20 random bytes are used, giving a decimal number of at most 10
         ' digits.
         Dim nonce As String = Math.Abs(BitConverter.ToInt32(tokenBuffer, 0)).ToString()
