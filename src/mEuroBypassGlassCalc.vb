@@ -44,6 +44,7 @@ Module mEuroBypassGlassCalc
         dw.mEuroHoles.mRightEdge = 3
         dw.mEuroHoles.mTopHole = 7 / 16
         dw.DrawPanel(grf, d.pIndex)
+        grf.Dispose()
         d.glassLite.panel = dw
     End Sub
 
