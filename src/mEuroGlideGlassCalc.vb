@@ -27,6 +27,7 @@ Module mEuroGlideGlassCalc
         ElseIf d.pLocation = iLoc.iLeft Or d.pLocation = iLoc.iRight Then
             mHybridGlassCalc.SetPanelObject(grf, mp, d, d.pLocation = iLoc.iLeft, mPacificGlassCalculation.panelBottomDeduct(), 0)
         End If
+        grf.Dispose()
     End Sub
 
     ''' <summary>
