@@ -36,6 +36,7 @@ Module mHybridGlassCalc
         ElseIf d.pLocation = iLoc.iLeft Or d.pLocation = iLoc.iRight Then
             SetPanelObject(grf, mp, d, d.pLocation = iLoc.iLeft, panelThresholdDeduct(), panelTopDeduct())
         End If
+        grf.Dispose()
     End Sub
 
     ''' <summary>
