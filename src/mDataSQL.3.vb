@@ -287,7 +287,9 @@ Partial Module mDataSQL
             End Using
         End Using
         Using ms As New MemoryStream(Imagedata)
-            Return System.Drawing.Image.FromStream(ms)
+            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                Return New System.Drawing.Bitmap(img)
+            End Using
         End Using
 
     End Function
