@@ -306,12 +306,12 @@ Partial Public Class frmAtlantic
         Cord = Split(xyz, ",")
         my3d()
         wheelP = 0
-        Camera.X = Cord(0)
-        Camera.Y = Cord(1)
-        Camera.Z = Cord(2)
-        Camera.rx = Cord(3)
-        Camera.ry = Cord(4)
-        Camera.rz = Cord(5)
+        Camera.X = Val(Cord(0))
+        Camera.Y = Val(Cord(1))
+        Camera.Z = Val(Cord(2))
+        Camera.rx = Val(Cord(3))
+        Camera.ry = Val(Cord(4))
+        Camera.rz = Val(Cord(5))
         Draw(Shower)
         PB1.Image = Camera.Bmp
     End Sub
