@@ -295,7 +295,7 @@ Partial Public Class frmCarHybrid
     End Sub
     ''' <summary>
     ''' xyz must hold six comma-separated numbers in the order X, Y, Z, rx, ry, rz, e.g.
-    ''' "600,0,4500,0,-0.78,0"; fewer parts or a non-number throws.
+    ''' "600,0,4500,0,-0.78,0"; fewer parts throw.
     ''' </summary>
     Public Sub Set_3D(xyz As String) '(0 Or 1 Or -1 for the 'Side' parameter
         'to set camera postion
@@ -304,12 +304,12 @@ Partial Public Class frmCarHybrid
         ' override it.
         Call my3d()
         wheelP = 0
-        Camera.X = CType(p(0), Single) '600 'left to right (center = 0),  right > 0 left < 0
-        Camera.Y = CType(p(1), Single) '0 'front to back (center = 0) back < 0 front > 0
-        Camera.Z = CType(p(2), Single) '9000 'height
-        Camera.rx = CType(p(3), Single)  '0 'rotation right to left -1 to 1
-        Camera.ry = CType(p(4), Single)  '+- 1 left < 0 right > 0
-        Camera.rz = CType(p(5), Single)  '0
+        Camera.X = Val(p(0)) '600 'left to right (center = 0),  right > 0 left < 0
+        Camera.Y = Val(p(1)) '0 'front to back (center = 0) back < 0 front > 0
+        Camera.Z = Val(p(2)) '9000 'height
+        Camera.rx = Val(p(3))  '0 'rotation right to left -1 to 1
+        Camera.ry = Val(p(4))  '+- 1 left < 0 right > 0
+        Camera.rz = Val(p(5))  '0
         ' Only Set_3D puts the bitmap into PB1.Image.
         m3dShower.Draw(Shower)
         PB1.Image = Camera.Bmp
