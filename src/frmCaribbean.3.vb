@@ -343,12 +343,12 @@ Partial Class frmCaribbean
         wheelP = 0
         ' These are applied after my3d so the stored view replaces the camera the rebuild drew
         ' with.
-        Camera.X = CSng(vals(0))
-        Camera.Y = CSng(vals(1))
-        Camera.Z = CSng(vals(2))
-        Camera.rx = CSng(vals(3))
-        Camera.ry = CSng(vals(4))
-        Camera.rz = CSng(vals(5))
+        Camera.X = Val(vals(0))
+        Camera.Y = Val(vals(1))
+        Camera.Z = Val(vals(2))
+        Camera.rx = Val(vals(3))
+        Camera.ry = Val(vals(4))
+        Camera.rz = Val(vals(5))
         Draw(Shower)
         PB1.Image = Camera.Bmp
 
