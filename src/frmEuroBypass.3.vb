@@ -190,12 +190,12 @@ Partial Public Class frmEuroBypass
         ' so they are not overwritten.
         my3d()
         wheelP = 0
-        m3dPanel.Camera.X = Coord(0)
-        m3dPanel.Camera.Y = Coord(1)
-        m3dPanel.Camera.Z = Coord(2)
-        m3dPanel.Camera.rx = Coord(3)
-        m3dPanel.Camera.ry = Coord(4)
-        m3dPanel.Camera.rz = Coord(5)
+        m3dPanel.Camera.X = Val(Coord(0))
+        m3dPanel.Camera.Y = Val(Coord(1))
+        m3dPanel.Camera.Z = Val(Coord(2))
+        m3dPanel.Camera.rx = Val(Coord(3))
+        m3dPanel.Camera.ry = Val(Coord(4))
+        m3dPanel.Camera.rz = Val(Coord(5))
         m3dShower.Draw(m3dPanel.Shower)
         PB1.Image = m3dPanel.Camera.Bmp
 
