@@ -378,12 +378,12 @@ Partial Public Class frmEuroGlide
         Dim Coord() = Split(xyz, ",")
         my3d()
         wheelP = 0
-        Camera.X = Coord(0)
-        Camera.Y = Coord(1)
-        Camera.Z = Coord(2)
-        Camera.rx = Coord(3)
-        Camera.ry = Coord(4)
-        Camera.rz = Coord(5)
+        Camera.X = Val(Coord(0))
+        Camera.Y = Val(Coord(1))
+        Camera.Z = Val(Coord(2))
+        Camera.rx = Val(Coord(3))
+        Camera.ry = Val(Coord(4))
+        Camera.rz = Val(Coord(5))
         m3dShower.Draw(Shower)
         PB1.Image = Camera.Bmp
     End Sub
