@@ -403,17 +403,16 @@ Partial Public Class frmGulf
 
     Public Sub Set_3D(ByVal xyz As String)
         ' xyz must hold six comma-separated values: X, Y, Z, rx, ry, rz. Fewer than six throws
-        ' after the model has already been rebuilt. CSng uses the current culture, so the values
-        ' must not use a decimal comma.
+        ' after the model has already been rebuilt.
         Dim p() As String = Split(xyz, ",")
         my3d()
         wheelP = 0
-        m3dPanel.Camera.X = CSng(p(0))
-        m3dPanel.Camera.Y = CSng(p(1))
-        m3dPanel.Camera.Z = CSng(p(2))
-        m3dPanel.Camera.rx = CSng(p(3))
-        m3dPanel.Camera.ry = CSng(p(4))
-        m3dPanel.Camera.rz = CSng(p(5))
+        m3dPanel.Camera.X = Val(p(0))
+        m3dPanel.Camera.Y = Val(p(1))
+        m3dPanel.Camera.Z = Val(p(2))
+        m3dPanel.Camera.rx = Val(p(3))
+        m3dPanel.Camera.ry = Val(p(4))
+        m3dPanel.Camera.rz = Val(p(5))
         m3dShower.Draw(m3dPanel.Shower)
         PB1.Image = m3dPanel.Camera.Bmp
     End Sub
