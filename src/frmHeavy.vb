@@ -892,12 +892,12 @@ Partial Public Class frmHeavy
         If xyz = "" Then Exit Sub
         Dim p() As String = Split(xyz, ",")
         draw3d()
-        Camera.X = p(0)
-        Camera.Y = p(1)
-        Camera.Z = p(2)
-        Camera.rx = p(3)
-        Camera.ry = p(4)
-        Camera.rz = p(5)
+        Camera.X = Val(p(0))
+        Camera.Y = Val(p(1))
+        Camera.Z = Val(p(2))
+        Camera.rx = Val(p(3))
+        Camera.ry = Val(p(4))
+        Camera.rz = Val(p(5))
         Draw(Shower)
         PB1.Image = Camera.Bmp
     End Sub
