@@ -295,12 +295,12 @@ Partial Public Class frmHybrid
         my3d()
         wheelP = 0
         With Camera
-            .X = v(0)
-            .Y = v(1)
-            .Z = v(2)
-            .rx = v(3)
-            .ry = v(4)
-            .rz = v(5)
+            .X = Val(v(0))
+            .Y = Val(v(1))
+            .Z = Val(v(2))
+            .rx = Val(v(3))
+            .ry = Val(v(4))
+            .rz = Val(v(5))
         End With
         Draw(Shower)
         PB1.Image = Camera.Bmp
