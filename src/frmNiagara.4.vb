@@ -242,18 +242,18 @@ Partial Public Class frmNiagara
     End Sub
     ''' <summary>
     ''' xyz must hold at least six comma-separated numbers in the order X, Y, Z, rx, ry, rz. Fewer
-    ''' throw an index error, and CSng reads them with the current culture.
+    ''' throw an index error.
     ''' </summary>
     Public Sub Set_3D(xyz As String)
         Dim s() As String = Split(xyz, ",")
         my3d()
         wheelP = 0
-        m3dPanel.Camera.X = CSng(s(0))
-        m3dPanel.Camera.Y = CSng(s(1))
-        m3dPanel.Camera.Z = CSng(s(2))
-        m3dPanel.Camera.rx = CSng(s(3))
-        m3dPanel.Camera.ry = CSng(s(4))
-        m3dPanel.Camera.rz = CSng(s(5))
+        m3dPanel.Camera.X = Val(s(0))
+        m3dPanel.Camera.Y = Val(s(1))
+        m3dPanel.Camera.Z = Val(s(2))
+        m3dPanel.Camera.rx = Val(s(3))
+        m3dPanel.Camera.ry = Val(s(4))
+        m3dPanel.Camera.rz = Val(s(5))
         Draw(Shower)
         PB1.Image = m3dPanel.Camera.Bmp
         Exit Sub
