@@ -449,12 +449,12 @@ Partial Public Class frmPacific
         my3d()
         wheelP = 0
 
-        Camera.X = p(0)
-        Camera.Y = p(1)
-        Camera.Z = p(2)
-        Camera.rx = p(3)
-        Camera.ry = p(4)
-        Camera.rz = p(5)
+        Camera.X = Val(p(0))
+        Camera.Y = Val(p(1))
+        Camera.Z = Val(p(2))
+        Camera.rx = Val(p(3))
+        Camera.ry = Val(p(4))
+        Camera.rz = Val(p(5))
 
 
         Draw(Shower)
