@@ -87,6 +87,7 @@ Public Class cDrawLeftDbl
             grf.DrawLine(pen1, frm(6), frm(7))
             grf.DrawLine(pen1, frm(7), frm(8))
         End If
+        pen1.Dispose()
     End Sub
 
 
@@ -176,6 +177,7 @@ Public Class cDrawLeftDbl
             Dim ptRad As New Point(300 - (rad / 8), 100 + (rad / 8))
             DrawTextRight(grf, ptRad, "R" & Radius, True, Nothing)
         End If
+        pen2.Dispose()
     End Sub
 
     Private Sub drawMiterVert(ByRef grf As Graphics)
@@ -243,8 +245,8 @@ Public Class cDrawLeftDbl
     End Function
 
     Public Sub drawDimensions(ByRef grf As Graphics)
-        len(1) = New Point(100 + xShift(1), 60)
-        len(2) = New Point(300 + xShift(2), 60)
+        len(1) = New Point(100 + xShift(2), 60)
+        len(2) = New Point(300 + xShift(1), 60)
         len(3) = New Point(20, 100)
         len(4) = New Point(20, 350)
         len(5) = New Point(20, 350)
@@ -276,6 +278,7 @@ Public Class cDrawLeftDbl
             DrawTextCentered(grf, 370, 325, axisR, False, myFont, red)
             DrawTextCentered(grf, 200, 580, axisB, False, myFont, red)
             DrawTextCentered(grf, 30, 325, axisL, False, myFont, red)
+            myFont.Dispose()
         End If
     End Sub
 
@@ -355,6 +358,8 @@ Public Class cDrawLeftDbl
                 grf.DrawLine(pen1, pt1, pt2)
             End If
         End If
+        pen1.Dispose()
+        pen2.Dispose()
     End Sub
 
     Private Sub drawPanelHinges(ByRef grf As Graphics)
@@ -443,9 +448,9 @@ Public Class cDrawLeftDbl
 
     Public ReadOnly Property glassSqFoot() As Single
         Get
-            ' Rounded top width times rounded PanelHeight, over 144, with a floor of 3 sq ft. For
+            ' Rounded longer width times rounded longer height, over 144, with a floor of 3 sq ft. For
             ' example, rounded sizes 38 and 72 give 2736/144 = 19. This also overwrites glassSqFt.
-            glassSqFt = (RoundUpEven(topWidth()) * RoundUpEven(PanelHeight)) / 144
+            glassSqFt = (RoundUpEven(maxWidth()) * RoundUpEven(maxHeight())) / 144
             If glassSqFt < 3 Then glassSqFt = 3
             Return Math.Round(glassSqFt, 2)
         End Get
@@ -457,10 +462,10 @@ Public Class cDrawLeftDbl
             ' Any nonzero miter counts here, whatever its sign; the total is deducted in
             ' polishInch.
             If MiterL <> 0 Then
-                inchTotal += RoundUpEven(PanelHeight)
+                inchTotal += RoundUpEven(LeftHeight)
             End If
             If MiterR <> 0 Then
-                inchTotal += RoundUpEven(LeftHeight)
+                inchTotal += RoundUpEven(PanelHeight)
             End If
             Return inchTotal
         End Get
@@ -584,7 +589,9 @@ Public Class cDrawLeftDbl
                 End If
                 ' Radius 4 removes HandPolish 6 and adds back 6.28, which rounds away in the
                 ' Integer total. An EdgeWork not listed starts these deductions from 0.
-                inchTotal = inchTotal - miterInch() - HandPolish()
+                If MiterL <> 0 And (EdgeWork = edgeWork.Polished Or EdgeWork = edgeWork.Polish_LV Or EdgeWork = edgeWork.Polish_2V) Then inchTotal -= RoundUpEven(LeftHeight)
+                If MiterR <> 0 And (EdgeWork = edgeWork.Polished Or EdgeWork = edgeWork.Polish_RV Or EdgeWork = edgeWork.Polish_2V) Then inchTotal -= RoundUpEven(PanelHeight)
+                inchTotal = inchTotal - HandPolish()
                 inchTotal = inchTotal + (Math.PI * Radius * 0.5)
                 Return RoundUpEven(inchTotal)
             End If
@@ -798,7 +805,7 @@ Public Class cDrawLeftDbl
 
         Dim dxf00 As New PointF(0, 0)
         Dim dxfP8 As New PointF(-PanelWidth, -LevelBtm)
-        Dim dxfP2 As New PointF(-topWidth(), PanelHeight - LevelTop)
+        Dim dxfP2 As New PointF(PlumbR - topWidth(), PanelHeight - LevelTop)
         Dim dxfP4 As New PointF(-PanelWidth - PlumbRise1 - Seat1 - PlumbRise2 - Seat2,
                            Rise1 + Rise2 - LevelBtm - LevelSeat1 - LevelSeat2)
 
