@@ -69,6 +69,7 @@ Public Class cDrawRightNch
             grf.DrawLine(pnBlack, frm(4), frm(5))
             grf.DrawLine(pnBlack, frm(5), frm(6))
         End If
+        pnBlack.Dispose()
     End Sub
     ''' <summary>
     ''' These are pixel offsets, not to scale: a point moves 10 px by the sign of its outage. Point
@@ -139,6 +140,7 @@ Public Class cDrawRightNch
             grf.DrawArc(pnBlack, 100, 100, radi, radi, 180, 90)
             DrawTextLeft(grf, New Point(100 + radi / 8, 100 + radi / 8), "R" & Radius, True, Nothing)
         End If
+        pnBlack.Dispose()
     End Sub
 
     Private Sub drawMiterVert(ByRef grf As Graphics)
@@ -208,6 +210,7 @@ Public Class cDrawRightNch
             DrawTextCentered(grf, 370, 325, axisR, False, fnt, red)
             DrawTextCentered(grf, 200, 580, axisB, False, fnt, red)
             DrawTextCentered(grf, 30, 325, axisL, False, fnt, red)
+            fnt.Dispose()
         End If
     End Sub
     Sub drawOutages(ByRef grf As Graphics)
@@ -244,6 +247,8 @@ Public Class cDrawRightNch
             If MiterR > 0 Then grf.DrawLine(pnMiterDot, Pt1, Pt2)
             If MiterR < 0 Then grf.DrawLine(pnMiters, Pt1, Pt2)
         End If
+        pnMiters.Dispose()
+        pnMiterDot.Dispose()
     End Sub
 
     Private Sub drawPanelHinges(ByRef grf As Graphics)
@@ -330,8 +335,8 @@ Public Class cDrawRightNch
     Public ReadOnly Property glassSqFoot As Single
         Get
             '--new calc for glass area for Rt Panel
-            glassSqFt = (mGlobal.RoundUpEven(topWidth) * mGlobal.RoundUpEven(PanelHeight)) / 144
-            ' Area is billed on the bounding rectangle, topWidth by PanelHeight in square inches
+            glassSqFt = (mGlobal.RoundUpEven(maxWidth) * mGlobal.RoundUpEven(maxHeight)) / 144
+            ' Area is billed on the bounding rectangle, maxWidth by maxHeight in square inches
             ' over 144, so the notch is not taken off. Anything under 3 sq ft is charged as 3.
             If glassSqFt < 3 Then glassSqFt = 3
             Return Math.Round(glassSqFt, 2)
@@ -454,7 +459,8 @@ Public Class cDrawRightNch
                 ' Mitered length is taken out of the polish length. Math.PI * Radius * 0.5 is the
                 ' quarter-arc length of the corner; R 4 gives about 6.28. pInch is an Integer, so
                 ' each step is rounded by VB conversion.
-                pInch -= miterInch
+                If MiterL <> 0 And (EdgeWork = edgeWork.Polished Or EdgeWork = edgeWork.Polish_LV Or EdgeWork = edgeWork.Polish_2V) Then pInch -= mGlobal.RoundUpEven(PanelHeight)
+                If MiterR <> 0 And (EdgeWork = edgeWork.Polished Or EdgeWork = edgeWork.Polish_RV Or EdgeWork = edgeWork.Polish_2V) Then pInch -= mGlobal.RoundUpEven(rightHeight)
                 pInch -= HandPolish
                 pInch += Math.PI * Radius * 0.5
                 Return mGlobal.RoundUpEven(pInch)
@@ -641,7 +647,7 @@ Public Class cDrawRightNch
         Dim blck As PointF
         pt(1) = New PointF(0, 0)
         pt(2) = New PointF(PanelWidth, -LevelBtm)
-        pt(3) = New PointF(topWidth, PanelHeight - LevelTop)
+        pt(3) = New PointF(topWidth - PlumbL, PanelHeight - LevelTop)
         pt(4) = New PointF(PanelWidth + PlumbRise1 + Seat1, Rise1 - LevelBtm - LevelSeat1)
         ' blck is where the bottom-edge line through pt(1) and pt(2) meets the right-edge line
         ' through pt(3) and pt(4), i.e. the corner the glass would have without the notch. pt(4)
