@@ -80,6 +80,7 @@ Public Class cDrawClippedLeft
 
 
         grf.DrawPolygon(p, frm)
+        p.Dispose()
     End Sub
 
     ''' <summary>
@@ -145,6 +146,7 @@ Public Class cDrawClippedLeft
             DrawTextRight(grf, New Point(300 - (r / 8), 100 + (r / 8)), "R" & Radius, True, Nothing)
 
         End If
+        p.Dispose()
 
     End Sub
 
@@ -263,6 +265,7 @@ Public Class cDrawClippedLeft
             DrawTextCentered(grf, 370, 325, axisR, False, fnt, red)
             DrawTextCentered(grf, 200, 580, axisB, False, fnt, red)
             DrawTextCentered(grf, 30, 325, axisL, False, fnt, red)
+            fnt.Dispose()
         End If
 
     End Sub
@@ -468,8 +471,8 @@ Public Class cDrawClippedLeft
         Get
             ' The return variable starts at 0 on every read, so the sum does not build up across
             ' calls.
-            If Not MiterL = 0 Then miterInch += RoundUpEven(PanelHeight)
-            If Not MiterR = 0 Then miterInch += RoundUpEven(LeftHeight)
+            If Not MiterL = 0 Then miterInch += RoundUpEven(LeftHeight)
+            If Not MiterR = 0 Then miterInch += RoundUpEven(PanelHeight)
             Return miterInch
         End Get
     End Property
@@ -682,7 +685,8 @@ Public Class cDrawClippedLeft
 
             End If
 
-            v = v - miterInch
+            If MiterL <> 0 And (EdgeWork = edgeWork.Polished Or EdgeWork = edgeWork.Polish_LV Or EdgeWork = edgeWork.Polish_2V) Then v = v - RoundUpEven(LeftHeight)
+            If MiterR <> 0 And (EdgeWork = edgeWork.Polished Or EdgeWork = edgeWork.Polish_RV Or EdgeWork = edgeWork.Polish_2V) Then v = v - RoundUpEven(PanelHeight)
             v = v - HandPolish
 
             v = v + ((Math.PI * Radius) / 2)
