@@ -56,6 +56,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
         frm(4) = New Point((100), (100))
         frm(5) = New Point((200), (100))
         grf.DrawPolygon(pen, frm)
+        pen.Dispose()
     End Sub
     ''' <summary>
     ''' Moves a detail corner 10 pixels to show only the sign of the outage. Points other than 1 and
@@ -125,6 +126,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
             Dim bid As Int32 = 100 + (r / 8)
             DrawTextLeft(grf, New Point(mid, bid), "R" & Me.Radius, True, Nothing)
         End If
+        pen.Dispose()
     End Sub
 
     ''' <summary>
@@ -216,6 +218,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
             DrawTextCentered(grf, 370, 325, axisR, False, font, red)
             DrawTextCentered(grf, 200, 580, axisB, False, font, red)
             DrawTextCentered(grf, 30, 325, axisL, False, font, red)
+            font.Dispose()
         End If
     End Sub
     Public Sub drawOutages(ByRef grf As Graphics)
@@ -524,7 +527,8 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
             ' The base loses mitered and hand-polished inches, then gains a quarter circle for the
             ' radius. With Radius 4 that is pi * 4 * 0.5 = 6.28, stored as 6 in the Integer. An
             ' edge-work value not listed keeps the base at 0, so the result can go below zero.
-            polishInch -= Me.miterInch
+            If MiterL <> 0 And (Me.EdgeWork = mShowerUnit.edgeWork.Polished Or Me.EdgeWork = mShowerUnit.edgeWork.Polish_LV Or Me.EdgeWork = mShowerUnit.edgeWork.Polish_2V) Then polishInch -= mGlobal.RoundUpEven(Me.PanelHeight)
+            If MiterR <> 0 And (Me.EdgeWork = mShowerUnit.edgeWork.Polished Or Me.EdgeWork = mShowerUnit.edgeWork.Polish_RV Or Me.EdgeWork = mShowerUnit.edgeWork.Polish_2V) Then polishInch -= mGlobal.RoundUpEven(rightHeight)
             polishInch -= HandPolish()
             polishInch += Math.PI * Radius * 0.5
             Return mGlobal.RoundUpEven(polishInch)
