@@ -28,8 +28,10 @@ Class cIntegerBox
         Else
             MsgBox("Entry Not Accepted", MsgBoxStyle.Critical, "Error")
             Text = "0"
-            Focus()
-            SelectAll()
+            BeginInvoke(New System.Windows.Forms.MethodInvoker(Sub()
+                                                                  Focus()
+                                                                  SelectAll()
+                                                              End Sub))
         End If
     End Sub
 End Class
