@@ -29,8 +29,10 @@ Class cPercentBox
         Else
             MsgBox("Entry Not Accepted", MsgBoxStyle.Critical, "Error")
             Text = "0"
-            Focus()
-            SelectAll()
+            BeginInvoke(New System.Windows.Forms.MethodInvoker(Sub()
+                                                                  Focus()
+                                                                  SelectAll()
+                                                              End Sub))
         End If
     End Sub
 End Class
