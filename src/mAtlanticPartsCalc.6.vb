@@ -410,7 +410,7 @@ Partial Module mAtlanticPartsCalc
         If w <= 48 Then wast = "48"
         If w <= 42 Then wast = "42"
         If w <= 38 Then wast = "38"
-        If w <= 30 Then wast = "32"
+        If w <= 32 Then wast = "32"
         If w <= 24 Then wast = "24"
         If w <= 18 Then wast = "18"
         If w <= 12 Then wast = "12"
