@@ -9,9 +9,9 @@ Module Configure
     ''' A new customer of the administrator's branch, made through the program's own data function. When ordered is
     ''' set it is first added to NetSuite through the program's proxy (ids CustomerCanSubmit refuses are passed over),
     ''' its number is then the NetSuite internal id (frmSalesOrder sends it as the customer's RecordRef) and its
-    ''' shipping address is kept too.
+    ''' shipping address is kept too; without shipping NetSuite holds no default shipping address for it.
     ''' </summary>
-    Friend Function NewCustomer(Optional ordered As Boolean = False, Optional email As String = "") As String
+    Friend Function NewCustomer(Optional ordered As Boolean = False, Optional email As String = "", Optional shipping As Boolean = True) As String
         Dim number As String = CStr(100000 + New Random().Next(800000))
         If ordered Then
             mSalesOrder.OpenNS()
@@ -24,7 +24,7 @@ Module Configure
                 Dim c As New Customer With {.entityId = Session.Unique("Cust"), .isInactive = False, .isInactiveSpecified = True,
                     .creditHoldOverride = CustomerCreditHoldOverride._off, .creditHoldOverrideSpecified = True,
                     .creditLimit = 1000000, .creditLimitSpecified = True, .balance = 0, .balanceSpecified = True,
-                    .customFieldList = {days}, .addressbookList = New CustomerAddressbookList With {.addressbook = {book}}}
+                    .customFieldList = {days}, .addressbookList = If(shipping, New CustomerAddressbookList With {.addressbook = {book}}, Nothing)}
                 Dim service As Object = mSalesOrder.myService
                 Dim r As WriteResponse = service.add(c)
                 Assert.True(r.status.isSuccess)

@@ -153,6 +153,24 @@ Public Class OrderTests
         End Using
     End Sub
 
+    ''' <summary>A NetSuite customer with no default shipping address is read as frmSalesOrder opens; its stored address stays.</summary>
+    <Fact>
+    Public Sub C2_CustomerWithoutShippingAddressIsRead()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer(True, shipping:=False)
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim serial = NewGulf(d, main, Session.Unique("PO"))
+            Dim shown As String = ""
+            OnGulf(d, serial, Sub(g) Drive(d, GetType(frmSalesOrder), Sub() g.mnuSubmit.PerformClick(), Function(f) DirectCast(f, frmSalesOrder).TextBox1.Text <> "",
+                                           Sub(f) shown = DirectCast(f, frmSalesOrder).TextBox1.Text))
+            Assert.StartsWith("InternalId= " & cust, shown)
+            Assert.Equal("100 MAIN ST", dbCustDefaultAddress(cust)(3))
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub C2_RepeatedPoIsQueriedAndNetSuiteRefusalShown()
         Session.SignInAdmin()
