@@ -243,8 +243,8 @@ Module Configure
         Return f.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(f)
     End Function
 
-    ''' <summary>The Pacific test unit, in frmPacific or frmHeavy: 60 opening, 28 x 72 door, a full inline panel on the right (frmAddPanel).</summary>
-    Friend Sub BuildUnit(d As Dialogs, p As Form)
+    ''' <summary>The Pacific test unit, in frmPacific or frmHeavy: 60 opening (or total), 28 x 72 door, a full inline panel on the right (frmAddPanel).</summary>
+    Friend Sub BuildUnit(d As Dialogs, p As Form, Optional total As String = "60")
         d.OnForm(GetType(frmAddPanel)) = Sub(f)
                                              Dim a = CType(f, frmAddPanel)
                                              a.cmbPanels.SelectedItem = "Full Panel - Inline"
@@ -254,7 +254,7 @@ Module Configure
         Ctl(p, "cmbGlass").SelectedItem = "Clear"
         Ctl(p, "cmbOptionTop").SelectedItem = "To Header"
         Ctl(p, "cmbOptionGL").SelectedItem = "3/8 Unit"
-        Enter(Ctl(p, "txtTotal"), "60")
+        Enter(Ctl(p, "txtTotal"), total)
         Enter(Ctl(p, "txtDW"), "28")
         Enter(Ctl(p, "txtDH"), "72")
         Enter(Ctl(p, "txtUH"), "72")

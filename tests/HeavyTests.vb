@@ -103,6 +103,36 @@ Public Class HeavyTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Stock lengths: the 60 wide panel's bottom and wall runs, both Hi channel, are counted once, about 60 + 71 inches, so
+    ''' one 144 inch length is supplied.
+    ''' </summary>
+    <Fact>
+    Public Sub B2_StockLengthChannelCountsEachRunOnce()
+        Dim cust As String = PacificSetup()
+        Dim supply As String = ""
+        Using d As New Dialogs()
+            Dim main As New frmMain()
+            main.Show()
+            Try
+                NewHeavy(d, main, cust,
+                    Sub(h)
+                        BuildUnit(d, h, "88")
+                        d.OnForm(GetType(frmOptions)) = Sub(o)
+                                                            DirectCast(o, frmOptions).cmbChanFab.SelectedItem = "Stock Length"
+                                                            DirectCast(o, frmOptions).btnSave.PerformClick()
+                                                        End Sub
+                        h.mnuOptions.PerformClick()
+                        Dim lines = Enumerable.Range(0, unitBOM.ItemCount).SelectMany(Function(i) Enumerable.Range(0, unitBOM(i).ItemCount).Select(Function(j) unitBOM(i)(j)))
+                        supply = String.Join(";", lines.Where(Function(l) l.instruction.StartsWith("Supply")).Select(Function(l) l.instruction))
+                    End Sub)
+                Assert.Equal("Supply 1 Stock Length", supply)
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>A customer's own price of the hinge prices a heavy unit too: two hinges at 60 for their list 55 give 10 more.</summary>
     <Fact>
     Public Sub B2_CustomerPriceOfAPartPricesTheUnit()
