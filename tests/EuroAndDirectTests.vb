@@ -116,6 +116,30 @@ Public Class EuroAndDirectTests
         End Using
     End Sub
 
+    ''' <summary>A Duet with a 24" bar on one door and a 24" bar with knob on the other takes both bars from its kit.</summary>
+    <Fact>
+    Public Sub B10_DuetKitKeepsBothBarsOfA24AndA24WithKnob()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            AddParts("H-DUET-72-PS")
+            Dim kit As String = ""
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmEuroBypass), Sub() main.mnuEuroBypass.PerformClick(), Function(f) DirectCast(f, frmEuroBypass).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmEuroBypass)
+                      g.tPO.Text = "PO-B10" : g.tBuilder.Text = "Lot 10"
+                      g.txtDW.Text = "60" : g.txtDH.Text = "72"
+                      g.cmbDoor.SelectedIndex = 0 : g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0
+                      g.cmbBarL.SelectedItem = "T-Bar 24" : g.cmbBarR.SelectedItem = "T-Bar 24 with Knob"
+                      Dim lines = Enumerable.Range(0, unitBOM.ItemCount).SelectMany(Function(i) Enumerable.Range(0, unitBOM(i).ItemCount).Select(Function(j) unitBOM(i)(j)))
+                      kit = lines.Single(Function(l) l.Part.StartsWith("H-DUET-72-")).instruction
+                  End Sub)
+            Assert.EndsWith("; 2  24"" Single Mount Towel Bar - HA-24SMTB", kit)
+            CloseMain(main)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub B11_DirectGlassLiteWithEuroHolesIsSavedReopenedAndChanged()
         Using d As New Dialogs()
