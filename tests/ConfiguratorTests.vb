@@ -11,12 +11,12 @@ Public Class ConfiguratorTests
         "M-SB-18 M-SFLBSW M-SFLM1.5W M-SFLSP-S M-SUB4X4X76 M-SUB4X6X76 MH-CHW T12EFP T12HS T12NH T38EFP TG38CLT V-14-B V-H-14-B V-V-14-B " &
         "HA-18SMTBS HA-6BTB-S TG38CLLIT").Split(" "c)
 
-    ''' <summary>Runs act once f is the topmost window, outside the Dialogs timer, so that the dialogs act opens are
-    ''' answered too.</summary>
+    ''' <summary>Runs act once f is the topmost window and none of its code is running, outside the Dialogs timer, so that
+    ''' the dialogs act opens are answered too.</summary>
     Private Shared Sub WhenReady(f As Form, act As Action)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
-                               If Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Visible) IsNot f Then Exit Sub
+                               If Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Visible) IsNot f OrElse Running(f) Then Exit Sub
                                t.Stop() : t.Dispose()
                                act()
                            End Sub

@@ -51,7 +51,7 @@ Module Configure
     ''' Code of the form is still on the stack: the timers tick inside the loop of each dialog that its Shown opens, so
     ''' a dialog closed there is not yet the end of Shown.
     ''' </summary>
-    Private Function Running(f As Form) As Boolean
+    Friend Function Running(f As Form) As Boolean
         Return New StackTrace().GetFrames().Any(Function(fr) fr.GetMethod()?.DeclaringType Is f.GetType())
     End Function
 
