@@ -22,7 +22,7 @@ Public Class frmCaribbeanOptions
 
     Private Sub tQty_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
         Dim Q As Double = Math.Abs(dbl(sender.text))
-        If Q <= 0 Or Q > qtyLimit Then
+        If Q < 1 Or Q > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
