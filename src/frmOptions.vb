@@ -38,7 +38,7 @@ Public Class frmOptions
 
     Private Sub tQty_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
         Dim q As Double = Math.Abs(dbl(sender.text))
-        If q <= 0 Or q > qtyLimit Then
+        If q < 1 Or q > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
