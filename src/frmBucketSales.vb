@@ -145,6 +145,7 @@ Public Class frmBucketSales
         ' the same branch is picked again. With "All", no item matches and none is selected.
         cmbLV1Add.SelectedIndex = -1
         cmbLV1Add.Text = cmbLoc.Text
+        If cmbLV1Add.SelectedIndex = -1 Then btnSaveAdd.Enabled = False
     End Sub
 
     Private Sub dtVL1Add_CloseUp(sender As Object, e As EventArgs) Handles dtVL1Add.CloseUp
@@ -170,7 +171,9 @@ Public Class frmBucketSales
     Private Sub ValidateNewBucket()
         ' A non-empty result means a bucket already exists for that date and branch, so Save stays
         ' off.
-        If dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) <> "" Then
+        If cmbLV1Add.SelectedIndex = -1 Then
+            btnSaveAdd.Enabled = False
+        ElseIf dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) <> "" Then
             MsgBox("Bucket already exists")
             btnSaveAdd.Enabled = False
         Else
