@@ -162,6 +162,7 @@ Public Class frmBucketPieces
         ' default Max and checks for a duplicate.
         cmbLV1Add.SelectedIndex = -1
         cmbLV1Add.Text = cmbLoc.Text
+        If cmbLV1Add.SelectedIndex = -1 Then btnSaveAdd.Enabled = False
     End Sub
 
     Private Sub dtVL1Add_CloseUp(sender As Object, e As EventArgs) Handles dtVL1Add.CloseUp
@@ -183,7 +184,9 @@ Public Class frmBucketPieces
     Private Sub ValidateNewBucket()
         ' A non-empty result means a bucket already exists for this date and location, so Save
         ' stays disabled.
-        If dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) <> "" Then
+        If cmbLV1Add.SelectedIndex = -1 Then
+            btnSaveAdd.Enabled = False
+        ElseIf dbBucketValue(dtVL1Add.Value, cmbLV1Add.Text) <> "" Then
             MsgBox("Bucket already exists")
             btnSaveAdd.Enabled = False
         Else
