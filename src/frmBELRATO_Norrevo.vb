@@ -62,6 +62,8 @@ Public Class frmBELRATO_Norrevo
         Try
             belratoItems = belratoNorrevoOrders(cmbFacility.Text, dt1.Value, dt2.Value)
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         LV1.Items.Clear()
