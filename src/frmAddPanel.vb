@@ -14,7 +14,7 @@ Public Class frmAddPanel
     Private oldPH2 As Single
     Private oldAng As Integer
 
-    Private Sub frmAddPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frmAddPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Enter moves to the next control like Tab.
         If e.KeyCode = Keys.Enter Then
             SelectNextControl(ActiveControl, True, True, True, False)
@@ -23,6 +23,10 @@ Public Class frmAddPanel
         Else
             liveFeedback()
         End If
+    End Sub
+
+    Private Sub frmAddPanel_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+        liveFeedback()
     End Sub
 
     Private Sub frmAddPanel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
