@@ -8,7 +8,7 @@ Public Class frmAtlAddPanel
     Public thisIndex As Integer
     Public thisTotal, thisDoorW, thisDoorH, thisUnitH, thisLevB, thisGlass As String
 
-    Private Sub frmAtlAddPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frmAtlAddPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Enter moves to the next control like Tab.
         If e.KeyCode = Keys.Enter Then
             SelectNextControl(ActiveControl, True, True, True, False)
@@ -17,6 +17,10 @@ Public Class frmAtlAddPanel
         Else
             liveFeedback()
         End If
+    End Sub
+
+    Private Sub frmAtlAddPanel_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+        liveFeedback()
     End Sub
 
     Private Sub frmAtlAddPanel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
