@@ -3,7 +3,7 @@ Public Class frmAtlHardware
     Public thisLocation As iLoc
     Public thisIndex As Integer
     Public saved As Boolean
-    Private Sub frm_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frm_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
 
         If e.KeyCode = Keys.Enter Then
