@@ -4,7 +4,7 @@
 Public Class frmAttach
     Public OK_toMaintain As Boolean
 
-    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown, MyBase.KeyUp
+    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         ' Enter moves focus to the next control like Tab, except in the multiline notes box, where
         ' Enter must insert a line break.
         If e.KeyCode = Keys.Enter And ActiveControl.Name <> "txtAdditionalNote" Then
