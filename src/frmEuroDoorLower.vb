@@ -3,7 +3,7 @@ Public Class frmEuroDoorLower
     ''' <summary>
     ''' KeyPreview lets the form see keys first, so Enter moves focus to the next control.
     ''' </summary>
-    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
             e.SuppressKeyPress = True
