@@ -16,7 +16,7 @@ Public Class frmEuroHardware
     '   Behaviors
     '=================================================================================================
 
-    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview routes keys through the form first. Enter moves focus, and SuppressKeyPress
         ' stops the key reaching the control.
         If e.KeyCode = Keys.Enter Then
