@@ -9,7 +9,7 @@ Public Class frmEuroNotch
     ''' KeyPreview routes keys here first, so Enter moves focus to the next control instead of
     ''' pressing a button.
     ''' </summary>
-    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, MyBase.KeyUp
+    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
             e.SuppressKeyPress = True
