@@ -11,7 +11,7 @@ Public Class frmHardware
     Public thisIndex As Integer
     Public saved As Boolean
 
-    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             SelectNextControl(ActiveControl, True, True, True, False)
             e.SuppressKeyPress = True
