@@ -13,7 +13,7 @@ Public Class frmLostPassword
     ''' <summary>
     ''' KeyPreview sends keys here first; Enter moves focus on instead of being typed.
     ''' </summary>
-    Private Sub me_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub me_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then Me.SelectNextControl(Me.ActiveControl, True, True, True, False) : e.SuppressKeyPress = True
     End Sub
     Private Sub frmLostPassword_Load(sender As Object, e As EventArgs) Handles MyBase.Load
