@@ -2,7 +2,7 @@ Public Class frmProposalDetails
     Public createProposal As Boolean = False
 
     'AutoReturn To Next Control 
-    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Me.KeyUp
+    Private Sub frm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' The multiline includes box keeps Enter for new lines.
         If e.KeyCode = Keys.Enter And ActiveControl.Name <> "txtPriceIncludes" Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
