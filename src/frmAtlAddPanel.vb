@@ -7,6 +7,8 @@ Public Class frmAtlAddPanel
     Public thisLocation As iLoc
     Public thisIndex As Integer
     Public thisTotal, thisDoorW, thisDoorH, thisUnitH, thisLevB, thisGlass As String
+    Private hoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+    Private plainFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
 
     Private Sub frmAtlAddPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Enter moves to the next control like Tab.
@@ -341,11 +343,11 @@ Public Class frmAtlAddPanel
     End Sub
 
     Private Sub link_MouseEnter(sender As Object, e As EventArgs) Handles lblSplit.MouseEnter, lblPlm2.MouseEnter, lblPlm1.MouseEnter, lblLev3.MouseEnter, lblLev2.MouseEnter, lblLev.MouseEnter
-        sender.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+        sender.Font = hoverFont
     End Sub
 
     Private Sub link_MouseLeave(sender As Object, e As EventArgs) Handles lblSplit.MouseLeave, lblPlm2.MouseLeave, lblPlm1.MouseLeave, lblLev3.MouseLeave, lblLev2.MouseLeave, lblLev.MouseLeave
-        sender.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        sender.Font = plainFont
     End Sub
 
     ''' <summary>
