@@ -602,12 +602,15 @@ Partial Public Class frmAtlantic
         Display()
     End Sub
 
+    Private hoverFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Bold Or FontStyle.Underline)
+    Private plainFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Regular)
+
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter, lblLW.MouseEnter, lblRW.MouseEnter
-        sender.Font = New Font("Microsoft Sans Serif", 8.0!, FontStyle.Bold Or FontStyle.Underline)
+        sender.Font = hoverFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave, lblLW.MouseLeave, lblRW.MouseLeave
-        sender.Font = New Font("Microsoft Sans Serif", 8.0!, FontStyle.Regular)
+        sender.Font = plainFont
     End Sub
 
 End Class
