@@ -398,14 +398,17 @@ Partial Public Class frmCaribbean
 #End Region
 
 #Region " Labels "
+    Private hoverFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Bold Or FontStyle.Underline)
+    Private plainFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Regular)
+
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblL1.MouseEnter, lblL2.MouseEnter, lblL3.MouseEnter,
         lblLev.MouseEnter, lblLW.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter, lblRW.MouseEnter
-        Dim labelFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Bold Or FontStyle.Underline)
+        Dim labelFont As Font = hoverFont
         sender.Font = labelFont
     End Sub
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblL1.MouseLeave, lblL2.MouseLeave, lblL3.MouseLeave,
         lblLev.MouseLeave, lblLW.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave, lblRW.MouseLeave
-        Dim labelFont As New Font("Microsoft Sans Serif", 8.0!, FontStyle.Regular)
+        Dim labelFont As Font = plainFont
         sender.Font = labelFont
     End Sub
 #End Region
