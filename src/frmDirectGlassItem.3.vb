@@ -421,12 +421,15 @@ Partial Public Class frmDirectGlassItem
         Display()
     End Sub
 
+    Private hoverFont As New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+    Private plainFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+
     Private Sub labels_MouseEnter(sender As Object, e As EventArgs) Handles lblLev.MouseEnter, lblLevT.MouseEnter, lblLev2.MouseEnter, lblLev3.MouseEnter, lblLW.MouseEnter, lblRW.MouseEnter, lblPlm1.MouseEnter, lblPlm2.MouseEnter
-        sender.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold Or FontStyle.Underline)
+        sender.Font = hoverFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave, lblLevT.MouseLeave, lblLev2.MouseLeave, lblLev3.MouseLeave, lblLW.MouseLeave, lblRW.MouseLeave, lblPlm1.MouseLeave, lblPlm2.MouseLeave
-        sender.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
+        sender.Font = plainFont
     End Sub
 
     Private Sub txtHelp_GotFocus(sender As Object, e As EventArgs) Handles txtHelp.GotFocus
