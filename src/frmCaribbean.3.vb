@@ -509,11 +509,13 @@ Partial Class frmCaribbean
         Display()
     End Sub
 
+    Dim revertingHandle As Boolean
+
     Private Sub CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles ckFabDoor.CheckedChanged, ck3Hinge.CheckedChanged, ckNORREVO.CheckedChanged, ckHandleLeft.CheckedChanged
         If sender.name = "ckNORREVO" Then
             optNORREVO = sender.checked
         End If
-        If sender.name = "ckHandleLeft" Then
+        If sender.name = "ckHandleLeft" And Not revertingHandle Then
             ' A left handle puts the hinges on the right, so any right panels are on the hinge
             ' side and are deleted if confirmed.
             If ckHandleLeft.Checked And RightPanel(0) IsNot Nothing Then
@@ -523,9 +525,11 @@ Partial Class frmCaribbean
                         RightPanel(i) = Nothing
                     Next
                 Else
-                    ' Reverting the box raises this handler again, which re-checks the restored
-                    ' side and runs setPanels once more.
+                    ' Reverting the box raises this handler again, which only runs setPanels once
+                    ' more.
+                    revertingHandle = True
                     ckHandleLeft.Checked = False
+                    revertingHandle = False
                 End If
             ElseIf ckHandleLeft.Checked = False And LeftPanel(0) IsNot Nothing Then
                 If (MsgBox("Are you sure you want change handle location?" & vbCrLf & "This will delete any panels on the hinge side of the unit!", MsgBoxStyle.YesNo) = MsgBoxResult.Yes) Then
@@ -534,7 +538,9 @@ Partial Class frmCaribbean
                         LeftPanel(i) = Nothing
                     Next
                 Else
+                    revertingHandle = True
                     ckHandleLeft.Checked = True
+                    revertingHandle = False
                 End If
             End If
         End If
