@@ -614,9 +614,11 @@ Partial Public Class frmHybrid
         Display()
     End Sub
 
+    Dim revertingHandle As Boolean
+
     Private Sub CheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ckFabDoor.CheckedChanged, ckNORREVO.CheckedChanged, ckTwoPoints.CheckedChanged, ckHandleLeft.CheckedChanged
         If sender.name = "ckNORREVO" Then optNORREVO = sender.checked
-        If sender.name = "ckHandleLeft" Then
+        If sender.name = "ckHandleLeft" And Not revertingHandle Then
             ' Panels stand only on the handle side, so moving the handle clears the other side.
             If ckHandleLeft.Checked = True And RightPanel(0) IsNot Nothing Then
                 If MsgBox("Are you sure you want change handle location?" & vbCrLf & "This will delete any panels on the hinge side of the unit!", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -624,7 +626,9 @@ Partial Public Class frmHybrid
                         RightPanel(i) = Nothing
                     Next i
                 Else
+                    revertingHandle = True
                     ckHandleLeft.Checked = False
+                    revertingHandle = False
                 End If
             ElseIf ckHandleLeft.Checked = False And LeftPanel(0) IsNot Nothing Then
                 If MsgBox("Are you sure you want change handle location?" & vbCrLf & "This will delete any panels on the hinge side of the unit!", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -632,7 +636,9 @@ Partial Public Class frmHybrid
                         LeftPanel(i) = Nothing
                     Next i
                 Else
+                    revertingHandle = True
                     ckHandleLeft.Checked = True
+                    revertingHandle = False
                 End If
             End If
         End If
