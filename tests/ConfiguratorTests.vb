@@ -205,4 +205,22 @@ Public Class ConfiguratorTests
                                   End Sub, True, "22.375x71 28x68.75")
     End Sub
 
+    ''' <summary>Save pressed before a panel type is chosen keeps frmCarAddPanel open; once the type is chosen, Save saves it.</summary>
+    <Fact>
+    Public Sub B5_CarPanelIsSavedAfterASaveWithoutAType()
+        Session.SignInAdmin()
+        Using d As New Dialogs()
+            Dim a As New frmCarAddPanel With {.thisLocation = m3dPanel.iLoc.iRight, .thisThick = 0.25, .thisTotal = "52", .thisDoorW = "28",
+                                              .thisDoorH = "72", .thisUnitH = "72", .thisLevB = "Level", .thisGlass = "Clear"}
+            a.Show()
+            a.btnSave.PerformClick()
+            Assert.True(a.Visible)
+            a.cmbPanels.SelectedItem = "Full Panel - Inline"
+            a.btnSave.PerformClick()
+            Assert.True(a.saved)
+            Assert.Equal("Full Panel - Inline", a.thisPanel.pName)
+            a.Dispose()
+        End Using
+    End Sub
+
 End Class
