@@ -389,6 +389,23 @@ Public Class ProductionTests
     End Sub
 
     <Fact>
+    Public Sub E5_BucketIsNotAddedWithoutALocation()
+        Session.SignInAdmin()
+        Using d As New Dialogs()
+            Dim f As frmBucketTempering = QE_Creator.My.MyProject.Forms.frmBucketTempering
+            f.Show()
+            Application.DoEvents()
+            Dim day As Date = Today.AddDays(400 + New Random().Next(3000))
+            f.dt1.Value = day
+            f.btnLV1Add.PerformClick()
+            f.btnSaveAdd.PerformClick()
+            Assert.Equal("", dbBucketValue(CStr(day), "01$"))
+            f.Close()
+            f.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub E6_StockDoorAndWipFlagsAreSavedAndAWrongEntryRefused()
         Session.SignInAdmin()
         Dim glass As String = Session.Unique("G-")
