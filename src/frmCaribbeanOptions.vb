@@ -51,7 +51,7 @@ Public Class frmCaribbeanOptions
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        mPacific.UnitQty = CInt(tQty.Text)
+        mPacific.UnitQty = CInt(Math.Abs(dbl(tQty.Text)))
         mPacific.optGlazedKD = CStr(cmbOptionKD.SelectedItem)
         ' List order in cmbHdrFab and cmbChanFab must match the hdrFab and chanFab enum values,
         ' since indices are cast both ways.
