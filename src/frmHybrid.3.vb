@@ -988,7 +988,7 @@ Partial Public Class frmHybrid
     End Sub
 
     Private Sub createNew()
-        If Not hasErrors() AndAlso MsgBox("Are you sure you want to create a new configuraton like this one ?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
+        If hasErrors() OrElse MsgBox("Are you sure you want to create a new configuraton like this one ?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
         ' The old serial is released and its attachments copied before SerialNum changes.
         dbConfigInactive(SerialNum)
         Dim newSerial As Long = dbGetNextSerial()
