@@ -410,9 +410,9 @@ Partial Public Class frmAtlantic
         If Not hasErrors() Then
             Dim message As String
             message = "Are you sure you want to create a new configuraton like this one ?"
-            ' Confirmation is asked only when the help box has no errors. With errors, the copy
-            ' goes ahead without asking.
             If MsgBox(message, MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then Exit Sub
+        Else
+            Exit Sub
         End If
         ' The current configuration is made inactive before a new serial is taken.
         dbConfigInactive(SerialNum)
