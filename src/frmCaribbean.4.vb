@@ -370,11 +370,11 @@ Partial Public Class frmCaribbean
     End Sub
     Private Sub createNew()
         If hasErrors() = False Then
-            ' The confirmation is asked only when there are no errors. With errors, the copy goes
-            ' ahead without a prompt.
             If MsgBox("Are you sure you want to create a new configuraton like this one ?", MsgBoxStyle.YesNo, "Create New") = MsgBoxResult.No Then
                 Exit Sub
             End If
+        Else
+            Exit Sub
         End If
         ' The current configuration is made inactive and its attachments are copied while
         ' SerialNum still holds the old serial.
