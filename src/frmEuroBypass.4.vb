@@ -150,6 +150,8 @@ Partial Public Class frmEuroBypass
     Private Sub createNew()
         If Not hasErrors() Then
             If MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = vbNo Then Exit Sub
+        Else
+            Exit Sub
         End If
         dbConfigInactive(SerialNum)
         Dim nextSerial As Long = dbGetNextSerial()
