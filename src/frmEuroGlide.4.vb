@@ -414,13 +414,11 @@ Partial Public Class frmEuroGlide
         tCust2.Text = dbCustomerName(tCust1.Text)
     End Sub
 
-    ''' <summary>
-    ''' The confirmation is only asked when there are no errors; with errors a new configuration is
-    ''' created without asking.
-    ''' </summary>
     Private Sub createNew()
         If Not hasErrors() Then
             If MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = vbNo Then Exit Sub
+        Else
+            Exit Sub
         End If
         dbConfigInactive(SerialNum)
         Dim nextSerial As Long = dbGetNextSerial
