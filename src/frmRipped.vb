@@ -156,10 +156,9 @@ Public Class frmRipped
     Dim lastCol As Integer = 5
     Dim asc As Integer = 1
     ''' <summary>
-    ''' Sorts LoadList in place with a selection sort and redraws LV1. Comparison is
-    ''' String.CompareTo on the displayed text, so MM/dd/yy dates order by month before year and
-    ''' quantities order as text, e.g. "10" before "9". With toggle False (the call from loadData)
-    ''' the current direction is kept.
+    ''' Sorts LoadList in place with a selection sort and redraws LV1. Date and qty columns compare
+    ''' by value, other columns as text. With toggle False (the call from loadData) the current
+    ''' direction is kept.
     ''' </summary>
     Private Sub sortColumn(column As Integer, toggle As Boolean)
         If Not frmLoaded Then Exit Sub
@@ -185,11 +184,11 @@ Public Class frmRipped
             index = 0
             For j As Integer = 1 To mx - 1
                 If asc = 1 Then
-                    If LoadList(j).SubItems(column).Text.CompareTo(LoadList(index).SubItems(column).Text) < 0 Then
+                    If compareCells(column, LoadList(j).SubItems(column).Text, LoadList(index).SubItems(column).Text) < 0 Then
                         index = j
                     End If
                 Else
-                    If LoadList(j).SubItems(column).Text.CompareTo(LoadList(index).SubItems(column).Text) > 0 Then
+                    If compareCells(column, LoadList(j).SubItems(column).Text, LoadList(index).SubItems(column).Text) > 0 Then
                         index = j
                     End If
                 End If
@@ -203,6 +202,17 @@ Public Class frmRipped
         LV1.Items.AddRange(LoadList.ToArray)
         lastCol = column
     End Sub
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column = col.orderDt Or column = col.shipDt Or column = col.ripDue Or column = col.statusDt
+        If column <> col.qty AndAlso Not isDate Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 #End Region
 #Region "PopUp"
     Private Sub LV1_DoubleClick(sender As Object, e As System.EventArgs) Handles LV1.DoubleClick
