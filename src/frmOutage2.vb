@@ -86,6 +86,7 @@ Public Class frmOutage2
     Private Sub lblReset_Click(sender As Object, e As EventArgs) Handles lblReset.Click
         cmbStyle.SelectedIndex = 0
         cmbOutage.SelectedItem = "Plumb"
+        cmbOutageVal.SelectedIndex = 0
         btnOK_Click(sender, e)
     End Sub
 End Class
