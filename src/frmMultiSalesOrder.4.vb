@@ -206,6 +206,8 @@ Partial Public Class frmMultiSalesOrder
                 checkBuckets()
             End If
         Catch ex As Exception
+            btnImport.Enabled = False
+            MessageBox.Show(ex.Message, "Cannot calcualate ETA")
         End Try
     End Sub
 
