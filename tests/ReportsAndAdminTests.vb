@@ -686,6 +686,51 @@ Public Class ReportsAndAdminTests
         Dim log = dbPartChangeReport("CSV Data imported to Heavy Parts Table")
         Assert.Equal("1 records updated, 1 records inserted, 1 Encountered Errors and could not be read", log(log.GetUpperBound(0), 2))
     End Sub
+
+    ''' <summary>Opens a part in frmPartsMaintenance from its search, as a double click on its row does.</summary>
+    Private Shared Sub OpenPart(pm As frmPartsMaintenance, item As String)
+        pm.txtSearch.Text = item
+        Dialogs.WaitFor(Function() pm.LV1.Items.Count = 1 AndAlso pm.LV1.Items(0).Text = item)
+        pm.LV1.Items(0).Selected = True
+        Raise(pm.LV1, "OnDoubleClick")
+    End Sub
+
+    <Fact>
+    Public Sub F4_EditedUomValueIsSaved()
+        Session.SignInAdmin()
+        Dim item As String = NewPart()
+        Using d As New Dialogs()
+            d.Reply = DialogResult.Yes
+            Dim pm As New frmPartsMaintenance()
+            pm.Show()
+            OpenPart(pm, item)
+            pm.txtUOMVal.Text = "12"
+            pm.btnSave.PerformClick()
+            pm.Close()
+        End Using
+        Assert.Equal(12.0, dbl(dbGetPartinfo(item)(9)))
+    End Sub
+
+    <Fact>
+    Public Sub F4_PartOpenedAfterACopyIsTheOneSaved()
+        Session.SignInAdmin()
+        Dim first As String = NewPart()
+        Dim second As String = NewPart()
+        Using d As New Dialogs()
+            d.Reply = DialogResult.Yes
+            Dim pm As New frmPartsMaintenance()
+            pm.Show()
+            ' The first part opened and copied, the copy left unsaved; then the second opened and changed.
+            OpenPart(pm, first)
+            pm.mnuCopy.PerformClick()
+            OpenPart(pm, second)
+            pm.txtPrice.Text = "12.5"
+            pm.btnSave.PerformClick()
+            pm.Close()
+        End Using
+        Assert.Equal(9.75, dbl(dbGetPartinfo(first)(4)))
+        Assert.Equal(12.5, dbl(dbGetPartinfo(second)(4)))
+    End Sub
 #End Region
 
 End Class
