@@ -538,6 +538,33 @@ Public Class ProductionTests
     End Sub
 
     <Fact>
+    Public Sub E9_BuildBeyondTheWorkOrderLogsTheExtraQuantity()
+        Session.SignInAdmin()
+        writeReg("QEC_WIP_Loc", "01-Sarasota")
+        Dim a As AssemblyItem = SeedAssembly("DF-", 0)
+        dbAddPart(a.itemId, "Door frame", "", "ea", 10, CSng(a.internalId), "", "", "", 1, 1, "SSS", 1, "", 0, 1, 0)
+        mNetSuite.prepNS(Nothing)
+        Assert.True(mNetSuite.CreateWIPWorkOrder(a.internalId, a.itemId, "5", "01", Today.ToShortDateString))
+        Using d As New Dialogs()
+            d.Reply = DialogResult.Yes
+            Dim hub As frmWIP_Main = QE_Creator.My.MyProject.Forms.frmWIP_Main
+            hub.Show()
+            Dim f As frmWIP_Build_WO = WipTab(Of frmWIP_Build_WO)(hub, hub.mnuWorkOrders)
+            f.cmbLoc.Text = "01-Sarasota"
+            f.cmbType.Text = f.cmbType.Items.Cast(Of Object).Select(Function(o) CStr(o)).First(Function(s) s.StartsWith("DF"))
+            ' 7 built on a work order of 5: the work order builds 5, an assembly build the other 2.
+            DoubleClickRow(f.lv1, a.itemId)
+            f.txtQty.Text = "7"
+            f.btnBuild.PerformClick()
+            Dim log = TransLog("500")
+            Dim built = Enumerable.Range(0, UBound(log, 1) + 1).Where(Function(i) log(i, 1) = a.itemId AndAlso log(i, 2) = "B").Select(Function(i) dbl(log(i, 10))).ToArray()
+            Assert.Equal({5.0, 2.0}, built)
+            hub.Close()
+            hub.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub E10_WipStockIsTransferredAndUnbuiltToRaw()
         Session.SignInAdmin()
         writeReg("QEC_WIP_Loc", "01-Sarasota")
