@@ -447,7 +447,7 @@ Partial Public Class frmPacific
 
             ' This notice is added whenever this colour is chosen and the order is not glass-only,
             ' even if nothing else is flagged.
-            notice = notice + "If the CRL Brushed Bronze color is needed, convert to Direct Glass & order as 3rd party hardware"
+            notice = notice + "If the CRL Brushed Bronze color is needed, convert to Direct Glass & order as 3rd party hardware" + vbNewLine
 
             If hasPanels Then
                 If atBtm = PanelStyles.Hi And CInt(GlassThick) > 0 Then
