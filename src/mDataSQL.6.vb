@@ -143,6 +143,7 @@ Partial Module mDataSQL
         Dim url As String = ""
         ' Whatever CreateUnitGlassLabels_M returns is passed back unchanged.
         url = mPdfCreate.CreateUnitGlassLabels_M(unt, idx, comnt, cust, ship, Shape, due, cabinPrime, wWireLvl, b, bom, security, custCode)
+        If b IsNot Nothing Then b.Dispose()
         Return url
     End Function
 
