@@ -168,4 +168,36 @@ Public Class HardwareTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub B14_HingeWithoutTheAdjustableOptionTurnsItOff()
+        Dim cust As String = PacificSetup()
+        AddHinge("INSERT INTO tbl_hinges (prefix, name, type, duty, face, back, cutout, cutcode, weight, width, SL) SELECT @p, 'Lincoln', 'Hinge', 'Heavy Duty', 'Square', 'Full Plate', 'Standard', 'A', 120, 36, 'X' WHERE NOT EXISTS (SELECT 1 FROM tbl_hinges WHERE prefix = @p)", "HI-HDLSQFP")
+        AddParts("HI-HDLSQFP-S")
+        Using d As New Dialogs()
+            Dim main As New frmMain()
+            main.Show()
+            Try
+                PickCustomer(d, cust)
+                Dim adj As Boolean = True
+                DriveAlone(Of frmPacific)(Sub() main.mnuPacific.PerformClick(), Function(p) p.tCust1.Text <> "",
+                    Sub(p)
+                        BuildUnit(d, p)
+                        p.ckAdj.Checked = True
+                        Drive(d, GetType(frmHingeSelection), Sub() p.btnHingeSelection.PerformClick(), Function(a) True,
+                              Sub(a)
+                                  Dim h = DirectCast(a, frmHingeSelection)
+                                  h.cmbType.SelectedItem = "Heavy Duty GTW"
+                                  h.cmbHinge.SelectedItem = "Lincoln | Square | Full Plate"
+                                  h.btnSave.PerformClick()
+                              End Sub)
+                        adj = p.ckAdj.Checked
+                        d.Reply = DialogResult.Yes
+                    End Sub)
+                Assert.False(adj)
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
+
 End Class
