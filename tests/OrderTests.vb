@@ -248,6 +248,34 @@ Public Class OrderTests
     End Sub
 
     <Fact>
+    Public Sub C3_OrderWithADeliveryDateOffTheCustomersDaysIsNotPushed()
+        Session.SignInAdmin()
+        Dim cust = NewCustomer(True)
+        Using d As New Dialogs()
+            Dim main = OpenMain(d, cust)
+            Dim po = Session.Unique("PO")
+            Dim serials = {NewGulf(d, main, po), NewGulf(d, main, po)}
+            AnswerInputBox(d, serials(0) & ", " & serials(1))
+            d.Reply = DialogResult.OK
+            Drive(d, GetType(frmMultiConfigOrder), Sub() main.mnuMultiOrder.PerformClick(), Function(f) True,
+                  Sub(f)
+                      Drive(d, GetType(frmMultiSalesOrder), Sub() DirectCast(f, frmMultiConfigOrder).btnSubmit.PerformClick(), Function(s) DirectCast(s, frmMultiSalesOrder).cmbShipTo.SelectedIndex = 0,
+                            Sub(s)
+                                Dim so = DirectCast(s, frmMultiSalesOrder)
+                                so.cmbOrderType1.SelectedItem = "Standard Gulf Series"
+                                ' The customer takes deliveries Monday to Friday; the user picks the Saturday.
+                                so.dtETA.Value = so.dtETA.Value.AddDays(DayOfWeek.Saturday - so.dtETA.Value.DayOfWeek)
+                                so.btnImport.PerformClick()
+                            End Sub)
+                  End Sub)
+            Assert.Contains("Estimated Delivery date is Not on a day delivered to Customer", d.Messages)
+            Assert.All(serials, Sub(s) Assert.NotEqual(CStr(CInt(ConfigStatus.Ordered)), dbConfig(s)(ConfigData.Status)))
+            main.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub C4_CancelAfterOrderClosesNetSuiteTransactionsAndWritesTheNotice()
         Session.SignInAdmin()
         Dim cust = NewCustomer(True)
