@@ -91,9 +91,8 @@ Module mProject
         For w = 0 To Projects.GetUpperBound(0)
             ' Column 3 is pr.serial, so each BOM is loaded by the project's serial.
             Dim wBom As mGlobal.qeBOM = mGlobal.loadBOM(Projects(w, 3))
-            ' If any project's BOM fails to load, the whole report returns Nothing, not a partial
-            ' report.
-            If wBom Is Nothing Then Return Nothing
+            ' A project whose BOM does not load adds no rows.
+            If wBom Is Nothing Then Continue For
             For y = 0 To wBom.BomItemCount - 1
                 For z = 0 To wBom(y).ItemCount - 1
                     wProject = New mProject.mData
