@@ -63,11 +63,11 @@ Partial Public Class frmHeavy
             txtUH.ForeColor = Color.Black
         End If
 
-        ' This runs after the required check and sets the final color of txtUH.
+        ' This runs after the required check and leaves its red on an empty unit height.
         If dbl(txtUH.Text) < dbl(txtDH.Text) Then
             x &= "! Unit Height cannot be less than Door Height" & vbNewLine
             txtUH.ForeColor = Color.Red
-        Else
+        ElseIf dbl(txtUH.Text) <> 0 Then
             txtUH.ForeColor = Color.Black
         End If
 
