@@ -111,8 +111,8 @@ Partial Public Class frmPacific
             txtDH.ForeColor = Color.Red
         Else : txtDH.ForeColor = Color.Black
         End If
-        ' Unit Height is coloured by three checks in a row. Each one writes ForeColor, so only the
-        ' header-variance check at the end decides the final colour.
+        ' Unit Height is coloured by three checks in a row; the later two keep the red of an empty
+        ' one.
         If dbl(txtUH.Text) = 0 Then                                                                 '<<<<<<<<<<<<<<<<<<<<<<<<   Unit Height is not avalible
             errToDisp = errToDisp + "! Unit Height Required" + vbNewLine
             txtUH.ForeColor = Color.Red
@@ -123,7 +123,8 @@ Partial Public Class frmPacific
         If dbl(txtUH.Text) < dbl(txtDH.Text) Then                                                   '<<<<<<<<<<<<<<<<<<<<<<<<   UnitHeight < DoorHeight
             errToDisp = errToDisp + "! Unit Height cannot be less than Door Height" + vbNewLine
             txtUH.ForeColor = Color.Red
-        Else : txtUH.ForeColor = Color.Black
+        ElseIf dbl(txtUH.Text) <> 0 Then
+            txtUH.ForeColor = Color.Black
         End If
 
         ' When the unit goes to a header and the heights differ, the unit must be at least 1.5
@@ -134,7 +135,8 @@ Partial Public Class frmPacific
             dbl(txtUH.Text) - dbl(txtDH.Text) < 1.5 Then
             errToDisp = errToDisp + "! When to header and Door height <> Unit height, 1 1/2"" variance is required" + vbNewLine
             txtUH.ForeColor = Color.Red
-        Else : txtUH.ForeColor = Color.Black
+        ElseIf dbl(txtUH.Text) <> 0 Then
+            txtUH.ForeColor = Color.Black
         End If
 
         ' Any GlassThick other than its zero member takes this branch, and low channel (install
