@@ -1197,7 +1197,13 @@ Partial Public Class frmHybrid
             DirectConfigSave(saveAsFile, UItems)
             dbConfigInsert(newSerial, saveAsFile, "Direct Glass", SerialNum)
             dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            updateUnitDetails()
+            Dim srcSerial As Long = SerialNum
+            SerialNum = newSerial
+            Try
+                updateUnitDetails()
+            Finally
+                SerialNum = srcSerial
+            End Try
             CalculateDirectGlassBOM(UItems)
             SaveBOM(newSerial, "Direct")
             Dim attachmessage As String = ""
