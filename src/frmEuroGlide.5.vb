@@ -486,16 +486,19 @@ Partial Public Class frmEuroGlide
         SelectNextControl(ActiveControl, True, True, True, False)
     End Sub
 
+    Private ReadOnly hoverFont As New Font("Microsoft Sans Serif", 9.0!, FontStyle.Underline Or FontStyle.Bold)
+    Private ReadOnly plainFont As New Font("Microsoft Sans Serif", 9.0!, FontStyle.Regular)
+
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter, lblLW.MouseEnter, lblRW.MouseEnter,
         lblL1.MouseEnter, lblL2.MouseEnter, lblL3.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter,
         lblFixed.MouseEnter, lblExtra.MouseEnter, lblNchFixed.MouseEnter, lblNchExtra.MouseEnter, lblSplit.MouseEnter, lblMax.MouseEnter, lblCenter.MouseEnter
-        sender.Font = New Font(CType(sender, Label).Font, FontStyle.Underline Or FontStyle.Bold)
+        sender.Font = hoverFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave, lblLW.MouseLeave, lblRW.MouseLeave,
         lblL1.MouseLeave, lblL2.MouseLeave, lblL3.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave,
         lblFixed.MouseLeave, lblExtra.MouseLeave, lblNchFixed.MouseLeave, lblNchExtra.MouseLeave, lblSplit.MouseLeave, lblMax.MouseLeave, lblCenter.MouseLeave
-        sender.Font = New Font(CType(sender, Label).Font, FontStyle.Regular)
+        sender.Font = plainFont
     End Sub
 
     Private Sub Plumb_MouseDown(sender As Object, e As MouseEventArgs) Handles lblLW.MouseDown, lblRW.MouseDown
