@@ -58,6 +58,34 @@ Public Class BypassAndDirectTests
     End Sub
 
     <Fact>
+    Public Sub B7_GulfConvertedToDirectGlassHasTheUnitDetails()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            Try
+                Dim serial = NewGulf(d, main, Session.Unique("PO"))
+                ' A knocked-down unit has no door assembly, which would bar the conversion.
+                d.OnForm(GetType(frmGulfOptions)) = Sub(f)
+                                                        DirectCast(f, frmGulfOptions).cmbOptionKD.SelectedItem = "KD Door KD Panel"
+                                                        DirectCast(f, frmGulfOptions).btnSave.PerformClick()
+                                                    End Sub
+                OnGulf(d, serial, Sub(g)
+                                      g.mnuOptions.PerformClick()
+                                      g.mnuToDirect.PerformClick()
+                                  End Sub)
+                Dim made = d.Messages.Single(Function(m) m.StartsWith("This order has been converted to a Direct Glass order"))
+                Dim direct As Long = CLng(made.Split(":"c).Last().Trim())
+                Dim cfg = dbConfig(direct)
+                Assert.Equal("Direct Glass", cfg(ConfigData.Product))
+                Assert.Equal(dbConfig(serial)(ConfigData.color), cfg(ConfigData.color))
+                Assert.Equal("70", cfg(ConfigData.height))
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub B8_NiagaraIsConfiguredSavedReopenedAndChanged()
         Using d As New Dialogs()
             Dim cust As String = ""
