@@ -129,4 +129,31 @@ Public Class DefaultsTests
         End Using
     End Sub
 
+    ''' <summary>Cancel in frmDirectDefaults puts back the program's own defaults that the customer's replaced while it was open.</summary>
+    <Fact>
+    Public Sub B16_DirectDefaultsCancelPutsBackTheProgramsDefaults()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            Dim before As String = mPacific.optHDColor
+            Try
+                mPacific.optHDColor = "Matte Black"
+                mDirectGlass.saveCustomerDirectDefaults(cust)
+                mPacific.optHDColor = before
+                Dim shown As String = ""
+                Drive(d, GetType(frmDirectDefaults), Sub() main.mnuDirectDefaults.PerformClick(), Function(x) True,
+                      Sub(x)
+                          Dim s = DirectCast(x, frmDirectDefaults)
+                          shown = s.cmbColor.Text
+                          s.btnCancel.PerformClick()
+                      End Sub)
+                Assert.Equal("Matte Black", shown)
+                Assert.Equal(before, mPacific.optHDColor)
+            Finally
+                mPacific.optHDColor = before
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
+
 End Class
