@@ -447,6 +447,34 @@ Public Class ReportsAndAdminTests
     End Function
 
     <Fact>
+    Public Sub F2_ContractWhoseCustomerIsPickedLastIsCheckedForOverlap()
+        Session.SignInAdmin()
+        Dim cust As String = NewCustomer()
+        AddContract(cust, "500")
+        Using d As New Dialogs()
+            d.OnForm(GetType(frmCustomer)) = PickCustomer(d, cust)
+            Dim c As New frmContracts()
+            c.Show()
+            c.btnAdd.PerformClick()
+            c.cmbConfig.SelectedIndex = 0
+            c.tDoor.Text = "30"
+            c.tOpen.Text = "36.5"
+            If c.tRtn.Visible Then c.tRtn.Text = "24"
+            c.tHeight.Text = "72"
+            c.cmbColor.SelectedIndex = 0
+            c.cmbGlass.SelectedIndex = 0
+            c.tPlus.Text = "1"
+            c.tMinus.Text = "1"
+            c.tPrice.Text = "600"
+            c.btnSelect.PerformClick()
+            ' 35.5 to 37.5 meets the 35 to 37 of the contract already there.
+            Assert.False(c.btnSave.Enabled)
+            Assert.StartsWith("Values overlap an existing Contract", c.lblOverlap.Text)
+            c.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub F2_ContractsAddChangeCopyDeleteExportAndReport()
         Session.SignInAdmin()
         Dim cust As String = NewCustomer()
