@@ -366,7 +366,7 @@ Public Class frmAtlAddPanel
             err &= "! Enter 2nd Buttress Width." & vbCrLf
         ElseIf Not IsNumeric(txtBH2.Text) Then
             err &= "! Enter 2nd Buttress Height." & vbCrLf
-        ElseIf Not IsNumeric(txtAngle.Text) Then
+        ElseIf Not isInline() And Not IsNumeric(txtAngle.Text) Then
             err &= "! Enter Adjustable Angle Dimension." & vbCrLf
         Else
             If txtPW.Visible And txtPW.Enabled And dbl(txtPW.Text) < 2.5 Then err &= "! Enter Panel Width greater than 2 1/2." & vbCrLf
