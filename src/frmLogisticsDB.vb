@@ -411,9 +411,9 @@ Public Class frmLogisticsDB
     End Sub
 
     ''' <summary>
-    ''' Selection sort over cell text. Each pass takes the smallest (ascending) or largest
-    ''' (descending) remaining item. Strict comparisons keep the earliest item on ties, so rows with
-    ''' equal keys keep their previous order.
+    ''' Selection sort; qty, lbs and date columns compare by value, others as text. Each pass takes
+    ''' the smallest (ascending) or largest (descending) remaining item. Strict comparisons keep the
+    ''' earliest item on ties, so rows with equal keys keep their previous order.
     ''' </summary>
     Private Sub sortColumn(column As Integer, toggle As Boolean)
         Dim up As String = "^ "
@@ -444,14 +444,11 @@ Public Class frmLogisticsDB
             Dim max As Integer = 0
             For i As Integer = 1 To s - 1
                 If asc = 1 Then
-                    ' CompareTo compares strings, so numeric and date columns sort as text. For
-                    ' example "10" sorts before "9", and MM/dd/yyyy dates order by month before
-                    ' year.
-                    If LoadList(i).SubItems(column).Text.CompareTo(LoadList(max).SubItems(column).Text) < 0 Then
+                    If compareCells(column, LoadList(i).SubItems(column).Text, LoadList(max).SubItems(column).Text) < 0 Then
                         max = i
                     End If
                 Else
-                    If LoadList(i).SubItems(column).Text.CompareTo(LoadList(max).SubItems(column).Text) > 0 Then
+                    If compareCells(column, LoadList(i).SubItems(column).Text, LoadList(max).SubItems(column).Text) > 0 Then
                         max = i
                     End If
                 End If
@@ -464,6 +461,18 @@ Public Class frmLogisticsDB
 
         lastCol = column
     End Sub
+
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column = Col.shipdate Or column = Col.transdate
+        If Not (isDate Or column = Col.qty Or column = Col.lbs) Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 
     Private Sub btnView_Click(sender As Object, e As EventArgs) Handles btnView.Click
         ' The path is quoted so folders with spaces open correctly.
