@@ -448,12 +448,12 @@ Public Class frmBELRATO_Entry
             Dim currentMin As Integer = 0
             For k As Integer = 1 To j - 1
                 If asc = 1 Then
-                    ' Comparison is on cell text, so numbers sort as text: "10" comes before "9".
-                    ' MM/dd dates sort correctly only within one year. Ties keep the earliest row,
-                    ' so equal rows stay in order.
-                    If LoadList.Item(k).SubItems(column).Text.CompareTo(LoadList.Item(currentMin).SubItems(column).Text) < 0 Then currentMin = k
+                    ' Number and entered-date columns compare by value, others as text. MM/dd
+                    ' dates sort correctly only within one year. Ties keep the earliest row, so
+                    ' equal rows stay in order.
+                    If compareCells(column, LoadList.Item(k).SubItems(column).Text, LoadList.Item(currentMin).SubItems(column).Text) < 0 Then currentMin = k
                 Else
-                    If LoadList.Item(k).SubItems(column).Text.CompareTo(LoadList.Item(currentMin).SubItems(column).Text) > 0 Then currentMin = k
+                    If compareCells(column, LoadList.Item(k).SubItems(column).Text, LoadList.Item(currentMin).SubItems(column).Text) > 0 Then currentMin = k
                 End If
             Next
             itmArray(i) = LoadList.Item(currentMin)
@@ -466,6 +466,18 @@ Public Class frmBELRATO_Entry
         ' the arrow.
         lastCol = column
     End Sub
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column = Col.entered
+        If column = Col.width Or column = Col.height Then Return Decm(a).CompareTo(Decm(b))
+        If Not (isDate Or column = Col.serial Or column = Col.item Or column = Col.qty Or column = Col.qtyitem Or column = Col.sqft Or column = Col.weight) Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
     Private Sub LV1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LV1.SelectedIndexChanged
         lblRows.Text = String.Format("{0} Rows Selected", LV1.SelectedItems.Count)
     End Sub
