@@ -384,8 +384,9 @@ Public Class frmBELRATO_Items
         If asc > 0 Then LV1.Columns(column).Text = pDn & LV1.Columns(column).Text
         If asc < 0 Then LV1.Columns(column).Text = pUp & LV1.Columns(column).Text
 
-        ' This is a selection sort on the cell text. Numbers and MM/dd dates sort as strings, so
-        ' "10" comes before "9". A strict comparison keeps tied rows in their existing order.
+        ' This is a selection sort. Size, polish and SqFt compare by value, others as text; MM/dd
+        ' dates sort correctly only within one year. A strict comparison keeps tied rows in their
+        ' existing order.
         Dim num_items As Integer = LoadList.Count
         ' When LoadList is empty this is a zero-length array and the loop does not run.
         Dim items(0 To num_items - 1) As ListViewItem
@@ -394,9 +395,9 @@ Public Class frmBELRATO_Items
             Dim best_item As Integer = 0
             For j = 1 To num_remaining - 1
                 If asc = 1 Then
-                    If LoadList(j).SubItems(column).Text.CompareTo(LoadList(best_item).SubItems(column).Text) < 0 Then best_item = j
+                    If compareCells(column, LoadList(j).SubItems(column).Text, LoadList(best_item).SubItems(column).Text) < 0 Then best_item = j
                 Else
-                    If LoadList(j).SubItems(column).Text.CompareTo(LoadList(best_item).SubItems(column).Text) > 0 Then best_item = j
+                    If compareCells(column, LoadList(j).SubItems(column).Text, LoadList(best_item).SubItems(column).Text) > 0 Then best_item = j
                 End If
             Next j
             items(i) = LoadList(best_item)
@@ -409,6 +410,16 @@ Public Class frmBELRATO_Items
         LV1.Items.Clear()
         LV1.Items.AddRange(LoadList.ToArray)
     End Sub
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        If column = Col.width Or column = Col.height Then Return Decm(a).CompareTo(Decm(b))
+        If column <> Col.pol AndAlso column <> Col.sqft Then Return a.CompareTo(b)
+        Dim v1, v2 As Double
+        Dim okA As Boolean = Double.TryParse(a, v1)
+        Dim okB As Boolean = Double.TryParse(b, v2)
+        If okA AndAlso okB Then Return v1.CompareTo(v2)
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
     Private Sub LV1_DoubleClick(sender As Object, e As EventArgs) Handles LV1.DoubleClick
         Dim itemTag As String = LV1.SelectedItems(0).Tag
         If itemTag = "" Then Exit Sub
