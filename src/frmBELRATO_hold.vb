@@ -247,8 +247,8 @@ Public Class frmBELRATO_hold
         If asc < 0 Then LV1.Columns(column).Text = up & LV1.Columns(column).Text
 
 
-        ' This is a selection sort on the cell text, so numbers and dates sort as strings: "10"
-        ' comes before "9". Ties keep the earlier row.
+        ' This is a selection sort. Number and entered-date columns compare by value, others as
+        ' text; MM/dd dates sort correctly only within one year. Ties keep the earlier row.
         Dim MaxIndex As Integer = LoadList.Count
         Dim SortedArray(MaxIndex - 1) As ListViewItem
         For n = 0 To MaxIndex - 1
@@ -256,9 +256,9 @@ Public Class frmBELRATO_hold
             Dim choice As Integer = 0
             For j = 1 To i - 1
                 If asc = 1 Then
-                    If LoadList(j).SubItems(column).Text.CompareTo(LoadList(choice).SubItems(column).Text) < 0 Then choice = j
+                    If compareCells(column, LoadList(j).SubItems(column).Text, LoadList(choice).SubItems(column).Text) < 0 Then choice = j
                 Else
-                    If LoadList(j).SubItems(column).Text.CompareTo(LoadList(choice).SubItems(column).Text) > 0 Then choice = j
+                    If compareCells(column, LoadList(j).SubItems(column).Text, LoadList(choice).SubItems(column).Text) > 0 Then choice = j
                 End If
             Next j
             SortedArray(n) = LoadList(choice)
@@ -270,6 +270,18 @@ Public Class frmBELRATO_hold
         LoadList.AddRange(SortedArray)
         lastCol = column
     End Sub
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column = Col.entered
+        If column = Col.width Or column = Col.height Then Return Decm(a).CompareTo(Decm(b))
+        If Not (isDate Or column = Col.serial Or column = Col.item Or column = Col.qty Or column = Col.qtyitem Or column = Col.sqft Or column = Col.weight) Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
     Private Sub LV1_MouseDown(sender As Object, e As MouseEventArgs) Handles LV1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' Saved here for Copy Cell, which needs the cell under the mouse.
