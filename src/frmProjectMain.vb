@@ -232,13 +232,12 @@ Public Class frmProjectMain
 
                 For j = 1 To max - 1
                     If asc = 1 Then
-                        ' Cells are compared as text, so numbers and MM/dd/yyyy dates do not sort
-                        ' by value: "9" sorts after "10", and 01/05/2021 sorts before 12/01/2020.
-                        If .Items(j).SubItems(column).Text.CompareTo(.Items(mItem).SubItems(column).Text) < 0 Then
+                        ' Number and date columns compare by value, others as text.
+                        If compareCells(column, .Items(j).SubItems(column).Text, .Items(mItem).SubItems(column).Text) < 0 Then
                             mItem = j
                         End If
                     Else
-                        If .Items(j).SubItems(column).Text.CompareTo(.Items(mItem).SubItems(column).Text) > 0 Then
+                        If compareCells(column, .Items(j).SubItems(column).Text, .Items(mItem).SubItems(column).Text) > 0 Then
                             mItem = j
                         End If
                     End If
@@ -252,6 +251,17 @@ Public Class frmProjectMain
             lastCol = column
         End With
     End Sub
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column >= Col.created And column <= Col.ActualComplete
+        If Not (isDate Or column = Col.proID Or column = Col.qtyMade Or column = Col.serial Or column = Col.qty Or column = Col.discount Or column = Col.price) Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 
     Private Sub applyFilters()
         If frmLoaded = False Then Exit Sub
