@@ -172,19 +172,18 @@ Public Class frmBELRATO_Norrevo
         Dim SortedCount = LoadList.Count
         ' Selection sort over LoadList: each pass moves the lowest (or, descending, highest) text
         ' to the next slot, so it takes about n²/2 comparisons. Because the comparison is strict,
-        ' equal values keep their current order. Text is compared as strings, so "10/1" sorts
-        ' before "9/30".
+        ' equal values keep their current order. Size and date columns compare by value.
         Dim SortedList(SortedCount - 1) As ListViewItem
         For j As Integer = 0 To SortedCount - 1
             Dim max As Integer = LoadList.Count
             Dim iMax As Integer = 0
             For i = 1 To max - 1
                 If asc = 1 Then
-                    If LoadList(i).SubItems(column).Text.CompareTo(LoadList(iMax).SubItems(column).Text) < 0 Then
+                    If compareCells(column, LoadList(i).SubItems(column).Text, LoadList(iMax).SubItems(column).Text) < 0 Then
                         iMax = i
                     End If
                 Else
-                    If LoadList(i).SubItems(column).Text.CompareTo(LoadList(iMax).SubItems(column).Text) > 0 Then
+                    If compareCells(column, LoadList(i).SubItems(column).Text, LoadList(iMax).SubItems(column).Text) > 0 Then
                         iMax = i
                     End If
                 End If
@@ -196,6 +195,20 @@ Public Class frmBELRATO_Norrevo
         LoadList.AddRange(SortedList)
         lastCol = column
     End Sub
+    ''' <summary>
+    ''' Width and height (2, 3) compare as inches, Last Scan, OrdDate and DueDate (8, 10, 11) as
+    ''' dates, other columns as text.
+    ''' </summary>
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        If column = 2 Or column = 3 Then Return Decm(a).CompareTo(Decm(b))
+        If column <> 8 And column <> 10 And column <> 11 Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim okA As Boolean = Date.TryParse(a, d1)
+        Dim okB As Boolean = Date.TryParse(b, d2)
+        If okA AndAlso okB Then Return d1.CompareTo(d2)
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 
     'Right click Context menu
     Private Sub LV1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LV1.MouseDown
