@@ -174,12 +174,12 @@ Public Class frmBELRATO_Opts
             Dim lwCnt As Integer = 0
             For index As Integer = 1 To cnt - 1
                 If asc = 1 Then
-                    ' Values compare as text, so "10" sorts before "9". Ties keep the earlier item
+                    ' Time stamp and number columns compare by value. Ties keep the earlier item
                     ' because the comparison is strict.
-                    If LoadList(index).SubItems(column).Text.CompareTo(LoadList(lwCnt).SubItems(column).Text) < 0 Then _
+                    If compareCells(column, LoadList(index).SubItems(column).Text, LoadList(lwCnt).SubItems(column).Text) < 0 Then _
                     lwCnt = index
                 Else
-                    If LoadList(index).SubItems(column).Text.CompareTo(LoadList(lwCnt).SubItems(column).Text) > 0 Then _
+                    If compareCells(column, LoadList(index).SubItems(column).Text, LoadList(lwCnt).SubItems(column).Text) > 0 Then _
                     lwCnt = index
                 End If
             Next
@@ -194,6 +194,18 @@ Public Class frmBELRATO_Opts
 
         lastCol = column
     End Sub
+
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        Dim isDate As Boolean = column = 0
+        If Not (isDate Or (column >= 2 And column <= 4)) Then Return a.CompareTo(b)
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 
     Private Sub lblCSV_Click(sender As Object, e As EventArgs) Handles lblCSV.Click
         If LV1.Items.Count > 0 Then
