@@ -211,9 +211,9 @@ Public Class frmBELRATO_OPT
         If asc > 0 Then LV1.Columns(column).Text = mUp & LV1.Columns(column).Text
         If asc < 0 Then LV1.Columns(column).Text = mDown & LV1.Columns(column).Text
 
-        ' Selection sort on the cell text. Strict comparisons keep the earliest of equal rows, so
-        ' ties stay in their previous order. Numbers and MM/dd dates are compared as text, e.g.
-        ' "10" sorts before "9".
+        ' Selection sort. Strict comparisons keep the earliest of equal rows, so ties stay in their
+        ' previous order. Number and size columns compare by value, others as text; MM/dd dates
+        ' sort correctly only within one year.
         Dim intItemNumber As Integer = LoadList.Count
         Dim listViewItemArray(intItemNumber - 1) As ListViewItem
         For i As Integer = 0 To intItemNumber - 1
@@ -221,11 +221,11 @@ Public Class frmBELRATO_OPT
             Dim intListViewNumber As Integer = LoadList.Count
             For j As Integer = 1 To intListViewNumber - 1
                 If asc = 1 Then
-                    If LoadList.Item(j).SubItems.Item(column).Text.CompareTo(LoadList.Item(intSmallestItemIndex).SubItems.Item(column).Text) < 0 Then
+                    If compareCells(column, LoadList.Item(j).SubItems.Item(column).Text, LoadList.Item(intSmallestItemIndex).SubItems.Item(column).Text) < 0 Then
                         intSmallestItemIndex = j
                     End If
                 Else
-                    If LoadList.Item(j).SubItems.Item(column).Text.CompareTo(LoadList.Item(intSmallestItemIndex).SubItems.Item(column).Text) > 0 Then
+                    If compareCells(column, LoadList.Item(j).SubItems.Item(column).Text, LoadList.Item(intSmallestItemIndex).SubItems.Item(column).Text) > 0 Then
                         intSmallestItemIndex = j
                     End If
                 End If
@@ -239,6 +239,16 @@ Public Class frmBELRATO_OPT
         LoadList.AddRange(listViewItemArray)
         lastCol = column
     End Sub
+    Private Function compareCells(column As Integer, a As String, b As String) As Integer
+        If column >= Col.V1 And column <= Col.V6 Then Return Decm(a).CompareTo(Decm(b))
+        If Not (column = Col.Serial Or (column >= Col.Items And column <= Col.QtyI) Or column = Col.sqft) Then Return a.CompareTo(b)
+        Dim v1, v2 As Double
+        Dim okA As Boolean = Double.TryParse(a, v1)
+        Dim okB As Boolean = Double.TryParse(b, v2)
+        If okA AndAlso okB Then Return v1.CompareTo(v2)
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
 
     Private Sub LV1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LV1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then Popup.Show(sender, e.Location)
