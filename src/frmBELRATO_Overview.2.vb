@@ -36,8 +36,8 @@ Partial Public Class frmBELRATO_Overview
         lbl6.Text = String.Format("Due {0}", day6)
         lbl7.Text = String.Format("Due {0}", day7)
 
-        ' Index 0 is tomorrow. Setting SelectedIndex raises SelectedIndexChanged, which loading
-        ' suppresses.
+        ' Index 0 is the designer's "Today"; these days follow it, so index 1 is tomorrow. Setting
+        ' SelectedIndex raises SelectedIndexChanged, which loading suppresses.
         cmbReviewDay.Items.Add(day2)
         cmbReviewDay.Items.Add(day3)
         cmbReviewDay.Items.Add(day4)
