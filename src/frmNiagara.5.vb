@@ -448,8 +448,7 @@ Partial Public Class frmNiagara
         tCust2.Text = dbCustomerName(tCust1.Text)
     End Sub
     Private Sub createNew()
-        ' With errors present the copy proceeds without asking.
-        If hasErrors() = False AndAlso MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = MsgBoxResult.No Then Exit Sub
+        If hasErrors() OrElse MsgBox("Are you sure you want to create a new configuraton like this one ?", vbYesNo, "Create New") = MsgBoxResult.No Then Exit Sub
         ' The attachments are copied from the old serial before SerialNum changes.
         dbConfigInactive(SerialNum)
         Dim newSer As Long = dbGetNextSerial()
@@ -632,7 +631,13 @@ Partial Public Class frmNiagara
             DirectConfigSave(xmlfile, dg)
             dbConfigInsert(newSer, xmlfile, "Direct Glass", CStr(SerialNum))
             dbConfigUpdateCustomer(newSer, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            updateUnitDetails()
+            Dim srcSer As Long = SerialNum
+            SerialNum = newSer
+            Try
+                updateUnitDetails()
+            Finally
+                SerialNum = srcSer
+            End Try
             CalculateDirectGlassBOM(dg)
             SaveBOM(newSer, "Direct")
             Dim qStr As String = ""
