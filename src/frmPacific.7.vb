@@ -205,7 +205,13 @@ Partial Public Class frmPacific
             mDataSQL.dbConfigInsert(newDG, newPath, "Direct Glass", CStr(SerialNum))
             mDataSQL.dbConfigUpdateCustomer(newDG, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
 
-            updateUnitDetails()
+            Dim srcSerial As Long = mGlobal.SerialNum
+            mGlobal.SerialNum = newDG
+            Try
+                updateUnitDetails()
+            Finally
+                mGlobal.SerialNum = srcSerial
+            End Try
             mDirectGlass.CalculateDirectGlassBOM(thisOrder)
             mGlobal.SaveBOM(CStr(newDG), "Direct")
 
@@ -356,7 +362,7 @@ Partial Public Class frmPacific
                 ' adds a "*" to the price.
                 Return norrevoDifference(price, X, dbl(txtMultiplier.Text))
             Else
-                Dim price As Single = lblPrice.Text
+                Dim price As Single = dbl(lblPrice.Text)
                 ' A discount of 1.0 applies the full NORREVO amount and still marks the price with
                 ' "*".
                 Return norrevoDifference(price, X, 1.0)
