@@ -103,10 +103,9 @@ Partial Public Class frmPacific
 
             Dim zi, zo As Integer
 
-            ' This compares text, so "72" and "72.0" count as different heights. When the door
-            ' reaches the unit height, it takes the top level offset that would otherwise go to
-            ' the transom.
-            If txtDH.Text = txtUH.Text Then
+            ' When the door reaches the unit height, it takes the top level offset that would
+            ' otherwise go to the transom.
+            If dbl(txtDH.Text) = dbl(txtUH.Text) Then
                 Shower.pDims(zz).pHeight2 -= levVal(lblLevT.Text)
                 Shower.pDims(zz).levelS1 = lblLevT.Text
             End If
@@ -149,7 +148,7 @@ Partial Public Class frmPacific
 
                 ' This is the complement of the door test above: the top level offset goes to the
                 ' transom only when the door does not take it.
-                If txtDH.Text <> txtUH.Text Then
+                If dbl(txtDH.Text) <> dbl(txtUH.Text) Then
                     Shower.pDims(zz).levelS1 = lblLevT.Text
                 End If
 
