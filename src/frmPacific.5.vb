@@ -479,7 +479,7 @@ Partial Public Class frmPacific
             sW = readWidth()
             sH = readHeight()
 
-            If txtDH.Text = txtUH.Text Then
+            If dbl(txtDH.Text) = dbl(txtUH.Text) Then
                 oldHeight = txtUH.Text
                 txtDW.Text = sW
                 txtDH.Text = sH
