@@ -145,4 +145,41 @@ Public Class BypassAndDirectTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub B8_NiagaraConvertedToDirectGlassHasTheUnitDetails()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            AddParts("E-UCD38-S-144", "C-TGOF90-S", "M-A-BA", "M-S-ES", "M-SB-18", "M-SUB4X6X76", "TG38CLT", "TG38RAT", "T38EFP", "T38HS")
+            Dim serial As Long
+            d.Reply = DialogResult.Yes
+            Drive(d, GetType(frmNiagara), Sub() main.mnuNiagara.PerformClick(), Function(f) DirectCast(f, frmNiagara).tCust1.Text <> "",
+                  Sub(f)
+                      Dim g = DirectCast(f, frmNiagara)
+                      serial = SerialNum
+                      g.tPO.Text = "PO-B8D" : g.tBuilder.Text = "Lot 8"
+                      g.txtDW.Text = "30" : g.txtDH.Text = "72" : g.txtUH.Text = "72"
+                      g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbOptionGL.SelectedIndex = 0
+                      d.OnForm(GetType(frmNiagaraAddPanel)) = Sub(p)
+                                                                  Dim a = DirectCast(p, frmNiagaraAddPanel)
+                                                                  a.cmbPanels.SelectedIndex = 0
+                                                                  a.txtPW.Text = "36"
+                                                                  a.btnSave.PerformClick()
+                                                              End Sub
+                      g.btnAddLeftPanel.PerformClick()
+                      g.cmbPanelInstallB.SelectedIndex = 0 : g.cmbPanelInstallW.SelectedIndex = 0
+                      Assert.DoesNotContain("ERROR", g.txtHelp.Text)
+                      g.btnSave.PerformClick()
+                      g.mnuToDirect.PerformClick()
+                  End Sub)
+            Dim made = d.Messages.Single(Function(m) m.StartsWith("This order has been converted to a Direct Glass order"))
+            Dim direct As Long = CLng(made.Split(":"c).Last().Trim())
+            Dim cfg = dbConfig(direct)
+            Assert.Equal("Direct Glass", cfg(ConfigData.Product))
+            Assert.Equal(dbConfig(serial)(ConfigData.color), cfg(ConfigData.color))
+            Assert.Equal("72", cfg(ConfigData.height))
+            CloseMain(main)
+        End Using
+    End Sub
+
 End Class
