@@ -593,7 +593,7 @@ Public Class frmCarAddPanel
         ElseIf Not IsNumeric(txtBH2.Text) Then
             err += "! Enter 2nd Buttress Height." + vbCrLf
             GoTo Exit_Sub
-        ElseIf Not IsNumeric(txtAngle.Text) Then
+        ElseIf Not isInline() And Not IsNumeric(txtAngle.Text) Then
             err += "! Enter Adjustable Angle Dimension." + vbCrLf
             GoTo Exit_Sub
         End If
