@@ -24,7 +24,7 @@ Public Class frmNiagaraOptions
         Dim qty As Double = Math.Abs(dbl(sender.text))
         ' A negative entry counts as its size, as Save stores it; setting Cancel keeps focus in
         ' the box.
-        If qty <= 0 Or qty > qtyLimit Then
+        If qty < 1 Or qty > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             e.Cancel = True
         End If
