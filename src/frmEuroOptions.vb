@@ -22,7 +22,7 @@ Public Class frmEuroOptions
     Private Sub tQty_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tQty.Validating
         ' Abs counts a negative entry by its size, so -3 passes as 3, while 0 fails.
         Dim intUnitQty As Double = Math.Abs(dbl(sender.text))
-        If intUnitQty <= 0 Or intUnitQty > qtyLimit Then
+        If intUnitQty < 1 Or intUnitQty > qtyLimit Then
             MsgBox("Enter Quantity between 1 and " & qtyLimit)
             ' Cancelling keeps focus in the box until the quantity is in range.
             e.Cancel = True
