@@ -29,7 +29,7 @@ Partial Public Class frmSalesOrder
 
             ' Each matching record overwrites searchID and searchTY, so when several records come
             ' back the last one in the list wins.
-            For Each rec As Record In results.recordList
+            For Each rec As Record In If(results.recordList, New Record() {})
                 ' determine record type for record
                 If rec.GetType() Is GetType(AssemblyItem) Then
                     ' print it's info
