@@ -166,14 +166,14 @@ Public Class frmCutSummary
         '------------------------------------------------------------
         Dim Title As String = "Logistics Report"
         Dim headers As String = ""
-        ' Exports LoadList, not the visible LV1 items; headers are built on the first row only.
+        ' Exports LoadList, not the visible LV1 items.
         Dim lv_object(,) As String = New String(LoadList.Count - 1, LV1.Columns.Count - 1) {}
+        For ii As Integer = 0 To LV1.Columns.Count - 1
+            If ii > 0 Then headers &= ","
+            headers &= LV1.Columns(ii).Text
+        Next
         For i As Integer = 0 To LoadList.Count - 1
             For ii As Integer = 0 To LV1.Columns.Count - 1
-                If i = 0 Then
-                    If ii > 0 Then headers &= ","
-                    headers &= LV1.Columns(ii).Text
-                End If
                 If ii = 0 Then
                     lv_object(i, ii) = LoadList(i).Text
                 End If
