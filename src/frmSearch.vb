@@ -471,14 +471,13 @@ Public Class frmSearch
       Dim header As String = ""
 
       Dim data(LoadList.Count - 1, LV1.Columns.Count - 1) As String
+      ' The header is the column texts, so it carries any sort marker.
+      For j = 0 To LV1.Columns.Count - 1
+         If j > 0 Then header &= ","
+         header &= LV1.Columns(j).Text
+      Next
       For i = 0 To LoadList.Count - 1
          For j = 0 To LV1.Columns.Count - 1
-            ' The header is built while reading the first row, so it carries any sort marker and
-            ' is empty when the list is empty.
-            If i = 0 Then
-               If j > 0 Then header &= ","
-               header &= LV1.Columns(j).Text
-            End If
             If j = 0 Then data(i, j) = LoadList(i).Text
             If j > 0 Then data(i, j) = LoadList(i).SubItems(j).Text
          Next
