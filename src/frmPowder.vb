@@ -656,6 +656,7 @@ Public Class frmPowder
             Case pdfs.Prod
                 pages = CreateProdSheet(id, asm, shipTo, cn, ph, custPO18, sod, locn, img, bom, rcpt, prodNote, address, pcColor, False, False)
         End Select
+        If img IsNot Nothing Then img.Dispose()
         ' Opens the generated file with its default shell handler.
         openLink(pages)
         Return pages
