@@ -1,5 +1,5 @@
 -- qe_creator: tables (SQL Server). Column order is the order that SELECT * callers index by
--- (enums in mDataSQL.7.vb / mDataSQL.8.vb).
+-- (enums in mDataSQL.Projects.vb / mDataSQL.Enums.vb).
 
 CREATE TABLE tbl_Control (
     nextID int NOT NULL,
@@ -492,7 +492,7 @@ CREATE TABLE pro_master (
 )
 GO
 
--- Tables read and written by the data functions added in mDataSQL.9.vb.
+-- Tables read and written by the data functions added in mDataSQL.Orders.vb.
 
 CREATE TABLE tblContractType (
     id int NOT NULL PRIMARY KEY,
