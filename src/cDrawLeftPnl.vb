@@ -1208,21 +1208,21 @@ Public Class cDrawLeftPnl
 
             If dxfH.Length > 0 Or dxfC.Length > 0 Or dxfO.Length > 0 Or Radius > 0 Then
 
-                mDFX.StartDXF(File)
-                mDFX.AddDXF_Entity(mDFX.DXF_Panel(dxfp))
+                mDXF.StartDXF(File)
+                mDXF.AddDXF_Entity(mDXF.DXF_Panel(dxfp))
                 ' The radius entity is only added when the corner is rounded; dxfR is computed
                 ' regardless.
                 If Radius > 0 Then
-                    mDFX.AddDXF_Entity(mDFX.DXF_Radius(dxfR(1), dxfR(2), dxfR(3), Radius))
+                    mDXF.AddDXF_Entity(mDXF.DXF_Radius(dxfR(1), dxfR(2), dxfR(3), Radius))
                 End If
 
                 For i As Integer = 0 To UBound(dxfH)                    'Add hinges
-                    mDFX.AddDXF_Entity(mDFX.DXF_Hinge(dxfH(i).fabDirection,
+                    mDXF.AddDXF_Entity(mDXF.DXF_Hinge(dxfH(i).fabDirection,
                                                       dxfH(i).fabLocation,
                                                       getCutoutDetails(dxfH(i).fabDetail)))
                 Next
                 For i As Integer = 0 To UBound(dxfC)                    'Add clamps
-                    mDFX.AddDXF_Entity(mDFX.DXF_Clamp(dxfC(i).fabDirection,
+                    mDXF.AddDXF_Entity(mDXF.DXF_Clamp(dxfC(i).fabDirection,
                                                       dxfC(i).fabLocation,
                                                       getCutoutDetails(dxfC(i).fabDetail),
                                                       dxfC(i).OriginalSide))
@@ -1230,12 +1230,12 @@ Public Class cDrawLeftPnl
                 For i As Integer = 0 To UBound(dxfO)                    'Add Other dxf entity
                     ' Other fabrication goes through the clamp entity too, but its detail is
                     ' passed as already joined rather than looked up with getCutoutDetails.
-                    mDFX.AddDXF_Entity(mDFX.DXF_Clamp(dxfO(i).fabDirection,
+                    mDXF.AddDXF_Entity(mDXF.DXF_Clamp(dxfO(i).fabDirection,
                                                       dxfO(i).fabLocation,
                                                       dxfO(i).fabDetail,
                                                       dxfO(i).OriginalSide))
                 Next
-                mDFX.CompleteDXf(show)
+                mDXF.CompleteDXf(show)
             Else
                 File &= "_Not_Needed.txt"
                 ' StreamWriter on a path creates or overwrites the file.

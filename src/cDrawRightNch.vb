@@ -880,11 +880,11 @@ Public Class cDrawRightNch
         ' Points are rebuilt here, so the file follows the current values even if the panel has
         ' not been drawn since they changed.
         DxfPanelPoints()
-        mDFX.StartDXF(File)
+        mDXF.StartDXF(File)
         'Draw Panel
-        mDFX.AddDXF_Entity(mDFX.DXF_Panel(dxfF))
+        mDXF.AddDXF_Entity(mDXF.DXF_Panel(dxfF))
         If Radius > 0 Then
-            mDFX.AddDXF_Entity(mDFX.DXF_Radius(dxfR(1), dxfR(2), dxfR(3), Radius))
+            mDXF.AddDXF_Entity(mDXF.DXF_Radius(dxfR(1), dxfR(2), dxfR(3), Radius))
         End If
         ' And binds tighter than Or, so this reads (Seat1 > 15 And Rise1 > 30) Or (Seat1 > 30 And
         ' Rise1 > 15). E.g. seat 20 with rise 20 adds nothing, while seat 20 with rise 35 adds the
@@ -898,27 +898,27 @@ Public Class cDrawRightNch
             pt = AlongE(dxfF(4), dxfF(3), Rise1 - 7)
             p1 = AlongE(dxfF(4), dxfF(1), Seat1 - 7)
             p2 = New PointF(pt.X, p1.Y)
-            mDFX.AddDXF_Entity(mDFX.DXF_Corner_UpperRight(pt, p2, p1, thk))
+            mDXF.AddDXF_Entity(mDXF.DXF_Corner_UpperRight(pt, p2, p1, thk))
         End If
         ' The real notch corner is always written, from panel points 4, 5 and 6.
-        mDFX.AddDXF_Entity(mDFX.DXF_Corner_UpperRight(dxfP(4), dxfP(5), dxfP(6), thk))
+        mDXF.AddDXF_Entity(mDXF.DXF_Corner_UpperRight(dxfP(4), dxfP(5), dxfP(6), thk))
         'Clamps
         For j As Integer = 0 To UBound(dxfC)
             ' Clamp and hinge details hold a cutout number as text and are expanded with
             ' getCutoutDetails. The other holes already carry the list built in setHolesDXF and go
             ' out as they are.
-            mDFX.AddDXF_Entity(mDFX.DXF_Clamp(dxfC(j).fabDirection, dxfC(j).fabLocation, getCutoutDetails(CInt(dxfC(j).fabDetail)), dxfC(j).OriginalSide))
+            mDXF.AddDXF_Entity(mDXF.DXF_Clamp(dxfC(j).fabDirection, dxfC(j).fabLocation, getCutoutDetails(CInt(dxfC(j).fabDetail)), dxfC(j).OriginalSide))
         Next
         'Hinges
         For j As Integer = 0 To UBound(dxfH)
-            mDFX.AddDXF_Entity(mDFX.DXF_Hinge(dxfH(j).fabDirection, dxfH(j).fabLocation, getCutoutDetails(CInt(dxfH(j).fabDetail))))
+            mDXF.AddDXF_Entity(mDXF.DXF_Hinge(dxfH(j).fabDirection, dxfH(j).fabLocation, getCutoutDetails(CInt(dxfH(j).fabDetail))))
         Next
 
         'Other
         For i As Integer = 0 To UBound(dxfO)
-            mDFX.AddDXF_Entity(mDFX.DXF_Clamp(dxfO(i).fabDirection, dxfO(i).fabLocation, dxfO(i).fabDetail, dxfO(i).OriginalSide))
+            mDXF.AddDXF_Entity(mDXF.DXF_Clamp(dxfO(i).fabDirection, dxfO(i).fabLocation, dxfO(i).fabDetail, dxfO(i).OriginalSide))
         Next
-        mDFX.CompleteDXf(show)   '-- Added bypass for Batches
+        mDXF.CompleteDXf(show)   '-- Added bypass for Batches
     End Sub
 #End Region
 

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.IO
 Imports QE_Creator.DXFFab
 
-Module mDFX
+Module mDXF
 
     Dim headerArray() As String
     Dim footerArray() As String
