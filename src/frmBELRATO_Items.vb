@@ -413,12 +413,7 @@ Public Class frmBELRATO_Items
     Private Function compareCells(column As Integer, a As String, b As String) As Integer
         If column = Col.width Or column = Col.height Then Return Decm(a).CompareTo(Decm(b))
         If column <> Col.pol AndAlso column <> Col.sqft Then Return a.CompareTo(b)
-        Dim v1, v2 As Double
-        Dim okA As Boolean = Double.TryParse(a, v1)
-        Dim okB As Boolean = Double.TryParse(b, v2)
-        If okA AndAlso okB Then Return v1.CompareTo(v2)
-        If okA <> okB Then Return If(okA, 1, -1)
-        Return a.CompareTo(b)
+        Return CompareCellValues(a, b, False)
     End Function
     Private Sub LV1_DoubleClick(sender As Object, e As EventArgs) Handles LV1.DoubleClick
         Dim itemTag As String = LV1.SelectedItems(0).Tag

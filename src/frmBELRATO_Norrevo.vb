@@ -202,12 +202,7 @@ Public Class frmBELRATO_Norrevo
     Private Function compareCells(column As Integer, a As String, b As String) As Integer
         If column = 2 Or column = 3 Then Return Decm(a).CompareTo(Decm(b))
         If column <> 8 And column <> 10 And column <> 11 Then Return a.CompareTo(b)
-        Dim d1, d2 As Date
-        Dim okA As Boolean = Date.TryParse(a, d1)
-        Dim okB As Boolean = Date.TryParse(b, d2)
-        If okA AndAlso okB Then Return d1.CompareTo(d2)
-        If okA <> okB Then Return If(okA, 1, -1)
-        Return a.CompareTo(b)
+        Return CompareCellValues(a, b, True)
     End Function
 
     'Right click Context menu

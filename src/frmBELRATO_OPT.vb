@@ -242,12 +242,7 @@ Public Class frmBELRATO_OPT
     Private Function compareCells(column As Integer, a As String, b As String) As Integer
         If column >= Col.V1 And column <= Col.V6 Then Return Decm(a).CompareTo(Decm(b))
         If Not (column = Col.Serial Or (column >= Col.Items And column <= Col.QtyI) Or column = Col.sqft) Then Return a.CompareTo(b)
-        Dim v1, v2 As Double
-        Dim okA As Boolean = Double.TryParse(a, v1)
-        Dim okB As Boolean = Double.TryParse(b, v2)
-        If okA AndAlso okB Then Return v1.CompareTo(v2)
-        If okA <> okB Then Return If(okA, 1, -1)
-        Return a.CompareTo(b)
+        Return CompareCellValues(a, b, False)
     End Function
 
     Private Sub LV1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LV1.MouseDown

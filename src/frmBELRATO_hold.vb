@@ -274,13 +274,7 @@ Public Class frmBELRATO_hold
         Dim isDate As Boolean = column = Col.entered
         If column = Col.width Or column = Col.height Then Return Decm(a).CompareTo(Decm(b))
         If Not (isDate Or column = Col.serial Or column = Col.item Or column = Col.qty Or column = Col.qtyitem Or column = Col.sqft Or column = Col.weight) Then Return a.CompareTo(b)
-        Dim d1, d2 As Date
-        Dim v1, v2 As Double
-        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
-        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
-        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
-        If okA <> okB Then Return If(okA, 1, -1)
-        Return a.CompareTo(b)
+        Return CompareCellValues(a, b, isDate)
     End Function
     Private Sub LV1_MouseDown(sender As Object, e As MouseEventArgs) Handles LV1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then

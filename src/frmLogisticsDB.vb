@@ -465,13 +465,7 @@ Public Class frmLogisticsDB
     Private Function compareCells(column As Integer, a As String, b As String) As Integer
         Dim isDate As Boolean = column = Col.shipdate Or column = Col.transdate
         If Not (isDate Or column = Col.qty Or column = Col.lbs) Then Return a.CompareTo(b)
-        Dim d1, d2 As Date
-        Dim v1, v2 As Double
-        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
-        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
-        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
-        If okA <> okB Then Return If(okA, 1, -1)
-        Return a.CompareTo(b)
+        Return CompareCellValues(a, b, isDate)
     End Function
 
     Private Sub btnView_Click(sender As Object, e As EventArgs) Handles btnView.Click

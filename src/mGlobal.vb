@@ -166,6 +166,19 @@ Public Module mGlobal
         Return 0
     End Function
     ''' <summary>
+    ''' Compares two list cells as dates (isDate) or as numbers, for the lists' column sorts. A cell that can't be read
+    ''' sorts before one that can; two that can't compare as text.
+    ''' </summary>
+    Public Function CompareCellValues(a As String, b As String, isDate As Boolean) As Integer
+        Dim d1, d2 As Date
+        Dim v1, v2 As Double
+        Dim okA As Boolean = If(isDate, Date.TryParse(a, d1), Double.TryParse(a, v1))
+        Dim okB As Boolean = If(isDate, Date.TryParse(b, d2), Double.TryParse(b, v2))
+        If okA AndAlso okB Then Return If(isDate, d1.CompareTo(d2), v1.CompareTo(v2))
+        If okA <> okB Then Return If(okA, 1, -1)
+        Return a.CompareTo(b)
+    End Function
+    ''' <summary>
     ''' Rounds to the nearest sixteenth of an inch.
     ''' </summary>
     Public Function Round16(ByVal value As Double) As Single
