@@ -347,7 +347,8 @@ Partial Public Class frmAtlantic
         End If
     End Sub
 
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim color As String = cmbColor.Text
         Dim glass As String = cmbGlass.Text
         Dim NORREVO As String = IIf(ckNORREVO.Checked, "1", "0")
@@ -390,7 +391,7 @@ Partial Public Class frmAtlantic
         Else
             heavy = "" : unit = "" : fab = ""
         End If
-        dbConfigUpdateDetails(SerialNum, color, glass, txtDH.Text, NORREVO, stock, fabDoor, heavy, unit, fab, Thick, Thick2, Count, Theme, hingeSide, ripFlag, thisVill, CStr(unitBOM.Qty), BomWeight(unitBOM), "", prodDetail())
+        dbConfigUpdateDetails(serial, color, glass, txtDH.Text, NORREVO, stock, fabDoor, heavy, unit, fab, Thick, Thick2, Count, Theme, hingeSide, ripFlag, thisVill, CStr(unitBOM.Qty), BomWeight(unitBOM), "", prodDetail())
     End Sub
 
     Private Sub saveAsDirectGlass()
@@ -432,13 +433,7 @@ Partial Public Class frmAtlantic
             DirectConfigSave(saveAsFile, UItems)
             dbConfigInsert(newSerial, saveAsFile, "Direct Glass", SerialNum)
             dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            Dim srcSerial As Long = SerialNum
-            SerialNum = newSerial
-            Try
-                updateUnitDetails()
-            Finally
-                SerialNum = srcSerial
-            End Try
+            updateUnitDetails(newSerial)
             CalculateDirectGlassBOM(UItems)
             SaveBOM(newSerial, "Direct")
             Dim attachmessage As String = ""

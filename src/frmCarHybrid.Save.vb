@@ -263,7 +263,8 @@ Partial Public Class frmCarHybrid
             mGlobal.SaveImage(mGlobal.SerialNum, PB1.Image)
         End If
     End Sub
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim col As String = ""
         Dim gls As String = ""
         Dim uh As String = ""
@@ -354,7 +355,7 @@ Partial Public Class frmCarHybrid
         End If
         ' An empty string, rather than "0", is stored when the option is off.
         Dim p1p2 As String = IIf(ckTwoPoints.Checked, "1", "")
-        dbConfigUpdateDetails(SerialNum, col, gls, uh, norrevo, Lstk, LFab, heavy, unit, fab, LHeavy, uheavy, LSheets, pType, strike, rip, curb_add, multiplier, lWt, p1p2, prodDetail)
+        dbConfigUpdateDetails(serial, col, gls, uh, norrevo, Lstk, LFab, heavy, unit, fab, LHeavy, uheavy, LSheets, pType, strike, rip, curb_add, multiplier, lWt, p1p2, prodDetail)
     End Sub
     Private Sub saveAsDirectGlass()
         If InStr(txtHelp.Text, "ERRORS") Then Exit Sub
@@ -418,13 +419,7 @@ Partial Public Class frmCarHybrid
             Call dbConfigInsert(newSerial, saveAsFile, "Direct Glass", SerialNum)
             Call dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
 
-            Dim srcSerial As Long = SerialNum
-            SerialNum = newSerial
-            Try
-                updateUnitDetails()
-            Finally
-                SerialNum = srcSerial
-            End Try
+            updateUnitDetails(newSerial)
 
 
             CalculateDirectGlassBOM(UItems)

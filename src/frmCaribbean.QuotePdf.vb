@@ -10,7 +10,8 @@ Partial Public Class frmCaribbean
 
 #Region "Updates"
 
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim myIntColor$ = "", myExtColor$ = "", DH$ = ""
         Dim NORREVO$ = "", stock$ = "", FabDoor$ = "", TG38$ = "", EDGEFIN$ = ""
         Dim panels$ = "", DoorCount$ = ""
@@ -109,7 +110,7 @@ Partial Public Class frmCaribbean
 
         Dim width$ = ""
 
-        dbConfigUpdateDetails(SerialNum, myIntColor, myExtColor, DH, NORREVO, stock, FabDoor, heavy, unit, _
+        dbConfigUpdateDetails(serial, myIntColor, myExtColor, DH, NORREVO, stock, FabDoor, heavy, unit, _
                           fab, TG38, EDGEFIN, panels, DoorCount, _
                           HingeLoc, clips, cliptype, cliplocation, wt, width, prodDetail)
 
@@ -204,13 +205,7 @@ Partial Public Class frmCaribbean
 
             dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
 
-            Dim srcSerial As Long = SerialNum
-            SerialNum = newSerial
-            Try
-                updateUnitDetails()
-            Finally
-                SerialNum = srcSerial
-            End Try
+            updateUnitDetails(newSerial)
 
             '----------- create the Direct Glass BOM
             CalculateDirectGlassBOM(iconfig)

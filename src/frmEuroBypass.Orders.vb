@@ -237,7 +237,8 @@ Partial Public Class frmEuroBypass
         End If
     End Sub
 
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim col As String = cmbColor.Text
         Dim gls As String = cmbGlass.Text
         Dim norrevo As String = IIf(ckNORREVO.Checked, "1", "0")
@@ -269,7 +270,7 @@ Partial Public Class frmEuroBypass
         Else
             heavy = "" : fab = ""
         End If
-        dbConfigUpdateDetails(SerialNum, col, gls, txtDH.Text, norrevo, stock, fabdoor, heavy, unit, fab, thick, thick2, count, "S8", shlr, "0", "0", unitBOM.Qty, BomWeight(unitBOM), "", prodDetail)
+        dbConfigUpdateDetails(serial, col, gls, txtDH.Text, norrevo, stock, fabdoor, heavy, unit, fab, thick, thick2, count, "S8", shlr, "0", "0", unitBOM.Qty, BomWeight(unitBOM), "", prodDetail)
     End Sub
 
     Private Sub saveAsDirectGlass()
@@ -309,13 +310,7 @@ Partial Public Class frmEuroBypass
         DirectConfigSave(saveAsFile, UItems)
         dbConfigInsert(newSerial, saveAsFile, "Direct Glass", SerialNum)
         dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-        Dim srcSerial As Long = SerialNum
-        SerialNum = newSerial
-        Try
-            updateUnitDetails()
-        Finally
-            SerialNum = srcSerial
-        End Try
+        updateUnitDetails(newSerial)
         CalculateDirectGlassBOM(UItems)
         SaveBOM(newSerial, "Direct")
         Dim attachmessage As String = ""

@@ -292,7 +292,8 @@ Partial Public Class frmGulf
             SaveImage(SerialNum, PB1.Image)
         End If
     End Sub
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim color As String = ""
         Dim glass As String = ""
         Dim door As String = ""
@@ -373,7 +374,7 @@ Partial Public Class frmGulf
             End If
         End If
         style = ""
-        dbConfigUpdateDetails(SerialNum, color, glass, door, NORREVO, stock, fabDoor, heavy, unit, fab, Thick, Thick2, Count, Theme, shlr, ripFlag, thisVill, Qty, Weight, style, prodDetail())
+        dbConfigUpdateDetails(serial, color, glass, door, NORREVO, stock, fabDoor, heavy, unit, fab, Thick, Thick2, Count, Theme, shlr, ripFlag, thisVill, Qty, Weight, style, prodDetail())
     End Sub
     Private Function hasDoorAssembly() As Boolean
         ' True when the BOM holds a door assembly group.
@@ -434,13 +435,7 @@ Partial Public Class frmGulf
             DirectConfigSave(xmlfile, dg)
             dbConfigInsert(newSer, xmlfile, "Direct Glass", CStr(SerialNum))
             dbConfigUpdateCustomer(newSer, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            Dim srcSer As Long = SerialNum
-            SerialNum = newSer
-            Try
-                updateUnitDetails()
-            Finally
-                SerialNum = srcSer
-            End Try
+            updateUnitDetails(newSer)
             ' The BOM is computed from the direct-glass data and saved under the new serial.
             CalculateDirectGlassBOM(dg)
             SaveBOM(CStr(newSer), "Direct")

@@ -1110,7 +1110,8 @@ Partial Public Class frmHybrid
         End If
     End Sub
 
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim col As String = cmbColor.Text
         Dim gls As String = cmbGlass.Text
         Dim norrevo As String = IIf(ckNORREVO.Checked, "1", "0")
@@ -1154,7 +1155,7 @@ Partial Public Class frmHybrid
             fab = ""
         End If
         Dim p1p2 As String = IIf(ckTwoPoints.Checked, "1", "")
-        dbConfigUpdateDetails(SerialNum, col, gls, txtUH.Text, norrevo, Lstk, LFab, heavy, unit, fab, LHeavy, uheavy, LSheets, "S4", strike, rip, "0", unitBOM.Qty, BomWeight(unitBOM), p1p2, prodDetail)
+        dbConfigUpdateDetails(serial, col, gls, txtUH.Text, norrevo, Lstk, LFab, heavy, unit, fab, LHeavy, uheavy, LSheets, "S4", strike, rip, "0", unitBOM.Qty, BomWeight(unitBOM), p1p2, prodDetail)
     End Sub
 
     Private Sub saveAsDirectGlass()
@@ -1197,13 +1198,7 @@ Partial Public Class frmHybrid
             DirectConfigSave(saveAsFile, UItems)
             dbConfigInsert(newSerial, saveAsFile, "Direct Glass", SerialNum)
             dbConfigUpdateCustomer(newSerial, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            Dim srcSerial As Long = SerialNum
-            SerialNum = newSerial
-            Try
-                updateUnitDetails()
-            Finally
-                SerialNum = srcSerial
-            End Try
+            updateUnitDetails(newSerial)
             CalculateDirectGlassBOM(UItems)
             SaveBOM(newSerial, "Direct")
             Dim attachmessage As String = ""

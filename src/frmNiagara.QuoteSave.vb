@@ -561,7 +561,8 @@ Partial Public Class frmNiagara
             SaveImage(SerialNum, PB1.Image)
         End If
     End Sub
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim color As String = cmbColor.Text
         Dim glass As String = cmbGlass.Text
         Dim NORREVO As String = IIf(ckNORREVO.Checked, "1", "0")
@@ -592,7 +593,7 @@ Partial Public Class frmNiagara
             heavy = "" : unit = "" : fab = ""
         End If
         Dim p1p2 As String = IIf(ckTwoPoints.Checked, "1", "")
-        dbConfigUpdateDetails(SerialNum, color, glass, txtUH.Text, NORREVO, "0", "0", heavy, unit, fab, Thick, Thick2, Count, UnitGlass_toString(), "", ripFlag, "0", CStr(unitBOM.Qty), BomWeight(unitBOM), p1p2, prodDetail())
+        dbConfigUpdateDetails(serial, color, glass, txtUH.Text, NORREVO, "0", "0", heavy, unit, fab, Thick, Thick2, Count, UnitGlass_toString(), "", ripFlag, "0", CStr(unitBOM.Qty), BomWeight(unitBOM), p1p2, prodDetail())
     End Sub
     Private Sub saveAsDirectGlass()
         If InStr(txtHelp.Text, "ERRORS") Then Exit Sub
@@ -631,13 +632,7 @@ Partial Public Class frmNiagara
             DirectConfigSave(xmlfile, dg)
             dbConfigInsert(newSer, xmlfile, "Direct Glass", CStr(SerialNum))
             dbConfigUpdateCustomer(newSer, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
-            Dim srcSer As Long = SerialNum
-            SerialNum = newSer
-            Try
-                updateUnitDetails()
-            Finally
-                SerialNum = srcSer
-            End Try
+            updateUnitDetails(newSer)
             CalculateDirectGlassBOM(dg)
             SaveBOM(newSer, "Direct")
             Dim qStr As String = ""

@@ -9,7 +9,8 @@ Partial Public Class frmPacific
     ''' Custom-glass flags, panel counts and seal count are filled only when the BOM has custom
     ''' glass; otherwise they are stored as blanks and zeros. HH and SH are always stored as "0".
     ''' </summary>
-    Private Sub updateUnitDetails()
+    Private Sub updateUnitDetails(Optional serial As Long = 0)
+        If serial = 0 Then serial = SerialNum
         Dim modelSizeFinsh$ = ""
         Dim modeGlass$ = ""
         Dim modelHeight$ = ""
@@ -108,7 +109,7 @@ Partial Public Class frmPacific
         Dim Rail$ = IIf(ckTwoPoints.Checked = True, "1", "")
 
 
-        mDataSQL.dbConfigUpdateDetails(mGlobal.SerialNum, modelSizeFinsh, modeGlass, modelHeight, norrevo, stock, fabdoor, heavy, unit, fab, panelStdCount, panelHvyCount, seal, hingeOpt, jambopt, HH, SH, Qy, weight, Rail, mGlobal.prodDetail)
+        mDataSQL.dbConfigUpdateDetails(serial, modelSizeFinsh, modeGlass, modelHeight, norrevo, stock, fabdoor, heavy, unit, fab, panelStdCount, panelHvyCount, seal, hingeOpt, jambopt, HH, SH, Qy, weight, Rail, mGlobal.prodDetail)
     End Sub
 
     Private Sub btnReviseDate_Click(sender As Object, e As EventArgs) Handles btnReviseDate.Click
@@ -205,13 +206,7 @@ Partial Public Class frmPacific
             mDataSQL.dbConfigInsert(newDG, newPath, "Direct Glass", CStr(SerialNum))
             mDataSQL.dbConfigUpdateCustomer(newDG, tLoc.Text, tCust1.Text, tPO.Text, tBuilder.Text)
 
-            Dim srcSerial As Long = mGlobal.SerialNum
-            mGlobal.SerialNum = newDG
-            Try
-                updateUnitDetails()
-            Finally
-                mGlobal.SerialNum = srcSerial
-            End Try
+            updateUnitDetails(newDG)
             mDirectGlass.CalculateDirectGlassBOM(thisOrder)
             mGlobal.SaveBOM(CStr(newDG), "Direct")
 
