@@ -563,12 +563,10 @@ Public Class frmCarAddPanel
         lblSplit.Enabled = False
     End Sub
     Private Sub lblSplit_MouseHover(sender As Object, e As EventArgs) Handles lblSplit.MouseEnter, lblPlm2.MouseEnter, lblPlm1.MouseEnter, lblLev.MouseEnter, lblLev3.MouseEnter, lblLev2.MouseEnter
-        Dim afont As Font = hoverFont
-        sender.Font = afont
+        sender.Font = hoverFont
     End Sub
     Private Sub lblSplit_MouseLeave(sender As Object, e As EventArgs) Handles lblSplit.MouseLeave, lblPlm2.MouseLeave, lblPlm1.MouseLeave, lblLev.MouseLeave, lblLev3.MouseLeave, lblLev2.MouseLeave, lblLev2.MouseLeave
-        Dim afont As Font = plainFont
-        sender.Font = afont
+        sender.Font = plainFont
     End Sub
 
     ''' <summary>

@@ -81,14 +81,12 @@ Partial Public Class frmCarHybrid
     End Sub
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblL1.MouseEnter, lblL2.MouseEnter, lblL3.MouseEnter, _
         lblLev.MouseEnter, lblLW.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter, lblRW.MouseEnter
-        Dim hvrFont As Font = lblHoverFont
-        sender.Font = hvrFont
+        sender.Font = lblHoverFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblL1.MouseLeave, lblL2.MouseLeave, lblL3.MouseLeave, _
         lblLev.MouseLeave, lblLW.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave, lblRW.MouseLeave
-        Dim hvrFont As Font = lblPlainFont
-        sender.Font = hvrFont
+        sender.Font = lblPlainFont
     End Sub
 
     Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs) Handles lblL1.MouseDown, lblL2.MouseDown, lblL3.MouseDown, _

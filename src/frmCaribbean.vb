@@ -403,13 +403,11 @@ Partial Public Class frmCaribbean
 
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblL1.MouseEnter, lblL2.MouseEnter, lblL3.MouseEnter,
         lblLev.MouseEnter, lblLW.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter, lblRW.MouseEnter
-        Dim labelFont As Font = hoverFont
-        sender.Font = labelFont
+        sender.Font = hoverFont
     End Sub
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblL1.MouseLeave, lblL2.MouseLeave, lblL3.MouseLeave,
         lblLev.MouseLeave, lblLW.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave, lblRW.MouseLeave
-        Dim labelFont As Font = plainFont
-        sender.Font = labelFont
+        sender.Font = plainFont
     End Sub
 #End Region
     Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs) Handles lblL1.MouseDown, lblL2.MouseDown, lblL3.MouseDown,

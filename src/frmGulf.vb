@@ -459,13 +459,11 @@ Partial Public Class frmGulf
     Private ReadOnly plainFont As New System.Drawing.Font("Microsoft Sans Serif", 8, System.Drawing.FontStyle.Regular)
 
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblRW.MouseEnter, lblLW.MouseEnter, lblR3.MouseEnter, lblR2.MouseEnter, lblR1.MouseEnter, lblL3.MouseEnter, lblL2.MouseEnter, lblL1.MouseEnter, lblLev.MouseEnter
-        Dim newFont As System.Drawing.Font = hoverFont
-        sender.Font = newFont
+        sender.Font = hoverFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblRW.MouseLeave, lblLW.MouseLeave, lblR3.MouseLeave, lblR2.MouseLeave, lblR1.MouseLeave, lblL3.MouseLeave, lblL2.MouseLeave, lblL1.MouseLeave, lblLev.MouseLeave
-        Dim newFont As System.Drawing.Font = plainFont
-        sender.Font = newFont
+        sender.Font = plainFont
     End Sub
 
 

@@ -724,15 +724,11 @@ Public Class frmGulfAddPanel
 
 
     Private Sub lblSplit_MouseHover(sender As Object, e As EventArgs) Handles lblSplit.MouseEnter, lblPlm2.MouseEnter, lblPlm1.MouseEnter, lblLev3.MouseEnter, lblLev2.MouseEnter, lblLev.MouseEnter
-        Dim newFont As Font
-        newFont = hoverFont
-        sender.Font = newFont
+        sender.Font = hoverFont
     End Sub
 
     Private Sub lblSplit_MouseLeave(sender As Object, e As EventArgs) Handles lblSplit.MouseLeave, lblPlm2.MouseLeave, lblPlm1.MouseLeave, lblLev3.MouseLeave, lblLev2.MouseLeave, lblLev2.MouseLeave, lblLev.MouseLeave
-        Dim newFont As Font
-        newFont = plainFont
-        sender.Font = newFont
+        sender.Font = plainFont
     End Sub
 
     Private Sub liveFeedback()

@@ -484,15 +484,13 @@ Partial Public Class frmHybrid
     Private Sub labels_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles lblL1.MouseEnter,
     lblL2.MouseEnter, lblL3.MouseEnter, lblR1.MouseEnter, lblR2.MouseEnter, lblR3.MouseEnter,
     lblLW.MouseEnter, lblRW.MouseEnter, lblLev.MouseEnter
-        Dim mFont As Font = hoverFont
-        sender.Font = mFont
+        sender.Font = hoverFont
     End Sub
 
     Private Sub labels_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles lblL1.MouseLeave,
     lblL2.MouseLeave, lblL3.MouseLeave, lblR1.MouseLeave, lblR2.MouseLeave, lblR3.MouseLeave,
     lblLW.MouseLeave, lblRW.MouseLeave, lblLev.MouseLeave
-        Dim mFont As Font = plainFont
-        sender.Font = mFont
+        sender.Font = plainFont
     End Sub
 
 #End Region
