@@ -153,12 +153,10 @@ Public Class frmLogin
     Private ReadOnly normalFont As New System.Drawing.Font("Verdana", 9, FontStyle.Regular)
 
     Private Sub lost_MouseHover(sender As Object, e As EventArgs) Handles lblForgot1.MouseEnter, lblForgot2.MouseEnter
-        Dim f As System.Drawing.Font = hoverFont
-        sender.Font = f
+        sender.Font = hoverFont
     End Sub
     Private Sub lost_MouseLeave(sender As Object, e As EventArgs) Handles lblForgot1.MouseLeave, lblForgot2.MouseLeave
-        Dim f As System.Drawing.Font = normalFont
-        sender.Font = f
+        sender.Font = normalFont
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles ckServer.CheckedChanged

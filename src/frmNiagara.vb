@@ -411,13 +411,11 @@ Partial Public Class frmNiagara
     Private ReadOnly labelLeaveFont As New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
 
     Private Sub labels_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter
-        Dim newFont = labelHoverFont
-        sender.Font = newFont
+        sender.Font = labelHoverFont
     End Sub
 
     Private Sub labels_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave
-        Dim newFont = labelLeaveFont
-        sender.Font = newFont
+        sender.Font = labelLeaveFont
     End Sub
 
     Private Sub labels_MouseDown(sender As Object, e As MouseEventArgs) Handles lblR3.MouseDown, lblR2.MouseDown, lblR1.MouseDown, lblL3.MouseDown, lblL2.MouseDown, lblL1.MouseDown

@@ -263,13 +263,11 @@ Public Class frmNiagaraAddPanel
     End Sub
 
     Private Sub lblSplit_MouseHover(sender As Object, e As EventArgs) Handles lblLev.MouseEnter, lblLevT.MouseEnter
-        Dim newFont = hoverFont
-        sender.Font = newFont
+        sender.Font = hoverFont
     End Sub
 
     Private Sub lblSplit_MouseLeave(sender As Object, e As EventArgs) Handles lblLev.MouseLeave, lblLevT.MouseLeave
-        Dim newFont = plainFont
-        sender.Font = newFont
+        sender.Font = plainFont
     End Sub
 
 
