@@ -49,6 +49,7 @@ Public Class frmLostPassword
             If theseUsers.Length > 0 And UBound(theseUsers, 1) > 0 Then
                 MsgBox("Multiple users have this email address. This feature cannot be used")
                 Me.Close()
+                Exit Sub
             End If
             If theseUsers.Length = 0 OrElse theseUsers(0, 1) = "" Then MsgBox("Email address not on record") : Exit Sub
             ' For the email lookup the question number is in field 14.

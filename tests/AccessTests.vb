@@ -188,6 +188,32 @@ Public Class AccessTests
     End Sub
 
     <Fact>
+    Public Sub A3_EmailOfSeveralUsersGetsNoQuestion()
+        Dim mail As String = Unique("m") & "@mail.example"
+        For Each id In {Unique("t"), Unique("t")}
+            dbAddUser(id, "Test " & id, UserRole.CSR, "01", mail, "")
+            dbUpdateSecurityQuestion(id, 2, "Sam", 4, "The Band")
+        Next
+        Dim asked As Boolean = True
+        Using d As New Dialogs()
+            d.OnForm(GetType(frmLostPassword)) =
+                Sub(f)
+                    Dim l = DirectCast(f, frmLostPassword)
+                    d.Messages.AddRange(Answered(
+                        Sub()
+                            l.txtID.Text = mail : l.valid1.PerformClick()
+                        End Sub))
+                    asked = l.valid2.Enabled
+                End Sub
+            Dim login = ShowLogin()
+            Raise(login.lblForgot2, "OnClick", EventArgs.Empty)
+            Assert.Equal({"Multiple users have this email address. This feature cannot be used"}, d.Messages.ToArray())
+            Assert.False(asked)
+            login.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub A4_UserWithoutQuestionsSetsThemAtSignIn()
         Dim u = NewUser(UserRole.CSR)
         MyUser = dbValidLogin(u(0), u(1))
