@@ -479,7 +479,7 @@ Public Class frmEuroHardware
         Return True
     End Function
     Private Function validPosition() As Boolean
-        Dim mEdge As String = cmbEdge.Text
+        Dim mEdge As String = wallToString(cmbEdge.Text)
         Dim mDist As Single = CSng(txtDist.Text)
         Dim mFrom As String = cmbFrom.Text
         For z = 0 To LV1.Items.Count - 1

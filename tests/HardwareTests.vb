@@ -121,6 +121,36 @@ Public Class HardwareTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub B14_SecondWallFittingAtTheSameDistanceIsRefused()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            Try
+                Dim rows As Integer
+                Drive(d, GetType(frmEuroGlide), Sub() main.mnuEuroGlide.PerformClick(), Function(f) DirectCast(f, frmEuroGlide).tCust1.Text <> "",
+                      Sub(f)
+                          Dim g = DirectCast(f, frmEuroGlide)
+                          g.txtTotal.Text = "60" : g.txtDW.Text = "30" : g.txtDH.Text = "72"
+                          g.cmbDoor.SelectedIndex = 0 : g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0
+                          g.cmbPanelInstallB.SelectedIndex = 0 : g.cmbPanelInstallW.SelectedIndex = 2
+                          Drive(d, GetType(frmEuroHardware), Sub() Mouse(g.lblFixed, MouseButtons.Left), Function(a) True,
+                                Sub(a)
+                                    Dim h = DirectCast(a, frmEuroHardware)
+                                    h.cmbEdge.SelectedItem = "Wall" : h.txtDist.Text = "10"
+                                    h.btnAdd.PerformClick() : h.btnAdd.PerformClick()
+                                    rows = h.LV1.Items.Count
+                                    h.Close()
+                                End Sub)
+                      End Sub)
+                Assert.Equal(1, rows)
+                Assert.Contains("Positioning on this hardware not allowed" & vbNewLine & "Must be 2"" from other hardware", d.Messages)
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>The part numbers of bom's lines.</summary>
     Private Shared Function Parts(bom As qeBOM) As List(Of String)
         Dim res As New List(Of String)
