@@ -13,7 +13,7 @@ Partial Module mDataSQL
         Dim myTimeOut As String = "Connection Timeout = 80;"
         Dim CS = String.Format("server={0}\QE_CREATOR, 1433; {1} ", serverIP, myTimeOut)
         If If(database Is Nothing, Dev, database = "Development") Then CS = String.Format("server={0}\QE_CREATOR_DEV, 48030; {1} ", serverIP, myTimeOut)
-        Dim CE = "uid=qe_creator_user; pwd=YOUR_PASSWORD; database=qe_creator"
+        Dim CE = String.Format("uid={0}; pwd={1}; database=qe_creator", System.Configuration.ConfigurationManager.AppSettings("sqlUser"), System.Configuration.ConfigurationManager.AppSettings("sqlPassword"))
         Return String.Format("{0}{1}", CS, CE)
     End Function
 
