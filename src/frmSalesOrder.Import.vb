@@ -137,10 +137,11 @@ Partial Public Class frmSalesOrder
                 Me.Refresh()
 
                 ' The order is required: assemblies first so the BOM lines carry their IDs, then
-                ' the sales order. Work orders and transfer orders run only when createdThis is
-                ' True after the sales order step.
+                ' the sales order, which is pushed only when the assembly step left an assembly
+                ' ID. Work orders and transfer orders run only when createdThis is True after the
+                ' sales order step.
                 BuildNewAssemblies()
-                BtnSO()
+                If txtAssembly.Text <> "" Then BtnSO()
                 If createdThis Then
                     btnWOs()
                     btnTOs()
@@ -304,7 +305,8 @@ Partial Public Class frmSalesOrder
             Cursor.Current = Cursors.Default
 
         Catch ex As Exception
-
+            txtAssembly.Text = ""
+            MsgBox("Adding assemblies failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
         tStop()
