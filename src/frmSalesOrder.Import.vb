@@ -326,7 +326,7 @@ Partial Public Class frmSalesOrder
             Cursor.Current = Cursors.Default
 
         Catch ex As Exception
-
+            MsgBox("Adding sales order failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
         tStop()
 
