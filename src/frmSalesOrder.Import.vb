@@ -367,7 +367,7 @@ Partial Public Class frmSalesOrder
                 End If
             Next
         Catch ex As Exception
-
+            MsgBox("Adding work orders failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
     End Sub
@@ -428,7 +428,7 @@ Partial Public Class frmSalesOrder
                 End If
             Next
         Catch ex As Exception
-
+            MsgBox("Adding transfer orders failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
     End Sub
