@@ -605,7 +605,8 @@ Partial Public Class frmMultiSalesOrder
                 Next
             Next
         Catch ex As Exception
-
+            stepFailed = True
+            dbLogError(serials(0), "Failed WO", ex.Message)
         End Try
     End Sub
 End Class
