@@ -48,7 +48,7 @@ Module mPdfCreate
     ''' </summary>
     Dim ProdLineCount = 33
     ''' <summary>
-    ''' Top-level rows per load sheet page; printBomTopLevel sets it to 21 or 25 on each page.
+    ''' Top-level rows per load sheet page; CreateLoadSheet and printBomTopLevel set it to 21 or 25.
     ''' </summary>
     Dim LoadLineCount = 25
     ''' <summary>
@@ -342,7 +342,8 @@ Module mPdfCreate
 
             If bom.BomItemCount = 0 Then Return ""
             ' One page per LoadLineCount top-level items, rounded up, so 30 items at 25 per page
-            ' give 2 pages.
+            ' give 2 pages. The rows per page follow the same test as printBomTopLevel.
+            LoadLineCount = If(InStr(bom.Desc, "Brushed Bronze") > 0 Or InStr(bom.Desc, "Satin Brass") > 0 Or InStr(bom.Desc, "PC") > 0, 21, 25)
             pageS = RoundUpWhole(bom.BomItemCount / LoadLineCount)
 
             For c As Int32 = 1 To copies

@@ -212,6 +212,25 @@ Public Class ProductionTests
         End Using
     End Sub
 
+    ''' <summary>23 assemblies: one page of 25 rows for a plain unit, two of 21 for a PC one (its disclaimer takes room).</summary>
+    <Fact>
+    Public Sub E1_LoadSheetPrintsEveryAssemblyOnThePagesItPlans()
+        Session.SignInAdmin()
+        For Each desc In {"Pacific unit", "Pacific unit Bronze PC"}
+            Dim bom As New qeBOM("Pacific", desc)
+            For i = 1 To 23
+                bom.AddBom(New qeBOM("SU-" & i, "Setup"), 1)
+            Next
+            Dim serial As String = OrderedConfig("07", "Clear", "0", Today.AddDays(3), bom)
+            Dim file As String = mPdfCreate.CreateLoadSheet(serial, "T1", "Cust", "PO", "Job", "", "", "Chrome", New Drawing.Bitmap(40, 40), bom, "", "L", "")
+            Using pdf = PdfSharp.Pdf.IO.PdfReader.Open(file, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+                Assert.Equal(If(desc.EndsWith("PC"), 2, 1), pdf.PageCount)
+                Dim content As String = String.Concat(pdf.Pages.Cast(Of PdfSharp.Pdf.PdfPage).Select(Function(p) Text.Encoding.ASCII.GetString(p.Contents.CreateSingleContent().Stream.UnfilteredValue)))
+                Assert.Contains("(SU-23)", content)
+            End Using
+        Next
+    End Sub
+
     <Fact>
     Public Sub E2_PowderCoatGoesFromPrintThroughTransferToReceipt()
         Session.SignInAdmin()
