@@ -131,6 +131,8 @@ Public Class frmGlassDetail
         'Due Date is held for Detail 'glassItem(15)
         ' Through Value: Mono's DateTimePicker.Text only takes text in its own custom format.
         If glassItem(15) <> "" Then dtDueDate.Value = CDate(glassItem(15))
+        'Order Date is held for Detail 'glassItem(14); a piece not yet entered keeps today
+        If glassItem(14) <> "" Then dtOrdered.Value = CDate(glassItem(14))
         txtQty.Text = glassItem(9)
         'Glass is held for Detail 'glassItem(16)
         cmbThick.Text = _Left(glassItem(16), 2)
