@@ -60,10 +60,9 @@ Public Class frmBELRATO_Opts
     Private Sub loadData()
         If Not frmLoaded Then Exit Sub
         If cmbFacility.Text = "" Then Exit Sub
-        ' If getBelratoOpts throws, the error is swallowed and belratoItems keeps the rows from the
-        ' previous load.
+        ' If getBelratoOpts throws, the error is shown and the list is left as it was.
         ' The dates go by Value: Mono shows no Text for a Custom format left without its pattern.
-        Try : belratoItems = getBelratoOpts(cmbFacility.Text, dt1.Value, dt2.Value) : Catch ex As Exception : End Try
+        Try : belratoItems = getBelratoOpts(cmbFacility.Text, dt1.Value, dt2.Value) : Catch ex As Exception : MsgBox(ex.Message) : Exit Sub : End Try
 
         LV1.Items.Clear()
         lblCount.Text = "LOADING"
