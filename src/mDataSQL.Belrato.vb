@@ -321,10 +321,9 @@ Partial Module mDataSQL
         Dim q As String = ""
         Dim s As String = String.Format("SELECT count(id) FROM tbl_BELRATO  
                      WHERE Serial = {0}
-                       AND Status = 3 AND OrdStatus = 0 
-                     GROUP BY id", SqlLiteralNumber(serial))
+                       AND Status = 3 AND OrdStatus = 0 ", SqlLiteralNumber(serial))
         ReadQuery(s, q)
-        ' No matching rows gives an empty string, which becomes 0. Any other non-numeric text
+        ' A failed query gives an empty string, which becomes 0. Any other non-numeric text
         ' throws when converted to Integer.
         If q = "" Then q = 0
         Return q
