@@ -268,7 +268,7 @@ Partial Public Class frmCarHybrid
             CalculateCarHybridParts()
             Call liveFeedback()
         Catch ex As Exception
-            Dim m As String = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
     End Sub
 
