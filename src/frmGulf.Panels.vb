@@ -370,7 +370,7 @@ Partial Public Class frmGulf
             liveFeedback()
 
         Catch ex As Exception
-            Dim msg As String = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
     End Sub
 
