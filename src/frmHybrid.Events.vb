@@ -262,7 +262,7 @@ Partial Public Class frmHybrid
             CalculateHybridParts()
             liveFeedback()
         Catch ex As Exception
-            Dim msg = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
     End Sub
     ''' <summary>
