@@ -405,8 +405,7 @@ Partial Public Class frmPacific
             liveFeedback()
 
         Catch ex As Exception
-            Dim q As String
-            q = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
 
     End Sub
