@@ -276,7 +276,7 @@ Partial Public Class frmAtlantic
             CalculateAtlanticParts()
             liveFeedback()
         Catch ex As Exception
-            Dim msg As String = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
     End Sub
 
