@@ -304,7 +304,7 @@ Partial Class frmCaribbean
             liveFeedback()
 
         Catch ex As Exception
-            Dim msg As String = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
 
     End Sub
