@@ -217,7 +217,7 @@ Partial Public Class frmNiagara
             liveFeedback()
 
         Catch ex As Exception
-            Dim msg As String = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
     End Sub
     ''' <summary>
