@@ -23,7 +23,7 @@ Partial Public Class frmEuroBypass
         If Loading Then Exit Sub
         If frmLoaded = False Then Exit Sub
 
-        ' An exception stops the rebuild at the failing step, and nothing is shown to the user.
+        ' An exception stops the rebuild at the failing step, and its message is added to the help box.
         ' Earlier steps keep their new values.
         Try
 
@@ -151,7 +151,7 @@ Partial Public Class frmEuroBypass
             liveFeedback()
 
         Catch ex As Exception
-            Dim errString As String = ex.Message
+            txtHelp.Text &= vbNewLine & "! " & ex.Message
         End Try
 
     End Sub
