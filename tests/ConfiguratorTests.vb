@@ -205,6 +205,37 @@ Public Class ConfiguratorTests
                                   End Sub, True, "22.375x71 28x68.75")
     End Sub
 
+    ''' <summary>A door width that is no number, typed and left with the mouse (focus lost before Leave), stops the
+    ''' rebuild part way: the help box says so.</summary>
+    Private Shared Function HelpAfterWidth(t As Type, menu As Func(Of frmMain, ToolStripMenuItem), width As String) As String
+        Session.SignInAdmin()
+        Dim cust As String = NewCustomer()
+        Dim help As String = ""
+        Using d As New Dialogs()
+            AnswerDialogs(d, cust)
+            Dim main As New frmMain()
+            main.Show()
+            Drive(d, t, Sub() menu(main).PerformClick(),
+                  Sub(f)
+                      Enter(Ctl(f, "txtDW"), width)
+                      help = Ctl(f, "txtHelp").Text
+                  End Sub)
+            main.Close()
+            Application.DoEvents()
+        End Using
+        Return help
+    End Function
+
+    <Fact>
+    Public Sub B6_CarHybridRebuildFailureIsShownInTheHelpBox()
+        Assert.Contains("""2x""", HelpAfterWidth(GetType(frmCarHybrid), Function(m) m.mnuCarHybrid, "2x"))
+    End Sub
+
+    <Fact>
+    Public Sub B4_AtlHybridRebuildFailureIsShownInTheHelpBox()
+        Assert.Contains("""2x""", HelpAfterWidth(GetType(frmHybrid), Function(m) m.mnuHybrid, "2x"))
+    End Sub
+
     ''' <summary>Save pressed before a panel type is chosen keeps frmCarAddPanel open; once the type is chosen, Save saves it.</summary>
     <Fact>
     Public Sub B5_CarPanelIsSavedAfterASaveWithoutAType()
