@@ -127,7 +127,7 @@ Partial Module mPacificPartsCalculation
             If count(s) = 1 Then
                 out.Add(s)
             Else
-                out.Add($"- {count(s)}@ " & IIf(s.StartsWith("- "), s.Substring(2), s))
+                out.Add($"- {count(s)}@ " & If(s.StartsWith("- "), s.Substring(2), s))
             End If
         Next
         Return String.Join(";", out)
