@@ -99,6 +99,8 @@ Public Class frmMain
         newConfig(frmAtlantic)
     End Sub
     Private Sub mnuHybrid_Click(sender As Object, e As EventArgs) Handles mnuHybrid.Click
+        ' The reset names the series (Product) that its contract lookup reads; the last form closed left its own.
+        HybridReset()
         newConfig(frmHybrid)
     End Sub
     Private Sub mnuCaribbean_Click(sender As Object, e As EventArgs) Handles mnuCaribbean.Click

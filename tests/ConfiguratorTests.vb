@@ -236,6 +236,27 @@ Public Class ConfiguratorTests
         Assert.Contains("""2x""", HelpAfterWidth(GetType(frmHybrid), Function(m) m.mnuHybrid, "2x"))
     End Sub
 
+    <Fact>
+    Public Sub B4_AtlHybridAfterAnAtlanticLooksUpItsOwnContracts()
+        Session.SignInAdmin()
+        Dim cust As String = NewCustomer()
+        Dim help As String = ""
+        Using d As New Dialogs()
+            AnswerDialogs(d, cust)
+            Dim main As New frmMain()
+            main.Show()
+            Drive(d, GetType(frmAtlantic), Sub() main.mnuAtlantic.PerformClick(), Sub(f) Enter(Ctl(f, "txtDW"), "28"))
+            Drive(d, GetType(frmHybrid), Sub() main.mnuHybrid.PerformClick(),
+                  Sub(f)
+                      Enter(Ctl(f, "txtDW"), "28")
+                      help = Ctl(f, "txtHelp").Text
+                  End Sub)
+            main.Close()
+            Application.DoEvents()
+        End Using
+        Assert.DoesNotContain("! Specified cast is not valid.", help)
+    End Sub
+
     ''' <summary>Save pressed before a panel type is chosen keeps frmCarAddPanel open; once the type is chosen, Save saves it.</summary>
     <Fact>
     Public Sub B5_CarPanelIsSavedAfterASaveWithoutAType()
