@@ -22,10 +22,10 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
     Private dxfO() As DXFFab = {}
     Dim axisT As String = "", axisR As String = "", axisB As String = "", axisL As String = ""
     Public Shadows Sub DrawPanel(ByRef grf As Graphics)
-        ' Only one outage is scaled per draw. A nonzero LevelTop takes precedence and leaves
-        ' actualPlumbR at its earlier value. This must run before DxfPanelPoints, which reads both
-        ' actual values.
-        If LevelTop <> 0 Then actualLevelTop = clippedTopOutage() Else If PlumbR <> 0 Then actualPlumbR = clippedWallOutage()
+        ' Both outages are scaled on each draw, and an outage of zero gives zero. This must run
+        ' before DxfPanelPoints, which reads both actual values.
+        If LevelTop <> 0 Then actualLevelTop = clippedTopOutage() Else actualLevelTop = 0
+        If PlumbR <> 0 Then actualPlumbR = clippedWallOutage() Else actualPlumbR = 0
         ' Must come before drawDimensions, which draws the axis labels set here.
         DxfPanelPoints()
         GlassInfo(grf, Me)

@@ -79,4 +79,28 @@ Public Class SiteConditionTests
         End Using
     End Sub
 
+    ''' <summary>The corners of pnl's DXF outline, x and y in turn, to the 1/10000, after pnl is drawn.</summary>
+    Private Shared Function Outline(pnl As cDrawClippedRight) As Double()
+        Using bmp As New Bitmap(400, 600), g As Graphics = Graphics.FromImage(bmp)
+            pnl.DrawPanel(g)
+        End Using
+        Dim file As String = tmpPath & Session.Unique("Clip") & ".dxf"
+        pnl.BuildDXF(file, False)
+        Dim lines = IO.File.ReadAllLines(file).ToList()
+        Dim shape = lines.Skip(lines.LastIndexOf("PanelShape")).TakeWhile(Function(l) l <> "  0").ToList()
+        Return Enumerable.Range(0, shape.Count - 1).Where(Function(i) shape(i) = " 10" OrElse shape(i) = " 20").Select(Function(i) Math.Round(dbl(shape(i + 1)), 4)).ToArray()
+    End Function
+
+    ''' <summary>A 36 x 72 right panel clipped 6 x 8 at its top right corner, its top 1/4 out of level and its right edge 1/2 out of
+    ''' plumb: its DXF outline (turned a quarter) takes both outages, scaled over the unclipped edges to 5/16 and 9/16; the top
+    ''' then set level again takes its outage away.</summary>
+    <Fact>
+    Public Sub B15_ClippedPanelOutlineTakesBothOutages()
+        Dim pnl As New cDrawClippedRight With {.PanelWidth = 36, .PanelHeight = 72, .clippedWidth = 6, .clippedHeight = 8, .LevelTop = 0.25, .PlumbR = 0.5,
+            .GlassThick = "38", .GlassColor = "Clear", .Quantity = 1}
+        Assert.Equal({72, 0, 0, 0, 0.3125, 36.5625, 72, 36}, Outline(pnl))
+        pnl.LevelTop = 0
+        Assert.Equal({72, 0, 0, 0, 0, 36.5625, 72, 36}, Outline(pnl))
+    End Sub
+
 End Class
