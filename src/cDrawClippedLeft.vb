@@ -25,10 +25,9 @@ Public Class cDrawClippedLeft
 
 
         ' The outages are worked out before DxfPanelPoints because the DXF points read
-        ' actualLevelTop and actualPlumbL. They are only recomputed when the matching outage is
-        ' non-zero.
-        If Not LevelTop = 0 Then actualLevelTop = clippedTopOutage()
-        If Not PlumbL = 0 Then actualPlumbL = clippedWallOutage()
+        ' actualLevelTop and actualPlumbL. An outage of zero gives zero.
+        If Not LevelTop = 0 Then actualLevelTop = clippedTopOutage() Else actualLevelTop = 0
+        If Not PlumbL = 0 Then actualPlumbL = clippedWallOutage() Else actualPlumbL = 0
 
 
         ' Must run before drawDimensions, which draws the axis labels this method sets.
