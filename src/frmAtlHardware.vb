@@ -70,7 +70,7 @@ Public Class frmAtlHardware
 
         If cmbTbar.SelectedIndex <= 0 Then Exit Sub
 
-        Dim tbs = CInt(txtTbSpan.Text)
+        Dim tbs = CSng(txtTbSpan.Text)
         Dim w As Single = thisPanel.glassLite.panel.topwidth
         Dim h = dbl(txtTbBtm.Text)
         ' The usable width depends on the height. Below pRise1 + 2 the next line wins with
