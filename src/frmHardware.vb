@@ -99,7 +99,7 @@ Public Class frmHardware
         If cmbTbar.SelectedIndex > 0 Then
             ' The usable width depends on the bar height: below pRise1 + 2 only pWidth counts,
             ' below pRise1 + pRise2 + 2 the first seat is added.
-            Dim tbSpan As Integer = CInt(txtTbSpan.Text)
+            Dim tbSpan As Single = CSng(txtTbSpan.Text)
             Dim tbMargin As Single = thisPanel.pWidth + thisPanel.pSeat1 + thisPanel.pSeat2
             Dim tbFromBottom As Single = dbl(txtTbBtm.Text)
             If tbFromBottom < thisPanel.pRise1 + thisPanel.pRise2 + 2 Then tbMargin = thisPanel.pWidth + thisPanel.pSeat1
