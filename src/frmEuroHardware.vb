@@ -116,8 +116,7 @@ Public Class frmEuroHardware
 
     Private Sub txtTbEdge_DoubleClick(sender As Object, e As EventArgs) Handles txtTbEdge.DoubleClick
         If cmbTbar.SelectedIndex > 0 Then
-            ' CInt rounds a custom span to a whole number, to even on .5, so 18.5 becomes 18.
-            Dim tbSpan As Integer = CInt(txtTbSpan.Text)
+            Dim tbSpan As Single = CSng(txtTbSpan.Text)
             ' Usable width depends on bar height. Below pRise1 + 2 only pWidth counts, and below
             ' pRise1 + pRise2 + 2 the first seat is added. With width 30, span 18 gives (30 - 18)
             ' / 2 = 6.
