@@ -230,4 +230,19 @@ Public Class HardwareTests
         End Using
     End Sub
 
+    ''' <summary>A customer supplied towel bar 18 1/2 wide on a 36 wide panel: a double click on the edge box centres it, 8 3/4 from
+    ''' the edge, in each panel hardware form.</summary>
+    <Fact>
+    Public Sub B14_CustomerTowelBarOfAFractionalWidthIsCentred()
+        Dim pnl As New PanelDims With {.pWidth = 36, .pHeight = 72, .glassLite = New mShowerUnit.glsLite With {.panel = New cDrawRightPnl With {.PanelWidth = 36, .PanelHeight = 72}}}
+        For Each f As Form In {New frmAtlHardware With {.thisPanel = pnl}, New frmHardware With {.thisPanel = pnl}, New frmEuroHardware With {.thisPanel = pnl}}
+            f.Show()
+            Ctl(f, "cmbTbar").SelectedItem = "Customer Supplied"
+            Ctl(f, "txtTbSpan").Text = "18.5" : Ctl(f, "txtTbBtm").Text = "36"
+            Raise(Ctl(f, "txtTbEdge"), "OnDoubleClick")
+            Assert.Equal(f.Name & " 8.75", f.Name & " " & Ctl(f, "txtTbEdge").Text)
+            f.Dispose()
+        Next
+    End Sub
+
 End Class
