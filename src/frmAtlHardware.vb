@@ -73,10 +73,10 @@ Public Class frmAtlHardware
         Dim tbs = CSng(txtTbSpan.Text)
         Dim w As Single = thisPanel.glassLite.panel.topwidth
         Dim h = dbl(txtTbBtm.Text)
-        ' The usable width depends on the height. Below pRise1 + 2 the next line wins with
-        ' panelwidth, below pRise1 + pRise2 + 2 it is panelwidth + Seat1, and otherwise it is
+        ' The usable width depends on the height. Below pRise1 + 2 it is panelwidth (a full panel
+        ' has no Seat1), below pRise1 + pRise2 + 2 it is panelwidth + Seat1, and otherwise it is
         ' topwidth.
-        If h < thisPanel.pRise1 + thisPanel.pRise2 + 2 Then w = thisPanel.glassLite.panel.panelwidth + thisPanel.glassLite.panel.Seat1
+        If h < thisPanel.pRise1 + thisPanel.pRise2 + 2 AndAlso h >= thisPanel.pRise1 + 2 Then w = thisPanel.glassLite.panel.panelwidth + thisPanel.glassLite.panel.Seat1
         If h < thisPanel.pRise1 + 2 Then w = thisPanel.glassLite.panel.panelwidth
 
         ' The bar plus 2 must fit, or the edge value is left unchanged.

@@ -245,4 +245,16 @@ Public Class HardwareTests
         Next
     End Sub
 
+    ''' <summary>An 18 towel bar on a full 36 wide Gulf panel, its height from the bottom still 0: a double click on the edge box
+    ''' centres it, 9 from the edge.</summary>
+    <Fact>
+    Public Sub B14_TowelBarOnAFullGulfPanelIsCentredBeforeItsHeightIsSet()
+        Using h As New frmAtlHardware With {.thisPanel = New PanelDims With {.glassLite = New mShowerUnit.glsLite With {.panel = New cDrawRightPnl With {.PanelWidth = 36, .PanelHeight = 72}}}}
+            h.Show()
+            h.cmbTbar.SelectedItem = "18 Single Sided"
+            Raise(h.txtTbEdge, "OnDoubleClick")
+            Assert.Equal("9", h.txtTbEdge.Text)
+        End Using
+    End Sub
+
 End Class
