@@ -222,6 +222,12 @@ Partial Public Class frmHybrid
                         Shower.pDims(x - 1).setRightOutage("Plumb", "0")
                         RightPanel(j - 1).lastPanelRight = False
                         RightPanel(j - 1).setRightOutage("Plumb", "0")
+                        If isButtressPanel(RightPanel(j).pType) Then
+                            If RightPanel(j).plumbR1 <> "Plumb" Then
+                                Shower.pDims(x - 1).setRightOutage("Lower " & RightPanel(j).plumbR1, RightPanel(j).pRise1)
+                                RightPanel(j - 1).setRightOutage("Lower " & RightPanel(j).plumbR1, RightPanel(j).pRise1)
+                            End If
+                        End If
                         eraseWallClamps(Shower.pDims(x - 1))
                     End If
                     Shower.pDims(x).lastPanelRight = True
