@@ -218,11 +218,15 @@ Partial Public Class frmCarHybrid
                     Shower.pDims(dNext).pName = RightPanel(PanelIndex).pName
                     Shower.pDims(dNext).pGlColor = RightPanel(PanelIndex).pGlColor
                     Shower.pDims(dNext).pThick = 0.375
-                    ' Unlike the left side, the earlier right panel's outage is not changed for a
-                    ' buttress that follows it.
+                    ' As on the left, the earlier right panel's edge goes plumb, or drops by the rise
+                    ' of a buttress that follows it.
                     If PanelIndex > 0 Then
                         Shower.pDims(dNext - 1).lastPanelRight = False : Shower.pDims(dNext - 1).setRightOutage("Plumb", "0")
                         RightPanel(PanelIndex - 1).lastPanelRight = False : RightPanel(PanelIndex - 1).setRightOutage("Plumb", "0")
+                        If isButtressPanel(RightPanel(PanelIndex).pType) AndAlso RightPanel(PanelIndex).plumbR1 <> "Plumb" Then
+                            Shower.pDims(dNext - 1).setRightOutage("Lower " & RightPanel(PanelIndex).plumbR1, RightPanel(PanelIndex).pRise1)
+                            RightPanel(PanelIndex - 1).setRightOutage("Lower " & RightPanel(PanelIndex).plumbR1, RightPanel(PanelIndex).pRise1)
+                        End If
                         eraseWallClamps(Shower.pDims(dNext - 1))
                     End If
                     Shower.pDims(dNext).lastPanelRight = True : Shower.pDims(dNext).setRightOutage(lblRW.Text, lblPlumbDistR.Text)
