@@ -244,14 +244,19 @@ Partial Class frmCaribbean
                     Shower.pDims(iDoor).pGlColor = RightPanel(i).pGlColor
                     Shower.pDims(iDoor).pThick = 1 / 4
 
-                    ' This is the same outermost-panel handoff as the left side, but here the
-                    ' earlier panel's outage is always reset to plumb.
+                    ' This is the same outermost-panel handoff as the left side.
                     If i > 0 Then
                         Shower.pDims(iDoor - 1).lastPanelRight = False
                         Shower.pDims(iDoor - 1).setRightOutage("Plumb", "0")
 
                         RightPanel(i - 1).lastPanelRight = False
                         RightPanel(i - 1).setRightOutage("Plumb", "0")
+                        If isButtressPanel(RightPanel(i).pType) Then
+                            If RightPanel(i).plumbR1 <> "Plumb" Then
+                                Shower.pDims(iDoor - 1).setRightOutage("Lower " & RightPanel(i).plumbR1, RightPanel(i).pRise1)
+                                RightPanel(i - 1).setRightOutage("Lower " & RightPanel(i).plumbR1, RightPanel(i).pRise1)
+                            End If
+                        End If
                         Call eraseWallClamps(Shower.pDims(iDoor - 1))
                     End If
                     Shower.pDims(iDoor).lastPanelRight = True
