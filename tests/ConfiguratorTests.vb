@@ -205,8 +205,8 @@ Public Class ConfiguratorTests
                                   End Sub, True, "22.375x71 28x68.75")
     End Sub
 
-    ''' <summary>A door width that is no number, typed and left with the mouse (focus lost before Leave), stops the
-    ''' rebuild part way: the help box says so.</summary>
+    ''' <summary>Types width as a new configuration's door width and leaves it with the mouse (focus lost before Leave);
+    ''' returns the help box. A width that is no number stops the rebuild part way, and the help box says so.</summary>
     Private Shared Function HelpAfterWidth(t As Type, menu As Func(Of frmMain, ToolStripMenuItem), width As String) As String
         Session.SignInAdmin()
         Dim cust As String = NewCustomer()
@@ -238,23 +238,8 @@ Public Class ConfiguratorTests
 
     <Fact>
     Public Sub B4_AtlHybridAfterAnAtlanticLooksUpItsOwnContracts()
-        Session.SignInAdmin()
-        Dim cust As String = NewCustomer()
-        Dim help As String = ""
-        Using d As New Dialogs()
-            AnswerDialogs(d, cust)
-            Dim main As New frmMain()
-            main.Show()
-            Drive(d, GetType(frmAtlantic), Sub() main.mnuAtlantic.PerformClick(), Sub(f) Enter(Ctl(f, "txtDW"), "28"))
-            Drive(d, GetType(frmHybrid), Sub() main.mnuHybrid.PerformClick(),
-                  Sub(f)
-                      Enter(Ctl(f, "txtDW"), "28")
-                      help = Ctl(f, "txtHelp").Text
-                  End Sub)
-            main.Close()
-            Application.DoEvents()
-        End Using
-        Assert.DoesNotContain("! Specified cast is not valid.", help)
+        HelpAfterWidth(GetType(frmAtlantic), Function(m) m.mnuAtlantic, "28")
+        Assert.DoesNotContain("! Specified cast is not valid.", HelpAfterWidth(GetType(frmHybrid), Function(m) m.mnuHybrid, "28"))
     End Sub
 
     ''' <summary>Save pressed before a panel type is chosen keeps frmCarAddPanel open; once the type is chosen, Save saves it.</summary>
