@@ -9,6 +9,7 @@ Partial Public Class frmSalesOrder
     Private masterItem As Boolean
     Private bld_shp_reason As String = ""
     Public createdThis As Boolean
+    Private stepFailed As Boolean
 
 #Region "Create Order"
     ' --------------------------------------------------------------------
@@ -139,14 +140,17 @@ Partial Public Class frmSalesOrder
                 ' The order is required: assemblies first so the BOM lines carry their IDs, then
                 ' the sales order, which is pushed only when the assembly step left an assembly
                 ' ID. Work orders and transfer orders run only when createdThis is True after the
-                ' sales order step.
+                ' sales order step, and completion is reported only when neither of them failed.
                 BuildNewAssemblies()
                 If txtAssembly.Text <> "" Then BtnSO()
                 If createdThis Then
+                    stepFailed = False
                     btnWOs()
                     btnTOs()
-                    ssSO.Text = "Complete"
-                    MsgBox("Sales order import completed successfully !", vbInformation, "Complete")
+                    If Not stepFailed Then
+                        ssSO.Text = "Complete"
+                        MsgBox("Sales order import completed successfully !", vbInformation, "Complete")
+                    End If
                 End If
                 Me.Refresh()
 
@@ -367,6 +371,7 @@ Partial Public Class frmSalesOrder
                 End If
             Next
         Catch ex As Exception
+            stepFailed = True
             MsgBox("Adding work orders failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
@@ -428,6 +433,7 @@ Partial Public Class frmSalesOrder
                 End If
             Next
         Catch ex As Exception
+            stepFailed = True
             MsgBox("Adding transfer orders failed: " + ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
