@@ -515,8 +515,8 @@ Public Class cDrawClippedLeft
 
 
         a = edge - (diam / 2)
-        ' hol_Min = 0 means not set yet, and it is never reset between recalculations, so it only
-        ' ever moves down. A hole whose depth works out to exactly 0 leaves it unset.
+        ' hol_Min = 0 means not set yet; calcHolCount_Fab_Count resets it on every call. A hole whose
+        ' depth works out to exactly 0 leaves it unset.
         If hol_Min = 0 Then hol_Min = a
         If a < hol_Min Then hol_Min = a
 
@@ -537,9 +537,10 @@ Public Class cDrawClippedLeft
 
     Private Sub calcHolCount_Fab_Count()
         Dim s() As String
-        ' The counts are rebuilt on every call, but hol_Min is not; each counting property calls
-        ' this again, so notchCount runs it twice.
+        ' The counts and hol_Min are rebuilt on every call; each counting property calls this
+        ' again, so notchCount runs it twice.
         hol_Count = 0
+        hol_Min = 0
         fab_Count = 0
         ' Hinge count starts from the hinge array and grows with each GTW_MM clamp.
         hng_Count = mHinges.Length

@@ -381,8 +381,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
 
     ''' <summary>
     ''' A hol_Min of 0 counts as not yet set, so a real distance of 0 is replaced by the next value.
-    ''' calcHolCount_Fab_Count never resets the field, so it keeps the smallest value seen across
-    ''' calls.
+    ''' calcHolCount_Fab_Count resets the field on every call.
     ''' </summary>
     Private Sub setsSmallest(ByVal edge As Single, ByVal diam As Single)
         ' Distance from the edge to the near side of the hole. A 2 inch centre with a 0.5 diameter
@@ -403,6 +402,7 @@ Public Class cDrawClippedRight : Inherits cDrawRightPnl
         ' Counts are rebuilt from scratch on every call. clampCount, hingeCount, holeCount and
         ' holeMin each call this, so notchCount recalculates twice.
         hol_Count = 0
+        hol_Min = 0
         fab_Count = 0
         ' Hinges start the hinge count. GTW_MM clamps are added to it below rather than to holes
         ' or notches.

@@ -103,4 +103,17 @@ Public Class SiteConditionTests
         Assert.Equal({72, 0, 0, 0, 0, 36.5625, 72, 36}, Outline(pnl))
     End Sub
 
+    ''' <summary>Clipped panels with a 1/2 handle hole 3 from the edge are 2 3/4 from the hole at least; the handle moved
+    ''' to 4 from the edge, 3 3/4.</summary>
+    <Fact>
+    Public Sub B15_ClippedPanelHoleMinFollowsAMovedHandle()
+        Dim left As New cDrawClippedLeft With {.PanelWidth = 36, .PanelHeight = 72}
+        Dim right As New cDrawClippedRight With {.PanelWidth = 36, .PanelHeight = 72}
+        left.mHandles.mHandleFromBtm = 36 : left.mHandles.mHandleFromEdge = 3 : left.mHandles.mHoleSize = 0.5
+        right.mHandles = left.mHandles
+        Assert.Equal({2.75F, 2.75F}, {left.holeMin, right.holeMin})
+        left.mHandles.mHandleFromEdge = 4 : right.mHandles.mHandleFromEdge = 4
+        Assert.Equal({3.75F, 3.75F}, {left.holeMin, right.holeMin})
+    End Sub
+
 End Class
