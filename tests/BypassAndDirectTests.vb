@@ -85,6 +85,37 @@ Public Class BypassAndDirectTests
         End Using
     End Sub
 
+    ''' <summary>A Gulf panel 24 wide and 66 high is priced at the 24 x 67 grid line, the smallest that covers it.</summary>
+    <Fact>
+    Public Sub B7_GulfPanel66HighIsPricedAtThe67GridLine()
+        Using d As New Dialogs()
+            Dim cust As String = ""
+            Dim main = OpenMain(d, cust)
+            Try
+                AddHinge("INSERT INTO tbl_atlantic_grid (part, description, price) SELECT @p, 'Gulf panel 24 x 67', 100 WHERE NOT EXISTS (SELECT 1 FROM tbl_atlantic_grid WHERE part = @p)", "GPNL_2467")
+                Dim price As Double
+                d.Reply = DialogResult.Yes
+                Drive(d, GetType(frmGulf), Sub() main.mnuGulf.PerformClick(), Function(f) DirectCast(f, frmGulf).tCust1.Text <> "",
+                      Sub(f)
+                          Dim g = DirectCast(f, frmGulf)
+                          g.txtTotal.Text = "72" : g.txtDW.Text = "48" : g.txtDH.Text = "66"
+                          g.cmbColor.SelectedIndex = 0 : g.cmbGlass.SelectedIndex = 0 : g.cmbDoor.SelectedIndex = 0
+                          Drive(d, GetType(frmGulfAddPanel), Sub() g.btnAddRightPanel.PerformClick(), Function(a) True,
+                                Sub(a)
+                                    DirectCast(a, frmGulfAddPanel).cmbPanels.SelectedItem = "Full Panel - Inline"
+                                    DirectCast(a, frmGulfAddPanel).btnSave.PerformClick()
+                                End Sub)
+                          For i = 0 To unitBOM.ItemCount - 1
+                              If unitBOM(i).Name.StartsWith("TEMP-P-") Then price = unitBOM(i).ListPrice
+                          Next
+                      End Sub)
+                Assert.Equal(100.0, price)
+            Finally
+                CloseMain(main)
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub B8_NiagaraIsConfiguredSavedReopenedAndChanged()
         Using d As New Dialogs()
