@@ -420,7 +420,7 @@ Partial Module mAtlanticPartsCalc
         If h <= 80 Then hast = "80"
         If h <= 76 Then hast = "76"
         If h <= 72 Then hast = "72"
-        If h <= 64 Then hast = "67"
+        If h <= 67 Then hast = "67"
         If h <= 60 Then hast = "60"
         If h <= 54 Then hast = "54"
         If h <= 48 Then hast = "48"

@@ -179,6 +179,33 @@ Public Class ConfiguratorTests
         Assert.Contains("HT-72 ", dbReadConfigBOM(CLng(serial)))
     End Sub
 
+    ''' <summary>An Atlantic panel 24 wide and 66 high is priced at the 24 x 67 grid line, the smallest that covers it.</summary>
+    <Fact>
+    Public Sub B3_AtlanticPanel66HighIsPricedAtThe67GridLine()
+        Session.SignInAdmin()
+        Dim cust As String = NewCustomer()
+        AddHinge("INSERT INTO tbl_atlantic_grid (part, description, price) SELECT @p, 'Atlantic panel 24 x 67', 100 WHERE NOT EXISTS (SELECT 1 FROM tbl_atlantic_grid WHERE part = @p)", "APNL_2467")
+        Dim price As Double
+        Using d As New Dialogs()
+            AnswerDialogs(d, cust)
+            Dim main As New frmMain()
+            main.Show()
+            Drive(d, GetType(frmAtlantic), Sub() main.mnuAtlantic.PerformClick(),
+                  Sub(f)
+                      Dim a = DirectCast(f, frmAtlantic)
+                      a.txtDH.Text = "66" : a.txtDW.Text = "28" : a.txtTotal.Text = "52"
+                      a.cmbColor.SelectedIndex = 0 : a.cmbGlass.SelectedIndex = 0 : a.cmbDoor.SelectedIndex = 2
+                      a.btnAddRightPanel.PerformClick()
+                      For i = 0 To unitBOM.ItemCount - 1
+                          If unitBOM(i).Name.StartsWith("TEMP-P-") Then price = unitBOM(i).ListPrice
+                      Next
+                  End Sub)
+            main.Close()
+            Application.DoEvents()
+        End Using
+        Assert.Equal(100.0, price)
+    End Sub
+
     <Fact>
     Public Sub B4_AtlHybridIsConfiguredSavedReopenedAndChanged()
         ConfigureSaveReopenChange(GetType(frmHybrid), Function(m) m.mnuHybrid, "Atl-Hybrid Series",
