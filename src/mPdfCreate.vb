@@ -672,11 +672,13 @@ Module mPdfCreate
         Return False
     End Function
     ''' <summary>
-    ''' Returns the last item index that goes on setup page 1. It counts the way countBomSetupLines
-    ''' does, but j leaves out instruction lines while n includes them. One setup of 40 plain items
-    ''' returns 32, so page 1 prints items 0 to 32 and page 2 prints items 33 to 39.
+    ''' Returns the last item index of setup assembly a that goes on setup page 1: -1 when page 1
+    ''' fills before a, and a's last item when page 1 does not fill within a. It counts the way
+    ''' countBomSetupLines does, but j counts only the current setup's lines and leaves out
+    ''' instruction lines while n includes them. One setup of 40 plain items returns 32, so page 1
+    ''' prints items 0 to 32 and page 2 prints items 33 to 39.
     ''' </summary>
-    Private Function setupLineStop(bom As qeBOM) As Int32
+    Private Function setupLineStop(bom As qeBOM, a As Int32) As Int32
 #Region "Find ending top level assembly on Setup Page 1"
         'Setup the start and end of the setup line count
         Dim n As Int32 = 0
@@ -685,7 +687,7 @@ Module mPdfCreate
         For i As Int32 = 0 To bom.BomItemCount - 1
             If isSetup(bom(i).Name) Then
                 n += 1
-                j += 1
+                j = 1
                 For k As Int32 = 0 To bom(i).ItemCount - 1
                     If bom(i).Item(k).section = "X" Then Continue For
                     n += 1
@@ -705,8 +707,10 @@ Module mPdfCreate
             End If
             If n > ProdLineCount Then
                 j -= 1
+                If i < a Then Return -1
                 Exit For
             End If
+            If i = a Then Return bom(a).ItemCount - 1
         Next
         Return j
 #End Region
@@ -984,9 +988,9 @@ Module mPdfCreate
 
         If setupPage = 1 Then
             itemStart = 0
-            itemStop = setupLineStop(bom)
+            itemStop = setupLineStop(bom, i)
         ElseIf setupPage = 2 Then
-            itemStart = setupLineStop(bom) + 1
+            itemStart = setupLineStop(bom, i) + 1
             itemStop = bom(i).ItemCount - 1
         Else
             itemStart = 0

@@ -231,6 +231,36 @@ Public Class ProductionTests
         Next
     End Sub
 
+    ''' <summary>The text drawn on each page of a written PDF.</summary>
+    Private Shared Function PageTexts(file As String) As String()
+        Using pdf = PdfSharp.Pdf.IO.PdfReader.Open(file, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
+            Return pdf.Pages.Cast(Of PdfSharp.Pdf.PdfPage).Select(Function(p) Text.Encoding.ASCII.GetString(p.Contents.CreateSingleContent().Stream.UnfilteredValue)).ToArray()
+        End Using
+    End Function
+
+    ''' <summary>Setups of 30 and 10 items overflow page 1 in the second: the master copy's two setup pages print each item once.</summary>
+    <Fact>
+    Public Sub E1_ProdSheetSplitsTwoSetupsOverItsTwoSetupPages()
+        Session.SignInAdmin()
+        Dim bom As New qeBOM("Pacific", "Pacific unit")
+        For Each kit In {("PKD-A", 30), ("HRDWR-B", 10)}
+            Dim a As New qeBOM(kit.Item1, "Setup kit")
+            For i = 1 To kit.Item2
+                a.addItem($"{kit.Item1}-{i}", "Part", 1, "ea", 1, 1, "", "")
+            Next
+            bom.AddBom(a, 1)
+        Next
+        Dim serial As String = OrderedConfig("07", "Silver", "0", Today.AddDays(3), bom)
+        Using d As New Dialogs()
+            Dim file As String = mPdfCreate.CreateProdSheet(serial, "T1", "Cust", "PO", "Job", "", "", "Silver", New Drawing.Bitmap(40, 40), bom, "", "L", "", "0")
+            Assert.True(file <> "", String.Join("|", d.Messages))
+            Dim master As String = String.Concat(PageTexts(file).Take(2))
+            For Each part In {"PKD-A-1", "PKD-A-30", "HRDWR-B-1", "HRDWR-B-2", "HRDWR-B-10"}
+                Assert.Equal(1, Split(master, $"({part})").Length - 1)
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub E2_PowderCoatGoesFromPrintThroughTransferToReceipt()
         Session.SignInAdmin()
