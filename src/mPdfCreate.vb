@@ -1362,7 +1362,7 @@ Module mPdfCreate
         curY += 15
 
 #Region "Top Level Detail Line Items"
-        printBOM_Detail(grf, bom)
+        printBOM_Detail(grf, bom, setupPage)
 #End Region
 
 #Region "Top level assembly pick bar code"
@@ -1375,10 +1375,10 @@ Module mPdfCreate
     End Sub
 
     ''' <summary>
-    ''' Prints all items of the assembly with no section "X" filter, unlike the setup and door
-    ''' detail.
+    ''' setupPage 1 prints the first ProdLineCount items, 2 prints the rest, and any other value
+    ''' prints all items, with no section "X" filter, unlike the setup and door detail.
     ''' </summary>
-    Private Sub printBOM_Detail(grf As XGraphics, bom As qeBOM)
+    Private Sub printBOM_Detail(grf As XGraphics, bom As qeBOM, setupPage As Int32)
         'Part -                 Con qtyfee                                  ite
         Dim col1 As Int32 = 15
         Dim col2 As Int32 = 160
@@ -1391,7 +1391,12 @@ Module mPdfCreate
         Dim pen As Pen = New Pen(Brush, 2)
         Dim Typ As String = "O"
 
-        For n As Int32 = 0 To bom.ItemCount - 1
+        Dim itemStart As Int32 = 0
+        Dim itemStop As Int32 = bom.ItemCount - 1
+        If setupPage = 1 Then itemStop = ProdLineCount - 1
+        If setupPage = 2 Then itemStart = ProdLineCount
+
+        For n As Int32 = itemStart To itemStop
             Text(grf, bom.Item(n).Part, 11, col1)
             Dim sdsc As String = bom.Item(n).Desc
             If Left(sdsc, 1) = "-" Then

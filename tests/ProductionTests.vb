@@ -310,6 +310,26 @@ Public Class ProductionTests
         End Using
     End Sub
 
+    ''' <summary>A powder coat assembly of 40 items takes two pages, and each item prints on one of them.</summary>
+    <Fact>
+    Public Sub E2_PowderSheetSplitsItsItemsOverTwoPages()
+        Session.SignInAdmin()
+        Dim bom As New qeBOM("Pacific", "Pacific unit Bronze PC")
+        Dim pc As New qeBOM("PD1-PCL", "Powder coat parts")
+        For i = 1 To 40
+            pc.addItem($"PC-{i}", "Rail", 1, "ea", 1, 1, "", "")
+        Next
+        bom.AddBom(pc, 1)
+        Dim serial As String = OrderedConfig("07", "Bronze PC", "0", Today.AddDays(5), bom)
+        Using d As New Dialogs()
+            Dim pages As String() = PageTexts(mPdfCreate.CreatePowderSheet(serial, "T1", "Cust", "PO", "Job", "", "", "Bronze PC", New Drawing.Bitmap(40, 40), pc, "", "L"))
+            Assert.Equal(2, pages.Length)
+            For Each part In {"PC-1", "PC-33", "PC-34", "PC-40"}
+                Assert.Equal(1, Split(String.Concat(pages), $"({part})").Length - 1)
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub E3_RippedMetalIsPrintedCutTransferredAndCompleted()
         Session.SignInAdmin()
