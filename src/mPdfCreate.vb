@@ -1007,12 +1007,12 @@ Module mPdfCreate
             Dim _item As String = bom(i).Item(n).Desc
             ' The text before the first comma prints bold, and the rest follows in normal weight
             ' with a leading space, comma included: "-4 end flange, joint filler" prints "-4 end
-            ' flange" bold, then " , joint filler". The description needs a comma, because a 0
-            ' from InStr would give Left a length of -1.
+            ' flange" bold, then " , joint filler". With no comma the whole description prints
+            ' bold.
             If Left(_item, 1) = "-" Then
                 'Breaking up lines that list the masonry almost line the masonry price book
                 '   -4-3/4"x17-1/2" end flange, joint filler, short leg
-                Dim bp As Int32 = InStr(_item, ",")
+                Dim bp As Int32 = InStr(_item & ",", ",")
                 Text(grf, Left(_item, bp - 1), 11, col2, True)
                 Text(grf, $" {Mid(_item, bp)}", 11)
             Else
@@ -1170,7 +1170,7 @@ Module mPdfCreate
             If Left(sdsc, 1) = "-" Then
                 'Breaking up lines that list the masonry almost line the masonry price book
                 '   -4-3/4"x17-1/2" end flange, joint filler, short leg
-                Dim bp As Int32 = InStr(sdsc, ",")
+                Dim bp As Int32 = InStr(sdsc & ",", ",")
                 Text(grf, Left(sdsc, bp - 1), 11, col2, True)
                 Text(grf, $" {Mid(sdsc, bp)}", 11)
             Else
@@ -1402,7 +1402,7 @@ Module mPdfCreate
             If Left(sdsc, 1) = "-" Then
                 'Breaking up lines that list the masonry almost line the masonry price book
                 '   -4-3/4"x17-1/2" end flange, joint filler, short leg
-                Dim bp As Int32 = InStr(sdsc, ",")
+                Dim bp As Int32 = InStr(sdsc & ",", ",")
                 Text(grf, Left(sdsc, bp - 1), 11, col2, True)
                 Text(grf, $" {Mid(sdsc, bp)}", 11)
             Else

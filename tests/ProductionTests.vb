@@ -261,6 +261,24 @@ Public Class ProductionTests
         End Using
     End Sub
 
+    ''' <summary>A part whose description starts with a dash and has no comma, on the setup, door and powder coat pages.</summary>
+    <Fact>
+    Public Sub E2_SheetsPrintADashDescriptionWithoutAComma()
+        Session.SignInAdmin()
+        Dim unit As New qeBOM("Pacific", "Pacific unit")
+        For Each name In {"PKD-100", "PD1-PCL"}
+            Dim a As New qeBOM(name, "Parts")
+            a.addItem("SP-1", "-3/8 spacer", 1, "ea", 1, 1, "504", "")
+            unit.AddBom(a, 1)
+        Next
+        Dim serial As String = OrderedConfig("07", "Bronze PC", "0", Today.AddDays(5), unit)
+        Using d As New Dialogs()
+            Assert.NotEqual("", mPdfCreate.CreateProdSheet(serial, "T1", "Cust", "PO", "Job", "", "", "Bronze PC", New Drawing.Bitmap(40, 40), unit, "", "L", "", "0"))
+            Assert.NotEqual("", mPdfCreate.CreatePowderSheet(serial, "T1", "Cust", "PO", "Job", "", "", "Bronze PC", New Drawing.Bitmap(40, 40), unit(1), "", ""))
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub E2_PowderCoatGoesFromPrintThroughTransferToReceipt()
         Session.SignInAdmin()
