@@ -2669,8 +2669,8 @@ Module mPdfCreate
     End Sub
 
     ''' <summary>
-    ''' Makes one 4 x 6 label for the T item whose name ends in "-" followed by idx, so idx "2"
-    ''' matches a name ending in "-2".
+    ''' Makes a 4 x 6 label for each T item whose name ends in "-" followed by idx, so idx "2"
+    ''' matches a name ending in "-2", or "-2_1" and "-2_2" for the two pieces of one lite.
     ''' </summary>
     Public Function CreateUnitGlassLabels_M(ser As String, idx As String, trk As String, cust As String, po As String, job As String, ship As String, tran As String, color As String, img As Image, bom As qeBOM, prodDesc As String, route As String) As String
         Try
@@ -2688,7 +2688,7 @@ Module mPdfCreate
             'Find the one T item that matches the index in the name   'STKD-TG1
             For t As Int32 = 0 To bom.BomItemCount - 1
                 If Left(bom(t).Name, 1) = "T" Then
-                    Dim ps As String = Mid(bom(t).Name, InStrRev(bom(t).Name, "-") + 1)
+                    Dim ps As String = Split(Mid(bom(t).Name, InStrRev(bom(t).Name, "-") + 1), "_")(0)
                     If ps = CInt(idx) Then
                         '------------------------------------------------
                         ' we have the correct index so print this glass
