@@ -3152,9 +3152,7 @@ Module mPdfCreate
         'window  2.25h x 1.75w (232 x 166)
         Dim gW As Single = 232
         Dim gH As Single = 166
-        ' Conversion to Int32 rounds to the nearest whole number, with halves going to even,
-        ' rather than truncating.
-        Dim gRow As Int32 = bmp.Width / gH
+        Dim gRow As Int32 = bmp.Width \ gH
 
         For i As Int32 = 0 To gRow - 1
             Dim rc As Rectangle = New Rectangle(gH * i, 0, gH, gW)
