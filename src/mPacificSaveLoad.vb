@@ -1270,6 +1270,7 @@ Module mPacificSaveLoad
         Dim config As New XmlDocument
         Dim myXml As XmlNode
         Dim iTyp As String
+        Dim wasLoading As Boolean = Loading
 
         config.Load(file)
         myXml = config
@@ -1297,7 +1298,7 @@ Module mPacificSaveLoad
             optHingePivot = "Pivot"  '!! Temp fix for a previous Hinge Bug
         End If
 
-        Loading = False
+        Loading = wasLoading
     End Sub
 
     ''' <summary>

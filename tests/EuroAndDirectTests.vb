@@ -189,7 +189,7 @@ Public Class EuroAndDirectTests
     End Sub
 
     ''' <summary>Has each file dialog that the program opens take the next of paths, typed into its file name box, then Open or Save.</summary>
-    Private Shared Sub AnswerFileDialogs(d As Dialogs, paths As Queue(Of String))
+    Friend Shared Sub AnswerFileDialogs(d As Dialogs, paths As Queue(Of String))
         d.OnForm(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)) =
             Sub(f)
                 f.Controls.OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = paths.Dequeue()
