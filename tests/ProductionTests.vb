@@ -223,11 +223,9 @@ Public Class ProductionTests
             Next
             Dim serial As String = OrderedConfig("07", "Clear", "0", Today.AddDays(3), bom)
             Dim file As String = mPdfCreate.CreateLoadSheet(serial, "T1", "Cust", "PO", "Job", "", "", "Chrome", New Drawing.Bitmap(40, 40), bom, "", "L", "")
-            Using pdf = PdfSharp.Pdf.IO.PdfReader.Open(file, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly)
-                Assert.Equal(If(desc.EndsWith("PC"), 2, 1), pdf.PageCount)
-                Dim content As String = String.Concat(pdf.Pages.Cast(Of PdfSharp.Pdf.PdfPage).Select(Function(p) Text.Encoding.ASCII.GetString(p.Contents.CreateSingleContent().Stream.UnfilteredValue)))
-                Assert.Contains("(SU-23)", content)
-            End Using
+            Dim pages As String() = PageTexts(file)
+            Assert.Equal(If(desc.EndsWith("PC"), 2, 1), pages.Length)
+            Assert.Contains("(SU-23)", String.Concat(pages))
         Next
     End Sub
 
